@@ -1,0 +1,632 @@
+Namespace RaceTab
+Public Class Grid
+
+    Dim LastCell As DataGridViewCell = Nothing
+    ''' <summary>
+    ''' Gets how many visible Columns are in the Grid
+    ''' </summary>
+    Public ReadOnly Property VisibleColumns() As Integer
+        Get
+
+            Dim Count As Integer = 0
+
+            ' Counts only visible columns; the column methods use this count as the next display
+            ' position.
+            For Each Col As DataGridViewColumn In DataGridView.Columns
+
+                If Col.Visible = True Then
+                    Count = Count + 1
+                End If
+            Next
+            Return Count
+
+        End Get
+    End Property
+    ''' <summary>
+    ''' Gets or sets the Background color of the DataGrid
+    ''' </summary>
+    Public Property GridBackgroundColor As Color
+        Get
+            Return DataGridView.BackgroundColor
+        End Get
+        Set(ByVal value As Color)
+            DataGridView.BackgroundColor = value
+            ' GridColor follows the background so the cell lines blend into it.
+            DataGridView.GridColor = value
+        End Set
+    End Property
+    Event CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Event DoubleClickCell(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Event CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Event BeforeDeleteRow(ByVal sender As Object, ByVal Row As DataGridViewRow)
+    Event SelectedRowChanged(ByVal sender As Object, ByVal Row As DataGridViewRow)
+    Event EnterCellEditMode(ByVal sender As Object, ByVal Cell As DataGridViewCell, ByVal control As Control)
+    Event LeaveCell(ByVal sender As Object, ByVal Cell As DataGridViewCell)
+    Event BeforeCellValueChanged(ByVal sender As Object, ByRef e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Event ColumnHeaderClick(ByVal sender As Object, ByVal Col As DataGridViewColumn)
+    Event DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
+    Event Sorted(ByVal sender As Grid)
+
+    ''' <summary>
+    ''' When True, most members do nothing or return Nothing, and most events are not forwarded.
+    ''' BeforeCellValueChanged and DataError are forwarded regardless.
+    ''' </summary>
+    Public Disabled As Boolean = False
+
+    Public Property DataSource As Object
+        Get
+            Return DataGridView.DataSource
+        End Get
+        Set(value As Object)
+
+            ' Setting a source first clears all existing columns and rows; see setDataSource.
+            setDataSource(value)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Gets or sets if the Data Grid should display its Row header column
+    ''' </summary>
+    Public Property ShowRowHeaders As Boolean
+        Get
+            Return DataGridView.RowHeadersVisible
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.RowHeadersVisible = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' Gets a list of selected rows.
+    ''' </summary>
+    Public ReadOnly Property SelectedRows() As DataGridViewSelectedRowCollection
+        Get
+            Return DataGridView.SelectedRows
+        End Get
+    End Property
+    ''' <summary>
+    ''' Gets a list of the selected cells
+    ''' </summary>
+    Public ReadOnly Property SelectedCells() As DataGridViewSelectedCellCollection
+        Get
+            Return DataGridView.SelectedCells
+        End Get
+    End Property
+    ''' <summary>
+    ''' Gets the current selected row
+    ''' </summary>
+    Public ReadOnly Property CurrentRow() As DataGridViewRow
+        Get
+            Return DataGridView.CurrentRow
+        End Get
+    End Property
+    ''' <summary>
+    ''' Gets the current selected cell
+    ''' </summary>
+    Public ReadOnly Property CurrentCell() As DataGridViewCell
+        Get
+
+            Return DataGridView.CurrentCell
+        End Get
+    End Property
+    ''' <summary>
+    ''' Gets or sets how Selections work with the Data Grid
+    ''' </summary>
+    Public Property SelectionMode As DataGridViewSelectionMode
+        Get
+            Return DataGridView.SelectionMode
+        End Get
+        Set(ByVal value As DataGridViewSelectionMode)
+
+            DataGridView.SelectionMode = value
+        End Set
+    End Property
+    Public Property AllowUserToAddRows As Boolean
+        Get
+            Return DataGridView.AllowUserToAddRows
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.AllowUserToAddRows = value
+        End Set
+    End Property
+
+    Public Property AllowUserToDeleteRows As Boolean
+        Get
+            Return DataGridView.AllowUserToDeleteRows
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.AllowUserToDeleteRows = value
+        End Set
+    End Property
+    Public Property AllowUserToOrderColumns As Boolean
+        Get
+            Return DataGridView.AllowUserToOrderColumns
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.AllowUserToOrderColumns = value
+        End Set
+    End Property
+    Public Property AllowUserToResizeRows As Boolean
+        Get
+            Return DataGridView.AllowUserToResizeRows
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.AllowUserToResizeRows = value
+        End Set
+    End Property
+    Public Property BorderStyle As BorderStyle
+        Get
+            Return DataGridView.BorderStyle
+        End Get
+        Set(ByVal value As BorderStyle)
+            DataGridView.BorderStyle = value
+        End Set
+    End Property
+    Public Property AllowUserToResizeColumns As Boolean
+        Get
+            Return DataGridView.AllowUserToResizeColumns
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.AllowUserToResizeColumns = value
+        End Set
+    End Property
+    Public Property MultiSelect As Boolean
+        Get
+            Return DataGridView.MultiSelect
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.MultiSelect = value
+        End Set
+    End Property
+    Public Property ShowColumnHeaders As Boolean
+        Get
+            Return DataGridView.ColumnHeadersVisible
+        End Get
+        Set(ByVal value As Boolean)
+            DataGridView.ColumnHeadersVisible = value
+        End Set
+    End Property
+    Public Property ColumnHeadersDefaultCellStyle As DataGridViewCellStyle
+        Get
+            Return DataGridView.ColumnHeadersDefaultCellStyle
+        End Get
+        Set(ByVal value As DataGridViewCellStyle)
+            DataGridView.ColumnHeadersDefaultCellStyle = value
+        End Set
+    End Property
+    Public Property DefaultCellStyle As DataGridViewCellStyle
+        Get
+            Return DataGridView.DefaultCellStyle
+        End Get
+        Set(ByVal value As DataGridViewCellStyle)
+            DataGridView.DefaultCellStyle = value
+        End Set
+    End Property
+    Private Sub DataGridView_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellContentClick
+        If Disabled Then Exit Sub
+        RaiseEvent CellContentClick(sender, e)
+    End Sub
+    ''' <summary>
+    ''' Get a DataGridViewRow from the list of rows
+    ''' </summary>
+    Function Rows(ByVal Index As Integer) As DataGridViewRow
+        ' An out-of-range index returns Nothing instead of throwing.
+        If Disabled Then Return Nothing
+
+        Try
+
+            Return DataGridView.Rows(Index)
+        Catch
+            Return Nothing
+        End Try
+
+    End Function
+    ''' <summary>
+    ''' Get a DataGridViewColumn from the list of columns
+    ''' </summary>
+    Function Columns(ByVal Index As Integer) As DataGridViewColumn
+        Try
+            If Disabled Then Return Nothing
+            Return DataGridView.Columns(Index)
+        Catch
+            Return Nothing
+        End Try
+    End Function
+    Function Columns(ByVal Name As String) As DataGridViewColumn
+        Try
+            If Disabled Then Return Nothing
+            Return DataGridView.Columns(Name)
+        Catch
+            Return Nothing
+        End Try
+    End Function
+    ''' <summary>
+    ''' Hides all of the columns in the DataGrid
+    ''' </summary>
+    Public Sub HideAllColumns()
+        If Disabled Then Exit Sub
+        For I = 0 To DataGridView.ColumnCount - 1
+
+            ' Each column has its own Try, so one failing column does not stop the rest from being
+            ' hidden.
+            Try
+                DataGridView.Columns(I).Visible = False
+            Catch
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows all of the columns in the DataGrid
+    ''' </summary>
+    Public Sub ShowAllColumns()
+        If Disabled Then Exit Sub
+        Dim I As Integer
+        For I = 0 To DataGridView.ColumnCount - 1
+
+            DataGridView.Columns(I).Visible = True
+        Next
+    End Sub
+    ''' <summary>
+    ''' Adds a Button column to the DataGrid
+    ''' </summary>
+    ''' <param name="HeaderText">The text that display's in the grids header for this column</param>
+    ''' <param name="ColName">The Internal name of the column</param>
+    Public Sub AddButtonColumn(ByVal HeaderText As String, ByVal ColName As String)
+        If Disabled Then Return
+        Dim Col As New DataGridViewButtonColumn
+        Col.HeaderText = HeaderText
+        Col.Text = HeaderText
+        Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        Col.FlatStyle = FlatStyle.Standard
+        Col.CellTemplate.Style.BackColor = Color.Gainsboro
+        ' DisplayIndex 0 asks for the leftmost display position when the column is added.
+        Col.DisplayIndex = 0
+        Col.Name = ColName
+        DataGridView.Columns.Add(Col)
+    End Sub
+    Public Function AddCheckboxColumn(ByVal HeaderText As String, ByVal ColName As String) As DataGridViewCheckBoxColumn
+        If Disabled Then Return Nothing
+        Dim Col As DataGridViewCheckBoxColumn
+        ' Reuses an existing column of that name, which must already be a checkbox column or the
+        ' conversion fails.
+        If DataGridView.Columns.Contains(ColName) Then
+            Col = DataGridView.Columns(ColName)
+        Else
+            Col = New DataGridViewCheckBoxColumn
+            DataGridView.Columns.Add(Col)
+        End If
+        Col.HeaderText = HeaderText
+        Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        Col.FlatStyle = FlatStyle.Standard
+        Col.CellTemplate.Style.BackColor = Color.Gainsboro
+        Col.Name = ColName
+        Col.DataPropertyName = ColName
+        Return Col
+
+    End Function
+    Public Function AddLinkColumn(ByVal HeaderText As String, ByVal ColName As String) As DataGridViewLinkColumn
+        If Disabled Then Return Nothing
+        Dim Col As New DataGridViewLinkColumn
+        Col.HeaderText = HeaderText
+        Col.Text = HeaderText
+        Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        Col.DisplayIndex = 0
+        Col.Name = ColName
+        DataGridView.Columns.Add(Col)
+        Return Col
+    End Function
+    ''' <summary>
+    ''' Adds a TextBox column to the datagrid
+    ''' </summary>
+    ''' <param name="HeaderText">The text that display's in the grids header for this column</param>
+    ''' <param name="ColName">The Internal name of the column</param>
+    Public Function AddTextColumn(ByVal HeaderText As String, ByVal ColName As String) As DataGridViewTextBoxColumn
+        If Disabled Then Return Nothing
+        Dim Col As DataGridViewTextBoxColumn
+        ' Reuses an existing column of that name, which must already be a text box column or the
+        ' conversion fails.
+        If DataGridView.Columns.Contains(ColName) Then
+            Col = DataGridView.Columns(ColName)
+        Else
+            Col = New DataGridViewTextBoxColumn
+            DataGridView.Columns.Add(Col)
+        End If
+        Col.HeaderText = HeaderText
+        Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        Col.Name = ColName
+        Col.DataPropertyName = ColName
+        Return Col
+
+    End Function
+
+    ''' <summary>
+    ''' Adds a DropDown (Combobox) column to the datagrid
+    ''' </summary>
+    ''' <param name="HeaderText">The text that display's in the grids header for this column</param>
+    ''' <param name="ColName">The Internal name of the column</param>
+    ''' <param name="Source">The contents of the dropdown menu (DataTable)</param>
+    ''' <param name="ValueMember">The If an Item is Selected and that item should be represented by a value (such as an ID) that member should be selected here</param>
+    ''' <param name="DisplayMember">What name to display on the dropdown, such as name (First item in the menu)</param>
+    Public Function AddComboBoxColumn(ByVal HeaderText As String, ByVal ColName As String, ByVal Source As DataTable, ByVal ValueMember As String, ByVal DisplayMember As String, Optional ByVal InsertIndex As Integer = 0) As DataGridViewComboBoxColumn
+        If Disabled Then Return Nothing
+        Dim Col As New DataGridViewComboBoxColumn
+        Col.HeaderText = HeaderText
+        Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        ' With 0, the column is inserted first in the collection but displayed after the columns
+        ' visible before the insert: with 3 visible it gets DisplayIndex 3. Any other value sets
+        ' both the collection and the display position.
+        If InsertIndex = 0 Then
+            Col.DisplayIndex = VisibleColumns
+        Else
+            Col.DisplayIndex = InsertIndex
+        End If
+
+        Col.Name = ColName
+        Col.DataPropertyName = ColName
+        ' Cell values that have no matching ValueMember in Source raise DataError, which is passed
+        ' on through the DataError event.
+        Col.DataSource = Source
+        Col.DisplayMember = DisplayMember
+        Col.ValueMember = ValueMember
+        Col.FlatStyle = FlatStyle.Flat
+        AddHandler DataGridView.DataError, AddressOf HandleDataError
+
+        DataGridView.Columns.Insert(InsertIndex, Col)
+        Return Col
+    End Function
+    Private Sub HandleDataError(sender As Object, e As DataGridViewDataErrorEventArgs)
+
+    End Sub
+    ''' <summary>
+    ''' Adds an image column to the datagrid
+    ''' </summary>
+    ''' <param name="Img">The image to be displayed</param>
+    ''' <param name="ColName">The Internal name of the column</param>
+    Public Sub AddImageColumn(ByVal Img As System.Drawing.Image, ByVal ColName As String)
+        If Disabled Then Return
+        Dim Col As New DataGridViewImageColumn
+        Col.Image = Img
+        Col.HeaderText = ""
+        Col.AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        Col.DisplayIndex = 0
+        Col.Name = ColName
+        DataGridView.Columns.Add(Col)
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds a generic column to the DataGrid
+    ''' </summary>
+    ''' <param name="ColName">Internal name of the column</param>
+    ''' <param name="HeaderText">Text that apears in the header for this column</param>
+    ''' <param name="order">The display Order of the column (Left to Right), use 0 for next open position</param>
+    ''' <param name="fillweight">The percentage of the width this column should be (0-100)</param>
+    ''' <param name="minwidth">Minimum width in pixels</param>
+    Public Sub AddColumn(ByVal ColName As String, ByVal HeaderText As String, ByVal order As Integer, ByVal fillweight As Integer, ByVal minwidth As Integer, Optional ByVal NoEdit As Boolean = True)
+        If Disabled Then Return
+        ' Reuses an existing column of that name instead of adding a duplicate. DataPropertyName
+        ' then ties it to the data field of the same name.
+        If Not ColumnExists(ColName) Then DataGridView.Columns.Add(ColName, HeaderText)
+        Columns(ColName).DataPropertyName = ColName
+        Columns(ColName).Visible = True
+        Try
+            ' With order 0 the column goes to the position equal to the visible count. This column
+            ' is already visible, so it counts itself: with 4 columns of which 3 are visible,
+            ' DisplayIndex becomes 3, the last slot. An index past the last column throws and is
+            ' ignored here.
+            If order = 0 Then
+                Columns(ColName).DisplayIndex = VisibleColumns
+            Else
+                Columns(ColName).DisplayIndex = order
+            End If
+
+        Catch ex As Exception
+        End Try
+        ' Fill weights are relative, not percentages: two columns weighted 50 and 150 take a
+        ' quarter and three quarters of the filled width. A weight of 0 or less is rejected by
+        ' DataGridView and throws to the caller, since this line is outside the Try.
+        Columns(ColName).FillWeight = fillweight
+        ' DataGridView rejects a MinimumWidth below 2, so smaller values leave the current minimum
+        ' unchanged.
+        If minwidth >= 2 Then Columns(ColName).MinimumWidth = minwidth
+        Columns(ColName).ReadOnly = NoEdit
+    End Sub
+
+    Public Sub RemoveColumn(ByVal name As String)
+        If Disabled Then Exit Sub
+        ' An unknown name throws to the caller, unlike Columns, which returns Nothing.
+        DataGridView.Columns.Remove(name)
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows a previously hidden column
+    ''' </summary>
+    ''' <param name="name">The name of the column</param>
+    ''' <param name="header">The text to appear on the column's header</param>
+    ''' <param name="order">The Order (0 for next open Order#) that the column should be displayed in</param>
+    ''' <param name="fillweight">The percentage of width for the column (1-100)</param>
+    ''' <param name="minwidth">The Minimum width of the column</param>
+    Public Sub ShowColumn(ByVal name As String, ByVal header As String, ByVal order As Integer, ByVal fillweight As Integer, ByVal minwidth As Integer, Optional ByVal NoEdit As Boolean = True)
+        If Disabled Then Exit Sub
+        ' Only acts on a bound grid. An unknown name makes Columns return Nothing, and the
+        ' exception is swallowed. A failure part way through keeps the settings already applied:
+        ' if DisplayIndex throws, the header and visibility have changed but FillWeight has not.
+        If DataSource Is Nothing Then Exit Sub
+
+        Try
+            Columns(name).HeaderText = header
+            Columns(name).Visible = True
+            If order = 0 Then
+                Columns(name).DisplayIndex = VisibleColumns
+            Else
+                Columns(name).DisplayIndex = order
+            End If
+
+            Columns(name).FillWeight = fillweight
+            If minwidth >= 2 Then Columns(name).MinimumWidth = minwidth
+
+            Columns(name).ReadOnly = NoEdit
+        Catch
+        End Try
+    End Sub
+
+    Private Sub DataGridView_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellContentDoubleClick
+        If Disabled Then Exit Sub
+        ' A double-click on cell content raises DoubleClickCell here and again from
+        ' CellDoubleClick, so handlers may run twice for one double-click.
+        RaiseEvent DoubleClickCell(sender, e)
+    End Sub
+
+    Private Sub DataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellDoubleClick
+        If Disabled Then Exit Sub
+        RaiseEvent DoubleClickCell(sender, e)
+    End Sub
+
+    Private Sub DataGridView_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellLeave
+        If Disabled Then Exit Sub
+        ' Sends the inner grid as sender and its current cell, not the event args.
+        RaiseEvent LeaveCell(DataGridView, DataGridView.CurrentCell)
+    End Sub
+
+    Private Sub DataGridView_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView.CellValidating
+        ' The handler can set e.Cancel to reject the edit. The args object is shared with the
+        ' grid, so the change reaches it.
+        RaiseEvent BeforeCellValueChanged(sender, e)
+    End Sub
+
+    Private Sub DataGridView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellValueChanged
+        If Disabled Then Exit Sub
+        RaiseEvent CellValueChanged(sender, e)
+    End Sub
+
+    Private Sub DataGridView_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView.ColumnHeaderMouseClick
+        If Disabled Then Exit Sub
+        RaiseEvent ColumnHeaderClick(sender, DataGridView.Columns(e.ColumnIndex))
+
+    End Sub
+
+    Private Sub DataGridView_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.CurrentCellChanged
+        If Disabled Then Exit Sub
+        ' SelectedRowChanged is raised when either the previous or the new current cell is
+        ' Nothing, such as the first selection or after the grid is cleared. Otherwise it is
+        ' raised only when the row index differs, so moving between columns on the same row raises
+        ' nothing.
+        If LastCell IsNot Nothing And DataGridView.CurrentCell IsNot Nothing Then
+            If DataGridView.CurrentCell.RowIndex <> LastCell.RowIndex Then
+                RaiseEvent SelectedRowChanged(Me, CurrentRow)
+            End If
+        Else
+            RaiseEvent SelectedRowChanged(Me, CurrentRow)
+
+        End If
+        ' Remembers the cell so the next change can be compared by row index.
+        LastCell = DataGridView.CurrentCell
+    End Sub
+
+    Private Sub DataGridView_EditModeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.EditModeChanged
+
+
+    End Sub
+
+    Private Sub DataGridView_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView.EditingControlShowing
+        If Disabled Then Exit Sub
+        RaiseEvent EnterCellEditMode(Me, DataGridView.CurrentCell, e.Control)
+    End Sub
+
+    Private Sub DataGridView_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.Sorted
+        If Disabled Then Exit Sub
+        RaiseEvent Sorted(Me)
+    End Sub
+
+    Private Sub DataGridView_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles DataGridView.UserDeletingRow
+        If Disabled Then Exit Sub
+        ' Handlers get only the row, not the cancel args, so they cannot stop the deletion. Users
+        ' can only delete rows once AllowUserToDeleteRows is set, because the designer turns it
+        ' off.
+        RaiseEvent BeforeDeleteRow(Me, e.Row)
+
+    End Sub
+
+    ''' <summary>
+    ''' Checks if a given column exists
+    ''' </summary>
+    ''' <param name="Name">The Internal Name of the Column to search for</param>
+    Function ColumnExists(ByVal Name As String)
+        Try
+            ' Columns swallows lookup errors and returns Nothing, and it always returns Nothing
+            ' while Disabled. That makes this always False while Disabled.
+            If Columns(Name) Is Nothing Then Return False
+            Return True
+        Catch
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Gets the Row and Cell of the data grid and returns it 'as a string'
+    ''' </summary>
+    ''' <param name="Row">The row Index</param>
+    ''' <param name="Cell">The cell Index</param>
+    Function GetValue(ByVal Row As Integer, ByVal Cell As Integer, Optional ByVal DefaultValue As String = "") As String
+        ' While Disabled this returns Nothing rather than DefaultValue, unlike every other failure
+        ' path.
+        If Disabled Then Return Nothing
+        Try
+            ' Any exception while reading or converting the value, including an out-of-range row
+            ' or cell index, returns DefaultValue. A Nothing value also returns DefaultValue.
+            Dim V As String = DataGridView.Rows.Item(Row).Cells(Cell).Value
+            If V Is DBNull.Value Then Return DefaultValue
+            If V Is Nothing Then Return DefaultValue
+            Return V
+        Catch ex As Exception
+            Return DefaultValue
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Not gated by Disabled, so it reads values even while Disabled is set.
+    ''' </summary>
+    Function GetValueByName(ByVal Row As Integer, ByVal Cell As String, Optional ByVal DefaultValue As String = "") As String
+
+
+        Try
+            Dim V As String = DataGridView.Rows.Item(Row).Cells(Cell).Value
+            If V Is DBNull.Value Then Return DefaultValue
+            If V Is Nothing Then Return DefaultValue
+            Return V
+        Catch ex As Exception
+            Return DefaultValue
+        End Try
+    End Function
+    ''' <summary>
+    ''' Sets the datasource of the Data Grid
+    ''' </summary>
+    Sub setDataSource(ByVal Table)
+
+        ' Both calls share one Try, so if clearing the rows fails, the columns are left in place.
+        ' Manually added columns must be added or shown again after each new DataSource.
+        Try
+            DataGridView.Rows.Clear()
+            DataGridView.Columns.Clear()
+
+        Catch
+
+        End Try
+        Try
+            ' Binding errors are swallowed, and the grid keeps whatever state it reached. This
+            ' method is not gated by Disabled.
+            DataGridView.DataSource = Table
+        Catch
+
+        End Try
+
+
+    End Sub
+
+    Private Sub DataGridView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView.DataError
+        RaiseEvent DataError(sender, e)
+    End Sub
+
+End Class
+End Namespace

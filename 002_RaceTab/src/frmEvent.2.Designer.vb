@@ -1,0 +1,69 @@
+Namespace RaceTab
+Partial Class frmEvent
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tileMulti As LiveTileCheckbox
+    Friend WithEvents tileSteeple As LiveTileCheckbox
+    Friend WithEvents tileOther As LiveTileCheckbox
+    Friend WithEvents tileHurdles As LiveTileCheckbox
+    Friend WithEvents tileDash As LiveTileCheckbox
+    Friend WithEvents pnlGenre As System.Windows.Forms.Panel
+    Friend WithEvents pnlEventName As System.Windows.Forms.Panel
+    Friend WithEvents pnlDivision As System.Windows.Forms.Panel
+    Friend WithEvents pnlGender As System.Windows.Forms.Panel
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents pnlSession As System.Windows.Forms.Panel
+    Friend WithEvents lnkSession As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboSession As System.Windows.Forms.ComboBox
+    Friend WithEvents Rounds As RaceTab.Grid
+    Friend WithEvents pnlSplitPoints As System.Windows.Forms.Panel
+    Friend WithEvents grdPoints As RaceTab.Grid
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents btnRefreshSplitPoints As RaceTab.LiveTileItem
+    Friend WithEvents btnDeletePoint As RaceTab.LiveTileItem
+    Friend WithEvents tileEditPoint As RaceTab.LiveTileItem
+    Friend WithEvents btnAddPoint As RaceTab.LiveTileItem
+    Friend WithEvents pnlEventScoring As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents GroupTitle1 As RaceTab.GroupTitle
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents pnlBehavior As System.Windows.Forms.Panel
+    Friend WithEvents GroupTitle2 As RaceTab.GroupTitle
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents rdoBehaviorMergedField As RaceTab.LiveTileCheckbox
+    Friend WithEvents rdoBehaviorMergedRace As RaceTab.LiveTileCheckbox
+    Friend WithEvents rdoBehaviorRelay As RaceTab.LiveTileCheckbox
+    Friend WithEvents rdoBehaviorStandard As RaceTab.LiveTileCheckbox
+    Friend WithEvents pnlBehaviorField As System.Windows.Forms.Panel
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents Panel22 As System.Windows.Forms.Panel
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents Panel25 As System.Windows.Forms.Panel
+    Friend WithEvents pnlCCRaceSchedule As System.Windows.Forms.Panel
+    Friend WithEvents Panel26 As System.Windows.Forms.Panel
+    Friend WithEvents dtpStartTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents dtpStartDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupTitle3 As RaceTab.GroupTitle
+    Friend WithEvents pnlMeta As System.Windows.Forms.Panel
+    Friend WithEvents Panel28 As System.Windows.Forms.Panel
+    Friend WithEvents lblTFRRSCode As System.Windows.Forms.Label
+    Friend WithEvents Panel27 As System.Windows.Forms.Panel
+    Friend WithEvents lblTelnoTorEventCode As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace RaceTab
+Partial Class frmPreferences
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnSave As LiveTileItem
+    Friend WithEvents chkMiddleName As LiveTileCheckbox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lnkFolder As System.Windows.Forms.LinkLabel
+    Friend WithEvents chkEnableAutoFill As LiveTileCheckbox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtStartCustom As System.Windows.Forms.TextBox
+    Friend WithEvents btnStartCustom As LiveTileCheckbox
+    Friend WithEvents btnStartDelete As LiveTileCheckbox
+    Friend WithEvents btnStartEscape As LiveTileCheckbox
+    Friend WithEvents btnStartSpace As LiveTileCheckbox
+    Friend WithEvents btnStartEnter As LiveTileCheckbox
+    Friend WithEvents txtDeleteCustom As System.Windows.Forms.TextBox
+    Friend WithEvents btnDeleteCustom As LiveTileCheckbox
+    Friend WithEvents btnDeleteDelete As LiveTileCheckbox
+    Friend WithEvents btnDeleteEscape As LiveTileCheckbox
+    Friend WithEvents btnDeleteSpace As LiveTileCheckbox
+    Friend WithEvents btnDeleteEnter As LiveTileCheckbox
+    Friend WithEvents txtResetCustom As System.Windows.Forms.TextBox
+    Friend WithEvents btnResetCustom As LiveTileCheckbox
+    Friend WithEvents btnResetDelete As LiveTileCheckbox
+    Friend WithEvents btnResetEscape As LiveTileCheckbox
+    Friend WithEvents btnResetSpace As LiveTileCheckbox
+    Friend WithEvents btnResetEnter As LiveTileCheckbox
+    Friend WithEvents txtSplitCustom As System.Windows.Forms.TextBox
+    Friend WithEvents btnSplitCustom As LiveTileCheckbox
+    Friend WithEvents btnSplitDelete As LiveTileCheckbox
+    Friend WithEvents btnSplitEscape As LiveTileCheckbox
+    Friend WithEvents btnSplitSpace As LiveTileCheckbox
+    Friend WithEvents btnSplitEnter As LiveTileCheckbox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents numSock As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numPort As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents txtTemp As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents GroupTitle1 As GroupTitle
+    Friend WithEvents Header1 As Header
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents chkDisableRestApi As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableWebSockets As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents pnlRestApi As System.Windows.Forms.Panel
+    Friend WithEvents GroupTitle2 As GroupTitle
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents pnlWebSocket As System.Windows.Forms.Panel
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents pnlApp As System.Windows.Forms.Panel
+    Friend WithEvents GroupTitle3 As GroupTitle
+End Class
+End Namespace

@@ -1,0 +1,131 @@
+Namespace RaceTab
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmReportTeamReportLight
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.chkMale = New RaceTab.LiveTileCheckbox()
+        Me.chkFemale = New RaceTab.LiveTileCheckbox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.cboTeams = New System.Windows.Forms.ComboBox()
+        Me.SuspendLayout()
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.White
+        Me.Label2.Location = New System.Drawing.Point(18, 93)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(59, 18)
+        Me.Label2.TabIndex = 163
+        Me.Label2.Text = "Gender:"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'chkMale
+        '
+        Me.chkMale.BackColor = System.Drawing.Color.LightGray
+        Me.chkMale.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.CheckButton
+        Me.chkMale.Caption = "Male"
+        Me.chkMale.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkMale.CaptionColor = System.Drawing.Color.Black
+        Me.chkMale.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkMale.Checked = False
+        Me.chkMale.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkMale.GroupName = "Gender"
+        Me.chkMale.Location = New System.Drawing.Point(84, 87)
+        Me.chkMale.Name = "chkMale"
+        Me.chkMale.NumberThatCanBeChecked = 2
+        Me.chkMale.Padding = New System.Windows.Forms.Padding(3)
+        Me.chkMale.Size = New System.Drawing.Size(62, 29)
+        Me.chkMale.TabIndex = 161
+        Me.chkMale.Value = ""
+        '
+        'chkFemale
+        '
+        Me.chkFemale.BackColor = System.Drawing.Color.LightGray
+        Me.chkFemale.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.CheckButton
+        Me.chkFemale.Caption = "Female"
+        Me.chkFemale.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkFemale.CaptionColor = System.Drawing.Color.Black
+        Me.chkFemale.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkFemale.Checked = False
+        Me.chkFemale.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkFemale.GroupName = "Gender"
+        Me.chkFemale.Location = New System.Drawing.Point(147, 87)
+        Me.chkFemale.Name = "chkFemale"
+        Me.chkFemale.NumberThatCanBeChecked = 2
+        Me.chkFemale.Padding = New System.Windows.Forms.Padding(3)
+        Me.chkFemale.Size = New System.Drawing.Size(76, 29)
+        Me.chkFemale.TabIndex = 162
+        Me.chkFemale.Value = ""
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.White
+        Me.Label1.Location = New System.Drawing.Point(18, 9)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(45, 18)
+        Me.Label1.TabIndex = 164
+        Me.Label1.Text = "Team:"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cboTeams
+        '
+        Me.cboTeams.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cboTeams.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboTeams.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboTeams.FormattingEnabled = True
+        Me.cboTeams.Location = New System.Drawing.Point(21, 30)
+        Me.cboTeams.Name = "cboTeams"
+        Me.cboTeams.Size = New System.Drawing.Size(219, 27)
+        Me.cboTeams.TabIndex = 165
+        '
+        'frmReportTeamReportLight
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.DimGray
+        Me.ClientSize = New System.Drawing.Size(252, 668)
+        Me.Controls.Add(Me.cboTeams)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.chkMale)
+        Me.Controls.Add(Me.chkFemale)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "frmReportTeamReportLight"
+        Me.Text = "frmReportTeamReportLight"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents chkMale As LiveTileCheckbox
+    Friend WithEvents chkFemale As LiveTileCheckbox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboTeams As System.Windows.Forms.ComboBox
+End Class
+End Namespace
