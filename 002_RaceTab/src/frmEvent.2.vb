@@ -3,7 +3,7 @@ Partial Public Class frmEvent
     Inherits System.Windows.Forms.Form
 
     Private Property IsLoaded As Boolean
-    Private Property PauseDisplayUpdates As Boolean
+    Private Property PauseDisplayUpdates As Boolean = True
 
 #Region "Form Init/Close/Etc..."
     ''' <summary>

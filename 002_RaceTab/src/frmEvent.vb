@@ -59,10 +59,6 @@ Partial Class frmEvent
     ''' then must allow for that.
     ''' </summary>
     Dim CurrentEvent As MeetEvent
-    ''' <summary>
-    ''' Starts False when the form is constructed.
-    ''' </summary>
-    Dim _IsLoaded As Boolean = False
 
     ''' <summary>
     ''' Starts False.
@@ -77,10 +73,6 @@ Partial Class frmEvent
     ''' </summary>
     Private AddAnother As Boolean = False
 
-    ''' <summary>
-    ''' Starts True, unlike the other flags here.
-    ''' </summary>
-    Dim _PauseDisplayUpdates As Boolean = True
 
     ''' <summary>
     ''' RaiseEvent does nothing when there are no subscribers, so listening for this event is

@@ -3,56 +3,6 @@ Namespace RaceTab
 Partial Public Class frmImportDelimited
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents txtOther As System.Windows.Forms.TextBox
-    Friend WithEvents chkOther As System.Windows.Forms.CheckBox
-    Friend WithEvents chkSpace As System.Windows.Forms.CheckBox
-    Friend WithEvents chkPipe As System.Windows.Forms.CheckBox
-    Friend WithEvents chkSemicolon As System.Windows.Forms.CheckBox
-    Friend WithEvents chkComma As System.Windows.Forms.CheckBox
-    Friend WithEvents chkTab As System.Windows.Forms.CheckBox
-    Friend WithEvents lblCols As System.Windows.Forms.Label
-    Friend WithEvents lblLines As System.Windows.Forms.Label
-    Friend WithEvents rdoFixedWidth As System.Windows.Forms.RadioButton
-    Friend WithEvents txtFixedWidth As System.Windows.Forms.TextBox
-    Friend WithEvents rdoHybrid As System.Windows.Forms.RadioButton
-    Friend WithEvents cboPreset As System.Windows.Forms.ComboBox
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
-    Friend WithEvents chkRosters As LiveTileCheckbox
-    Friend WithEvents chkDS2T As LiveTileCheckbox
-    Friend WithEvents chkStripQuotes As LiveTileCheckbox
-    Friend WithEvents chkAgeGroups As LiveTileCheckbox
-    Friend WithEvents chkWildcard As LiveTileCheckbox
-    Friend WithEvents chkOverlay As LiveTileCheckbox
-    Friend WithEvents chkCreateEvents As LiveTileCheckbox
-    Friend WithEvents cboEvent As System.Windows.Forms.ComboBox
-    Friend WithEvents numRound As System.Windows.Forms.NumericUpDown
-    Friend WithEvents numHeat As System.Windows.Forms.NumericUpDown
-    Friend WithEvents txtReplace As System.Windows.Forms.TextBox
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents txtFind As System.Windows.Forms.TextBox
-    Friend WithEvents chkRegex As System.Windows.Forms.CheckBox
-    Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents pnlSelectedColumn As System.Windows.Forms.Panel
-    Friend WithEvents numStartRow As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Panel7 As System.Windows.Forms.Panel
-    Friend WithEvents chkSelectionOnly As System.Windows.Forms.CheckBox
-    Friend WithEvents btnReplace As LiveTileItem
-    Friend WithEvents Panel8 As System.Windows.Forms.Panel
-    Friend WithEvents Panel10 As System.Windows.Forms.Panel
-    Friend WithEvents Panel12 As System.Windows.Forms.Panel
-    Friend WithEvents Panel11 As System.Windows.Forms.Panel
-    Friend WithEvents LiveBackButton1 As liveBackButton
-    Friend WithEvents chkChips As LiveTileCheckbox
-    Friend WithEvents Panel14 As System.Windows.Forms.Panel
-    Friend WithEvents Panel13 As System.Windows.Forms.Panel
-    Friend WithEvents Panel16 As System.Windows.Forms.Panel
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents lblHeat As System.Windows.Forms.Label
-    Friend WithEvents lblRound As System.Windows.Forms.Label
-    Friend WithEvents Panel15 As System.Windows.Forms.Panel
-    Friend WithEvents Panel17 As System.Windows.Forms.Panel
-    Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents Panel18 As System.Windows.Forms.Panel
 
     Public Meet As Meet
     Public Daddy As frmMain

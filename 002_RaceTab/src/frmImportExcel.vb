@@ -1,5 +1,5 @@
 Imports System.IO
-Imports Excel
+Imports ExcelDataReader
 
 Namespace RaceTab
 Public Class frmImportExcel

@@ -4,7 +4,7 @@ Public Class frmIpicoPeek
     Public Meet As Meet
     Public ThisEvent As MeetEvent
 
-    Private Delegate Sub onTagRead_Delegate(ByVal Result As Ipico.IpicoResult)
+    Private Delegate Sub onTagRead_Delegate(ByVal Result As IpicoReader.IpicoResult)
 
 #Region "Events"
 
@@ -54,7 +54,7 @@ Public Class frmIpicoPeek
 
 #Region "Ipico Events"
 
-    Private Sub onTagRead(ByVal Result As Ipico.IpicoResult)
+    Private Sub onTagRead(ByVal Result As IpicoReader.IpicoResult)
         ' Tag reads can arrive off the UI thread. Invoke re-enters this method on the control's
         ' thread with the same result.
         If txtChipReads.InvokeRequired Then

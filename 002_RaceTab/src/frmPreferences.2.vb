@@ -442,7 +442,7 @@ Partial Public Class frmPreferences
     ''' <summary>
     ''' Closes without calling Save, so unsaved edits are discarded.
     ''' </summary>
-    Private Sub Header1_Back_Clicked(ByVal btn As BackButton.liveBackButton) Handles Header1.Back_Clicked
+    Private Sub Header1_Back_Clicked(ByVal btn As liveBackButton) Handles Header1.Back_Clicked
         Me.Close()
     End Sub
 

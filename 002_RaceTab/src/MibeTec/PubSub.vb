@@ -1,6 +1,6 @@
 Imports System.Threading
 
-Namespace MibeTec
+Namespace RaceTab
 ''' <summary>
 ''' All state is Shared, so there is one hub per application domain. Subscribers run on the
 ''' publisher's thread.

@@ -1,4 +1,4 @@
-Namespace MibeTec
+Namespace RaceTab
 Public Class Record
   Public Id As Integer = 0
   Public RecordTypeId As Integer = 0

@@ -3,7 +3,7 @@ Imports System.Web.Script.Serialization
 Imports System.IO
 Imports System.Net
 
-Namespace MibeTec
+Namespace RaceTab
 Public Class RestClient
 
   Private _Utility As New System.Web.HttpUtility

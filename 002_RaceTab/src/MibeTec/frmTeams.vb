@@ -1,4 +1,4 @@
-Namespace MibeTec
+Namespace RaceTab
 ''' <summary>
 ''' Teams screen. It lists the meet's teams and shows the selected team's roster and relay entries.
 ''' Meet and Daddy must be set before the form loads, because Load reads both straight away.

@@ -1,4 +1,4 @@
-Namespace MibeTec
+Namespace RaceTab
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmTeamsFromTelnoTor
     Inherits System.Windows.Forms.Form

@@ -1,8 +1,8 @@
-Namespace MibeTec
+Namespace RaceTab
     Public Class frmTeamsFromTelnoTor
         Public Meet As Meet
         Public Daddy As frmMain
-        Dim Settings As MibeTecSettings = New MibeTecSettings()
+        Dim Settings As RaceTabSettings = New RaceTabSettings()
         Dim Data As DataTable = New DataTable()
         Dim CurrentTeam As DataRow
         Dim isLoaded As Boolean = False
