@@ -135,6 +135,42 @@ Namespace My
                 Me("LabelPadding") = value
             End Set
         End Property
+
+        ''' <summary>Address of the account service JSON API; App.config points it at the stand-in on this machine.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://api.telnotor.com/")> _
+        Public ReadOnly Property TelnoTorApiUrl() As String
+            Get
+                Return CType(Me("TelnoTorApiUrl"), String)
+            End Get
+        End Property
+
+        ''' <summary>Address of the account service web API; App.config points it at the stand-in on this machine.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.telnotor.com/api/v1/")> _
+        Public ReadOnly Property TelnoTorWebUrl() As String
+            Get
+                Return CType(Me("TelnoTorWebUrl"), String)
+            End Get
+        End Property
+
+        ''' <summary>Address of the collegiate results service JSON API; App.config points it at the stand-in on this machine.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.tfrrs.org/api")> _
+        Public ReadOnly Property TfrrsApiUrl() As String
+            Get
+                Return CType(Me("TfrrsApiUrl"), String)
+            End Get
+        End Property
+
+        ''' <summary>Address of the collegiate results service REST API; App.config points it at the stand-in on this machine.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.tfrrs.org/trackrest")> _
+        Public ReadOnly Property DaRestUrl() As String
+            Get
+                Return CType(Me("DaRestUrl"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
