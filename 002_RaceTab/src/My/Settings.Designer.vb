@@ -171,6 +171,23 @@ Namespace My
                 Return CType(Me("DaRestUrl"), String)
             End Get
         End Property
+
+        ''' <summary>Mail server that reports are e-mailed through; App.config points it at the SMTP stand-in on this machine.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("smtp.sendgrid.net")> _
+        Public ReadOnly Property SmtpHost() As String
+            Get
+                Return CType(Me("SmtpHost"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("587")> _
+        Public ReadOnly Property SmtpPort() As Integer
+            Get
+                Return CType(Me("SmtpPort"), Integer)
+            End Get
+        End Property
     End Class
 End Namespace
 
