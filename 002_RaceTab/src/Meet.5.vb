@@ -95,7 +95,7 @@ Partial Public Class Meet
         Dim row As DataRow = Event_GetRow(Id, Arg)
         If row IsNot Nothing Then
 
-            Dim ev As New MeetEvent(row.Item("division_id"), row.Item("name"))
+            Dim ev As New MeetEvent(CInt(row.Item("division_id")), CStr(row.Item("name")))
             ' When the number is missing, the current event count is used in its place.
             ev.EventNumber = IfNull(row.Item("number"), Event_Count())
             ev.ParentEventId = IfNull(row.Item("parent_event_id"), 0)

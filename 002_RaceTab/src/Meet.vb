@@ -627,6 +627,13 @@ Partial Public Class Meet
         End Get
     End Property
 
+    ''' <summary>
+    ''' Converts a database null (or empty value) to DefaultVal.
+    ''' </summary>
+    Public Function IfNull(ByVal Value As Object, Optional ByVal DefaultVal As Object = "") As Object
+        Return RaceTab.Util.IfNull(Value, DefaultVal)
+    End Function
+
     Private ReadOnly Property LastInsertID() As Integer
         Get
             ' last_insert_rowid is per connection in SQLite. It reflects only the last insert made

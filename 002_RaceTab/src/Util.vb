@@ -33,7 +33,7 @@ Public Class Util
     Public Shared Function IsInternetConnection() As Boolean
         If My.Computer.Network.IsAvailable Then
             Try
-                Dim url As String = "http://www.telnotor.com/api/v1"
+                Dim url As String = My.Settings.TelnoTorWebUrl
                 ' Ticks make the file name distinct for each call.
                 Dim tempFile As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\racetab." + CStr(Now.Ticks) + ".txt"
                 If My.Computer.FileSystem.FileExists(tempFile) Then
