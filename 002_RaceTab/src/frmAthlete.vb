@@ -640,6 +640,7 @@ Public Class frmAthlete
         Dim frm As New frmGroups
         frm.Meet = Meet
         frm.Daddy = Daddy
+        AddHandler frm.FormClosed, Sub() LoadGroups()
         Daddy.LoadDialog(frm)
     End Sub
 
@@ -651,6 +652,7 @@ Public Class frmAthlete
         Dim frm As New frmWaves
         frm.Meet = Meet
         frm.Daddy = Daddy
+        AddHandler frm.FormClosed, Sub() LoadWaves()
         Daddy.LoadDialog(frm)
     End Sub
 
@@ -670,7 +672,7 @@ Public Class frmAthlete
         chklClasses.ValueMember = "id"
 
         If Athlete.Classifications IsNot Nothing AndAlso Athlete.Classifications.Length > 0 Then
-            Dim ids As String() = Athlete.Classifications.Split(" ")
+            Dim ids As String() = Athlete.Classifications.Split(",")
             For i As Integer = 0 To chklClasses.Items.Count - 1
                 Dim id As Integer = chklClasses.Items(i).Item("id")
                 For j As Integer = 0 To ids.Length - 1
@@ -688,6 +690,7 @@ Public Class frmAthlete
         Dim frm As New frmClassifications
         frm.Meet = Meet
         frm.Daddy = Daddy
+        AddHandler frm.FormClosed, Sub() LoadClassifications()
         Daddy.LoadDialog(frm)
     End Sub
 

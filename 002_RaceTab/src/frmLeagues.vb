@@ -303,8 +303,6 @@ Public Class frmLeagues
             If MessageBox.Show("Delete this league and remove all teams from it?", "Delete Wave", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = DialogResult.OK Then
                 Dim Id As Integer = List.CurrentRow.Cells("id").Value
                 Meet.League_Delete(Id)
-                ' Athletes whose group_id points at the deleted id are reset to 0.
-                Meet.Database.Execute("UPDATE athletes SET group_id=0 WHERE group_id=" & Id, Nothing)
                 LoadLeagues()
 
             End If

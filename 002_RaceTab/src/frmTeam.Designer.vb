@@ -55,6 +55,7 @@ Partial Class frmTeam
         Me.pnlLanes = New System.Windows.Forms.Panel()
         Me.lblLeagues = New System.Windows.Forms.Label()
         Me.chklLeagues = New System.Windows.Forms.CheckedListBox()
+        Me.lnkLeagues = New System.Windows.Forms.LinkLabel()
         Me.pnlHeader.SuspendLayout()
         Me.pnlFooter.SuspendLayout()
         Me.pnlLanes.SuspendLayout()
@@ -388,6 +389,15 @@ Partial Class frmTeam
         Me.chklLeagues.Name = "chklLeagues"
         Me.chklLeagues.TabIndex = 32
         '
+        'lnkLeagues
+        '
+        Me.lnkLeagues.AutoSize = True
+        Me.lnkLeagues.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lnkLeagues.Location = New System.Drawing.Point(720, 465)
+        Me.lnkLeagues.Text = "Edit leagues"
+        Me.lnkLeagues.Name = "lnkLeagues"
+        Me.lnkLeagues.TabIndex = 33
+        '
         'frmTeam
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -418,6 +428,7 @@ Partial Class frmTeam
         Me.Controls.Add(Me.pnlLanes)
         Me.Controls.Add(Me.lblLeagues)
         Me.Controls.Add(Me.chklLeagues)
+        Me.Controls.Add(Me.lnkLeagues)
         Me.Controls.Add(Me.pnlFooter)
         Me.Controls.Add(Me.pnlHeader)
         Me.Name = "frmTeam"
@@ -461,5 +472,6 @@ Partial Class frmTeam
     Friend WithEvents pnlLanes As System.Windows.Forms.Panel
     Friend WithEvents lblLeagues As System.Windows.Forms.Label
     Friend WithEvents chklLeagues As System.Windows.Forms.CheckedListBox
+    Friend WithEvents lnkLeagues As System.Windows.Forms.LinkLabel
 End Class
 End Namespace

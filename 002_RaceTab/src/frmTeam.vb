@@ -10,13 +10,10 @@ Public Class frmTeam
     Public Team As Team = New Team
 
     Private Sub frmTeam_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        chklLeagues.DataSource = Meet.League_GetAll()
-        chklLeagues.DisplayMember = "name"
-        chklLeagues.ValueMember = "id"
-
         ' Lanes held by a team are read by the lane seeders of track meets only.
         pnlLanes.Visible = Meet.IsTrack
 
+        LoadLeagues("")
         If TeamId <> 0 AndAlso OpenTeam(TeamId) Then
             lblHeading.Text = "Edit Team"
         Else
@@ -51,12 +48,30 @@ Public Class frmTeam
         Next
         txtLanes.Text = String.Join(",", lanes)
 
-        ' Leagues is the comma-separated list of league ids, e.g. "3,7".
-        Dim ids As String() = Team.Leagues.Split(",")
+        LoadLeagues(Team.Leagues)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Lists the meet's leagues, ticking those in Leagues, the comma-separated list of league ids
+    ''' such as "3,7".
+    ''' </summary>
+    Private Sub LoadLeagues(ByVal Leagues As String)
+        chklLeagues.DataSource = Meet.League_GetAll()
+        chklLeagues.DisplayMember = "name"
+        chklLeagues.ValueMember = "id"
+        Dim ids As String() = Leagues.Split(",")
         For i As Integer = 0 To chklLeagues.Items.Count - 1
             chklLeagues.SetItemChecked(i, Array.IndexOf(ids, CStr(chklLeagues.Items(i).Item("id"))) >= 0)
         Next
-        Return True
+    End Sub
+
+    Private Function CheckedLeagues() As String
+        Dim ids As New List(Of String)
+        For i As Integer = 0 To chklLeagues.Items.Count - 1
+            If chklLeagues.GetItemChecked(i) Then ids.Add(CStr(chklLeagues.Items(i).Item("id")))
+        Next
+        Return String.Join(",", ids)
     End Function
 
     Private Sub CommitChanges()
@@ -77,11 +92,7 @@ Public Class frmTeam
             If IsNumeric(lane.Trim) Then Team.Lanes.Add(Team.Lanes.Count, CInt(lane.Trim))
         Next
 
-        Dim ids As New List(Of String)
-        For i As Integer = 0 To chklLeagues.Items.Count - 1
-            If chklLeagues.GetItemChecked(i) Then ids.Add(CStr(chklLeagues.Items(i).Item("id")))
-        Next
-        Team.Leagues = String.Join(",", ids)
+        Team.Leagues = CheckedLeagues()
     End Sub
 
     Private Function Save() As Boolean
@@ -106,6 +117,15 @@ Public Class frmTeam
 
     Private Sub btnPrev_ClickTile(ByVal Tile As LiveTileItem) Handles btnPrev.ClickTile
         If Save() Then OpenTeam(Meet.Team_GetPrevID(Team))
+    End Sub
+
+    Private Sub lnkLeagues_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkLeagues.LinkClicked
+        Dim frm As New frmLeagues
+        frm.Meet = Meet
+        frm.Daddy = Daddy
+        ' Leagues added or renamed there are listed here once it closes; the ticks stay.
+        AddHandler frm.FormClosed, Sub() LoadLeagues(CheckedLeagues())
+        Daddy.LoadDialog(frm)
     End Sub
 
     Private Sub LiveBackButton1_Click(ByVal btn As liveBackButton) Handles LiveBackButton1.Click

@@ -252,6 +252,7 @@ Public Class frmTeams
     Private Sub AddTeam()
         Dim f As New frmTeam
         f.Meet = Meet
+        f.Daddy = Daddy
         Daddy.LoadDialog(f)
     End Sub
 
