@@ -34,6 +34,20 @@ Public Class Entry
     Public ImportSource As String = ""
     Public ImportID As String = ""    'used to track athlete and competition ID of results that were imported
 
+    'Field series: one mark per attempt, comma delimited, with the wind readings parallel to them.
+    Public Series As String = ""
+    Public WindSeries As String = ""
+
+    Public Sub ClearSeries()
+        Series = ""
+        WindSeries = ""
+    End Sub
+
+    Public Sub AddSeriesItem(Mark As String, Wind As String)
+        Series &= IIf(Series.Length > 0, ",", "") & Mark
+        WindSeries &= IIf(WindSeries.Length > 0 OrElse Series.Contains(","), ",", "") & Wind
+    End Sub
+
     Public Sub New()
     End Sub
 

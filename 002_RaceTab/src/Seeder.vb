@@ -815,7 +815,7 @@ Public Class Seeder
                 'put fastest 2 or 3 (whatever # advancing is) placed teams at top
 
                 For Each r As DataRow In dt
-                    r.Item("heat_place") = Meet.IfNull(r.Item("heat_place"), "")
+                    r.Item("heat_place") = Util.IfNull(r.Item("heat_place"), "")
                     r.Item("heat_place") = IIf(r.Item("heat_place").ToString.Length = 0, 0, r.Item("heat_place"))
                     r.Item("qualify_char") = "Q"
 
@@ -833,7 +833,7 @@ Public Class Seeder
                     Dim rows As DataRow() = Entries.Select("heat_place <> 'SCR' AND (declaration >= 0 OR declaration IS NULL) AND finish_time > 0", "finish_time " & ThisEvent.SortOrder & ", heat_place ASC")
 
                     For Each r As DataRow In rows
-                        r.Item("heat_place") = Meet.IfNull(r.Item("heat_place"), "")
+                        r.Item("heat_place") = Util.IfNull(r.Item("heat_place"), "")
                         r.Item("heat_place") = IIf(r.Item("heat_place").ToString.Length = 0, "0", r.Item("heat_place"))
                         r.Item("qualify_char") = "q"
                         ' Places that are not numeric are skipped. An empty place becomes "0",
@@ -857,7 +857,7 @@ Public Class Seeder
                 ' as the 0 and ">=" pair in the Custom branch.
                 Dim count As Integer = 1
                 For Each r As DataRow In rows
-                    r.Item("heat_place") = Meet.IfNull(r.Item("heat_place"), 0)
+                    r.Item("heat_place") = Util.IfNull(r.Item("heat_place"), 0)
                     r.Item("heat_place") = IIf(r.Item("heat_place").ToString.Length = 0, "0", r.Item("heat_place"))
 
                     r.Item("qualify_char") = "q"

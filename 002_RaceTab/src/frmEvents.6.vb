@@ -421,7 +421,7 @@ Partial Public Class frmEvents
    Private Sub btnScore_Change(button As ToggleButton) Handles btnScore.StatusChanged
       If IsLoaded Then
          If CurrentEvent IsNot Nothing Then
-            If button.Status = ToggleButton.Statuses.Off Then
+            If button.Status = ToggleButton.ToggleStatus.No Then
                ' EndEdit commits any cell still being typed, so its value is included when places
                ' are assigned or cleared.
                Results.DataGridView.EndEdit()

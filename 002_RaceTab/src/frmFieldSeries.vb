@@ -112,7 +112,7 @@ Public Class frmFieldSeries
             ' grid always pairs with row x of the heights table.
             If Not r.IsNewRow And Not r.Cells("mark").Value Is Nothing AndAlso r.Cells("mark").Value.ToString.Length > 0 Then
                 r.Cells("mark").Value = r.Cells("mark").Value.ToString.ToUpper
-                Entry.AddSeriesItem(r.Cells("mark").Value, Meet.IfNull(r.Cells("wind").Value, ""))
+                Entry.AddSeriesItem(r.Cells("mark").Value, Util.IfNull(r.Cells("wind").Value, ""))
                 If CurrentEvent.IsVerticalJump Then
                     Dim misses As Integer
                     misses = CountMisses(r.Cells("mark").Value)
@@ -147,7 +147,7 @@ Public Class frmFieldSeries
                         firstmark = highmark
                         highmark = currentU
                         ' The saved wind is the one from the best attempt only.
-                        If CurrentEvent.WindReadings = MeetEvent.WindReadingBehavior.ByAttempt Then Entry.WindReading = Meet.IfNull(r.Cells("wind").Value, "")
+                        If CurrentEvent.WindReadings = MeetEvent.WindReadingBehavior.ByAttempt Then Entry.WindReading = Util.IfNull(r.Cells("wind").Value, "")
                     ElseIf currentU > firstmark Then
                         thirdmark = secondmark
                         secondmark = firstmark

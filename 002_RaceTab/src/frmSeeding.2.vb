@@ -180,7 +180,7 @@ Partial Public Class frmSeeding
         Set(ByVal value As Round.LaneNames)
             ' Alpha and Position lanes hold one entrant each. Any other lane name uses alleys with
             ' at least two per lane.
-            If value = Round.LaneNames.Alpha Then
+            If value = Round.LaneNames.Lane Then
                 pnlAlleys.Visible = False
                 cboLane.SelectedIndex = 0
                 MaxNumberOfLanes = 10

@@ -82,11 +82,13 @@ Public Class Rules
 		BestTogether
 		BestSpreadOut
 		Serpentine
+		None
 	End Enum
 
 	Public Enum HeatFillMethod
 		Fill
 		Balanced
+		Even
 	End Enum
 
 	Public Enum HeatOrderMethod
