@@ -267,8 +267,8 @@ Public Class TeamResults
 	End Sub
 
 	Public Sub AddIndividualRelayScorer(ByVal line As ResultsLine)
-		' The points argument is left at its default, and the units go to the event total.
-		Dim athlete As New AthleteScorer(line.AthleteId, line.FirstName & " " & line.LastName, , line.Units)
+		' The athlete scores no points here, and the units go to the event total.
+		Dim athlete As New AthleteScorer(line.AthleteId, line.FirstName & " " & line.LastName, 0, line.Units)
 		addAthlete(athlete)
 		If Not ByEvent.ContainsKey(line.ThisEvent.Id) Then
 			ByEvent.Add(line.ThisEvent.Id, New Dictionary(Of String, ResultsLine))
@@ -283,7 +283,7 @@ Public Class TeamResults
 	''' for an event wins.
 	''' </summary>
 	Public Sub AddTieBreaker(ByVal value As Integer, ByRef line As ResultsLine)
-		Dim athlete As New AthleteScorer(line.AthleteId, line.FirstName & " " & line.LastName, , value, False)
+		Dim athlete As New AthleteScorer(line.AthleteId, line.FirstName & " " & line.LastName, 0, value, False)
 		addAthlete(athlete)
 		ByEvent(line.ThisEvent.Id).Add(line.Id, line)
 
