@@ -1,4 +1,5 @@
 Imports RaceTab.Util
+Imports Microsoft.VisualBasic.ControlChars
 
 Namespace RaceTab
 Public Class Rtql
@@ -221,20 +222,20 @@ Public Class Rtql
                 ElseIf Name.Contains("Dash") Then
                     Hash.Add("genre", MeetEvent.EventGenre.Dash)
                 ElseIf Name.Contains("Jump") Or Name.Contains("Vault") Or Name.Contains("Throw") Or Name.Contains("Toss") Or Name.Contains("Shot Put") Then
-                    Hash.Add("genre", MeetEvent.EventGenre.FieldEvent)
+                    Hash.Add("genre", MeetEvent.EventGenre.Field)
                 ElseIf Name.Contains("Hurdles") Then
                     Hash.Add("genre", MeetEvent.EventGenre.Hurdles)
                 ElseIf Name.Contains("athlon") Then
-                    Hash.Add("genre", MeetEvent.EventGenre.Combined)
+                    Hash.Add("genre", MeetEvent.EventGenre.Multi)
                 ElseIf Name.Contains("Walk") Then
-                    Hash.Add("genre", MeetEvent.EventGenre.Walk)
+                    Hash.Add("genre", MeetEvent.EventGenre.Racewalk)
                 ElseIf Name.Contains("Relay") Then
                     Hash.Add("genre", MeetEvent.EventGenre.Relay)
                     If Not Hash.ContainsKey("is_relay") Then Hash.Add("is_relay", 1)
                 ElseIf Name.Contains("Steeple") Then
                     Hash.Add("genre", MeetEvent.EventGenre.Steeplechase)
                 ElseIf Name.Contains("Slalom") Or Name.Contains("Race") Then
-                    Hash.Add("genre", MeetEvent.EventGenre.Ski)
+                    Hash.Add("genre", MeetEvent.EventGenre.Other)
                 Else
                     Hash.Add("genre", MeetEvent.EventGenre.Run)
                 End If
@@ -248,9 +249,9 @@ Public Class Rtql
             If Not Hash.ContainsKey("time_precision") Then Hash.Add("time_precision", 2)
             If Not Hash.ContainsKey("advancement") Then Hash.Add("advancement", 2)
             If Not Hash.ContainsKey("lane_count") Then Hash.Add("lane_count", 8)
-            If Not Hash.ContainsKey("lane_assignment") Then Hash.Add("lane_assignment", MeetEvent.LaneAssignment.SeedScore)
-            If Not Hash.ContainsKey("heat_order") Then Hash.Add("heat_order", MeetEvent.HeatSortOrder.Time)
-            If Not Hash.ContainsKey("heat_assignment") Then Hash.Add("heat_assignment", MeetEvent.HeatAssignment.SeedScore)
+            If Not Hash.ContainsKey("lane_assignment") Then Hash.Add("lane_assignment", Seeding.Rules.LaneAssignmentMethod.LanePreferences)
+            If Not Hash.ContainsKey("heat_order") Then Hash.Add("heat_order", Seeding.Rules.HeatOrderMethod.WorstToBest)
+            If Not Hash.ContainsKey("heat_assignment") Then Hash.Add("heat_assignment", Seeding.Rules.HeatAssignmentMethod.BestSpreadOut)
             If Not Hash.ContainsKey("note") Then Hash.Add("note", "")
 
             If Not Hash.ContainsKey("gender") Then

@@ -43,11 +43,11 @@ Public Class TelnoTorImport
 
             If Me.Meet Is Nothing Then
                 ' Slashes are replaced because the meet name becomes part of a file path.
-                Dim filename As String = Settings.MeetsFolder & "\" & result("name").ToString.Replace("\", "-").Replace("/", "-") & ".rtab"
+                Dim filename As String = Settings.MeetsFolder & "\" & result.Item("name").ToString.Replace("\", "-").Replace("/", "-") & ".rtab"
                 ' Appending the tick count keeps a new meet from overwriting an existing file of
                 ' the same name.
                 If My.Computer.FileSystem.FileExists(filename) Then
-                    filename = Settings.MeetsFolder & "\" & result("name").ToString.Replace("\", "-").Replace("/", "-") & " (" & Now.Ticks & ").rtab"
+                    filename = Settings.MeetsFolder & "\" & result.Item("name").ToString.Replace("\", "-").Replace("/", "-") & " (" & Now.Ticks & ").rtab"
                 End If
                 Meet = New Meet(filename)
                 Meet.Settings.SetValue("Original File Path", filename)
@@ -58,15 +58,15 @@ Public Class TelnoTorImport
             If Meet.TelnoTorID = meetId Then
                 'do nothing
             Else
-                Meet.MeetName = result("name")
-                Meet.Venue = result("venueName")
-                Meet.City = result("venueCity")
-                Meet.State = result("venueState")
-                Meet.Country = result("venueCountry")
-                Meet.StartDate = Util.StringToDateTime(result("dateStart"), Date.MinValue)
-                Meet.EndDate = Util.StringToDateTime(result("dateEnd"), Date.MinValue)
+                Meet.MeetName = result.Item("name")
+                Meet.Venue = result.Item("venueName")
+                Meet.City = result.Item("venueCity")
+                Meet.State = result.Item("venueState")
+                Meet.Country = result.Item("venueCountry")
+                Meet.StartDate = Util.StringToDateTime(result.Item("dateStart"), Date.MinValue)
+                Meet.EndDate = Util.StringToDateTime(result.Item("dateEnd"), Date.MinValue)
 
-                Select Case result("season")
+                Select Case result.Item("season")
                     Case "CC"
                         Meet.Sport = "CC"
                         Meet.ScoringStyle = RaceTab.Meet.EnumScoringStyle.StandardCC
@@ -86,10 +86,10 @@ Public Class TelnoTorImport
                         Meet.ScoringStyle = RaceTab.Meet.EnumScoringStyle.None
                 End Select
 
-                Meet.TelnoTorTimerID = CInt(result("timingCompanyId"))
-                Meet.TelnoTorHostID = CInt(result("hostId"))
-                Meet.TelnoTorVenueID = CInt(result("venueId"))
-                Meet.TelnoTorHistoryID = CInt(result("generalMeetId"))
+                Meet.TelnoTorTimerID = CInt(result.Item("timingCompanyId"))
+                Meet.TelnoTorHostID = CInt(result.Item("hostId"))
+                Meet.TelnoTorVenueID = CInt(result.Item("venueId"))
+                Meet.TelnoTorHistoryID = CInt(result.Item("generalMeetId"))
 
                 ' Switching an existing meet file to a different service meet clears its key and
                 ' identification first, so the old identity does not carry over.

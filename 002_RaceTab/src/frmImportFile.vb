@@ -187,7 +187,7 @@ Public Class frmImportFile
                       Or line.StartsWith("E;") _
                       Or line.StartsWith("Q;") _
                       Or line.StartsWith("R;")) Then
-                        Dim frm As New frmImportHytekCsv
+                        Dim frm As New frmImportHytekCsv(Content, Meet, Daddy)
                         frm.Meet = Meet
                         frm.Daddy = Daddy
                         frm.Content = Content
