@@ -517,7 +517,7 @@ Partial Public Class Meet
 
     Public Property LastBibAssigned() As Integer
         Get
-            Return Me.Settings.GetValue("Last Bib", "")
+            Return Me.Settings.GetValue("Last Bib", 0)
         End Get
         Set(ByVal value As Integer)
             ' Written unquoted, so only an Integer can be interpolated here.
