@@ -8,14 +8,16 @@ Namespace RaceTab
 Public Class Database
 
     ''' <summary>
-    ''' Opening the file is the only test made here. Any exception while opening counts as not a
-    ''' database.
+    ''' SQLite opens any file without reading it, so the file's schema is read as the test. Any
+    ''' exception while opening or reading counts as not a database.
     ''' </summary>
     Shared Function IsDatabaseFile(FileName As String) As Boolean
         Try
             Dim testDb = New SQLiteConnection
             testDb.ConnectionString = "Data Source=" & FileName
             testDb.Open()
+            Call New SQLiteCommand("SELECT COUNT(*) FROM sqlite_master", testDb).ExecuteScalar()
+            testDb.Close()
             Return True
         Catch
             Return False
