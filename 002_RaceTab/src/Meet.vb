@@ -763,6 +763,14 @@ Partial Public Class Meet
             initQuery &= "INSERT INTO meta (name, value) VALUES('Address','');"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Zip Code','');"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Behavior','Live');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Audience','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Paralympics',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Special Olympics',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Is Fully Automatic',1);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Pin Number','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Meet Key','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Chips Per Athlete',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Last Bib',0);"
 
             ' All defaults go in one transaction, so a new file gets either the full set of rows
             ' or none of them.
