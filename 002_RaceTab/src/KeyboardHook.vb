@@ -1,5 +1,8 @@
 Namespace RaceTab
-' PLACEHOLDER (phase 1 of the build): the owner of issue 5 writes this class for real.
+''' <summary>
+''' The stopwatch keeps one of these for its keys. The keys themselves reach the stopwatch through
+''' its ProcessCmdKey while it has focus, so the stopwatch calls no member here.
+''' </summary>
 Public Class KeyboardHook
 End Class
 End Namespace

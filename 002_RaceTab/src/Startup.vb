@@ -525,7 +525,7 @@ Public Class Startup
                         ProgressStarted(table.Rows.Count, "Importing events...")
                         For Each row As Data.DataRow In table.Rows
                             ProgressUpdated(count, "Importing event " & count & " of " & table.Rows.Count)
-                            Dim evt As New MeetEvent(row.Item("division_id"), row.Item("event_name"))
+                            Dim evt As New MeetEvent(CInt(row.Item("division_id")), CStr(row.Item("event_name")))
                             ' Anything other than M or F becomes "C".
                             If row.Item("gender").ToString.ToUpper() = "M" Then
                                 evt.Gender = "M"

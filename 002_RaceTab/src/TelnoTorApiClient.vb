@@ -4,7 +4,7 @@ Namespace RaceTab
 Public Class TelnoTorApiClient
     Inherits RestClient
 
-    Private _EndPoint As String = "http://www.telnotor.com/api/v1/"
+    Private _EndPoint As String = My.Settings.TelnoTorWebUrl
     Private _UserName As String = ""
     Private _Token As String = ""
     Private _Password As String = ""

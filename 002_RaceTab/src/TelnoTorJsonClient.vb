@@ -4,7 +4,7 @@ Imports System.Net
 Imports System.IO
 Namespace RaceTab
 Public Class TelnoTorJsonClient
-    Private _EndPoint As String = "http://api.telnotor.com/"
+    Private _EndPoint As String = My.Settings.TelnoTorApiUrl
     Private _AppName As String = "YOUR_APP_KEY"
     Private _AppSecret As String = "YOUR_APP_SECRET"
     Private _UserName As String = Nothing

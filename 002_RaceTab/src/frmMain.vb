@@ -825,6 +825,7 @@ Public Class frmMain
 
     Private Sub btnHelp_ClickTile(Tile As LiveTileItem) Handles btnHelp.ClickTile
         Dim frm As New frmAbout
+        frm.Daddy = Me
         LoadDialog(frm)
     End Sub
 

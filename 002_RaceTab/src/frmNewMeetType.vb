@@ -70,9 +70,8 @@ Public Class frmNewMeetType
         Dim meetname As String = InputBox("What do you want to call the meet?", "Meet Name")
         ' InputBox returns an empty string on Cancel, so Cancel and a blank name both do nothing.
         If meetname.Length > 0 Then
-            Dim file As String = Daddy.Settings.MeetsFolder
-            ' MeetsFolder is joined with no separator, so it needs a trailing one. "A/B Relays"
-            ' becomes "<year> A-B Relays".
+            Dim file As String = Daddy.Settings.MeetsFolder & ""
+            ' "A/B Relays" becomes "<year> A-B Relays".
             file = file & Today.Year & " " & meetname.Replace("\", "-").Replace("/", "-")
             ' OrElse asks only when the file exists; No and Cancel both abort.
             If My.Computer.FileSystem.FileExists(file & ".rtab") = False OrElse _
