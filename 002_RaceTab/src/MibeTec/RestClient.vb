@@ -274,6 +274,15 @@ Public Class RestClient
       Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Lets a response be read as response("key"), the same as Item("key").
+    ''' </summary>
+    Default ReadOnly Property Value(Key As String) As Object
+      Get
+        Return Item(Key)
+      End Get
+    End Property
+
   End Class
 
 End Class
