@@ -732,6 +732,7 @@ Public Class Startup
 
             Dim frm As New frmDownloadFromTelnoTor2()
             frm.MeetData = client.LastResponse.ToHashtable
+            frm.Daddy = Me
             LoadContent(frm)
         Else
             MessageBox.Show("No internet connection available.  You must be connected to the internet to do this.", "Not Connected", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -6,6 +6,7 @@ Public Class frmMain
     Public ImageLists As RaceTabResources.ImageLists = Nothing
     Public MultiPointsTable As Hashtable
     Public LiveResults As LiveResults
+    Public Ipico As New IpicoReader
     Private closeMeetOnly As Boolean = False
     Private silentClose As Boolean = False  'set to true when we don''t want to prompt for confirmation to close
     Private isLoaded As Boolean = False

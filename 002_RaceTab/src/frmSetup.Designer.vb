@@ -58,13 +58,15 @@ Partial Class frmSetup
         Me.lblSport = New System.Windows.Forms.Label()
         Me.btnSave = New RaceTab.LiveTileItem()
         Me.lnkSaveTemplate = New System.Windows.Forms.LinkLabel()
+        Me.tileRecords = New RaceTab.LiveTileItem()
+        Me.tileSplitPoints = New RaceTab.LiveTileItem()
         Me.pnlFields.SuspendLayout()
         Me.SuspendLayout()
         '
         'pnlFields
         '
         Me.pnlFields.AutoScroll = True
-        Me.pnlFields.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.txtName, Me.Label2, Me.dtpStart, Me.Label3, Me.dtpEnd, Me.Label4, Me.txtVenue, Me.Label5, Me.txtAddress, Me.Label6, Me.txtCity, Me.Label7, Me.txtState, Me.Label8, Me.txtZipCode, Me.Label9, Me.txtCountry, Me.Label10, Me.txtConditions, Me.Label11, Me.txtDirector, Me.Label12, Me.txtReferee, Me.Label13, Me.txtStarter, Me.Label14, Me.txtTimer, Me.Label15, Me.txtHost, Me.Label16, Me.txtNotes, Me.Label17, Me.chkTest, Me.lblSport, Me.btnSave, Me.lnkSaveTemplate})
+        Me.pnlFields.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.txtName, Me.Label2, Me.dtpStart, Me.Label3, Me.dtpEnd, Me.Label4, Me.txtVenue, Me.Label5, Me.txtAddress, Me.Label6, Me.txtCity, Me.Label7, Me.txtState, Me.Label8, Me.txtZipCode, Me.Label9, Me.txtCountry, Me.Label10, Me.txtConditions, Me.Label11, Me.txtDirector, Me.Label12, Me.txtReferee, Me.Label13, Me.txtStarter, Me.Label14, Me.txtTimer, Me.Label15, Me.txtHost, Me.Label16, Me.txtNotes, Me.Label17, Me.chkTest, Me.lblSport, Me.btnSave, Me.lnkSaveTemplate, Me.tileRecords, Me.tileSplitPoints})
         Me.pnlFields.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlFields.Font = New System.Drawing.Font("Calibri", 12.0!)
         Me.pnlFields.Name = "pnlFields"
@@ -357,6 +359,26 @@ Partial Class frmSetup
         Me.lnkSaveTemplate.TabStop = True
         Me.lnkSaveTemplate.Text = "Save as Template..."
         '
+        'tileRecords
+        '
+        Me.tileRecords.Location = New System.Drawing.Point(720, 20)
+        Me.tileRecords.Name = "tileRecords"
+        Me.tileRecords.Size = New System.Drawing.Size(160, 60)
+        Me.tileRecords.TabIndex = 20
+        Me.tileRecords.BackColor = System.Drawing.Color.DarkGreen
+        Me.tileRecords.CaptionColor = System.Drawing.Color.White
+        Me.tileRecords.Caption = "Records"
+        '
+        'tileSplitPoints
+        '
+        Me.tileSplitPoints.Location = New System.Drawing.Point(720, 90)
+        Me.tileSplitPoints.Name = "tileSplitPoints"
+        Me.tileSplitPoints.Size = New System.Drawing.Size(160, 60)
+        Me.tileSplitPoints.TabIndex = 21
+        Me.tileSplitPoints.BackColor = System.Drawing.Color.DarkGreen
+        Me.tileSplitPoints.CaptionColor = System.Drawing.Color.White
+        Me.tileSplitPoints.Caption = "Split Points"
+        '
         'frmSetup
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -408,5 +430,7 @@ Partial Class frmSetup
     Friend WithEvents lblSport As System.Windows.Forms.Label
     Friend WithEvents btnSave As RaceTab.LiveTileItem
     Friend WithEvents lnkSaveTemplate As System.Windows.Forms.LinkLabel
+    Friend WithEvents tileRecords As RaceTab.LiveTileItem
+    Friend WithEvents tileSplitPoints As RaceTab.LiveTileItem
 End Class
 End Namespace

@@ -58,5 +58,15 @@ Public Class frmSetup
     Private Sub lnkSaveTemplate_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkSaveTemplate.LinkClicked
         Daddy.SaveAsTemplate()
     End Sub
+
+    Private Sub tileRecords_ClickTile(Tile As LiveTileItem) Handles tileRecords.ClickTile
+        Dim frm As New frmRecords With {.Meet = Meet, .Daddy = Daddy}
+        Daddy.LoadDialog(frm)
+    End Sub
+
+    Private Sub tileSplitPoints_ClickTile(Tile As LiveTileItem) Handles tileSplitPoints.ClickTile
+        Dim frm As New frmSplitPoints With {.Meet = Meet, .Daddy = Daddy}
+        Daddy.LoadDialog(frm)
+    End Sub
 End Class
 End Namespace
