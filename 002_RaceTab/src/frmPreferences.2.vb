@@ -71,6 +71,7 @@ Partial Public Class frmPreferences
         chkMiddleName.Checked = Settings.GetSetting("Use Middle Name", "0") = "1"
         cboRandomNamesDatabase.SelectedIndex = CInt(Settings.GetSetting("Random Names Database", 0))
         chkEnableAutoFill.Checked = CDbl(Settings.GetSetting("Enable Auto-Fill", "1")) = 1
+        chkAudioFeedback.Checked = Settings.GetSetting("Play Audio Feedback", 1) = 1
         ' Setting a NumericUpDown Value outside its Minimum..Maximum throws, so a non-numeric or
         ' out-of-range stored port falls back to 80.
         Try
@@ -245,6 +246,7 @@ Partial Public Class frmPreferences
         ' Stored as the combo index, and Load restores it as the SelectedIndex.
         Settings.EditSetting("Random Names Database", cboRandomNamesDatabase.SelectedIndex)
         Settings.EditSetting("Enable Auto-Fill", IIf(chkEnableAutoFill.Checked, "1", "0"))
+        Settings.EditSetting("Play Audio Feedback", IIf(chkAudioFeedback.Checked, 1, 0))
         Settings.EditSetting("API Server Port", numPort.Value)
         Settings.EditSetting("WebSocket Server Port", numSock.Value)
         Settings.EditSetting("API Server Disabled", IIf(chkDisableRestApi.Checked, 1, 0))
@@ -319,7 +321,7 @@ Partial Public Class frmPreferences
     ''' Default lane order starts at the centre lane and alternates outward, e.g. 10 lanes give
     ''' 5,6,4,7,3,8,2,9,1,10. Only the boxes are filled, and nothing is stored until Save.
     ''' </summary>
-    Private Sub lnkLaneDefaults_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkLaneDefaults_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkLaneDefaults.LinkClicked
         txt11.Text = "1"
         txt21.Text = "1"
         txt22.Text = "2"

@@ -8,6 +8,7 @@ Partial Class frmPreferences
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents lnkFolder As System.Windows.Forms.LinkLabel
     Friend WithEvents chkEnableAutoFill As LiveTileCheckbox
+    Friend WithEvents chkAudioFeedback As LiveTileCheckbox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Label20 As System.Windows.Forms.Label

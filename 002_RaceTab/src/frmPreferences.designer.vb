@@ -140,6 +140,7 @@ Partial Class frmPreferences
         Me.tileKeep = New RaceTab.LiveTileCheckbox()
         Me.chkMiddleName = New RaceTab.LiveTileCheckbox()
         Me.chkEnableAutoFill = New RaceTab.LiveTileCheckbox()
+        Me.chkAudioFeedback = New RaceTab.LiveTileCheckbox()
         Me.tileClear = New RaceTab.LiveTileCheckbox()
         Me.Panel5 = New System.Windows.Forms.Panel()
         Me.GroupTitle4 = New RaceTab.GroupTitle()
@@ -1900,6 +1901,7 @@ Partial Class frmPreferences
         Me.Panel11.Controls.Add(Me.chkMiddleName)
         Me.Panel11.Controls.Add(Me.Label2)
         Me.Panel11.Controls.Add(Me.chkEnableAutoFill)
+        Me.Panel11.Controls.Add(Me.chkAudioFeedback)
         Me.Panel11.Controls.Add(Me.tileClear)
         Me.Panel11.Controls.Add(Me.Label11)
         Me.Panel11.Controls.Add(Me.cboRandomNamesDatabase)
@@ -1979,6 +1981,24 @@ Partial Class frmPreferences
         Me.chkEnableAutoFill.Size = New System.Drawing.Size(141, 45)
         Me.chkEnableAutoFill.TabIndex = 169
         Me.chkEnableAutoFill.Value = ""
+        '
+        'chkAudioFeedback
+        '
+        Me.chkAudioFeedback.BackColor = System.Drawing.Color.DarkGreen
+        Me.chkAudioFeedback.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.CheckButton
+        Me.chkAudioFeedback.Caption = "Audio Feedback"
+        Me.chkAudioFeedback.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkAudioFeedback.CaptionColor = System.Drawing.Color.White
+        Me.chkAudioFeedback.CaptionFont = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkAudioFeedback.Checked = True
+        Me.chkAudioFeedback.GroupName = ""
+        Me.chkAudioFeedback.Location = New System.Drawing.Point(417, 322)
+        Me.chkAudioFeedback.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.chkAudioFeedback.Name = "chkAudioFeedback"
+        Me.chkAudioFeedback.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.chkAudioFeedback.ParentPanel = Me.Panel4
+        Me.chkAudioFeedback.Size = New System.Drawing.Size(141, 45)
+        Me.chkAudioFeedback.TabIndex = 170
         '
         'tileClear
         '
