@@ -525,7 +525,7 @@ Public Class Startup
                         ProgressStarted(table.Rows.Count, "Importing events...")
                         For Each row As Data.DataRow In table.Rows
                             ProgressUpdated(count, "Importing event " & count & " of " & table.Rows.Count)
-                            Dim evt As New MeetEvent(row.Item("division_id"), row.Item("event_name"))
+                            Dim evt As New MeetEvent(CInt(row.Item("division_id")), CStr(row.Item("event_name")))
                             ' Anything other than M or F becomes "C".
                             If row.Item("gender").ToString.ToUpper() = "M" Then
                                 evt.Gender = "M"
@@ -732,6 +732,7 @@ Public Class Startup
 
             Dim frm As New frmDownloadFromTelnoTor2()
             frm.MeetData = client.LastResponse.ToHashtable
+            frm.Daddy = Me
             LoadContent(frm)
         Else
             MessageBox.Show("No internet connection available.  You must be connected to the internet to do this.", "Not Connected", MessageBoxButtons.OK, MessageBoxIcon.Information)
