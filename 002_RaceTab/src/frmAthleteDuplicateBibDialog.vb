@@ -13,19 +13,19 @@ Public Class frmAthleteDuplicateBibDialog
         Me.Close()
     End Sub
 
-    Private Sub btnEdit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnEdit_Click(Tile As LiveTileItem) Handles tileEdit.ClickTile
         ' Yes means edit the athlete already holding this number.
         DialogResult = System.Windows.Forms.DialogResult.Yes
         Me.Close()
     End Sub
 
-    Private Sub btnReuse_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnReuse_Click(Tile As LiveTileItem) Handles tileReuse.ClickTile
         ' No means keep the duplicate number.
         DialogResult = System.Windows.Forms.DialogResult.No
         Me.Close()
     End Sub
 
-    Private Sub btnCancel_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnCancel_Click(Tile As LiveTileItem) Handles tileDifferent.ClickTile
         DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

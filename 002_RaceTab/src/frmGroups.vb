@@ -315,7 +315,7 @@ Public Class frmGroups
         cboTeam.SelectedIndex = -1
     End Sub
 
-    Private Sub cboGender_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboGender_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboGender.SelectedIndexChanged
         If isLoaded Then CountAthletes()
     End Sub
 

@@ -32,6 +32,7 @@ Public Class frmSelect2
         ' Add any initialization after the InitializeComponent() call.
         Text = Title
         lblTitle.Text = Title
+        lblDescription.Text = Caption
         If ds IsNot Nothing Then
             cboSelect.DataSource = ds
             Try

@@ -494,6 +494,14 @@ Public Class frmTeams
     Private Sub btnAddRelay_ClickTile(Tile As LiveTileItem) Handles btnAddRelay.ClickTile
         If CurrentTeam Then
             Dim AllRelays As DataTable = Meet.Event_GetAll("", MeetEvent.EventGenre.Relay, 0)
+            Dim f As New frmSelect2("Add Relay", "Relay event for this team", AllRelays)
+            ' The back tile picks the event; closing the window picks none.
+            f.ShowDialog()
+            If f.OK AndAlso f.Value IsNot Nothing Then
+                ' The team's next relay in that event takes the next letter: A, then B, ...
+                Dim Entries As DataTable = Meet.Entry_GetByTeamEventAndRound(CurrentTeam, CInt(f.Value), 1, "")
+                Meet.Entry_Save(New Entry(CInt(f.Value), 1, 0, CurrentTeam, ChrW(65 + Entries.Rows.Count)), Nothing)
+            End If
             LoadRelayEntries()
         End If
     End Sub
