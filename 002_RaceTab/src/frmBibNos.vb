@@ -73,7 +73,11 @@ Public Class frmBibNos
         CountAthletes()
     End Sub
 
-    Private Sub btnAssign_ClickTile(ByVal Tile As LiveTileItem) Handles btnAssign.ClickTile
+    ''' <summary>
+    ''' Gives the athletes the filters pick bibs from the first bib on, one each in the chosen order,
+    ''' and returns how many were given.
+    ''' </summary>
+    Public Function AssignBibNos() As Integer
         Dim dv As New DataView(Meet.Athlete_GetAll(Gender, SelectedId(cboGroup), SelectedId(cboWave), chkNoBibOnly.Checked, SelectedId(cboLeague), SelectedId(cboTeam), AthletesInEventOnly))
         dv.Sort = IIf(cboOrder.SelectedIndex = 1, "team_name ASC, lname ASC, fname ASC", "lname ASC, fname ASC")
         Dim bib As Integer = numStart.Value
@@ -86,8 +90,12 @@ Public Class frmBibNos
             numStart.Value = bib
             RaiseEvent BibNosChanged()
         End If
-        MessageBox.Show(dv.Count & " bib numbers assigned.", "Bib Numbers", MessageBoxButtons.OK, MessageBoxIcon.Information)
         CountAthletes()
+        Return dv.Count
+    End Function
+
+    Private Sub btnAssign_ClickTile(ByVal Tile As LiveTileItem) Handles btnAssign.ClickTile
+        MessageBox.Show(AssignBibNos() & " bib numbers assigned.", "Bib Numbers", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub btnClear_ClickTile(ByVal Tile As LiveTileItem) Handles btnClear.ClickTile

@@ -1,0 +1,162 @@
+Namespace Athletes
+    ''' <summary>A meet file of its own in a fresh base folder, made as the new-meet screen makes it.</summary>
+    Public Class MeetFile
+        Public ReadOnly Path As String
+
+        Public Sub New()
+            Dim s As New RaceTabSettings()
+            s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-athletes-" & Guid.NewGuid.ToString("N"))
+            Path = s.MeetsFolder & "\Meet.rtab"
+            Dim m As New Meet(Path)
+            m.Sport = "Outdoor"
+            m.Database.Disconnect()
+        End Sub
+
+        Public Function Open() As Meet
+            Return New Meet(Path)
+        End Function
+
+        Public Shared Function AddAthlete(m As Meet, first As String, last As String, gender As String, Optional teamId As Integer = 0, Optional bib As String = "") As Athlete
+            Return m.Athlete_Save(New Athlete With {.FirstName = first, .LastName = last, .Gender = gender, .TeamId = teamId, .BibNo = bib})
+        End Function
+
+        Public Shared Function AddEvent(m As Meet, name As String) As MeetEvent
+            Dim div As Division = m.Division_Save(New Division("Varsity"))
+            Return m.Event_Save(New MeetEvent(div.Id, name))
+        End Function
+    End Class
+
+    Public Class AthleteTests
+
+        ' Job 1: an athlete added, edited and deleted on the Athletes tab stays so in the meet file.
+        <Fact>
+        Sub AthleteAddEditDeleteIsKeptInTheMeetFile()
+            Dim f As New MeetFile
+            Dim m = f.Open()
+            Dim t = m.Team_Save(New Team With {.Name = "Lincoln High School", .Abbreviation = "LHS"})
+            Dim a = MeetFile.AddAthlete(m, "Anna", "Berg", "F", t.Id, "101")
+            m.Database.Disconnect()
+
+            m = f.Open()
+            Dim got = m.Athlete_Get(a.Id)
+            Assert.Equal("Berg", got.LastName)
+            Assert.Equal("101", CStr(got.BibNo))
+            Assert.Equal(t.Id, got.TeamId)
+            got.LastName = "Bergman"
+            m.Athlete_Save(got)
+            m.Database.Disconnect()
+
+            m = f.Open()
+            Assert.Equal("Bergman", m.Athlete_Get(a.Id).LastName)
+            m.Athlete_Delete(a.Id)
+            m.Database.Disconnect()
+
+            Assert.Null(f.Open().Athlete_Get(a.Id))
+        End Sub
+
+        ' Job 2: entering an athlete in an event from the athlete list, and deleting the entry.
+        <Fact>
+        Sub AthleteIsEnteredInAnEventAndTheEntryDeleted()
+            Dim m = New MeetFile().Open()
+            Dim a = MeetFile.AddAthlete(m, "Anna", "Berg", "F")
+            Dim ev = MeetFile.AddEvent(m, "Girls 100 Meter Dash")
+
+            Dim e = m.Entry_Save(New Entry(ev.Id, 1, 0, a.Id))
+            Dim entered = m.Entry_GetByAthlete(a.Id, True, True)
+            Assert.Equal(1, entered.Rows.Count)
+            Assert.Equal(ev.Id, CInt(entered.Rows(0)("event_id")))
+            Assert.Equal(e.Id, m.Entry_GetIDByAthleteEventAndRound(a.Id, ev.Id, 1))
+
+            m.Entry_Delete(e.Id, ev)
+            Assert.Equal(0, m.Entry_GetByAthlete(a.Id, True, True).Rows.Count)
+        End Sub
+
+        ' Job 3: the bib screen gives the athletes without a bib the next numbers, by last name, and
+        ' gives each the chip that carries its new bib.
+        <Fact>
+        Sub BibScreenNumbersAthletesWithoutABibAndHandsOutTheirChips()
+            Dim m = New MeetFile().Open()
+            Dim has = MeetFile.AddAthlete(m, "Ben", "Carter", "M", 0, "5")
+            Dim zed = MeetFile.AddAthlete(m, "Zoe", "Young", "F")
+            Dim abe = MeetFile.AddAthlete(m, "Abe", "Adams", "M")
+            m.Chip_Add("E201", 201)
+
+            Dim f As New frmBibNos With {.Meet = m}
+            f.Show()
+            CType(f.Controls.Find("chkNoBibOnly", True)(0), CheckBox).Checked = True
+            CType(f.Controls.Find("chkUpdateChips", True)(0), CheckBox).Checked = True
+            CType(f.Controls.Find("numStart", True)(0), NumericUpDown).Value = 200
+            Assert.Equal(2, f.AssignBibNos())
+            f.Close()
+
+            Assert.Equal(abe.Id, m.Athlete_GetIDByBib("200"))
+            Assert.Equal(zed.Id, m.Athlete_GetIDByBib("201"))
+            Assert.Equal(has.Id, m.Athlete_GetIDByBib("5"))
+            Assert.Equal(zed.Id, m.Athlete_GetIDByChipRfid("E201"))
+            Assert.Equal(201, m.LastBibAssigned)
+        End Sub
+
+        ' Job 4: clearing athletes (with their entries) leaves the teams and events.
+        <Fact>
+        Sub ClearingAthletesTakesTheirEntriesAndLeavesTeams()
+            Dim m = New MeetFile().Open()
+            Dim t = m.Team_Save(New Team With {.Name = "Lincoln"})
+            Dim a = MeetFile.AddAthlete(m, "Anna", "Berg", "F", t.Id)
+            Dim ev = MeetFile.AddEvent(m, "Girls 100 Meter Dash")
+            m.Entry_Save(New Entry(ev.Id, 1, 0, a.Id))
+
+            ' What the clear-data screen's "delete athletes" tile does once confirmed.
+            m.Entry_DeleteAll()
+            m.Athlete_DeleteAll()
+
+            Assert.Equal(0, m.Athlete_Count())
+            Assert.Equal(0, m.Entry_GetByAthlete(a.Id, False, True).Rows.Count)
+            Assert.Equal(1, m.Team_GetAll(0).Rows.Count)
+            Assert.NotNull(m.Event_Get(ev.Id, "id"))
+        End Sub
+
+        ' A bib already in use is found, so the athlete screen can offer its duplicate-bib choice;
+        ' clearing bibs by gender clears that gender's only.
+        <Fact>
+        Sub DuplicateBibIsFoundAndBibsClearByGender()
+            Dim m = New MeetFile().Open()
+            Dim anna = MeetFile.AddAthlete(m, "Anna", "Berg", "F", 0, "12")
+            Dim ben = MeetFile.AddAthlete(m, "Ben", "Carter", "M", 0, "13")
+            Assert.Equal(anna.Id, m.Athlete_GetIDByBib("12"))
+            Assert.Equal(0, m.Athlete_GetIDByBib("14"))
+
+            m.Athlete_ClearBibNos("M")
+            Assert.Equal(0, m.Athlete_GetIDByBib("13"))
+            Assert.Equal(anna.Id, m.Athlete_GetIDByBib("12"))
+            Assert.Equal(1, m.Athlete_Count("F", NoBibNo:=False))
+            Assert.Equal(1, m.Athlete_Count("M", NoBibNo:=True))
+        End Sub
+
+        ' Merging athletes moves the entries and relay legs to the one kept; its own values win,
+        ' empty ones are filled from the other.
+        <Fact>
+        Sub MergeMovesEntriesAndLegsToTheAthleteKept()
+            Dim m = New MeetFile().Open()
+            Dim t = m.Team_Save(New Team With {.Name = "Lincoln"})
+            Dim dup = MeetFile.AddAthlete(m, "Anna", "Berg", "F", t.Id, "44")
+            dup.Phone = "555-0100"
+            m.Athlete_Save(dup)
+            Dim kept = MeetFile.AddAthlete(m, "Anna", "Berg", "F", t.Id)
+            kept.Phone = "555-0199"
+            m.Athlete_Save(kept)
+            Dim dash = MeetFile.AddEvent(m, "Girls 100 Meter Dash")
+            m.Entry_Save(New Entry(dash.Id, 1, 0, dup.Id))
+            Dim relay = m.Entry_Save(New Entry(MeetFile.AddEvent(m, "Girls 4x100 Meter Relay").Id, 1, 0, t.Id, "A"))
+            m.RelayLegs.Insert("entry_id, athlete_id, number", relay.Id & ", " & dup.Id & ", 1")
+
+            m.Athlete_Merge(dup.Id, kept.Id)
+
+            Assert.Null(m.Athlete_Get(dup.Id))
+            Dim merged = m.Athlete_Get(kept.Id)
+            Assert.Equal("44", CStr(merged.BibNo))
+            Assert.Equal("555-0199", merged.Phone)
+            Assert.Equal(dash.Id, CInt(m.Entry_GetByAthlete(kept.Id, True, False).Rows(0)("event_id")))
+            Assert.Equal(kept.Id, CInt(m.RelayLegs_GetByEntry(relay.Id).Rows(0)("athlete_id")))
+        End Sub
+    End Class
+End Namespace
