@@ -79,7 +79,7 @@ Partial Public Class frmEvents
     ''' Because this field is WithEvents, assigning it hooks up any Handles Daddy.* methods to the
     ''' new form and unhooks them from the old one; setting it to Nothing detaches them.
     ''' </summary>
-    Private WithEvents Daddy As frmMain
+    Public WithEvents Daddy As frmMain
 
     Private IsLoaded As Boolean = False
     Private LastGender As String = ""
