@@ -372,6 +372,7 @@ Partial Public Class frmEvents
             ' 0, open nothing.
             frm.Query = "SELECT * FROM entries WHERE id=" & EntryId
             frm.Meet = Meet
+            frm.Daddy = Daddy
 
             Daddy.LoadDialog(frm)
         End If
