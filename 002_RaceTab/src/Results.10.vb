@@ -74,7 +74,7 @@ Partial Public Class Results
     ''' </summary>
     Public Sub SetDefaults()
         'apply defaults for track meet
-        If Meet.ScoringStyle = Meet.ScoringStyleTypes.Track Then
+        If Meet.ScoringStyle = Meet.EnumScoringStyle.StandardTrack Then
             Me.Column_Points = 0
             Me.TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.Hidden
         End If

@@ -64,7 +64,7 @@ Partial Public Class Results
 
 						output &= LineBreak()
 
-						If ShowTeamScoreAthleteList <> TeamScoreShowAtheltesBehavior.DoNotShow Then
+						If ShowTeamScoreAthleteList <> TeamScoreShowAtheltesBehavior.None Then
 							' An empty filter selects every athlete, ordered by points highest
 							' first.
 							Dim teammembers() As DataRow = team.ToAthletesTable().Select("", "points DESC")

@@ -5,7 +5,7 @@ Namespace RaceTab
 Partial Public Class Results
     Inherits TextDocument
 
-    Public Function PrintResultsLine(ByRef results As ResultsLineCollection, ByRef Line As ResultsLine, Records As DataTable, Skipped As Integer, PrintCount As Integer)
+    Public Function PrintResultsLine(ByRef results As ResultsLineCollection, ByRef Line As ResultsLine, Optional Records As DataTable = Nothing, Optional Skipped As Integer = 0, Optional PrintCount As Integer = 1)
         Try
             Dim ev As MeetEvent = results.ThisEvent
             Dim OutString As String = ""
@@ -118,7 +118,7 @@ Partial Public Class Results
                     End If
                     If (ShowSplits = SplitsBehavior.Below And Not Line.Splits Is Nothing) AndAlso (Line.Splits.Length > 0) Then
                         OutString += Pad(" ", Get_PlaceLength(results.Count + 3), TextDocument_Alignment.Left, " ")
-                        For Each split In Line.Splits
+                        For Each split As DataRow In Line.Splits
                             OutString += ev.UnitsToText(split("split_time"), 2) + " "
                         Next
                         OutString &= LineBreak()
@@ -142,7 +142,7 @@ Partial Public Class Results
                             OutString &= LineBreak()
                         End If
                         OutString += Pad(" ", Get_PlaceLength(results.Count + 3), TextDocument_Alignment.Left, " ") + " "
-                        For Each split In Line.Splits
+                        For Each split As DataRow In Line.Splits
                             If ev.IsVerticalJump Then
                                 Dim u As String = CStr(IfNull(split("attempt"), ""))
                                 OutString += Center(u, 6, " ") + "  "
@@ -160,7 +160,7 @@ Partial Public Class Results
                         ' Horizontal jumps get a third row with the wind under each attempt.
                         If ev.IsHorizontalJump Then
                             OutString += Pad(" ", Get_PlaceLength(results.Count + 3), TextDocument_Alignment.Left, " ") + " "
-                            For Each split In Line.Splits
+                            For Each split As DataRow In Line.Splits
                                 OutString += Center(CStr(IfNull(split("wind_reading"), "")), 8, " ") + "  "
                             Next
                             OutString &= LineBreak()

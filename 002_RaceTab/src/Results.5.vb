@@ -321,11 +321,11 @@ Partial Public Class Results
 
         results.addPlaceAndTime()
 
-        If (ev.IsField And Me.ShowFieldSeries) Or (ev.IsRace And Me.ShowSplits <> SplitsBehavior.DontShow) Then
+        If (ev.IsField And Me.ShowFieldSeries) Or (ev.IsRace And Me.ShowSplits <> SplitsBehavior.Hidden) Then
             Dim splits As DataTable = Nothing
             ' Races take splits and field events take their series, both looked up by the entry
             ' ids.
-            If ev.IsRace And Me.ShowSplits <> SplitsBehavior.DontShow Then
+            If ev.IsRace And Me.ShowSplits <> SplitsBehavior.Hidden Then
                 splits = Me.Meet.SplitPointRead_GetByEntry(results.EntryIds)
             ElseIf ev.IsField And Me.ShowFieldSeries Then
                 splits = Me.Meet.FieldSeries_GetByEntry(results.EntryIds)

@@ -212,7 +212,7 @@ Partial Public Class Results
                     ' Screen output never prints event text in this loop. For Screen, only the
                     ' discarded PrintEvent call further down runs, and only when track team scores
                     ' are shown.
-                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.Screen)
+                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.None)
                     If EventID > 0 AndAlso ev.Id <> EventID Then bPrintThisEvent = False
 
                     If ev.IsField Then
@@ -297,7 +297,7 @@ Partial Public Class Results
             For Each rowev As DataRow In EventsTable.Rows
                 Dim ev As MeetEvent = Me.Meet.Event_Get(CInt(rowev("id")), "id")
                 If ev IsNot Nothing Then
-                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.Screen)
+                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.None)
                     If EventID > 0 AndAlso ev.Id <> EventID Then bPrintThisEvent = False
                     If bPrintThisEvent Then
                         _Results = PrintEvent(ev, False)
@@ -346,7 +346,7 @@ Partial Public Class Results
             For Each rowev As DataRow In EventsTable.Rows
                 Dim ev As MeetEvent = Me.Meet.Event_Get(CInt(rowev("id")), "id")
                 If ev IsNot Nothing Then
-                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.Screen)
+                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.None)
                     If EventID > 0 AndAlso ev.Id <> EventID Then bPrintThisEvent = False
                     If bPrintThisEvent Then
                         If PrintFormat = TextDocument_Format.Json And Results.Length > 0 Then Results &= ","
@@ -423,7 +423,7 @@ Partial Public Class Results
                         If ShowTeamScores And Not Meet.IsTrack Then
                             _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         End If
-                    ElseIf PrintFormat = TextDocument_Format.Screen Then
+                    ElseIf PrintFormat = TextDocument_Format.None Then
                         PrintEvent(ev, True)
                     End If
                     If _Results.Trim.Length > 0 Then Results &= _Results
@@ -468,7 +468,7 @@ Partial Public Class Results
             For Each rowev As DataRow In EventsTable.Rows
                 Dim ev As MeetEvent = Me.Meet.Event_Get(CInt(rowev("id")), "id")
                 If ev IsNot Nothing Then
-                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.Screen)
+                    Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.None)
                     If EventID > 0 AndAlso ev.Id <> EventID Then bPrintThisEvent = False
                     If bPrintThisEvent Then
                         Results &= PrintEvent(ev, False)

@@ -162,7 +162,7 @@ Public Class frmPublish
         r.ShowHeader = False
 
         ' With no scoring, the points column and the team scores are hidden.
-        If Meet.ScoringStyle = RaceTabDataSet.ScoringStyleEnum.None Then
+        If Meet.ScoringStyle = Meet.EnumScoringStyle.None Then
             r.Column_Points = 0
             r.TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.Hidden
         End If

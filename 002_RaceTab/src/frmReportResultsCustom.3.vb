@@ -241,7 +241,7 @@ Partial Public Class frmReportResultsCustom
             Me.cboSession.Enabled = True
         End If
 
-        If Me.Report.EventGenre <> Results.EventGenreFilter.None Then
+        If Me.Report.EventGenre <> Results.EventGenreFilter.ShowAll Then
             Me.chkGenre.Checked = True
             Me.cboGenre.Enabled = True
 
