@@ -81,7 +81,7 @@ Public Class SendEmail
                 msg.Bcc.Add(m)
             Next
 
-            Dim smtp As New System.Net.Mail.SmtpClient("smtp.sendgrid.net", System.Convert.ToInt32(587))
+            Dim smtp As New System.Net.Mail.SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
             Dim credentials As New System.Net.NetworkCredential()
             credentials.UserName = "support@mailer.example"
             credentials.Password = "YOUR_SENDGRID_PASSWORD"
