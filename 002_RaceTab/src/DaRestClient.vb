@@ -6,7 +6,7 @@ Imports System.Text
 Imports System.Web.UI.WebControls
 Namespace RaceTab
 Public Class DaRestClient
-    Public Url As String = "http://www.tfrrs.org/trackrest"
+    Public Url As String = My.Settings.DaRestUrl
     Public Vendor As String = ""
     Public ClientKey As String = ""
     Public SecretKey As String = ""

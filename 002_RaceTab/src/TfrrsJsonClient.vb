@@ -23,7 +23,7 @@ Public Class TfrrsJsonClient
     End Class
 
 
-    Public Url As String = "https://www.tfrrs.org/api"
+    Public Url As String = My.Settings.TfrrsApiUrl
     Public VendorName As String = "RaceTab"
     Public VendorKey As String = "YOUR_VENDOR_KEY"
     Public ClientKey As String = ""
