@@ -114,6 +114,7 @@ Public Class frmImport
     Private Sub ImportDag(ByVal FileName As String)
         Dim frmDag As New frmImportDag()
         frmDag.Meet = Meet
+        frmDag.FileName = FileName
         frmDag.ThisEvent = Daddy.CurrentEvent
         frmDag.Daddy = Daddy
         Daddy.LoadDialog(frmDag)

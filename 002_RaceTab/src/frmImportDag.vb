@@ -82,8 +82,8 @@ Public Class frmImportDag
 
                 ' Places follow the row order of the DataTable, so the first row gets place 1.
                 entry.Place = place + 1
-                ' Seconds become milliseconds, e.g. 754.2 becomes 754200.
-                entry.FinishTime = Row("finish_seconds") * 1000 'Set property in class
+                ' The Dag table's finish column already holds milliseconds.
+                entry.FinishTime = Row("finish") 'Set property in class
                 Meet.Entry_Save(entry, Nothing)
 
                 place += 1

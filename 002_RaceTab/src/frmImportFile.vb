@@ -108,6 +108,7 @@ Public Class frmImportFile
     Private Sub ImportDag(FileName As String)
         Dim frmDag As New frmImportDag
         frmDag.Meet = Meet
+        frmDag.FileName = FileName
         frmDag.ThisEvent = Daddy.CurrentEvent
         frmDag.Daddy = Daddy
         Daddy.LoadDialog(frmDag)
