@@ -71,13 +71,7 @@ End Class
 
 ''' <summary>The web API: /api/v1/meets (search), /api/v1/meets/my and /api/v1/meets/ID.</summary>
 Public Class TelnoTorMeets
-    Inherits Endpoint
-
-    Public Overrides ReadOnly Property Port As Integer
-        Get
-            Return 8700
-        End Get
-    End Property
+    Inherits TelnoTorEndpoint
 
     Public Overrides ReadOnly Property Prefix As String
         Get
@@ -103,14 +97,14 @@ Public Class TelnoTorMeets
             If found.Count = 0 Then Return TelnoTorMeetStore.Answer(Nothing, 0)
             Return TelnoTorMeetStore.Answer(TelnoTorMeetStore.Pick(found, fields, Names), found.Count)
         ElseIf part = "my" Then
-            Dim user As String = If(query("u"), "")
-            If user.Length = 0 Or If(query("t"), "").Length = 0 Then Return New JavaScriptSerializer().Serialize(New Dictionary(Of String, Object) From {{"error", 1}, {"message", "Not signed in."}})
-            Dim found = meets.Where(Function(m) CStr(m("Users")).Split(","c).Contains(user, StringComparer.OrdinalIgnoreCase)).ToList()
+            Dim user As TelnoTorAccounts.User = SignedInUser(query, form)
+            If user Is Nothing Then Return TelnoTorAccounts.Refusal("Not signed in.")
+            Dim found = meets.Where(Function(m) CStr(m("Users")).Split(","c).Contains(user.Name, StringComparer.OrdinalIgnoreCase)).ToList()
             If found.Count = 0 Then Return TelnoTorMeetStore.Answer(Nothing, 0)
             Return TelnoTorMeetStore.Answer(TelnoTorMeetStore.Pick(found, fields, Names), found.Count)
         ElseIf IsNumeric(part) Then
             Dim found = meets.Where(Function(m) m("ID") = CInt(part)).ToList()
-            If found.Count = 0 Then Return New JavaScriptSerializer().Serialize(New Dictionary(Of String, Object) From {{"error", 1}, {"message", "No meet " & part & "."}})
+            If found.Count = 0 Then Return TelnoTorAccounts.Refusal("No meet " & part & ".")
             Return TelnoTorMeetStore.Answer(TelnoTorMeetStore.Pick(found, fields, Names)(0), 1)
         End If
         Return Nothing
@@ -122,13 +116,7 @@ End Class
 ''' entries.json and entries/legs.json.
 ''' </summary>
 Public Class TelnoTorMeetData
-    Inherits Endpoint
-
-    Public Overrides ReadOnly Property Port As Integer
-        Get
-            Return 8700
-        End Get
-    End Property
+    Inherits TelnoTorEndpoint
 
     Public Overrides ReadOnly Property Prefix As String
         Get
@@ -158,7 +146,7 @@ Public Class TelnoTorMeetData
         Dim found = TelnoTorMeetStore.All(kind).Where(Function(r) If(kind = "meet", r("ID"), r("MeetID")) = meetId).ToList()
         Dim rows = TelnoTorMeetStore.Pick(found, query("fields"), Names)
         If kind = "meet" Then
-            If rows.Count = 0 Then Return New JavaScriptSerializer().Serialize(New Dictionary(Of String, Object) From {{"error", 1}, {"message", "No meet " & meetId & "."}})
+            If rows.Count = 0 Then Return TelnoTorAccounts.Refusal("No meet " & meetId & ".")
             Return TelnoTorMeetStore.Answer(rows(0), 1)
         End If
         Return TelnoTorMeetStore.Answer(rows, rows.Count)
