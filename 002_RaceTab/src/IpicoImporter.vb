@@ -151,6 +151,7 @@ Public Class IpicoImporter
         End If
 
         interval = getTimeInterval(result, point)
+        result.TimeInterval = interval
 
         If interval = 0 Then
             read = New SplitPointRead()

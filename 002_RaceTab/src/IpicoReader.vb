@@ -160,6 +160,8 @@ Public Class IpicoReader
         Public Timestamp As DateTime
         Public Checksum, Type As String
         Public RawData As String
+        ''' <summary>Milliseconds from the heat's start, set when the read is imported; 0 when it has none.</summary>
+        Public TimeInterval As Integer
     End Class
 
     Private Sub TagStream()

@@ -32,7 +32,7 @@ Public Class frmIpicoPeek
                 'Disconnect from the reader
                 Try
                     Daddy.Ipico.CloseLiveConnection()
-                    Daddy.Ipico = New Ipico(Me.Meet, CDate(Me.Meet.StartDate))
+                    Daddy.Ipico = New IpicoReader
                 Catch ex As Exception
                     MessageBox.Show("Error disconnecting from IPICO reader. Here is the error message: " & ex.ToString)
                 End Try

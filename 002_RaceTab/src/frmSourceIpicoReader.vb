@@ -68,9 +68,9 @@ Public Class frmSourceIpicoReader
 
             grdPoints.HideAllColumns()
 
-            grdPoints.ShowColumn("name", "Name", 0, Grid.CellType.cString, 100, False)
-            grdPoints.ShowColumn("short_name", "Short Name", 1, Grid.CellType.cString, 100, False)
-            grdPoints.ShowColumn("distance", "Distance", 2, Grid.CellType.cInteger, 50, False)
+            grdPoints.ShowColumn("name", "Name", 0, 4, 100, False)
+            grdPoints.ShowColumn("short_name", "Short Name", 1, 2, 100, False)
+            grdPoints.ShowColumn("distance", "Distance", 2, 1, 50, False)
             grdPoints.AddComboBoxColumn("Event", "event_id", Meet.Event_GetAll("", MeetEvent.EventGenre.None, 0), "id", "name", 0)
 
             grdPoints.AddComboBoxColumn("Behavior", "behavior", SplitPoint.SplitBehaviorTable, "id", "name", 4)

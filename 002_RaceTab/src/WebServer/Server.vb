@@ -67,8 +67,8 @@ Namespace RaceTab.WebServer
 
         Public Sub get_athletes(ByVal request As HttpRequest, ByVal response As HttpResponse)
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
-                    Dim athlete_row As System.Data.DataRow = Meet.Athlete_GetRow(CInt(request.Path.Item(2)))
+                If IsNumeric(request.Path(2)) Then
+                    Dim athlete_row As System.Data.DataRow = Meet.Athlete_GetRow(CInt(request.Path(2)))
                     If athlete_row Is Nothing Then
                         response.SendResponse("Not Found", "404 Not Found", "application/json")
                         Return
@@ -115,8 +115,8 @@ Namespace RaceTab.WebServer
 
         Public Sub get_points(ByVal request As HttpRequest, ByVal response As HttpResponse)
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
-                    Dim point As System.Data.DataRow = Meet.SplitPoint_GetRow(CInt(request.Path.Item(2)))
+                If IsNumeric(request.Path(2)) Then
+                    Dim point As System.Data.DataRow = Meet.SplitPoint_GetRow(CInt(request.Path(2)))
                     If point Is Nothing Then
                         response.SendResponse("Not Found", "404 Not Found", "application/json")
                         Return
@@ -137,8 +137,8 @@ Namespace RaceTab.WebServer
 
         Public Sub get_sources(ByVal request As HttpRequest, ByVal response As HttpResponse)
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
-                    Dim source As System.Data.DataRow = Meet.SplitSource_GetRow(CInt(request.Path.Item(2)))
+                If IsNumeric(request.Path(2)) Then
+                    Dim source As System.Data.DataRow = Meet.SplitSource_GetRow(CInt(request.Path(2)))
                     If source Is Nothing Then
                         response.SendResponse("Not Found", "404 Not Found", "application/json")
                         Return
@@ -153,15 +153,15 @@ Namespace RaceTab.WebServer
 
         Public Sub get_entries(ByVal request As HttpRequest, ByVal response As HttpResponse)
             If request.Path.Length > 3 Then
-                If IsNumeric(request.Path.Item(2)) AndAlso request.Path(3) = "series" Then
+                If IsNumeric(request.Path(2)) AndAlso request.Path(3) = "series" Then
                     Dim entry_ids As New List(Of Integer)
                     entry_ids.Add(CInt(request.Path(2)))
                     response.SendResponse(Meet.Database.DataTableToJSON(Meet.FieldSeries_GetByEntry(entry_ids)), "200 OK", "application/json")
                     Return
                 End If
             ElseIf request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
-                    Dim entry_row As System.Data.DataRow = Meet.Entry_GetRow(CInt(request.Path.Item(2)))
+                If IsNumeric(request.Path(2)) Then
+                    Dim entry_row As System.Data.DataRow = Meet.Entry_GetRow(CInt(request.Path(2)))
                     If entry_row Is Nothing Then
                         response.SendResponse("Not Found", "404 Not Found", "application/json")
                         Return
@@ -212,9 +212,9 @@ Namespace RaceTab.WebServer
 
         Public Sub get_events(ByVal request As HttpRequest, ByVal response As HttpResponse)
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
+                If IsNumeric(request.Path(2)) Then
                     If request.Path.Length > 3 Then
-                        Dim event_ As MeetEvent = Meet.Event_Get(CInt(request.Path.Item(2)), "id")
+                        Dim event_ As MeetEvent = Meet.Event_Get(CInt(request.Path(2)), "id")
                         If event_ Is Nothing Then
                             response.SendResponse("Not Found", "404 Not Found", "application/json")
                             Return
@@ -260,7 +260,7 @@ Namespace RaceTab.WebServer
                             End If
                         End If
                     ElseIf request.QueryString("property") IsNot Nothing Then
-                        Dim event_ As MeetEvent = Meet.Event_Get(CInt(request.Path.Item(2)), "id")
+                        Dim event_ As MeetEvent = Meet.Event_Get(CInt(request.Path(2)), "id")
                         If event_ Is Nothing Then
                             response.SendResponse("Not Found", "404 Not Found", "application/json")
                             Return
@@ -288,7 +288,7 @@ Namespace RaceTab.WebServer
                         End Select
                         Return
                     Else
-                        Dim event_ As System.Data.DataRow = Meet.Event_GetRow(CInt(request.Path.Item(2)), "id")
+                        Dim event_ As System.Data.DataRow = Meet.Event_GetRow(CInt(request.Path(2)), "id")
                         If event_ Is Nothing Then
                             response.SendResponse("Not Found", "404 Not Found", "application/json")
                             Return
@@ -385,8 +385,8 @@ Namespace RaceTab.WebServer
 
         Public Sub get_teams(ByVal request As HttpRequest, ByVal response As HttpResponse)
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
-                    Dim team_row As System.Data.DataRow = Meet.Team_GetRow(CInt(request.Path.Item(2)))
+                If IsNumeric(request.Path(2)) Then
+                    Dim team_row As System.Data.DataRow = Meet.Team_GetRow(CInt(request.Path(2)))
                     If team_row Is Nothing Then
                         response.SendResponse("Not Found", "404 Not Found", "application/json")
                         Return
@@ -488,7 +488,7 @@ Namespace RaceTab.WebServer
             Dim current_entry As Entry
             Dim fluid As FieldSeries
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
+                If IsNumeric(request.Path(2)) Then
                     current_entry = Meet.Entry_Get(CInt(request.Path(2)))
                     If current_entry Is Nothing Then
                         response.NotFound("No such entry")
@@ -579,8 +579,8 @@ Namespace RaceTab.WebServer
         Public Sub post_events(ByVal request As HttpRequest, ByVal response As HttpResponse)
             Dim event_ As MeetEvent
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
-                    event_ = Meet.Event_Get(CInt(request.Path.Item(2)), "id")
+                If IsNumeric(request.Path(2)) Then
+                    event_ = Meet.Event_Get(CInt(request.Path(2)), "id")
                     If event_ Is Nothing Then
                         response.NotFound("No such event")
                         Return
@@ -597,7 +597,7 @@ Namespace RaceTab.WebServer
             If request.Path.Length > 3 Then
                 If request.Path(3) = "rounds" Then
                     If request.Path.Length > 4 Then
-                        If IsNumeric(request.Path.Item(4)) Then
+                        If IsNumeric(request.Path(4)) Then
                             Try
                                 Dim event_round As Round = event_.getRound(CInt(request.Path(4)), False)
                                 If event_round IsNot Nothing Then
@@ -625,7 +625,7 @@ Namespace RaceTab.WebServer
         Public Sub post_athletes(ByVal request As HttpRequest, ByVal response As HttpResponse)
             Dim current_athlete As Athlete
             If request.Path.Length > 2 Then
-                If IsNumeric(request.Path.Item(2)) Then
+                If IsNumeric(request.Path(2)) Then
                     current_athlete = Meet.Athlete_Get(CInt(request.Path(2)))
                     If current_athlete Is Nothing Then
                         response.NotFound("No such athlete")
