@@ -516,7 +516,7 @@ Public Class Lynx
 
             ' Returns False without importing when Source.SessionIds is non-empty and does not
             ' contain ev.Id.
-            If Not ev Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
+            If Not ev Is Nothing AndAlso Not Source Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
 
             If Not ev Is Nothing Then
 
@@ -597,7 +597,7 @@ Public Class Lynx
             Dim ev As MeetEvent = Meet.Event_Get(lff.EventNo, "number")
 
             ' Same session filter as lif import.
-            If Not ev Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
+            If Not ev Is Nothing AndAlso Not Source Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
 
             If Not ev Is Nothing Then
 
