@@ -231,6 +231,16 @@ Public Class frmChips
         End If
     End Sub
 
+    ''' <summary>
+    ''' A chip's RFID or bib typed into the grid is written back to the chip.
+    ''' </summary>
+    Private Sub Chips_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Chips.CellValueChanged
+        If IsLoaded AndAlso e.RowIndex >= 0 Then
+            Dim row As DataGridViewRow = Chips.Rows(e.RowIndex)
+            Meet.Chip_Edit(row.Cells("id").Value, Util.IfNull(row.Cells("chip_rfid").Value, ""), Util.IfNullInteger(row.Cells("bib_no").Value, 0))
+        End If
+    End Sub
+
     Private Sub btnRefresh_ClickTile(Tile As LiveTileItem) Handles btnRefresh.ClickTile
         Call LoadChips()
     End Sub
