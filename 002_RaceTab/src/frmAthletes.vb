@@ -160,6 +160,9 @@ Public Class frmAthletes
 
         ' The sort saved by Grid_ColumnHeaderMouseClick is restored here, so it survives reloads.
         DView.Sort = Daddy.Settings.GetSetting("Athletes Tab Sort By", "")
+        ' The current cell is left before the rows change: Mono's grid leaves it while rebinding, and
+        ' fails when its row has gone (as after clearing the athletes).
+        Grid.CurrentCell = Nothing
         Grid.DataSource = DView
 
         ' Every column starts hidden, and only the ones shown below appear. Which ones depends on
