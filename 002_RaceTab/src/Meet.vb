@@ -692,11 +692,10 @@ Partial Public Class Meet
 
 
         Me.Database = New Database(file)
-        ' The substring starts at the last backslash and includes it, so SqlLogFolder is joined
-        ' without adding a separator. For example, folder X and file C:\Meets\a.db give
-        ' X\a.db.log. The path must contain a backslash, because LastIndexOf returning -1 makes
-        ' Substring throw.
-        SqlLogFile = RaceTabSettings.SqlLogFolder & file.Substring(file.LastIndexOf("\")) & ".log"
+        ' The file name after the last folder separator ("\" or, in paths from this system's file
+        ' dialogs, "/") is joined to SqlLogFolder. For example, folder X and file C:\Meets\a.db
+        ' give X\a.db.log.
+        SqlLogFile = RaceTabSettings.SqlLogFolder & "\" & file.Substring(file.LastIndexOfAny({"\"c, "/"c}) + 1) & ".log"
         ' Each table is looked up by its name in the meet file. Settings is built last, after
         ' Database exists.
         Me.Groups = Me.Database.Tables("groups")
@@ -816,8 +815,9 @@ Partial Public Class Meet
         path = path.Replace("`", "")
         path = path.Replace("~", "")
         ' A slash would be read as a folder separator. Replacing it with a dash keeps date-like
-        ' names in a single file name.
-        path = path.Replace("/", "-")
+        ' names in a single file name. Where "/" is the system's own folder separator, the slashes
+        ' are the folders of the path and stay.
+        If IO.Path.DirectorySeparatorChar <> "/"c Then path = path.Replace("/", "-")
         'white space gets compressed to one space
         Do Until path.Contains("  ") = False
             path = path.Replace("  ", " ")

@@ -1,0 +1,34 @@
+Imports System.Data.SQLite
+
+<Collection("Data")>
+Public Class DatabaseTests
+
+    ' Startup.OpenRtabFile takes a meet file by this test and anything else to the 2.0 import.
+    <Fact>
+    Sub IsDatabaseFileTellsAMeetFileFromText()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Meet"))
+        Dim text As String = f.Settings.BaseFolder & "\old.rtab"
+        File.WriteAllText(text, "<?xml version=""1.0""?><rtab version=""2""/>")
+
+        Assert.True(Database.IsDatabaseFile(f.MeetFile("Meet")))
+        Assert.False(Database.IsDatabaseFile(text))
+    End Sub
+
+    ' Opening an older meet file brings it up to Database.txt: missing columns and tables are added, rows kept.
+    <Fact>
+    Sub SchemaUpdateAddsMissingColumnsAndTables()
+        Dim f As New DataFolder
+        Dim file As String = f.MeetFile("Old")
+        Using cn As New SQLiteConnection("Data Source=" & file)
+            cn.Open()
+            Call New SQLiteCommand("CREATE TABLE athletes (id INTEGER PRIMARY KEY, fname TEXT); INSERT INTO athletes (fname) VALUES ('Ann')", cn).ExecuteNonQuery()
+        End Using
+
+        Dim db As New Database(file)
+        Assert.True(db.Tables("athletes").ColumnExists("bib_no"))
+        Assert.True(db.TableExists("teams"))
+        Assert.Equal("Ann", db.GetOne("SELECT fname FROM athletes"))
+    End Sub
+
+End Class

@@ -1,0 +1,71 @@
+<Collection("Data")>
+Public Class MeetFileTests
+
+    ' Job 2: a new meet of each kind (as frmNewMeet2.Finish fills it) makes a meet file in the meets folder.
+    <Theory>
+    <InlineData("CC"), InlineData("Indoor"), InlineData("Outdoor"), InlineData("Road"), InlineData("Snowshoe")>
+    Sub NewMeetMakesAMeetFile(sport As String)
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("2024 " & sport & " Open"))
+        m.MeetName = sport & " Open"
+        m.Sport = sport
+        m.StartDate = New Date(2024, 5, 4)
+        m.Database.Disconnect()
+
+        Assert.True(Database.IsDatabaseFile(f.MeetFile("2024 " & sport & " Open")))
+        Dim opened As New Meet(f.MeetFile("2024 " & sport & " Open"))
+        Assert.False(opened.Database.IsNew)
+        Assert.Equal(sport & " Open", opened.MeetName)
+        Assert.Equal(sport, opened.Sport)
+        Assert.Equal(2024, opened.SeasonYear)
+    End Sub
+
+    ' Job 6: the Setup tab's details are kept in the meet file (meta table).
+    <Fact>
+    Sub MeetDetailsAreKeptInTheFile()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Details"))
+        m.MeetName = "County Relays"
+        m.Venue = "O'Neil Field"
+        m.City = "Troy"
+        m.OvalLanes = 6
+        m.Audience = Meet.AudienceType.Club
+        m.IsParalympics = True
+        m.ScoringStyle = Meet.EnumScoringStyle.StandardTrack
+        m.Database.Disconnect()
+
+        Dim opened As New Meet(f.MeetFile("Details"))
+        Assert.Equal("County Relays", opened.MeetName)
+        Assert.Equal("O'Neil Field", opened.Venue)
+        Assert.Equal("Troy", opened.City)
+        Assert.Equal(6, opened.OvalLanes)
+        Assert.Equal(Meet.AudienceType.Club, opened.Audience)
+        Assert.True(opened.IsParalympics)
+        Assert.Equal(Meet.EnumScoringStyle.StandardTrack, opened.ScoringStyle)
+    End Sub
+
+    ' Job 4: a template or backup is a copy of the meet file; a template loses the meet's online identity.
+    <Fact>
+    Sub TemplateCopyClearsIdentity()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Original"))
+        m.MeetName = "Invitational"
+        m.TelnoTorID = 77
+        m.AssociationNo = "A-1"
+        m.Settings.SetValue("Live Results Meet Key", "key")
+        m.Database.Disconnect()
+
+        Dim template As String = f.Settings.TemplatesFolder & "\Invitational.rtab"
+        File.Copy(f.MeetFile("Original"), template, True)
+        Dim copy As New Meet(template)
+        copy.Utility_ClearMeetIdentification()
+
+        Dim reopened As New Meet(template)
+        Assert.Equal("Invitational", reopened.MeetName)
+        Assert.Equal(0, reopened.TelnoTorID)
+        Assert.Equal("", reopened.AssociationNo)
+        Assert.Equal("", reopened.Settings.GetValue("Live Results Meet Key", "x"))
+        Assert.Equal(77, New Meet(f.MeetFile("Original")).TelnoTorID)
+    End Sub
+
+End Class

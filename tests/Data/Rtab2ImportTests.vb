@@ -1,0 +1,41 @@
+<Collection("Data")>
+Public Class Rtab2ImportTests
+
+    ' Job 5: a version 2.0 file is read and its meet, teams and athletes go into a new meet (as Startup.OpenRtabFile does).
+    <Fact>
+    Sub ImportsAVersion2File()
+        Dim f As New DataFolder
+        Dim old As String = f.Settings.BaseFolder & "\Spring.rtab"
+        File.WriteAllText(old,
+            "<rtab version=""2""><setup><name>Spring Meet</name><sport>CC</sport>" &
+            "<date><start>04-12-2011</start><end>04-12-2011</end></date>" &
+            "<location><venue>Park</venue><city>Troy</city><state>NY</state><country>USA</country></location></setup>" &
+            "<teams><team id=""4"" score=""yes""><name>Troy High</name><abbreviation>TRO</abbreviation></team></teams>" &
+            "<athletes><athlete id=""11""><name><first>Ann</first><last>Lee</last></name><team id=""4""/>" &
+            "<gender sex=""f""/><year>10</year></athlete></athletes></rtab>")
+        Assert.False(Database.IsDatabaseFile(old))
+
+        Dim rt2 As New RTab2.File(old)
+        Dim info As RTab2.Meet = rt2.GetMeet()
+        Dim m As New Meet(f.Settings.MeetsFolder & "\" & info.DateStart.Year & " " & info.Name & ".rtab")
+        m.MeetName = info.Name
+        m.City = info.City
+        m.StartDate = info.DateStart
+        For Each row As DataRow In rt2.GetTeamsTable().Rows
+            m.Team_Save(New Team With {.Name = row("team_name"), .Abbreviation = row("abbreviation"), .IsScored = row("score") = "Yes", .ImportSource = "RaceTab2", .ImportID = row("id")})
+        Next
+        For Each row As DataRow In rt2.GetAthletesTable("", 0).Rows
+            m.Athlete_Save(New Athlete With {.FirstName = row("first_name"), .LastName = row("last_name"), .Gender = row("sex"), .BibNo = row("id"), .ImportSource = "RaceTab2", .ImportID = row("id")})
+        Next
+
+        Assert.Equal(RTab2.Meet.Sport.CC, info.Type)
+        Assert.True(File.Exists(f.Settings.MeetsFolder & "\2011 Spring Meet.rtab"))
+        Assert.Equal("Troy", m.City)
+        Dim team As Team = m.Team_Get(m.Team_GetIDByImportID("RaceTab2", "4"))
+        Assert.Equal("Troy High", team.Name)
+        Dim ann As Athlete = m.Athlete_Get(m.Athlete_GetIDByBib("11"))
+        Assert.Equal("Lee", ann.LastName)
+        Assert.Equal("F", ann.Gender)
+    End Sub
+
+End Class
