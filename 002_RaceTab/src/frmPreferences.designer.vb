@@ -1908,7 +1908,7 @@ Partial Class frmPreferences
         Me.Panel11.Location = New System.Drawing.Point(19, 179)
         Me.Panel11.Name = "Panel11"
         Me.Panel11.Padding = New System.Windows.Forms.Padding(8)
-        Me.Panel11.Size = New System.Drawing.Size(424, 384)
+        Me.Panel11.Size = New System.Drawing.Size(424, 439)
         Me.Panel11.TabIndex = 217
         '
         'GroupTitle5
@@ -1992,7 +1992,7 @@ Partial Class frmPreferences
         Me.chkAudioFeedback.CaptionFont = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkAudioFeedback.Checked = True
         Me.chkAudioFeedback.GroupName = ""
-        Me.chkAudioFeedback.Location = New System.Drawing.Point(417, 322)
+        Me.chkAudioFeedback.Location = New System.Drawing.Point(268, 375)
         Me.chkAudioFeedback.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.chkAudioFeedback.Name = "chkAudioFeedback"
         Me.chkAudioFeedback.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
@@ -2026,7 +2026,7 @@ Partial Class frmPreferences
         Me.Panel5.Controls.Add(Me.Label31)
         Me.Panel5.Controls.Add(Me.Label30)
         Me.Panel5.Controls.Add(Me.numSeedAutoPilotDelay)
-        Me.Panel5.Location = New System.Drawing.Point(21, 580)
+        Me.Panel5.Location = New System.Drawing.Point(21, 635)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Padding = New System.Windows.Forms.Padding(8)
         Me.Panel5.Size = New System.Drawing.Size(422, 159)
@@ -2050,7 +2050,7 @@ Partial Class frmPreferences
         Me.Panel6.Controls.Add(Me.Panel14)
         Me.Panel6.Controls.Add(Me.Panel10)
         Me.Panel6.Controls.Add(Me.GroupTitle1)
-        Me.Panel6.Location = New System.Drawing.Point(21, 750)
+        Me.Panel6.Location = New System.Drawing.Point(21, 805)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Padding = New System.Windows.Forms.Padding(8)
         Me.Panel6.Size = New System.Drawing.Size(422, 341)
