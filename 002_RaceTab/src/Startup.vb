@@ -199,9 +199,9 @@ Public Class Startup
                 progressWin.Top = Me.Top + Me.Height / 2.0 - progressWin.Height / 2.0
                 progressWin.TopMost = True
                 progressWin.Owner = Me
-                Dim thread As New System.Threading.Thread(AddressOf progressWin.Show)
-
-                thread.Start()
+                ' Shown on this thread: the work runs here, and a window made on a thread that
+                ' then ends never paints and can't be hidden again.
+                progressWin.Show()
             End If
         Catch ex As Exception
 
