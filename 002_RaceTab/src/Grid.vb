@@ -469,6 +469,11 @@ Public Class Grid
             Columns(name).ReadOnly = NoEdit
         Catch
         End Try
+        ' Hidden columns go to the end of the display order: Mono counts the widths of hidden
+        ' columns placed before the shown ones when it scrolls a cell into view.
+        For Each col As DataGridViewColumn In DataGridView.Columns
+            If Not col.Visible Then col.DisplayIndex = DataGridView.Columns.Count - 1
+        Next
     End Sub
 
     Private Sub DataGridView_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellContentDoubleClick

@@ -807,10 +807,5 @@ Public Class Startup
     End Function
 
 
-
-    Private Sub Startup_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        StopSocketServer()
-
-    End Sub
 End Class
 End Namespace
