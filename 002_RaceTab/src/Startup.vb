@@ -452,20 +452,20 @@ Public Class Startup
                         m.StartDate = rt2Meet.DateStart
                         m.EndDate = rt2Meet.DateEnd
                         If rt2Meet.Type = RTab2.Meet.Sport.CC Then
-                            m.Sport = "cc"
+                            m.Sport = "CC"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardCC
 
                         ElseIf rt2Meet.Type = RTab2.Meet.Sport.Indoor Then
-                            m.Sport = "indoor"
+                            m.Sport = "Indoor"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardTrack
                         ElseIf rt2Meet.Type = RTab2.Meet.Sport.Outdoor Then
-                            m.Sport = "outdoor"
+                            m.Sport = "Outdoor"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardTrack
                         ElseIf String.Equals(rt2Meet.Type.ToString(), "snowshoe", StringComparison.OrdinalIgnoreCase) Then
-                            m.Sport = "snowshoe"
+                            m.Sport = "Snowshoe"
                             m.ScoringStyle = Meet.EnumScoringStyle.NortheastSnowshoe
                         Else
-                            m.Sport = "road"
+                            m.Sport = "Road"
                             m.ScoringStyle = Meet.EnumScoringStyle.None
                         End If
 
@@ -485,6 +485,9 @@ Public Class Startup
                             count += 1
                         Next
 
+                        ' The new meet numbers its athletes afresh; entries are matched through
+                        ' the version 2.0 athlete id.
+                        Dim athleteIds As New Dictionary(Of String, Integer)
                         count = 1
                         table = rt2.GetAthletesTable("", 0)
                         ProgressStarted(table.Rows.Count, "Importing athletes...")
@@ -507,6 +510,7 @@ Public Class Startup
                             newAthlete.ImportSource = "RaceTab2"
                             newAthlete.ImportID = row.Item("id")
                             m.Athlete_Save(newAthlete)
+                            athleteIds(row.Item("id").ToString) = newAthlete.Id
                             count += 1
                         Next
 
@@ -537,8 +541,8 @@ Public Class Startup
 
                             evt.IsScored = row.Item("score")
 
-                            ' One round is added per count. A value of 0 adds none.
-                            For i As Integer = 1 To row.Item("rounds")
+                            ' The new event already holds its first round; the rest are added.
+                            For i As Integer = 2 To row.Item("rounds")
                                 evt.addRound(New Round())
                             Next
                             evt.ImportSource = "RaceTab2"
@@ -575,7 +579,7 @@ Public Class Startup
                                     entry1.Seed = seed
                                     m.Entry_Save(entry1, Nothing)
                                 Else
-                                    Dim entry1 As New Entry(evt.Id, 1, heat, row2("athlete_id"))
+                                    Dim entry1 As New Entry(evt.Id, 1, heat, If(athleteIds.ContainsKey(row2("athlete_id").ToString), athleteIds(row2("athlete_id").ToString), 0))
                                     entry1.Lane = lane
                                     entry1.Seed = seed
                                     m.Entry_Save(entry1, Nothing)
