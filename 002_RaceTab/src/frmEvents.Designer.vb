@@ -207,12 +207,15 @@ Partial Class frmEvents
         Me.Panel7.Size = New System.Drawing.Size(324, 42)
         Me.Panel7.TabIndex = 0
         Me.btnAddEvent.Name = "btnAddEvent"
+        Me.btnAddEvent.Caption = "Add"
         Me.btnAddEvent.Icon = My.Resources.Resources.add_black
         Me.ToolTip1.SetToolTip(Me.btnAddEvent, "Add an event")
         Me.btnEditEvent.Name = "btnEditEvent"
+        Me.btnEditEvent.Caption = "Edit"
         Me.btnEditEvent.Icon = My.Resources.Resources.edit_black
         Me.ToolTip1.SetToolTip(Me.btnEditEvent, "Edit this event")
         Me.btnDeleteEvent.Name = "btnDeleteEvent"
+        Me.btnDeleteEvent.Caption = "Delete"
         Me.btnDeleteEvent.Icon = My.Resources.Resources.x_black
         Me.ToolTip1.SetToolTip(Me.btnDeleteEvent, "Delete this event")
         Me.btnReorderEvents.Name = "btnReorderEvents"
@@ -223,12 +226,15 @@ Partial Class frmEvents
         Me.Panel16.Name = "Panel16"
         Me.Panel16.Size = New System.Drawing.Size(2, 38)
         Me.btnPrevEvent.Name = "btnPrevEvent"
+        Me.btnPrevEvent.Caption = "<"
         Me.btnPrevEvent.Icon = My.Resources.Resources.left_black
         Me.ToolTip1.SetToolTip(Me.btnPrevEvent, "Previous event (Alt+P)")
         Me.btnNextEvent.Name = "btnNextEvent"
+        Me.btnNextEvent.Caption = ">"
         Me.btnNextEvent.Icon = My.Resources.Resources.right_black
         Me.ToolTip1.SetToolTip(Me.btnNextEvent, "Next event (Alt+N)")
         Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Caption = "Reload"
         Me.btnRefresh.Icon = My.Resources.Resources.refresh_black
         Me.ToolTip1.SetToolTip(Me.btnRefresh, "Reload the event list")
         '
@@ -354,7 +360,7 @@ Partial Class frmEvents
         Me.pnlDetails.Enabled = False
         Me.pnlDetails.Name = "pnlDetails"
         Me.pnlDetails.Padding = New System.Windows.Forms.Padding(0, 4, 0, 0)
-        Me.pnlDetails.Size = New System.Drawing.Size(700, 64)
+        Me.pnlDetails.Size = New System.Drawing.Size(700, 70)
         Me.Label2.Dock = System.Windows.Forms.DockStyle.Left
         Me.Label2.Font = New System.Drawing.Font("Calibri", 11.25!)
         Me.Label2.Name = "Label2"
@@ -527,9 +533,11 @@ Partial Class frmEvents
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(2, 38)
         Me.btnDeleteEntry.Name = "btnDeleteEntry"
+        Me.btnDeleteEntry.Caption = "Delete Entry"
         Me.btnDeleteEntry.Icon = My.Resources.Resources.x_black
         Me.ToolTip1.SetToolTip(Me.btnDeleteEntry, "Delete the selected entry")
         Me.btnRefreshResults.Name = "btnRefreshResults"
+        Me.btnRefreshResults.Caption = "Reload"
         Me.btnRefreshResults.Icon = My.Resources.Resources.refresh_black
         Me.ToolTip1.SetToolTip(Me.btnRefreshResults, "Reload this heat")
         Me.Panel1.BackColor = System.Drawing.Color.LightGray
@@ -565,7 +573,7 @@ Partial Class frmEvents
             Tile.IconTile = System.Windows.Forms.ImageLayout.Zoom
             Tile.IconWidth = 24
             Tile.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
-            Tile.Size = New System.Drawing.Size(IIf(Tile.Caption = "", 40, 100), 38)
+            Tile.Size = New System.Drawing.Size(36 + 8 * Tile.Caption.Length, 38)
         Next
         '
         'frmEvents
