@@ -159,7 +159,7 @@ Partial Class frmEvents
         Me.Panel4.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Padding = New System.Windows.Forms.Padding(8, 0, 8, 8)
-        Me.Panel4.Size = New System.Drawing.Size(340, 900)
+        Me.Panel4.Size = New System.Drawing.Size(450, 900)
         Me.Panel4.TabIndex = 0
         '
         'Grid
@@ -565,7 +565,7 @@ Partial Class frmEvents
             Tile.CaptionAlign = System.Drawing.ContentAlignment.MiddleLeft
             Tile.CaptionColor = System.Drawing.Color.Black
             Tile.CaptionDock = System.Windows.Forms.DockStyle.Fill
-            Tile.CaptionFont = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            Tile.CaptionFont = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
             Tile.Cursor = System.Windows.Forms.Cursors.Hand
             Tile.Dock = System.Windows.Forms.DockStyle.Left
             Tile.IconAlign = System.Windows.Forms.DockStyle.Left
@@ -573,7 +573,7 @@ Partial Class frmEvents
             Tile.IconTile = System.Windows.Forms.ImageLayout.Zoom
             Tile.IconWidth = 24
             Tile.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
-            Tile.Size = New System.Drawing.Size(36 + 8 * Tile.Caption.Length, 38)
+            Tile.Size = New System.Drawing.Size(36 + 7 * Tile.Caption.Length, 38)
         Next
         '
         'frmEvents
