@@ -253,6 +253,8 @@ Partial Public Class frmEvents
 
         ' Shading reads cells of the bound rows, so it must follow the bind and column setup.
         ReformatResultsColumns()
+        ' Re-lays out the fill columns, which otherwise keep the widths of the columns just cleared.
+        Me.Results.DataGridView.PerformLayout()
 
         ReformatTimes()
 
