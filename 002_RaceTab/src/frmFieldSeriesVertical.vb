@@ -129,6 +129,8 @@ Public Class frmFieldSeriesVertical
             Dim BarHeight As String = ThisEvent.UnitsToText(ThisEvent.UnitsFromText(BarHeights(i - 1)), 2, MeetEvent.UnitsOfMeasure.EventDefault, False)
             ResultsGrid.ShowColumn("height" & i, BarHeight, 20 + i, 2, 50, False)
         Next
+        ' Re-lays out the fill columns, which otherwise keep the widths of the columns just cleared.
+        ResultsGrid.DataGridView.PerformLayout()
 
         highlightBestMarks()
 
