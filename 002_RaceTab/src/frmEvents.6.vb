@@ -43,6 +43,8 @@ Partial Public Class frmEvents
 #Region " Events get 'saved' when user clicks 'up', 'down', edits, or reorders the event list "
 
    Private Sub EventOrderChanged()
+      ' The list shows the event numbers, so it is reloaded like after an event is saved.
+      LoadEvents()
       ' The order change is published with an empty id because no single event was saved.
       PubSub.Publish(Me, "Events.Saved", "")
    End Sub
