@@ -87,6 +87,8 @@ Partial Public Class frmEvents
         Grid.Columns("name").DisplayIndex = 1
         Grid.Columns("name").MinimumWidth = 250
         Grid.Columns("name").HeaderText = "Event Name"
+        ' Re-lays out the fill columns, which otherwise keep the widths of the columns just replaced.
+        Grid.PerformLayout()
 
         ' A forced refresh is needed here, because SelectEvent skips an event whose id is already
         ' current, and the panels must follow the reloaded data.
