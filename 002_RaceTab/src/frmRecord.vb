@@ -45,6 +45,7 @@ Public Class frmRecord
         txtFilter2Value.Text = RecordType.Field2_Value
         txtName.Text = RecordType.Name
         txtSymbol.Text = RecordType.Symbol
+        numPriority.Value = RecordType.Priority
 
         ' SelectedValue must be set only after DataSource and ValueMember, or the IDs will not
         ' match any item.

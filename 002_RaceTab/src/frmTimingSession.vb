@@ -41,9 +41,11 @@ Public Class frmTimingSession
     Private Sub Save()
         ' With Id 0 nothing is stored, imported or raised.
         If Id > 0 Then
+            ' Lines typed into the box may be joined by a bare LF; the importers split on CR.
+            Dim times As String = txtTimes.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             Session.Name = txtName.Text.Trim
             Session.Tag = txtTag.Text.Trim
-            Session.Data = txtTimes.Text.Trim
+            Session.Data = times.Trim
             Session.Type = IIf(cboType.SelectedIndex = 0, TimingSession.SessionTypes.Times, TimingSession.SessionTypes.Bibs)
             Session = Meet.TimingSession_Save(Session)
             RaiseEvent SavedChanges()
@@ -51,7 +53,7 @@ Public Class frmTimingSession
             ' Re-import only when an event is selected and the raw box text differs from what was
             ' shown; edits to name, tag or type alone never re-import.
             If CurrentEvent IsNot Nothing And txtTimes.Text <> OriginalTimes Then
-                Meet.TimingSession_ImportTimes(txtTimes.Text, CurrentEvent, CurrentRound, CurrentHeat, True)
+                Meet.TimingSession_ImportTimes(times, CurrentEvent, CurrentRound, CurrentHeat, True)
                 RaiseEvent ImportTimes(CurrentEvent.Id, CurrentRound, CurrentHeat)
             End If
         End If
