@@ -6,6 +6,7 @@ Public Class TeamReport
 
 	Public PrintStyle As PrintStyleTypes = PrintStyleTypes.ByEvent
 	Dim Team As Team
+	Dim _TeamID As Integer
 
 	Enum PrintStyleTypes
 		ByAthlete
@@ -14,14 +15,16 @@ Public Class TeamReport
 
 	''' <summary>
 	''' The setter also loads Team, but only for a positive id. PrintHeader reads Team.Name, so a
-	''' report needs a positive TeamID before it is printed.
+	''' report needs a positive TeamID before it is printed. The id is kept here rather than in
+	''' the results filter, so each event is placed and scored with every team in it before this
+	''' team's lines are picked out.
 	''' </summary>
 	Public Shadows Property TeamID() As Integer
 		Get
-			Return MyBase.TeamID
+			Return _TeamID
 		End Get
 		Set(ByVal value As Integer)
-			MyBase.TeamID = value
+			_TeamID = value
 			If value > 0 Then
 				Team = Meet.Team_Get(value)
 			End If
@@ -58,6 +61,8 @@ Public Class TeamReport
 			Dim ev As MeetEvent = Meet.Event_Get(r("id"))
 			Dim prevRL As ResultsLine = Nothing
 			Dim rc As ResultsLineCollection = GetEventResults(ev)
+			' An event with no results gives Nothing.
+			If rc Is Nothing Then Continue For
 			Dim thisTeamResults As List(Of ResultsLine) = rc.getByTeam(TeamID)
 			' Events with no lines for this team are skipped entirely, including their trailing
 			' blank line.

@@ -44,7 +44,7 @@ Public Class frmReportViewer
             AddHandler f.ReportChanged, AddressOf ReportChanged
             light = f
         End If
-        btnCustomize.Visible = TypeOf Report Is Results Or TypeOf Report Is PerformanceList Or TypeOf Report Is AthleteList Or TypeOf Report Is ScoreSheet
+        btnCustomize.Visible = (TypeOf Report Is Results And Not TypeOf Report Is TeamReport) Or TypeOf Report Is PerformanceList Or TypeOf Report Is AthleteList Or TypeOf Report Is ScoreSheet
 
         light.TopLevel = False
         light.FormBorderStyle = Windows.Forms.FormBorderStyle.None
