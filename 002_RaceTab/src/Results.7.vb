@@ -34,6 +34,8 @@ Partial Public Class Results
                                 Me.Round = CInt(parts(1))
                             Case "Heat"
                                 Me.Heat = CInt(parts(1))
+                            Case "SessionID"
+                                SessionID = CInt(parts(1))
                             Case "DivisionID"
                                 DivisionID = CInt(parts(1))
                             Case "TeamID"

@@ -71,11 +71,12 @@ Partial Public Class Results
         ' be read back as a number.
         Result &= "ShowTeamScoreAthleteList=" & CInt(ShowTeamScoreAthleteList) & LineBreak(1)
         Result &= "ShowTeamScoreExtra=" & IIf(ShowTeamScoreExtra, "Y", "N") & LineBreak(1)
-        Result &= "ShowTeamScores=" & IIf(ShowTeamScores, "Y", "N") & LineBreak(1)
+        Result &= "TeamScoresVisible=" & CInt(TeamScoreBehavior) & LineBreak(1)
         Result &= "ShowFieldSeries=" & IIf(ShowFieldSeries, "Y", "N") & LineBreak(1)
         Result &= "ShowCombinedEventSummaryTable=" & IIf(ShowCombinedEventSummaryTable, "Y", "N") & LineBreak(1)
-        ' This line always writes 1, whatever the report's state.
-        Result &= "ShowCombinedEventBonusInfo=" & 1 & LineBreak(1)
+        Result &= "ShowCombinedEventBonusInfo=" & CInt(ShowCombinedEventBonusInfo) & LineBreak(1)
+        ' Race walks are written "Race Walk", the word the loader reads.
+        Result &= "EventGenre=" & IIf(EventGenre = EventGenreFilter.Racewalk, "Race Walk", EventGenre.ToString) & LineBreak(1)
         Result &= "OneEventPerPage=" & IIf(OneEventPerPage, "Y", "N") & LineBreak(1)
         Result &= "NumberOfPlaces=" & NumberOfPlaces & LineBreak(1)
         Result &= "ExcludeOverall=" & ExcludeOverall & LineBreak(1)
@@ -148,7 +149,7 @@ Partial Public Class Results
             Case SortOrder.Group
                 Result &= "Sort2=Group" & LineBreak(1)
         End Select
-        Select Case SortParameter2
+        Select Case SortParameter3
             Case SortOrder.Division
                 Result &= "Sort3=Division" & LineBreak(1)
             Case SortOrder.EventDateTime
