@@ -134,19 +134,28 @@ Public Class frmReportViewer
     End Sub
 
     Private Sub doc_PrintPage(sender As Object, e As PrintPageEventArgs)
-        ' Courier New 11 unless the report's line length needs a smaller size to fit the page.
-        Dim size As Single = Math.Min(11.0F, CSng(e.MarginBounds.Width * 0.72 / (Report.LineLength * 0.6)))
+        ' Drawn in points; the margins come in hundredths of an inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim left As Single = e.MarginBounds.Left * 0.72F
+        Dim bottom As Single = e.MarginBounds.Bottom * 0.72F
+        ' Courier New 11 unless the longest line needs a smaller size to fit the page width.
+        Dim longest As Integer = PrintLines.Max(Function(l) l.Length)
+        Dim size As Single = 11.0F
+        Using probe As New Font("Courier New", size, FontStyle.Regular, GraphicsUnit.Point)
+            Dim width As Single = e.Graphics.MeasureString(New String("0"c, Math.Max(longest, 1)), probe, PointF.Empty, StringFormat.GenericTypographic).Width
+            If width > e.MarginBounds.Width * 0.72F Then size = size * e.MarginBounds.Width * 0.72F / width
+        End Using
         Using font As New Font("Courier New", size, FontStyle.Regular, GraphicsUnit.Point)
             Dim lineHeight As Single = font.GetHeight(e.Graphics)
-            Dim y As Single = e.MarginBounds.Top
+            Dim y As Single = e.MarginBounds.Top * 0.72F
             Do While PrintLineIndex < PrintLines.Length
                 Dim line As String = PrintLines(PrintLineIndex)
                 If line.Trim = "--page break--" Then
                     PrintLineIndex += 1
                     Exit Do
                 End If
-                If y + lineHeight > e.MarginBounds.Bottom Then Exit Do
-                e.Graphics.DrawString(line, font, Brushes.Black, e.MarginBounds.Left, y)
+                If y + lineHeight > bottom Then Exit Do
+                e.Graphics.DrawString(line, font, Brushes.Black, left, y, StringFormat.GenericTypographic)
                 y += lineHeight
                 PrintLineIndex += 1
             Loop
