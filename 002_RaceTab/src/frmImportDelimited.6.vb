@@ -248,8 +248,8 @@ Partial Public Class frmImportDelimited
                 Imported.WildcardTeamMatching = (IIf(chkWildcard.Checked, 2, 0))
                 Daddy.ProgressStarted(100, "Importing...")
 
-                ' The form is disabled before Import and is not re-enabled here. After a
-                ' successful import it is replaced by the report dialog or closed.
+                ' The form is disabled during Import. btnNext_ClickTile enables it again before
+                ' it is replaced by the report dialog or closed.
                 Me.Enabled = False
                 Imported.CreateEventAutomaticallyIfNotExists = chkCreateEvents.Checked
                 Imported.Import()
@@ -411,6 +411,8 @@ Partial Public Class frmImportDelimited
 
             Dim dlg As New frmErrorReport
             dlg.txtReport.Text = Report
+            ' A disabled form does not close under Mono.
+            Me.Enabled = True
             Try
                 ' When nothing was imported, the report opens as a separate dialog and this form
                 ' stays up for corrections. Otherwise the report replaces this form. Errors from
