@@ -29,7 +29,7 @@ Public Class frmImportExcel
         data = Reader.AsDataSet(True)
 
         'let's build the datasheets data tables
-        If data.Tables.Count > 1 Then
+        If data.Tables.Count > 0 Then
             dataSheets.Columns.Add("id")
             dataSheets.Columns.Add("name")
 
