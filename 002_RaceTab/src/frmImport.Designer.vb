@@ -26,6 +26,8 @@ Partial Class frmImport
         Me.components = New System.ComponentModel.Container()
         Me.pnlFileTarget = New System.Windows.Forms.Panel()
         Me.pnlPaste = New System.Windows.Forms.Panel()
+        Me.pnlSerial = New System.Windows.Forms.Panel()
+        Me.btnSerial = New RaceTab.LiveTileItem()
         Me.PasteContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuPasteText = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnPaste = New RaceTab.LiveTileItem()
@@ -65,6 +67,7 @@ Partial Class frmImport
         '
         Me.pnlFileTarget.AllowDrop = True
         Me.pnlFileTarget.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.pnlFileTarget.Controls.Add(Me.pnlSerial)
         Me.pnlFileTarget.Controls.Add(Me.pnlPaste)
         Me.pnlFileTarget.Controls.Add(Me.Panel3)
         Me.pnlFileTarget.Controls.Add(Me.Label3)
@@ -148,6 +151,26 @@ Partial Class frmImport
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(819, 126)
         Me.Panel3.TabIndex = 4
+        '
+        'pnlSerial
+        '
+        Me.pnlSerial.Controls.Add(Me.btnSerial)
+        Me.pnlSerial.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlSerial.Name = "pnlSerial"
+        Me.pnlSerial.Size = New System.Drawing.Size(819, 110)
+        '
+        'btnSerial
+        '
+        Me.btnSerial.BackColor = System.Drawing.Color.SteelBlue
+        Me.btnSerial.Caption = "Read a Serial Port Timer"
+        Me.btnSerial.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.btnSerial.CaptionColor = System.Drawing.Color.White
+        Me.btnSerial.CaptionDock = System.Windows.Forms.DockStyle.Fill
+        Me.btnSerial.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSerial.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnSerial.Location = New System.Drawing.Point(97, 18)
+        Me.btnSerial.Name = "btnSerial"
+        Me.btnSerial.Size = New System.Drawing.Size(612, 77)
         '
         'btnBrowse
         '
@@ -467,6 +490,8 @@ Partial Class frmImport
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents btnBrowse As LiveTileItem
+    Friend WithEvents pnlSerial As System.Windows.Forms.Panel
+    Friend WithEvents btnSerial As LiveTileItem
     Friend WithEvents dlgOpenFile As System.Windows.Forms.OpenFileDialog
     Friend WithEvents pnlPaste As System.Windows.Forms.Panel
     Friend WithEvents btnPaste As LiveTileItem

@@ -344,6 +344,14 @@ Public Class frmImport
         End If
     End Sub
 
+    Private Sub btnSerial_ClickTile(ByVal Tile As LiveTileItem) Handles btnSerial.ClickTile
+        ' Times read from the timer go on to the delimited import, like pasted text.
+        Dim frm As New frmImportSerial
+        frm.Meet = Meet
+        AddHandler frm.TimesImported, AddressOf ImportDelimitedText
+        Daddy.ReplaceDialog(Me, frm)
+    End Sub
+
     Private Sub btnPaste_ClickTile(ByVal Tile As LiveTileItem) Handles btnPaste.ClickTile
         Paste()
     End Sub
