@@ -345,11 +345,13 @@ Public Class frmImport
     End Sub
 
     Private Sub btnSerial_ClickTile(ByVal Tile As LiveTileItem) Handles btnSerial.ClickTile
-        ' Times read from the timer go on to the delimited import, like pasted text.
+        ' The timer screen is a window of its own (closing it saves the times); times read from
+        ' the timer go on to the delimited import, like pasted text.
         Dim frm As New frmImportSerial
         frm.Meet = Meet
         AddHandler frm.TimesImported, AddressOf ImportDelimitedText
-        Daddy.ReplaceDialog(Me, frm)
+        frm.Show()
+        Close()
     End Sub
 
     Private Sub btnPaste_ClickTile(ByVal Tile As LiveTileItem) Handles btnPaste.ClickTile
