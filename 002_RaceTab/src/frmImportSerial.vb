@@ -189,8 +189,6 @@ Public Class frmImportSerial
     ' This event will be raised in the secondary thread
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
 
-        Dim indata As Byte
-
         ' Determine which event occurred
         Select Case e.EventType
 
@@ -199,20 +197,34 @@ Public Class frmImportSerial
 
                 ' Data Received
             Case IO.Ports.SerialData.Chars
-                ' BytesToRead is read once when the loop starts; bytes that arrive during the loop
-                ' are handled by the next DataReceived event.
-                For i As Integer = 0 To SerialPort1.BytesToRead - 1
-                    indata = CByte(SerialPort1.ReadByte)
-
-                    ' Bytes that Sprint8.isData rejects are dropped and never reach the split box.
-                    If Sprint8.isData(indata) Then
-                        txtSplits.Text &= Sprint8.BCDtoASCII(indata)
-                    End If
-                Next
+                ReadBytes()
 
             Case Else
 
         End Select
+    End Sub
+
+    ' Mono never raises DataReceived, so a timer also reads whatever the port holds.
+    Private WithEvents PollTimer As New System.Windows.Forms.Timer With {.Interval = 250, .Enabled = True}
+
+    Private Sub PollTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PollTimer.Tick
+        If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then ReadBytes()
+    End Sub
+
+    Private Sub ReadBytes()
+        Dim indata As Byte
+        SyncLock SerialPort1
+            ' BytesToRead is read once when the loop starts; bytes that arrive during the loop
+            ' are handled by the next read.
+            For i As Integer = 0 To SerialPort1.BytesToRead - 1
+                indata = CByte(SerialPort1.ReadByte)
+
+                ' Bytes that Sprint8.isData rejects are dropped and never reach the split box.
+                If Sprint8.isData(indata) Then
+                    txtSplits.Text &= Sprint8.BCDtoASCII(indata)
+                End If
+            Next
+        End SyncLock
     End Sub
 
     Private Sub btnManual_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnManual.Click
