@@ -79,7 +79,7 @@ Public Class HytekExport
                             out.Append(String.Join(";", New String() {"Q", Text(e("team_abbreviation")), Text(e("team_name")), Text(e("team_letter")),
                                 ev.HytekGender, "", ev.HytekEventCode, Seed, Metric, CStr(ev.Division), "", "", Text(e("note"))}) & vbCrLf)
                         End If
-                    ElseIf TeamWanted(e("team")) And GenderWanted(e("gender")) Then
+                    ElseIf CInt(Util.IfNull(e("athlete_id"), 0)) > 0 AndAlso TeamWanted(e("team")) And GenderWanted(e("gender")) Then
                         out.Append(String.Join(";", New String() {"D", Text(e("lname")), Text(e("fname")), Text(e("mname")), Text(e("gender")).ToUpper,
                             DateText(e("birthdate")), Text(e("team_abbreviation")), Text(e("team_name")), AgeText(e("age")), Text(e("grade")),
                             ev.HytekEventCode, Seed, Metric, CStr(ev.Division), "", Text(e("bib_no")), "", Text(e("note"))}) & vbCrLf)
@@ -107,7 +107,7 @@ Public Class HytekExport
                                 ev.HytekGender, "", Text(e("heat")), Text(e("heat_place")), ev.HytekEventCode, Seed, "", Metric, Text(e("lane")), Text(e("heat")),
                                 Time, Final, ""}) & vbCrLf)
                         End If
-                    ElseIf TeamWanted(e("team")) And GenderWanted(e("gender")) Then
+                    ElseIf CInt(Util.IfNull(e("athlete_id"), 0)) > 0 AndAlso TeamWanted(e("team")) And GenderWanted(e("gender")) Then
                         Dim BirthYear As String = DateText(e("birthdate"))
                         If BirthYear.Length > 0 Then BirthYear = BirthYear.Substring(6)
                         Dim Fields As New List(Of String) From {"E", CStr(ev.EventNumber), Text(e("lname")), Text(e("fname")), Text(e("gender")).ToUpper,
