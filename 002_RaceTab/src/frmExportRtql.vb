@@ -51,7 +51,7 @@ Public Class frmExportRtql
                 Next
             End If
 
-            ' With Entire Meet chosen, none of the branches below run. OnlyTheseTables stays
+            ' With Entire Meet chosen, only the last branch below runs. OnlyTheseTables stays
             ' empty, the team selection is not applied, and only the gender filters from the block
             ' below take effect.
             Dim scriptor As New RtqlExport(Meet)
@@ -202,6 +202,9 @@ Public Class frmExportRtql
 
                 scriptor.OnlyTheseTables.Add("athlete_to_classification")
                 scriptor.AddFilter("athlete_to_classification", New RtqlExport.Filter("id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
+                scriptor.Render()
+            Else
+                ' Entire Meet: OnlyTheseTables stays empty, so every table is rendered.
                 scriptor.Render()
             End If
             ' The file is overwritten, not appended to, and written in the system's default ANSI
