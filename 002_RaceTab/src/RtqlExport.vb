@@ -164,7 +164,7 @@ Public Class RtqlExport
                         If table.TableName = "entries" Then
                             AddToEntryIdCache(CInt(r.Item("id")))
                             AddToAthleteIdCache(IfNullInteger(r.Item("athlete_id"), 0))
-                            AddToTeamIdCache(IfNullInteger(r.Item("team"), 0))
+                            AddToTeamIdCache(IfNullInteger(r.Item("team_id"), 0))
                         ElseIf table.TableName = "teams" Then
                             AddToTeamIdCache(CInt(r.Item("id")))
                         ElseIf table.TableName = "athletes" Then
