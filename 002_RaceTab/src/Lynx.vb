@@ -603,6 +603,13 @@ Public Class Lynx
 
                 Dim heat As HeatData = Meet.HeatData_Get(ev.Id, lff.Round, lff.Heat)
 
+                ' The event's unit system follows the file, so a later export uses the operator's
+                ' choice. It is set before the lines are read, since their marks are read in it.
+                If Not lff.isMetric = ev.IsMetric Then
+                    ev.IsMetric = lff.isMetric
+                    Meet.Event_Save(ev)
+                End If
+
                 For Each Line As ResultLine In lff.Results
                     ReadLffLine(lff, ev, Line)
                 Next
@@ -617,13 +624,6 @@ Public Class Lynx
                     Meet.HeatData_Save(heat, Nothing)
 
                 End If
-                ' The event's unit system follows the file, so a later export uses the operator's
-                ' choice.
-                If Not lff.isMetric = ev.IsMetric Then
-                    ev.IsMetric = lff.isMetric
-                    Meet.Event_Save(ev)
-                End If
-
                 ImportedFile = True
 
                 RaiseEvent ImportedFile("Imported " & lff.EventName & " Round " & lff.Round & " Heat " & lff.Heat)
