@@ -65,7 +65,7 @@ Public Class IpicoImporter
         'First, see if we know this athlete. Create a new unknown athlete entry if not.
         If athleteID = 0 Then
             bib = _Meet.Chip_GetBibNoByRfid(result.TagID)
-            If bib Is Nothing Then bib = 0 Else athleteID = _Meet.Athlete_GetIDByBib(bib)
+            If bib Is Nothing OrElse bib = 0 Then bib = 0 Else athleteID = _Meet.Athlete_GetIDByBib(bib)
         End If
         If athleteID = 0 Then
             Dim newAthlete As New Athlete()
