@@ -6,10 +6,11 @@
 ' Usage:
 '   Devices camera <port> <racetab.lss> <results.lif> [host]
 '       sends every result of the .lif file, each over its own connection, as the camera does.
-'   Devices reader <port> <reads> ...
+'   Devices reader <port> [--every <ms>] <reads> ...
 '       listens on 127.0.0.1:<port> and streams the reads to each client that connects, one line
-'       every half second, then keeps the connection open until stopped. A read is a file of
-'       reader lines, or tag=time (time as yyyy-MM-ddTHH:mm:ss.ff) for which the line is built.
+'       every half second (or every <ms>), then keeps the connection open until stopped. A read is
+'       a file of reader lines, or tag=time (time as yyyy-MM-ddTHH:mm:ss.ff) for which the line is
+'       built.
 '   Devices readsfile <file> <tag=time> ...
 '       writes the reader lines for the reads into a file, as a reader's log.
 Imports System.IO
@@ -38,13 +39,19 @@ Public Module Program
                     Thread.Sleep(300)
                 Next
             Case "reader"
-                Dim lines = ReaderLines(args.Skip(2))
+                Dim every As Integer = 500
+                Dim reads = args.Skip(2)
+                If args.Length > 3 AndAlso args(2) = "--every" Then
+                    every = CInt(args(3))
+                    reads = args.Skip(4)
+                End If
+                Dim lines = ReaderLines(reads)
                 Dim listener As New TcpListener(IPAddress.Loopback, CInt(args(1)))
                 listener.Start()
                 Console.WriteLine("reader listening on 127.0.0.1:" & args(1) & " with " & lines.Count & " reads")
                 Do
                     Dim client As TcpClient = listener.AcceptTcpClient()
-                    Dim t As New Thread(Sub() Stream(client, lines))
+                    Dim t As New Thread(Sub() Stream(client, lines, every))
                     t.IsBackground = True
                     t.Start()
                 Loop
@@ -113,11 +120,11 @@ Public Module Program
         Return "36" & body & sum.ToString("X2") & "377"
     End Function
 
-    Private Sub Stream(ByVal client As TcpClient, ByVal lines As List(Of String))
+    Private Sub Stream(ByVal client As TcpClient, ByVal lines As List(Of String), ByVal every As Integer)
         Try
             Dim s As NetworkStream = client.GetStream()
             For Each line As String In lines
-                Thread.Sleep(500)
+                Thread.Sleep(every)
                 Dim bytes = Encoding.ASCII.GetBytes(line & vbCrLf)
                 s.Write(bytes, 0, bytes.Length)
                 Console.WriteLine("read " & line)
