@@ -61,7 +61,7 @@ Public Class frmIpicoPeek
             Dim d As New onTagRead_Delegate(AddressOf onTagRead)
             Me.txtChipReads.Invoke(d, New Object() {Result})
         Else
-            Dim timestr As String = ThisEvent.UnitsToText(Result.TimeInterval, 2, "", False)
+            Dim timestr As String = ThisEvent.UnitsToText(Result.TimeInterval, 2, MeetEvent.UnitsOfMeasure.EventDefault, False)
             txtChipReads.Text = txtChipReads.Text & Result.TagID & " " & Result.Timestamp & " " & timestr & vbNewLine
             ' Moving the caret to the end and scrolling keeps the newest read in view.
             txtChipReads.SelectionStart = txtChipReads.Text.Length
