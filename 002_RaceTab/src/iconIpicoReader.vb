@@ -75,8 +75,11 @@ Public Class iconIpicoReader
     End Sub
 
     Private Sub mnuPeek_Click(sender As Object, e As EventArgs) Handles mnuPeek.Click
+        ' Read times are shown in the units of the active point's event, else of the current event.
         Dim frm As New frmIpicoPeek
-        frm.ThisEvent = Daddy.CurrentEvent
+        Dim point As SplitPoint = Meet.SplitPoint_Get(_source.ActiveSplitPointId)
+        If point IsNot Nothing AndAlso point.EventID > 0 Then frm.ThisEvent = Meet.Event_Get(point.EventID, "id")
+        If frm.ThisEvent Is Nothing Then frm.ThisEvent = Daddy.CurrentEvent
         If frm.ThisEvent Is Nothing Then frm.ThisEvent = New MeetEvent(1, "")
         Daddy.Ipico = Reader
         Daddy.LoadSidePanel(frm)
