@@ -65,7 +65,7 @@ Public Class iconIpicoReader
         Dim point As SplitPoint = Meet.SplitPoint_Get(_source.ActiveSplitPointId)
         If point IsNot Nothing Then Importer.Import(result, point)
         If Watcher IsNot Nothing AndAlso Not Watcher.IsDisposed Then
-            Watcher.addRow(result.TagID, result.Timestamp.ToString("HH:mm:ss.ff"), result.TimeInterval)
+            Watcher.addRow(result.TagID, result.Timestamp.ToString("HH:mm:ss.ff"), ReadsEvent().UnitsToText(result.TimeInterval, 2, MeetEvent.UnitsOfMeasure.EventDefault, False))
         End If
     End Sub
 
@@ -75,15 +75,21 @@ Public Class iconIpicoReader
     End Sub
 
     Private Sub mnuPeek_Click(sender As Object, e As EventArgs) Handles mnuPeek.Click
-        ' Read times are shown in the units of the active point's event, else of the current event.
         Dim frm As New frmIpicoPeek
-        Dim point As SplitPoint = Meet.SplitPoint_Get(_source.ActiveSplitPointId)
-        If point IsNot Nothing AndAlso point.EventID > 0 Then frm.ThisEvent = Meet.Event_Get(point.EventID, "id")
-        If frm.ThisEvent Is Nothing Then frm.ThisEvent = Daddy.CurrentEvent
-        If frm.ThisEvent Is Nothing Then frm.ThisEvent = New MeetEvent(1, "")
+        frm.ThisEvent = ReadsEvent()
         Daddy.Ipico = Reader
         Daddy.LoadSidePanel(frm)
     End Sub
+
+    ''' <summary>Read times are shown in the units of the active point's event, else of the current event.</summary>
+    Private Function ReadsEvent() As MeetEvent
+        Dim ev As MeetEvent = Nothing
+        Dim point As SplitPoint = Meet.SplitPoint_Get(_source.ActiveSplitPointId)
+        If point IsNot Nothing AndAlso point.EventID > 0 Then ev = Meet.Event_Get(point.EventID, "id")
+        If ev Is Nothing Then ev = Daddy.CurrentEvent
+        If ev Is Nothing Then ev = New MeetEvent(1, "")
+        Return ev
+    End Function
 
     Private Sub mnuReads_Click(sender As Object, e As EventArgs) Handles mnuReads.Click
         If Watcher Is Nothing OrElse Watcher.IsDisposed Then Watcher = New frmSourceWatcher(_source, Meet, Daddy)
