@@ -217,7 +217,7 @@ Partial Class frmLiveResults
         Me.btnTV.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnTV.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnTV.Name = "btnTV"
-        Me.btnTV.Size = New System.Drawing.Size(160, 60)
+        Me.btnTV.Size = New System.Drawing.Size(200, 60)
         Me.btnTest.BackColor = System.Drawing.Color.DimGray
         Me.btnTest.Caption = "Test FTP"
         Me.btnTest.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -227,7 +227,7 @@ Partial Class frmLiveResults
         Me.btnTest.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnTest.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnTest.Name = "btnTest"
-        Me.btnTest.Size = New System.Drawing.Size(160, 60)
+        Me.btnTest.Size = New System.Drawing.Size(190, 60)
         Me.btnUploadAll.BackColor = System.Drawing.Color.DimGray
         Me.btnUploadAll.Caption = "Upload All Again"
         Me.btnUploadAll.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -237,7 +237,7 @@ Partial Class frmLiveResults
         Me.btnUploadAll.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnUploadAll.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnUploadAll.Name = "btnUploadAll"
-        Me.btnUploadAll.Size = New System.Drawing.Size(200, 60)
+        Me.btnUploadAll.Size = New System.Drawing.Size(260, 60)
         Me.btnUpload.BackColor = System.Drawing.Color.DimGray
         Me.btnUpload.Caption = "Upload Now"
         Me.btnUpload.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -247,7 +247,7 @@ Partial Class frmLiveResults
         Me.btnUpload.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnUpload.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnUpload.Name = "btnUpload"
-        Me.btnUpload.Size = New System.Drawing.Size(180, 60)
+        Me.btnUpload.Size = New System.Drawing.Size(220, 60)
         Me.btnSave.BackColor = System.Drawing.Color.Maroon
         Me.btnSave.Caption = "Save and Done"
         Me.btnSave.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter

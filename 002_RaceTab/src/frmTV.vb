@@ -38,6 +38,13 @@ Public Class frmTV
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Tells the screens on the TV (WebSocket clients subscribed to CrowdView.Screen) what to show.
+    ''' </summary>
+    Private Sub Screen_ClickTile(Tile As LiveTileItem) Handles LiveTileItem1.ClickTile, LiveTileItem2.ClickTile, LiveTileItem3.ClickTile, LiveTileItem4.ClickTile, LiveTileItem5.ClickTile
+        PubSub.Publish(Me, "CrowdView.Screen", Tile.Caption)
+    End Sub
+
     Private Sub btnSave_ClickTile(Tile As LiveTileItem) Handles btnSave.ClickTile
         Save()
         Me.Close()

@@ -165,7 +165,7 @@ Partial Class frmWebServer
         Me.btnRefresh.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnRefresh.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnRefresh.Name = "btnRefresh"
-        Me.btnRefresh.Size = New System.Drawing.Size(140, 60)
+        Me.btnRefresh.Size = New System.Drawing.Size(180, 60)
         Me.btnRestart.BackColor = System.Drawing.Color.DimGray
         Me.btnRestart.Caption = "Restart"
         Me.btnRestart.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -175,7 +175,7 @@ Partial Class frmWebServer
         Me.btnRestart.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnRestart.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnRestart.Name = "btnRestart"
-        Me.btnRestart.Size = New System.Drawing.Size(140, 60)
+        Me.btnRestart.Size = New System.Drawing.Size(180, 60)
         Me.btnStop.BackColor = System.Drawing.Color.DimGray
         Me.btnStop.Caption = "Stop"
         Me.btnStop.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -185,7 +185,7 @@ Partial Class frmWebServer
         Me.btnStop.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnStop.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnStop.Name = "btnStop"
-        Me.btnStop.Size = New System.Drawing.Size(120, 60)
+        Me.btnStop.Size = New System.Drawing.Size(160, 60)
         Me.btnTV.BackColor = System.Drawing.Color.DimGray
         Me.btnTV.Caption = "TV Screen"
         Me.btnTV.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -195,7 +195,7 @@ Partial Class frmWebServer
         Me.btnTV.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnTV.Dock = System.Windows.Forms.DockStyle.Left
         Me.btnTV.Name = "btnTV"
-        Me.btnTV.Size = New System.Drawing.Size(160, 60)
+        Me.btnTV.Size = New System.Drawing.Size(200, 60)
         Me.btnDone.BackColor = System.Drawing.Color.Maroon
         Me.btnDone.Caption = "Done"
         Me.btnDone.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
