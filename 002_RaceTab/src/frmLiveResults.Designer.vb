@@ -139,7 +139,7 @@ Partial Class frmLiveResults
         Me.lblMeetKey.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold)
         Me.lblRow3.Location = New System.Drawing.Point(20, 92)
         Me.lblRow3.Size = New System.Drawing.Size(175, 24)
-        Me.lblRow3.Text = "Upload from computer:"
+        Me.lblRow3.Text = "From computer:"
         Me.txtComputer.Location = New System.Drawing.Point(200, 90)
         Me.txtComputer.Name = "txtComputer"
         Me.txtComputer.Size = New System.Drawing.Size(300, 27)
