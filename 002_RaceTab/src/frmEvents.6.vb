@@ -85,11 +85,12 @@ Partial Public Class frmEvents
          If MessageBox.Show("Are you sure you want to delete this event, including all rounds, results, and entries?", "Delete Event?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = DialogResult.Yes Then
             Meet.Event_Delete(CurrentEvent.Id)
             ' Resetting the stored last event stops the deleted id from being opened again.
-            Meet.Settings.SetValue("Last Opened Event", 0)
+            Meet.Settings.SetValue("Last Event Opened", 0)
             ' The row index is looked up before the row is removed, because it is needed to pick
             ' the next selection.
             Dim index As Integer = GetRowIndexByEventId(CurrentEvent.Id)
-            Grid.Rows.RemoveAt(index)
+            ' The row is taken out of the bound list, which the grid follows.
+            DirectCast(Grid.Rows(index).DataBoundItem, DataRowView).Delete()
             RaiseEvent EventChanged(Nothing)
             Try
                ' After the delete, the row now at the same index is selected (the one that was
