@@ -516,7 +516,7 @@ Public Class Lynx
 
             ' Returns False without importing when Source.SessionIds is non-empty and does not
             ' contain ev.Id.
-            If Not ev Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
+            If Not ev Is Nothing AndAlso Not Source Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
 
             If Not ev Is Nothing Then
 
@@ -597,11 +597,18 @@ Public Class Lynx
             Dim ev As MeetEvent = Meet.Event_Get(lff.EventNo, "number")
 
             ' Same session filter as lif import.
-            If Not ev Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
+            If Not ev Is Nothing AndAlso Not Source Is Nothing AndAlso (Source.SessionIds.Count > 0 And Not Source.SessionIds.Contains(ev.Id)) Then Return False
 
             If Not ev Is Nothing Then
 
                 Dim heat As HeatData = Meet.HeatData_Get(ev.Id, lff.Round, lff.Heat)
+
+                ' The event's unit system follows the file, so a later export uses the operator's
+                ' choice. It is set before the lines are read, since their marks are read in it.
+                If Not lff.isMetric = ev.IsMetric Then
+                    ev.IsMetric = lff.isMetric
+                    Meet.Event_Save(ev)
+                End If
 
                 For Each Line As ResultLine In lff.Results
                     ReadLffLine(lff, ev, Line)
@@ -617,13 +624,6 @@ Public Class Lynx
                     Meet.HeatData_Save(heat, Nothing)
 
                 End If
-                ' The event's unit system follows the file, so a later export uses the operator's
-                ' choice.
-                If Not lff.isMetric = ev.IsMetric Then
-                    ev.IsMetric = lff.isMetric
-                    Meet.Event_Save(ev)
-                End If
-
                 ImportedFile = True
 
                 RaiseEvent ImportedFile("Imported " & lff.EventName & " Round " & lff.Round & " Heat " & lff.Heat)

@@ -517,7 +517,7 @@ Partial Public Class Meet
 
     Public Property LastBibAssigned() As Integer
         Get
-            Return Me.Settings.GetValue("Last Bib", "")
+            Return Me.Settings.GetValue("Last Bib", 0)
         End Get
         Set(ByVal value As Integer)
             ' Written unquoted, so only an Integer can be interpolated here.
@@ -692,11 +692,10 @@ Partial Public Class Meet
 
 
         Me.Database = New Database(file)
-        ' The substring starts at the last backslash and includes it, so SqlLogFolder is joined
-        ' without adding a separator. For example, folder X and file C:\Meets\a.db give
-        ' X\a.db.log. The path must contain a backslash, because LastIndexOf returning -1 makes
-        ' Substring throw.
-        SqlLogFile = RaceTabSettings.SqlLogFolder & file.Substring(file.LastIndexOf("\")) & ".log"
+        ' The file name after the last folder separator ("\" or, in paths from this system's file
+        ' dialogs, "/") is joined to SqlLogFolder. For example, folder X and file C:\Meets\a.db
+        ' give X\a.db.log.
+        SqlLogFile = RaceTabSettings.SqlLogFolder & "\" & file.Substring(file.LastIndexOfAny({"\"c, "/"c}) + 1) & ".log"
         ' Each table is looked up by its name in the meet file. Settings is built last, after
         ' Database exists.
         Me.Groups = Me.Database.Tables("groups")
@@ -763,6 +762,14 @@ Partial Public Class Meet
             initQuery &= "INSERT INTO meta (name, value) VALUES('Address','');"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Zip Code','');"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Behavior','Live');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Audience','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Paralympics',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Special Olympics',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Is Fully Automatic',1);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Pin Number','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Meet Key','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Chips Per Athlete',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Last Bib',0);"
 
             ' All defaults go in one transaction, so a new file gets either the full set of rows
             ' or none of them.
@@ -808,8 +815,9 @@ Partial Public Class Meet
         path = path.Replace("`", "")
         path = path.Replace("~", "")
         ' A slash would be read as a folder separator. Replacing it with a dash keeps date-like
-        ' names in a single file name.
-        path = path.Replace("/", "-")
+        ' names in a single file name. Where "/" is the system's own folder separator, the slashes
+        ' are the folders of the path and stay.
+        If IO.Path.DirectorySeparatorChar <> "/"c Then path = path.Replace("/", "-")
         'white space gets compressed to one space
         Do Until path.Contains("  ") = False
             path = path.Replace("  ", " ")

@@ -199,9 +199,9 @@ Public Class Startup
                 progressWin.Top = Me.Top + Me.Height / 2.0 - progressWin.Height / 2.0
                 progressWin.TopMost = True
                 progressWin.Owner = Me
-                Dim thread As New System.Threading.Thread(AddressOf progressWin.Show)
-
-                thread.Start()
+                ' Shown on this thread: the work runs here, and a window made on a thread that
+                ' then ends never paints and can't be hidden again.
+                progressWin.Show()
             End If
         Catch ex As Exception
 
@@ -452,20 +452,20 @@ Public Class Startup
                         m.StartDate = rt2Meet.DateStart
                         m.EndDate = rt2Meet.DateEnd
                         If rt2Meet.Type = RTab2.Meet.Sport.CC Then
-                            m.Sport = "cc"
+                            m.Sport = "CC"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardCC
 
                         ElseIf rt2Meet.Type = RTab2.Meet.Sport.Indoor Then
-                            m.Sport = "indoor"
+                            m.Sport = "Indoor"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardTrack
                         ElseIf rt2Meet.Type = RTab2.Meet.Sport.Outdoor Then
-                            m.Sport = "outdoor"
+                            m.Sport = "Outdoor"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardTrack
                         ElseIf String.Equals(rt2Meet.Type.ToString(), "snowshoe", StringComparison.OrdinalIgnoreCase) Then
-                            m.Sport = "snowshoe"
+                            m.Sport = "Snowshoe"
                             m.ScoringStyle = Meet.EnumScoringStyle.NortheastSnowshoe
                         Else
-                            m.Sport = "road"
+                            m.Sport = "Road"
                             m.ScoringStyle = Meet.EnumScoringStyle.None
                         End If
 
@@ -485,6 +485,9 @@ Public Class Startup
                             count += 1
                         Next
 
+                        ' The new meet numbers its athletes afresh; entries are matched through
+                        ' the version 2.0 athlete id.
+                        Dim athleteIds As New Dictionary(Of String, Integer)
                         count = 1
                         table = rt2.GetAthletesTable("", 0)
                         ProgressStarted(table.Rows.Count, "Importing athletes...")
@@ -507,6 +510,7 @@ Public Class Startup
                             newAthlete.ImportSource = "RaceTab2"
                             newAthlete.ImportID = row.Item("id")
                             m.Athlete_Save(newAthlete)
+                            athleteIds(row.Item("id").ToString) = newAthlete.Id
                             count += 1
                         Next
 
@@ -525,7 +529,7 @@ Public Class Startup
                         ProgressStarted(table.Rows.Count, "Importing events...")
                         For Each row As Data.DataRow In table.Rows
                             ProgressUpdated(count, "Importing event " & count & " of " & table.Rows.Count)
-                            Dim evt As New MeetEvent(row.Item("division_id"), row.Item("event_name"))
+                            Dim evt As New MeetEvent(CInt(row.Item("division_id")), CStr(row.Item("event_name")))
                             ' Anything other than M or F becomes "C".
                             If row.Item("gender").ToString.ToUpper() = "M" Then
                                 evt.Gender = "M"
@@ -537,8 +541,8 @@ Public Class Startup
 
                             evt.IsScored = row.Item("score")
 
-                            ' One round is added per count. A value of 0 adds none.
-                            For i As Integer = 1 To row.Item("rounds")
+                            ' The new event already holds its first round; the rest are added.
+                            For i As Integer = 2 To row.Item("rounds")
                                 evt.addRound(New Round())
                             Next
                             evt.ImportSource = "RaceTab2"
@@ -575,7 +579,7 @@ Public Class Startup
                                     entry1.Seed = seed
                                     m.Entry_Save(entry1, Nothing)
                                 Else
-                                    Dim entry1 As New Entry(evt.Id, 1, heat, row2("athlete_id"))
+                                    Dim entry1 As New Entry(evt.Id, 1, heat, If(athleteIds.ContainsKey(row2("athlete_id").ToString), athleteIds(row2("athlete_id").ToString), 0))
                                     entry1.Lane = lane
                                     entry1.Seed = seed
                                     m.Entry_Save(entry1, Nothing)
@@ -732,6 +736,7 @@ Public Class Startup
 
             Dim frm As New frmDownloadFromTelnoTor2()
             frm.MeetData = client.LastResponse.ToHashtable
+            frm.Daddy = Me
             LoadContent(frm)
         Else
             MessageBox.Show("No internet connection available.  You must be connected to the internet to do this.", "Not Connected", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -806,10 +811,5 @@ Public Class Startup
     End Function
 
 
-
-    Private Sub Startup_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        StopSocketServer()
-
-    End Sub
 End Class
 End Namespace

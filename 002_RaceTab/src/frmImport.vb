@@ -114,6 +114,7 @@ Public Class frmImport
     Private Sub ImportDag(ByVal FileName As String)
         Dim frmDag As New frmImportDag()
         frmDag.Meet = Meet
+        frmDag.FileName = FileName
         frmDag.ThisEvent = Daddy.CurrentEvent
         frmDag.Daddy = Daddy
         Daddy.LoadDialog(frmDag)
@@ -341,6 +342,16 @@ Public Class frmImport
         Else
             MessageBox.Show("Nothing in clipboard to import.")
         End If
+    End Sub
+
+    Private Sub btnSerial_ClickTile(ByVal Tile As LiveTileItem) Handles btnSerial.ClickTile
+        ' The timer screen is a window of its own (closing it saves the times); times read from
+        ' the timer go on to the delimited import, like pasted text.
+        Dim frm As New frmImportSerial
+        frm.Meet = Meet
+        AddHandler frm.TimesImported, AddressOf ImportDelimitedText
+        frm.Show()
+        Close()
     End Sub
 
     Private Sub btnPaste_ClickTile(ByVal Tile As LiveTileItem) Handles btnPaste.ClickTile

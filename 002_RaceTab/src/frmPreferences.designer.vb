@@ -140,6 +140,7 @@ Partial Class frmPreferences
         Me.tileKeep = New RaceTab.LiveTileCheckbox()
         Me.chkMiddleName = New RaceTab.LiveTileCheckbox()
         Me.chkEnableAutoFill = New RaceTab.LiveTileCheckbox()
+        Me.chkAudioFeedback = New RaceTab.LiveTileCheckbox()
         Me.tileClear = New RaceTab.LiveTileCheckbox()
         Me.Panel5 = New System.Windows.Forms.Panel()
         Me.GroupTitle4 = New RaceTab.GroupTitle()
@@ -1900,13 +1901,14 @@ Partial Class frmPreferences
         Me.Panel11.Controls.Add(Me.chkMiddleName)
         Me.Panel11.Controls.Add(Me.Label2)
         Me.Panel11.Controls.Add(Me.chkEnableAutoFill)
+        Me.Panel11.Controls.Add(Me.chkAudioFeedback)
         Me.Panel11.Controls.Add(Me.tileClear)
         Me.Panel11.Controls.Add(Me.Label11)
         Me.Panel11.Controls.Add(Me.cboRandomNamesDatabase)
         Me.Panel11.Location = New System.Drawing.Point(19, 179)
         Me.Panel11.Name = "Panel11"
         Me.Panel11.Padding = New System.Windows.Forms.Padding(8)
-        Me.Panel11.Size = New System.Drawing.Size(424, 384)
+        Me.Panel11.Size = New System.Drawing.Size(424, 439)
         Me.Panel11.TabIndex = 217
         '
         'GroupTitle5
@@ -1980,6 +1982,24 @@ Partial Class frmPreferences
         Me.chkEnableAutoFill.TabIndex = 169
         Me.chkEnableAutoFill.Value = ""
         '
+        'chkAudioFeedback
+        '
+        Me.chkAudioFeedback.BackColor = System.Drawing.Color.DarkGreen
+        Me.chkAudioFeedback.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.CheckButton
+        Me.chkAudioFeedback.Caption = "Audio Feedback"
+        Me.chkAudioFeedback.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkAudioFeedback.CaptionColor = System.Drawing.Color.White
+        Me.chkAudioFeedback.CaptionFont = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkAudioFeedback.Checked = True
+        Me.chkAudioFeedback.GroupName = ""
+        Me.chkAudioFeedback.Location = New System.Drawing.Point(268, 375)
+        Me.chkAudioFeedback.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.chkAudioFeedback.Name = "chkAudioFeedback"
+        Me.chkAudioFeedback.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.chkAudioFeedback.ParentPanel = Me.Panel4
+        Me.chkAudioFeedback.Size = New System.Drawing.Size(141, 45)
+        Me.chkAudioFeedback.TabIndex = 170
+        '
         'tileClear
         '
         Me.tileClear.BackColor = System.Drawing.Color.LightGray
@@ -2006,7 +2026,7 @@ Partial Class frmPreferences
         Me.Panel5.Controls.Add(Me.Label31)
         Me.Panel5.Controls.Add(Me.Label30)
         Me.Panel5.Controls.Add(Me.numSeedAutoPilotDelay)
-        Me.Panel5.Location = New System.Drawing.Point(21, 580)
+        Me.Panel5.Location = New System.Drawing.Point(21, 635)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Padding = New System.Windows.Forms.Padding(8)
         Me.Panel5.Size = New System.Drawing.Size(422, 159)
@@ -2030,7 +2050,7 @@ Partial Class frmPreferences
         Me.Panel6.Controls.Add(Me.Panel14)
         Me.Panel6.Controls.Add(Me.Panel10)
         Me.Panel6.Controls.Add(Me.GroupTitle1)
-        Me.Panel6.Location = New System.Drawing.Point(21, 750)
+        Me.Panel6.Location = New System.Drawing.Point(21, 805)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Padding = New System.Windows.Forms.Padding(8)
         Me.Panel6.Size = New System.Drawing.Size(422, 341)
