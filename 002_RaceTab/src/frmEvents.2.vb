@@ -79,6 +79,7 @@ Partial Public Class frmEvents
     Private Sub Parent_TabClosing(ByRef NewForm As Form)
         PauseUpdates = True
         IsLoaded = False
+        PubSub.UnsubscribeByCaller(Me)
     End Sub
     ' ReSharper disable once InconsistentNaming
 
@@ -115,7 +116,18 @@ Partial Public Class frmEvents
         ' Meet and Daddy must both be assigned before Load, since both are used here without a
         ' check.
         AddHandler Daddy.TabClosing, AddressOf Parent_TabClosing
+        ' Times written into the heat elsewhere (stopwatch, captures) are announced on this topic.
+        PubSub.Subscribe(Me, "Entries.Updated", "onEntriesUpdated")
 
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the results when entries of the event on screen were updated elsewhere.
+    ''' </summary>
+    Public Sub onEntriesUpdated(ByVal m As PubSub.Message)
+        If IsLoaded AndAlso CurrentEvent IsNot Nothing AndAlso m.Id = CurrentEvent.Id Then
+            ReloadResults()
+        End If
     End Sub
 
     ''' <summary>

@@ -620,13 +620,17 @@ Partial Public Class frmEvents
 
    Private Sub ShowPhotoBrowser()
       If Meet.Photo_Count() > 0 Then
-         Dim frm As New frmPhotos With {.Meet = Meet, .CurrentEvent = CurrentEvent, .CurrentRound = CurrentRound, .CurrentHeat = CurrentHeat}
+         Dim frm As New frmPhotos With {.Meet = Meet, .Daddy = Daddy, .CurrentEvent = CurrentEvent, .CurrentRound = CurrentRound, .CurrentHeat = CurrentHeat}
          ' The photo dialog is modal, so this screen waits until it closes.
          frm.ShowDialog()
          Meet.Photo_Count()
       Else
          MessageBox.Show("There are no photos attached to this meet yet.  You can drag and drop the files into the event and they will be associated with that event.  Or you can save FinishLynx images to your default FinishLynx folder and they will automatically import.")
       End If
+   End Sub
+
+   Private Sub mnuPhotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPhotos.Click
+      ShowPhotoBrowser()
    End Sub
 
 #End Region

@@ -21,6 +21,7 @@ Partial Class frmEvents
         Me.ResultsContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuDeleteEntry = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEntryRawData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPhotos = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuShowSeedColumn = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuExhibition = New System.Windows.Forms.ToolStripMenuItem()
@@ -129,12 +130,14 @@ Partial Class frmEvents
         '
         'ResultsContext
         '
-        Me.ResultsContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDeleteEntry, Me.mnuEntryRawData, Me.ToolStripSeparator1, Me.mnuShowSeedColumn, Me.mnuExhibition, Me.mnuJD, Me.mnuHipNumber, Me.ToolStripSeparator10, Me.mnuRandomNames, Me.ToolStripSeparator11})
+        Me.ResultsContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDeleteEntry, Me.mnuEntryRawData, Me.mnuPhotos, Me.ToolStripSeparator1, Me.mnuShowSeedColumn, Me.mnuExhibition, Me.mnuJD, Me.mnuHipNumber, Me.ToolStripSeparator10, Me.mnuRandomNames, Me.ToolStripSeparator11})
         Me.ResultsContext.Name = "ResultsContext"
         Me.mnuDeleteEntry.Name = "mnuDeleteEntry"
         Me.mnuDeleteEntry.Text = "Delete Entry"
         Me.mnuEntryRawData.Name = "mnuEntryRawData"
         Me.mnuEntryRawData.Text = "Raw Entry Data"
+        Me.mnuPhotos.Name = "mnuPhotos"
+        Me.mnuPhotos.Text = "Photos..."
         Me.mnuShowSeedColumn.CheckOnClick = True
         Me.mnuShowSeedColumn.Name = "mnuShowSeedColumn"
         Me.mnuShowSeedColumn.Text = "Show Seed Column"

@@ -71,6 +71,7 @@ Partial Public Class frmEvents
     Friend WithEvents btnUpload As SquareButton
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents mnuHipNumber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPhotos As System.Windows.Forms.ToolStripMenuItem
 
 #Region " Properties "
     Public Meet As Meet
