@@ -487,7 +487,7 @@ Partial Class frmEvents
         Me.Label31.Size = New System.Drawing.Size(45, 22)
         Me.Label31.Text = "Wind:"
         Me.mtxtWind.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.mtxtWind.Mask = "#0.0"
+        Me.mtxtWind.Mask = "##.#"
         Me.mtxtWind.Name = "mtxtWind"
         Me.ToolTip1.SetToolTip(Me.mtxtWind, "Wind reading for this heat (Alt+W)")
         Me.chkFAT.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.CheckButton
