@@ -48,12 +48,12 @@ Public Class frmRecord
         numPriority.Value = RecordType.Priority
 
         ' SelectedValue must be set only after DataSource and ValueMember, or the IDs will not
-        ' match any item. The ids are given as the tables' Int64 so they compare equal.
-        cboLeague.SelectedValue = CLng(RecordType.LeagueID)
-        cboGroup.SelectedValue = CLng(RecordType.GroupID)
-        cboClass.SelectedValue = CLng(RecordType.ClassificationID)
-        cboDivision.SelectedValue = CLng(RecordType.DivisionID)
-        cboTeams.SelectedValue = CLng(RecordType.TeamID)
+        ' match any item.
+        cboLeague.SelectedValue = RecordType.LeagueID
+        cboGroup.SelectedValue = RecordType.GroupID
+        cboClass.SelectedValue = RecordType.ClassificationID
+        cboDivision.SelectedValue = RecordType.DivisionID
+        cboTeams.SelectedValue = RecordType.TeamID
 
         If RecordType.AllowExhibition Then rdoExhYes.Check(True, True, False) Else rdoExhNo.Check(True, True, False)
         If RecordType.Behavior = RecordType.RecordBahaviors.Leader Then rdoBehaviorLeader.Check(True, True, False) Else rdoBehaviorStandard.Check(True, True, False)

@@ -51,7 +51,7 @@ Public Class frmSplitPoint
             ' A positive EventID wins over isCurrentEvent. Save writes -1 for current event and 0
             ' for no event.
             If SplitPoint.EventID > 0 Then
-                Me.cboEvents.SelectedValue = CLng(SplitPoint.EventID)
+                Me.cboEvents.SelectedValue = SplitPoint.EventID
                 Me.cboEvents.Visible = True
                 Me.tileSpecificEvent.Check(True, True, False)
             ElseIf SplitPoint.isCurrentEvent Then
@@ -101,7 +101,7 @@ Public Class frmSplitPoint
         ' This runs for both new and existing points. Enabled is set directly here because
         ' chkSource_CheckedChanged ignores changes until isLoaded is True.
         If SplitPoint.SourceId > 0 Then
-            Me.cboSource.SelectedValue = CLng(SplitPoint.SourceId)
+            Me.cboSource.SelectedValue = SplitPoint.SourceId
             Me.chkSource.Checked = True
             Me.cboSource.Enabled = True
         Else
