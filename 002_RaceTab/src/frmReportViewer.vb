@@ -129,7 +129,7 @@ Public Class frmReportViewer
     End Function
 
     Private Sub doc_BeginPrint(sender As Object, e As PrintEventArgs)
-        PrintLines = txtReport.Text.Replace(vbCrLf, vbLf).Split(vbLf)
+        PrintLines = txtReport.Text.TrimEnd().Replace(vbCrLf, vbLf).Split(vbLf)
         PrintLineIndex = 0
     End Sub
 

@@ -1,0 +1,227 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Reflection
+
+Namespace Reports
+    Public Class ReportsTests
+
+        ''' <summary>The small meet in a fresh base folder of its own.</summary>
+        Private Shared Function NewMeet() As Meet
+            Dim s As New RaceTabSettings()
+            s.BaseFolder = Path.Combine(Path.GetTempPath(), "racetab-reports-" & Guid.NewGuid.ToString("N"))
+            Return ReportsMeet.Create(s.MeetsFolder & "\Reports Test Meet.rtab")
+        End Function
+
+        ''' <summary>The reports the Publish tab opens, made as its links make them.</summary>
+        Private Shared Function PublishReport(m As Meet, kind As String) As TextDocument
+            Select Case kind
+                Case "results"
+                    Dim r As New RaceTab.Results(m) With {.ReportName = "Complete Results"}
+                    r.SetDefaults()
+                    Return r
+                Case "ap"
+                    Return New RaceTab.Results(m) With {.PrintFormat = TextDocument.TextDocument_Format.ApStyle, .Format_Team = "%ab", .Format_Relay = "%tn", .Format_Athlete = "%fi %ln", .ShowFinalsOnly = True, .NumberOfPlaces = 3}
+                Case "teamscores"
+                    Return New RaceTab.Results(m) With {.ReportName = "Team Scores", .ShowEventResults = False, .ShowTeamScoreExtra = True}
+                Case "performance"
+                    Return New PerformanceList(m) With {.SeparateByHeats = True, .SortEntriesBy = PerformanceList.SortEntriesParam.SeedTime}
+                Case "athletes"
+                    Return New AthleteList(m) With {.SortParameter1 = AthleteList.SortOrder.BibNo, .ReportName = "Athlete Sign-In Sheet", .Format_Athlete = "%ln, %fn"}
+                Case "teams"
+                    Return New TeamList(m) With {.SortParameter1 = TeamList.SortOrder.TeamName, .ReportName = "Team Sign-In Sheet"}
+                Case "scoresheet"
+                    Return New ScoreSheet(m) With {.EventGenre = ScoreSheet.EventGenreFilter.AllFieldEvents, .Round = 1, .ReportName = "Field Event Score Sheets", .SortEntriesBy = ScoreSheet.SortEntriesParam.Lane}
+                Case "rounds"
+                    Return New RoundList(m) With {.Column_RoundNumber = 6, .Column_Blank = 0, .Column_Name = 36}
+                Case Else
+                    Return New EventList(m) With {.ReportName = "List of Events", .Column_Blank = 5, .Column_EventNum = 5, .Column_Name = 40}
+            End Select
+        End Function
+
+        Private Shared Function ShowInViewer(report As Object, m As Meet) As frmReportViewer
+            Dim f As New frmReportViewer With {.Report = report, .Meet = m}
+            f.Show()
+            For i = 1 To 20
+                Application.DoEvents()
+            Next
+            Return f
+        End Function
+
+        Private Shared Function ViewerText(f As frmReportViewer) As String
+            Return CType(f.Controls.Find("txtReport", True)(0), TextBox).Text
+        End Function
+
+        ' Job 1: each built-in report opens in the viewer and shows the meet's data.
+        <Theory>
+        <InlineData("results", "Al Smith"), InlineData("ap", "VARSITY BOYS LONG JUMP -- 1. B Adams (HIL) 6.48m"),
+         InlineData("teamscores", "Valley High"), InlineData("performance", "Heat 2"), InlineData("athletes", "101 Smith, Al"),
+         InlineData("teams", "Hill High"), InlineData("scoresheet", "Varsity Boys Long Jump"), InlineData("rounds", "Varsity Girls 1600 Meter Run"),
+         InlineData("events", "Varsity Boys Long Jump")>
+        Public Sub PublishReportShowsInViewer(kind As String, expected As String)
+            Dim m = NewMeet()
+            Dim f = ShowInViewer(PublishReport(m, kind), m)
+            Assert.Contains(expected, ViewerText(f))
+            f.Close()
+        End Sub
+
+        ' Job 2: a custom report saved from its settings loads back the same settings (the Publish tab
+        ' reads the kind from the first line and hands the whole text to LoadSettings).
+        <Theory>
+        <InlineData("results"), InlineData("performance"), InlineData("athletes")>
+        Public Sub CustomReportLoadsBackItsSettings(kind As String)
+            Dim m = NewMeet()
+            Dim saved As Object = PublishReport(m, kind)
+            saved.Format_Athlete = "%ln, %fn (%bn)"
+            saved.ReportName = "My Report"
+            If kind = "results" Then
+                saved.TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.ShowCombined
+                saved.SortParameter3 = RaceTab.Results.SortOrder.EventName
+                saved.EventGenre = RaceTab.Results.EventGenreFilter.Field
+                saved.ShowCombinedEventBonusInfo = RaceTab.Results.CombinedEventsBonusInfo.Hide
+            End If
+            Dim text As String = saved.ToString()
+            Dim loaded As Object = PublishReport(m, kind)
+            loaded.LoadSettings(text)
+            ' The loader trims each line, so a value of only spaces comes back empty.
+            Dim trimmed = Function(t As String) t.Split({vbCrLf}, StringSplitOptions.None).Select(Function(l) l.Trim())
+            Assert.Equal(trimmed(text), trimmed(loaded.ToString()))
+            If kind = "results" Then
+                Assert.Equal({saved.TeamScoreBehavior, saved.SortParameter3, saved.EventGenre, saved.ShowCombinedEventBonusInfo}, {loaded.TeamScoreBehavior, loaded.SortParameter3, loaded.EventGenre, loaded.ShowCombinedEventBonusInfo})
+            End If
+            Assert.Contains("Smith, Al", loaded.Print())
+        End Sub
+
+        ' Job 2: the customized report prints with its new formats and team score setting.
+        <Fact>
+        Public Sub LoadedCustomReportPrintsItsFormats()
+            Dim m = NewMeet()
+            Dim r As New RaceTab.Results(m)
+            r.SetDefaults()
+            r.LoadSettings("; Generated by RaceTab 3" & vbCrLf & "RESULTS" & vbCrLf & "Format_Athlete=%ln, %fn" & vbCrLf & "Format_Team=%ab" & vbCrLf & "TeamScoresVisible=1")
+            Dim text = r.Print()
+            Assert.Contains("Smith, Al", text)
+            Assert.Contains(" VAL ", text)
+            Assert.Contains("Team Scores", text)
+        End Sub
+
+        ' Job 3: printing lays the report out on pages and starts a new page at each page break.
+        <Fact>
+        Public Sub PrintBreaksPagesAtPageBreaks()
+            Dim m = NewMeet()
+            Dim r = PublishReport(m, "performance")
+            CType(r, PerformanceList).OneEventPerPage = True
+            Dim f = ShowInViewer(r, m)
+            Dim doc As PrintDocument = f.GetPrintDocument()
+            Dim pages As Integer = 0
+            Using bmp As New Bitmap(850, 1100), g = Graphics.FromImage(bmp)
+                Dim begin = GetType(frmReportViewer).GetMethod("doc_BeginPrint", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Dim page = GetType(frmReportViewer).GetMethod("doc_PrintPage", BindingFlags.Instance Or BindingFlags.NonPublic)
+                begin.Invoke(f, {doc, New PrintEventArgs()})
+                Dim e As PrintPageEventArgs
+                Do
+                    e = New PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
+                    page.Invoke(f, {doc, e})
+                    pages += 1
+                Loop While e.HasMorePages AndAlso pages < 10
+            End Using
+            Assert.Equal(3, pages)
+            f.Close()
+        End Sub
+
+        ' Job 4: the label sheet is laid out from the label sizes, each label with its barcode.
+        <Fact>
+        Public Sub LabelsLaidOutFromLabelSizes()
+            Dim m = NewMeet()
+            Dim f As New frmLabelPrinter With {.Meet = m, .Daddy = New frmMain}
+            f.Show()
+            Application.DoEvents()
+            CType(f.Controls.Find("numLabelWidth", True)(0), NumericUpDown).Value = 4
+            CType(f.Controls.Find("numLabelHeight", True)(0), NumericUpDown).Value = 2
+            Dim page = f.Controls.Find("pnlPage", True)(0)
+            ' (850 - 2 x 19) / 400 gives 2 columns, (1100 - 2 x 50) / 200 gives 5 rows.
+            CType(f.Controls.Find("numMarginLeft", True)(0), NumericUpDown).Value = 0.19D
+            CType(f.Controls.Find("numMarginTop", True)(0), NumericUpDown).Value = 0.5D
+            Assert.Equal(10, page.Controls.Count)
+            Dim pic = page.Controls(0).Controls.OfType(Of PictureBox).First()
+            Assert.True(pic.Image.Width > 1)
+            f.Dispose()
+        End Sub
+
+        ' Job 5: a report e-mailed to the distribution list reaches the mail relay with every list
+        ' address among its recipients.
+        <Fact>
+        Public Sub EmailReachesDistributionList()
+            Dim m = NewMeet()
+            m.DistributionList.Insert("name, email_address, alert_type, send_results, send_updates, send_summary", "'Pat Press', 'pat@press.example', 1, 1, 1, 1")
+            ' The test host does not read the program's App.config, so the relay address it names is set here.
+            Dim settings = GetType(Meet).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing)
+            settings("SmtpHost") = "127.0.0.1"
+            settings("SmtpPort") = Services.SmtpServer.DefaultPort
+            Services.SmtpServer.MailFolder = Path.Combine(Path.GetTempPath(), "racetab-mail-" & Guid.NewGuid.ToString("N"))
+            Dim relay = Services.SmtpServer.Start(Services.SmtpServer.DefaultPort)
+            Try
+                Dim mailer As New SendEmail With {.ToEmail = "admin@racetab.example", .ToName = "Admin", .FromEmail = "rita@valley.example", .FromName = "Rita", .Subject = "Reports Test Meet, Complete Results"}
+                For Each row As DataRow In m.DistributionList.GetAll("send_results=1 AND email_address <> ''").Rows
+                    mailer.AddBCC(row("email_address"), row("name"))
+                Next
+                Dim r = PublishReport(m, "results")
+                mailer.Text = r.Print()
+                mailer.Html = "<pre>" & mailer.Text & "</pre>"
+                mailer.SendWithSendGrid()
+                Dim mail = File.ReadAllText(Directory.GetFiles(Services.SmtpServer.MailFolder, "*.eml").Single())
+                Assert.Contains("X-Envelope-To: pat@press.example", mail)
+                Assert.Contains("Subject: Reports Test Meet, Complete Results", mail)
+            Finally
+                relay.Stop()
+            End Try
+        End Sub
+
+        ' Ordering, ties and heats: heats combined rank the whole round by time (the 11.50 in each heat
+        ' tie for 2nd, the next is 4th); heats separated keep each heat's own places.
+        <Theory>
+        <InlineData(RaceTab.Results.MultipleHeatsDisplayBehavior.Combined, "  1 Al Smith|  2 Cy Brown|  2 Bo Adams|  4 Di Clark|  5 Ed Young"),
+         InlineData(RaceTab.Results.MultipleHeatsDisplayBehavior.Separated, "  1 Al Smith|  2 Bo Adams|  1 Cy Brown|  2 Di Clark|  3 Ed Young")>
+        Public Sub PlacesFollowHeatsSetting(heats As RaceTab.Results.MultipleHeatsDisplayBehavior, expected As String)
+            Dim m = NewMeet()
+            Dim r As New RaceTab.Results(m) With {.MultipleHeatsDisplay = heats}
+            r.SetDefaults()
+            r.EventID = m.Event_Get(1, "id").Id
+            Dim lines = r.Print().Split({vbCrLf}, StringSplitOptions.None).Where(Function(l) l.Length > 4 AndAlso Char.IsDigit(l(2))).Select(Function(l) l.Substring(0, 12)).ToArray()
+            Assert.Equal(expected.Split("|"c), lines)
+        End Sub
+
+        ' Team scoring: tied places share their points (2nd and 3rd: (8 + 6) / 2 = 7 each), and the team
+        ' totals add every scored event.
+        <Fact>
+        Public Sub TeamScoresSplitTiedPoints()
+            Dim m = NewMeet()
+            Dim r As New RaceTab.Results(m) With {.TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.ShowDefault, .Column_Points = 5}
+            Dim text = r.Print()
+            Assert.Matches("2 Cy Brown .* 7\r?\n", text)
+            Assert.Matches("2 Bo Adams .* 7\r?\n", text)
+            Assert.Matches("1 Valley High +35 ", text)
+            Assert.Matches("2 Hill High +22 ", text)
+        End Sub
+
+        ' A team report shows the team's lines with their places and points in the whole event.
+        <Fact>
+        Public Sub TeamReportKeepsEventPlaces()
+            Dim m = NewMeet()
+            Dim hill = m.Team_GetAll(0).Select("name='Hill High'")(0)
+            Dim r As New TeamReport(m, hill("id"))
+            Dim text = r.Print()
+            Assert.Matches("  2 Bo Adams .* 7\r?\n", text)
+            Assert.Matches("  4 Di Clark .* 5\r?\n", text)
+            Assert.DoesNotContain("Al Smith", text)
+        End Sub
+
+        ' AP style: one paragraph per event, places and teams in the newspaper form, team scores last.
+        <Fact>
+        Public Sub ApStyleReadsAsParagraphs()
+            Dim m = NewMeet()
+            Dim text = PublishReport(m, "ap").Print()
+            Assert.StartsWith("VARSITY BOYS 100 METER DASH -- 1. A Smith (VAL) 11.23; 2. C Brown (VAL) 11.50; 2. B Adams (HIL) 11.50;", text)
+            Assert.Contains("VARSITY BOYS TEAMS -- 1. Valley High 35; 2. Hill High 22;", text)
+        End Sub
+    End Class
+End Namespace
