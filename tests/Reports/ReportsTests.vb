@@ -67,7 +67,7 @@ Namespace Reports
         ' Job 2: a custom report saved from its settings loads back the same settings (the Publish tab
         ' reads the kind from the first line and hands the whole text to LoadSettings).
         <Theory>
-        <InlineData("results"), InlineData("performance"), InlineData("athletes")>
+        <InlineData("results"), InlineData("performance"), InlineData("athletes"), InlineData("scoresheet")>
         Public Sub CustomReportLoadsBackItsSettings(kind As String)
             Dim m = NewMeet()
             Dim saved As Object = PublishReport(m, kind)
