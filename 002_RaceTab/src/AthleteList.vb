@@ -8,6 +8,9 @@ Public Class AthleteList
 
     Public Sub New(ByRef Meet As Meet)
 		MyBase.New(Meet, TextDocument.TypeOfReport.AthleteList)
+		' The customizing screen's margin boxes start at 0.25 and 0.5 inches and take no less.
+		Me.MarginLeft = 0.25
+		Me.MarginTop = 0.5
 	End Sub
 
 	Public ShowHeader As Boolean = True

@@ -5,6 +5,13 @@ Imports System.Reflection
 Namespace Reports
     Public Class ReportsTests
 
+        Private Class Catcher
+            Public Report As Object
+            Public Sub Take(rep As Object)
+                Report = rep
+            End Sub
+        End Class
+
         ''' <summary>The small meet in a fresh base folder of its own.</summary>
         Private Shared Function NewMeet() As Meet
             Dim s As New RaceTabSettings()
@@ -89,6 +96,34 @@ Namespace Reports
                 Assert.Equal({saved.TeamScoreBehavior, saved.SortParameter3, saved.EventGenre, saved.ShowCombinedEventBonusInfo}, {loaded.TeamScoreBehavior, loaded.SortParameter3, loaded.EventGenre, loaded.ShowCombinedEventBonusInfo})
             End If
             Assert.Contains("Smith, Al", loaded.Print())
+        End Sub
+
+        ' Job 2: each report's customizing screen opens on the report, and Done hands back the report
+        ' with the format typed on the screen.
+        <Theory>
+        <InlineData("results", "txtAthleteFormat"), InlineData("performance", "txtFormatAthlete"), InlineData("athletes", "txtAthleteFormat"), InlineData("scoresheet", "txtAthleteFormat")>
+        Public Sub CustomizingScreenHandsBackTheReport(kind As String, formatBox As String)
+            Dim m = NewMeet()
+            Dim r As Object = PublishReport(m, kind)
+            Dim f As Form
+            Select Case kind
+                Case "results" : f = New frmReportResultsCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+                Case "performance" : f = New frmReportPerfListCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+                Case "athletes" : f = New frmReportAthletesCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+                Case Else : f = New frmReportCustomizeScoreSheet With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            End Select
+            Dim catcher As New Catcher
+            Dim created = f.GetType().GetEvent("CustomReportCreated")
+            created.AddEventHandler(f, [Delegate].CreateDelegate(created.EventHandlerType, catcher, "Take"))
+            f.Show()
+            For i = 1 To 10
+                Application.DoEvents()
+            Next
+            f.Controls.Find(formatBox, True)(0).Text = "%ln, %fn!"
+            f.GetType().GetMethod("Save", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+            Assert.Same(r, catcher.Report)
+            Assert.Contains("Smith, Al!", catcher.Report.Print())
+            f.Dispose()
         End Sub
 
         ' Job 2: the customized report prints with its new formats and team score setting.
