@@ -188,10 +188,6 @@ Namespace Reports
         Public Sub EmailReachesDistributionList()
             Dim m = NewMeet()
             m.DistributionList.Insert("name, email_address, alert_type, send_results, send_updates, send_summary", "'Pat Press', 'pat@press.example', 1, 1, 1, 1")
-            ' The test host does not read the program's App.config, so the relay address it names is set here.
-            Dim settings = GetType(Meet).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing)
-            settings("SmtpHost") = "127.0.0.1"
-            settings("SmtpPort") = Services.SmtpServer.DefaultPort
             Services.SmtpServer.MailFolder = Path.Combine(Path.GetTempPath(), "racetab-mail-" & Guid.NewGuid.ToString("N"))
             Dim relay = Services.SmtpServer.Start(Services.SmtpServer.DefaultPort)
             Try
