@@ -209,7 +209,7 @@ Partial Public Class Results
             For Each rowev As DataRow In EventsTable.Rows
                 Dim ev As MeetEvent = Me.Meet.Event_Get(CInt(rowev("id")), "id")
                 If ev IsNot Nothing Then
-                    ' Screen output never prints event text in this loop. For Screen, only the
+                    ' Format None never prints event text in this loop. For None, only the
                     ' discarded PrintEvent call further down runs, and only when track team scores
                     ' are shown.
                     Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.None)
