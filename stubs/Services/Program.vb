@@ -78,6 +78,7 @@ Public Module Program
 
     Sub Main()
         StartAll()
+        SmtpServer.Start()
         Console.WriteLine("Service stand-ins running on 127.0.0.1. Press Ctrl+C to stop.")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
