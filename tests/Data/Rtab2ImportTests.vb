@@ -7,7 +7,7 @@ Public Class Rtab2ImportTests
         Dim f As New DataFolder
         Dim old As String = f.Settings.BaseFolder & "\Spring.rtab"
         File.WriteAllText(old,
-            "<rtab version=""2""><setup><name>Spring Meet</name><sport>CC</sport>" &
+            "<rtab version=""2.0""><setup><name>Spring Meet</name><sport>CC</sport>" &
             "<date><start>04-12-2011</start><end>04-12-2011</end></date>" &
             "<location><venue>Park</venue><city>Troy</city><state>NY</state><country>USA</country></location></setup>" &
             "<teams><team id=""4"" score=""yes""><name>Troy High</name><abbreviation>TRO</abbreviation></team></teams>" &
