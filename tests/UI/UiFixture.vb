@@ -1,0 +1,64 @@
+Imports System.Reflection
+
+Namespace UI
+    ''' <summary>
+    ''' One settings folder under the temp folder for the UI tests, and the account-service
+    ''' stand-in running in this process. The tests share forms and settings, so they run one at a
+    ''' time in one collection.
+    ''' </summary>
+    Public Class UiFixture
+        Implements IDisposable
+
+        Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "racetab-ui-" & Guid.NewGuid.ToString("N"))
+        Public ReadOnly Settings As RaceTab.RaceTabSettings
+        Private ReadOnly Listeners As List(Of Net.HttpListener)
+
+        Public Sub New()
+            ' The test runner doesn't read the program's App.config, so the service addresses are
+            ' pointed at this machine here, as App.config does for the program.
+            Dim mySettings = GetType(RaceTab.Meet).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing)
+            mySettings("TelnoTorApiUrl") = "http://127.0.0.1:8700/"
+            mySettings("TelnoTorWebUrl") = "http://127.0.0.1:8700/api/v1/"
+            Settings = New RaceTab.RaceTabSettings()
+            Settings.BaseFolder = Folder
+            Listeners = Services.Program.StartAll()
+            Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Valley Timing", "http://valley.example", "pat@valley.example")
+            Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Hill High School", "http://hill.example", "pat@hill.example")
+        End Sub
+
+        ''' <summary>A Startup window (not shown) holding this fixture's settings, as the program's start makes it.</summary>
+        Public Function NewStartup() As RaceTab.Startup
+            Dim s As New RaceTab.Startup()
+            s.Settings = Settings
+            Return s
+        End Function
+
+        Public Shared Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+            Dim m = target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+            Return m.Invoke(target, args)
+        End Function
+
+        Public Shared Function Find(ByVal frm As Control, ByVal name As String) As Object
+            Return frm.Controls.Find(name, True)(0)
+        End Function
+
+        ''' <summary>Closes every main window the test opened without its closing questions.</summary>
+        Public Shared Sub DisposeMainWindows()
+            For Each f In Application.OpenForms.OfType(Of RaceTab.frmMain)().ToList()
+                f.Dispose()
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            DisposeMainWindows()
+            For Each l In Listeners
+                l.Stop()
+            Next
+        End Sub
+    End Class
+
+    <CollectionDefinition("UI")>
+    Public Class UiCollection
+        Implements ICollectionFixture(Of UiFixture)
+    End Class
+End Namespace
