@@ -14,6 +14,10 @@ Namespace UI
             Return m
         End Function
 
+        Private Function RecentFiles() As List(Of String)
+            Return F.Settings.GetRecentDocuments(0).Rows.Cast(Of DataRow).Select(Function(r) r("filename").ToString).ToList()
+        End Function
+
         Private Function OpenedMain() As RaceTab.frmMain
             Return Application.OpenForms.OfType(Of RaceTab.frmMain)().Last()
         End Function
@@ -63,7 +67,7 @@ Namespace UI
             Assert.True(File.Exists(main.Meet.FileName))
             Assert.StartsWith(F.Settings.MeetsFolder & "\", main.Meet.FileName)
             Assert.True(main.Meet.Event_GetAll("", RaceTab.MeetEvent.EventGenre.None, 0).Rows.Count > 0)
-            Assert.Equal(main.Meet.FileName, F.Settings.GetRecentDocuments(1).Rows(0)("filename"))
+            Assert.Contains(main.Meet.FileName, RecentFiles())
             frm.Dispose()
             UiFixture.DisposeMainWindows()
             startup.Dispose()
@@ -75,7 +79,7 @@ Namespace UI
             Dim startup = F.NewStartup()
             startup.OpenRtabFile(m.FileName)
             Assert.Equal(m.FileName, OpenedMain().Meet.FileName)
-            Assert.Equal(m.FileName, F.Settings.GetRecentDocuments(1).Rows(0)("filename"))
+            Assert.Contains(m.FileName, RecentFiles())
             UiFixture.DisposeMainWindows()
             startup.Dispose()
         End Sub

@@ -21,6 +21,7 @@ Namespace UI
             mySettings("TelnoTorWebUrl") = "http://127.0.0.1:8700/api/v1/"
             Settings = New RaceTab.RaceTabSettings()
             Settings.BaseFolder = Folder
+            Settings.UpdateSchema()
             Listeners = Services.Program.StartAll()
             Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Valley Timing", "http://valley.example", "pat@valley.example")
             Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Hill High School", "http://hill.example", "pat@hill.example")
@@ -34,7 +35,12 @@ Namespace UI
         End Function
 
         Public Shared Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
-            Dim m = target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+            Dim t As Type = target.GetType()
+            Dim m As MethodInfo = Nothing
+            While m Is Nothing
+                m = t.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+                t = t.BaseType
+            End While
             Return m.Invoke(target, args)
         End Function
 
