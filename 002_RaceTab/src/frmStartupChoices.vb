@@ -73,9 +73,9 @@ Public Class frmStartupChoices
                     Dim t As New LiveTileItem
                     Dim path As String = row("filename").ToString()
 
-                    ' The caption is the file name after the last backslash. A path with no
-                    ' backslash is shown whole.
-                    t.Caption = path.Substring(path.LastIndexOf("\") + 1)
+                    ' The caption is the file name after the last backslash or slash. A path with
+                    ' neither is shown whole.
+                    t.Caption = path.Substring(path.LastIndexOfAny({"\"c, "/"c}) + 1)
                     t.Tag = path
                     LiveTileView1.AddItem(t)
                     AddHandler t.ClickTile, AddressOf OpenMeet_Click
