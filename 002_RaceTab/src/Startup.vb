@@ -485,8 +485,8 @@ Public Class Startup
                             count += 1
                         Next
 
-                        ' The new meet numbers its athletes afresh; entries are matched through
-                        ' the version 2.0 athlete id.
+                        ' The new meet numbers teams, athletes and divisions afresh; what refers to
+                        ' them is matched through the version 2.0 id.
                         Dim athleteIds As New Dictionary(Of String, Integer)
                         count = 1
                         table = rt2.GetAthletesTable("", 0)
@@ -503,7 +503,7 @@ Public Class Startup
                             Else
                                 newAthlete.Gender = "F"
                             End If
-                            newAthlete.TeamId = row.Item("team_id")
+                            newAthlete.TeamId = m.Team_GetIDByImportID("RaceTab2", row.Item("team_id"))
                             ' The RaceTab 2 athlete id serves as both the bib number and the
                             ' import id.
                             newAthlete.BibNo = row.Item("id")
@@ -514,13 +514,14 @@ Public Class Startup
                             count += 1
                         Next
 
+                        Dim divisionIds As New Dictionary(Of String, Integer)
                         count = 1
                         table = rt2.GetDivisionsTable()
                         ProgressStarted(table.Rows.Count, "Importing divisions...")
                         For Each row As Data.DataRow In table.Rows
                             ProgressUpdated(count, "Importing division " & count & " of " & table.Rows.Count)
                             ' Every imported division gets the same Boys, Girls and Mixed labels.
-                            m.Division_Save(New Division(row.Item("name"), "Boys", "Girls", "Mixed"))
+                            divisionIds(row.Item("id").ToString) = CType(m.Division_Save(New Division(row.Item("name"), "Boys", "Girls", "Mixed")), Division).Id
                             count += 1
                         Next
 
@@ -529,7 +530,7 @@ Public Class Startup
                         ProgressStarted(table.Rows.Count, "Importing events...")
                         For Each row As Data.DataRow In table.Rows
                             ProgressUpdated(count, "Importing event " & count & " of " & table.Rows.Count)
-                            Dim evt As New MeetEvent(CInt(row.Item("division_id")), CStr(row.Item("event_name")))
+                            Dim evt As New MeetEvent(If(divisionIds.ContainsKey(row.Item("division_id").ToString), divisionIds(row.Item("division_id").ToString), 0), CStr(row.Item("event_name")))
                             ' Anything other than M or F becomes "C".
                             If row.Item("gender").ToString.ToUpper() = "M" Then
                                 evt.Gender = "M"
@@ -574,7 +575,7 @@ Public Class Startup
                                 ' Relay entries are made for the team, all other entries for the
                                 ' athlete.
                                 If evt.IsRunningRelay Then
-                                    Dim entry1 As New Entry(evt.Id, 1, heat, row2("team_id"), "A", "", "")
+                                    Dim entry1 As New Entry(evt.Id, 1, heat, m.Team_GetIDByImportID("RaceTab2", row2("team_id")), "A", "", "")
                                     entry1.Lane = lane
                                     entry1.Seed = seed
                                     m.Entry_Save(entry1, Nothing)
