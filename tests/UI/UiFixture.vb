@@ -14,11 +14,6 @@ Namespace UI
         Private ReadOnly Listeners As List(Of Net.HttpListener)
 
         Public Sub New()
-            ' The test runner doesn't read the program's App.config, so the service addresses are
-            ' pointed at this machine here, as App.config does for the program.
-            Dim mySettings = GetType(RaceTab.Meet).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing)
-            mySettings("TelnoTorApiUrl") = "http://127.0.0.1:8700/"
-            mySettings("TelnoTorWebUrl") = "http://127.0.0.1:8700/api/v1/"
             Settings = New RaceTab.RaceTabSettings()
             Settings.BaseFolder = Folder
             Settings.UpdateSchema()
