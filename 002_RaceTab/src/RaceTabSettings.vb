@@ -203,7 +203,7 @@ Public Class RaceTabSettings
         End If
         Try
             Database = New SQLiteConnection()
-            Database.ConnectionString = "Data Source=" & FilePath
+            Database.ConnectionString = "Data Source=" & FilePath.Replace("\", IO.Path.DirectorySeparatorChar)
             Database.Open()
             If NewDatabase Then
                 ' Setup default schema
