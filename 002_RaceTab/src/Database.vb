@@ -14,7 +14,7 @@ Public Class Database
     Shared Function IsDatabaseFile(FileName As String) As Boolean
         Try
             Dim testDb = New SQLiteConnection
-            testDb.ConnectionString = "Data Source=" & FileName
+            testDb.ConnectionString = "Data Source=" & FileName.Replace("\", IO.Path.DirectorySeparatorChar)
             testDb.Open()
             Call New SQLiteCommand("SELECT COUNT(*) FROM sqlite_master", testDb).ExecuteScalar()
             testDb.Close()
@@ -59,7 +59,7 @@ Public Class Database
         If Not My.Computer.FileSystem.FileExists(file) Then _IsNew = True
         Me._FileName = file
 
-        cn.ConnectionString = "Data Source=" & _FileName
+        cn.ConnectionString = "Data Source=" & _FileName.Replace("\", IO.Path.DirectorySeparatorChar)
         cn.ConnectionString += ";Version=3;Pooling=True;Max Pool Size=10;"
         cn.Open()
 
@@ -236,7 +236,24 @@ Public Class Database
             ex.ToString()
         End Try
 
-        Return dt
+        Return Int64ColumnsToInt32(dt)
+    End Function
+
+    ''' <summary>
+    ''' SQLite gives INTEGER columns as Int64, while the forms' ids are Integer and list controls
+    ''' match SelectedValue with Equals. A column whose values all fit is given as Int32.
+    ''' </summary>
+    Private Function Int64ColumnsToInt32(ByVal dt As DataTable) As DataTable
+        Dim cols As List(Of DataColumn) = dt.Columns.Cast(Of DataColumn).Where(Function(c) c.DataType Is GetType(Int64) AndAlso dt.Rows.Cast(Of DataRow).All(Function(r) r.IsNull(c) OrElse (CLng(r(c)) >= Integer.MinValue AndAlso CLng(r(c)) <= Integer.MaxValue))).ToList
+        If cols.Count = 0 Then Return dt
+        Dim copy As DataTable = dt.Clone
+        For Each c As DataColumn In cols
+            copy.Columns(c.ColumnName).DataType = GetType(Int32)
+        Next
+        For Each r As DataRow In dt.Rows
+            copy.ImportRow(r)
+        Next
+        Return copy
     End Function
     ''' <summary>
     ''' Executes Sql and returns a string value from a column.  If Col not specified,
