@@ -40,9 +40,9 @@ Partial Public Class Meet
                 'its in SQL format!
                 theYear = StartDate.Substring(0, 4)
             Else
-                ' Any other format is assumed to be MM/dd/yyyy, where the year occupies characters
-                ' 6 to 9. A shorter or differently ordered string throws here.
-                theYear = StartDate.Substring(6, 4)
+                ' Any other format is the date as the current culture writes it (the setters
+                ' store a Date's text), so it is read back the same way.
+                theYear = CDate(StartDate).Year
             End If
             Return theYear
         End Get
@@ -770,6 +770,13 @@ Partial Public Class Meet
             initQuery &= "INSERT INTO meta (name, value) VALUES('Meet Key','');"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Chips Per Athlete',0);"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Last Bib',0);"
+            ' The RTQL import also writes meet details with UPDATE meta.
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Time Preference','Actual');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('CC Tie Breaker',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('CC Use Phantom',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Background Color','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Foreground Color','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Original File Path','');"
 
             ' All defaults go in one transaction, so a new file gets either the full set of rows
             ' or none of them.
