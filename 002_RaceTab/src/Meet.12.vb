@@ -351,7 +351,7 @@ Partial Public Class Meet
             ' maps to 0 here, not the 1 used when saving.
             Return New RecordType With {.ID = id, .Symbol = dr("symbol"), .Name = dr("name"), .Description = dr("description"),
                                  .GroupID = Util.IfNull(dr("group_id"), 0), .TeamID = Util.IfNull(dr("team_id"), 0), .LeagueID = Util.IfNull(dr("league_id"), 0), .DivisionID = Util.IfNull(dr("division_id"), 0), .ClassificationID = dr("classification_id"),
-                                 .AllowExhibition = Util.IfNullInteger(dr("allow_exhibition"), 1) > 0,
+                                 .AllowExhibition = Util.IfNullInteger(dr("allow_exhibition"), 1) > 0, .Priority = Util.IfNullInteger(dr("priority"), 1),
                                  .Field1_Name = dr("field1_name"), .Field1_Operator = dr("field1_operator"), .Field1_Value = dr("field1_value"),
                                  .Field2_Name = dr("field2_name"), .Field2_Operator = dr("field2_operator"), .Field2_Value = dr("field2_value"),
                                  .Behavior = CType(Util.IfNullInteger(dr("record_behavior"), 0), RecordType.RecordBahaviors)}
