@@ -100,9 +100,9 @@ Public Class File
                 .DateEnd = Today
             End Try
             Try
-                ' If the sport text does not convert to the Type property, the catch falls back to
-                ' Meet.Sport.CC.
-                .Type = GetElement(Start, "sport", "Outdoor")
+                ' The sport is a Sport name (any case) or its number. Any other text falls back to
+                ' Meet.Sport.CC in the catch.
+                .Type = [Enum].Parse(GetType(Meet.Sport), GetElement(Start, "sport", "Outdoor"), True)
             Catch
                 .Type = Meet.Sport.CC
             End Try
