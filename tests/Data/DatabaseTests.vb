@@ -20,7 +20,7 @@ Public Class DatabaseTests
     Sub SchemaUpdateAddsMissingColumnsAndTables()
         Dim f As New DataFolder
         Dim file As String = f.MeetFile("Old")
-        Using cn As New SQLiteConnection("Data Source=" & file)
+        Using cn As New SQLiteConnection("Data Source=" & file.Replace("\", Path.DirectorySeparatorChar))
             cn.Open()
             Call New SQLiteCommand("CREATE TABLE athletes (id INTEGER PRIMARY KEY, fname TEXT); INSERT INTO athletes (fname) VALUES ('Ann')", cn).ExecuteNonQuery()
         End Using
@@ -29,6 +29,15 @@ Public Class DatabaseTests
         Assert.True(db.Tables("athletes").ColumnExists("bib_no"))
         Assert.True(db.TableExists("teams"))
         Assert.Equal("Ann", db.GetOne("SELECT fname FROM athletes"))
+    End Sub
+
+    ' Lists feed combo boxes whose SelectedValue is an Integer id (matched with Equals).
+    <Fact>
+    Sub GetAllGivesIdsAsInteger()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Ids"))
+        m.League_New("North")
+        Assert.IsType(Of Integer)(m.Leagues.GetAll().Rows(0)("id"))
     End Sub
 
 End Class

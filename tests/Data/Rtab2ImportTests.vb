@@ -7,7 +7,7 @@ Public Class Rtab2ImportTests
         Dim f As New DataFolder
         Dim old As String = f.Settings.BaseFolder & "\Spring.rtab"
         File.WriteAllText(old,
-            "<rtab version=""2.0""><setup><name>Spring Meet</name><sport>CC</sport>" &
+            "<rtab version=""2.0""><setup><name>Spring Meet</name><sport>Outdoor</sport>" &
             "<date><start>04-12-2011</start><end>04-12-2011</end></date>" &
             "<location><venue>Park</venue><city>Troy</city><state>NY</state><country>USA</country></location></setup>" &
             "<teams><team id=""4"" score=""yes""><name>Troy High</name><abbreviation>TRO</abbreviation></team></teams>" &
@@ -28,7 +28,7 @@ Public Class Rtab2ImportTests
             m.Athlete_Save(New Athlete With {.FirstName = row("first_name"), .LastName = row("last_name"), .Gender = row("sex"), .BibNo = row("id"), .ImportSource = "RaceTab2", .ImportID = row("id")})
         Next
 
-        Assert.Equal(RTab2.Meet.Sport.CC, info.Type)
+        Assert.Equal(RTab2.Meet.Sport.Outdoor, info.Type)
         Assert.True(File.Exists(f.Settings.MeetsFolder & "\2011 Spring Meet.rtab"))
         Assert.Equal("Troy", m.City)
         Dim team As Team = m.Team_Get(m.Team_GetIDByImportID("RaceTab2", "4"))
