@@ -40,9 +40,9 @@ Partial Public Class Meet
                 'its in SQL format!
                 theYear = StartDate.Substring(0, 4)
             Else
-                ' Any other format is assumed to be MM/dd/yyyy, where the year occupies characters
-                ' 6 to 9. A shorter or differently ordered string throws here.
-                theYear = StartDate.Substring(6, 4)
+                ' Any other format is the date as the current culture writes it (the setters
+                ' store a Date's text), so it is read back the same way.
+                theYear = CDate(StartDate).Year
             End If
             Return theYear
         End Get
@@ -692,11 +692,10 @@ Partial Public Class Meet
 
 
         Me.Database = New Database(file)
-        ' The substring starts at the last backslash and includes it, so SqlLogFolder is joined
-        ' without adding a separator. For example, folder X and file C:\Meets\a.db give
-        ' X\a.db.log. The path must contain a backslash, because LastIndexOf returning -1 makes
-        ' Substring throw.
-        SqlLogFile = RaceTabSettings.SqlLogFolder & file.Substring(file.LastIndexOf("\")) & ".log"
+        ' The file name after the last folder separator ("\" or, in paths from this system's file
+        ' dialogs, "/") is joined to SqlLogFolder. For example, folder X and file C:\Meets\a.db
+        ' give X\a.db.log.
+        SqlLogFile = RaceTabSettings.SqlLogFolder & "\" & file.Substring(file.LastIndexOfAny({"\"c, "/"c}) + 1) & ".log"
         ' Each table is looked up by its name in the meet file. Settings is built last, after
         ' Database exists.
         Me.Groups = Me.Database.Tables("groups")
@@ -771,6 +770,13 @@ Partial Public Class Meet
             initQuery &= "INSERT INTO meta (name, value) VALUES('Meet Key','');"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Chips Per Athlete',0);"
             initQuery &= "INSERT INTO meta (name, value) VALUES('Last Bib',0);"
+            ' The RTQL import also writes meet details with UPDATE meta.
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Time Preference','Actual');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('CC Tie Breaker',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('CC Use Phantom',0);"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Background Color','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Foreground Color','');"
+            initQuery &= "INSERT INTO meta (name, value) VALUES('Original File Path','');"
 
             ' All defaults go in one transaction, so a new file gets either the full set of rows
             ' or none of them.
@@ -816,8 +822,9 @@ Partial Public Class Meet
         path = path.Replace("`", "")
         path = path.Replace("~", "")
         ' A slash would be read as a folder separator. Replacing it with a dash keeps date-like
-        ' names in a single file name.
-        path = path.Replace("/", "-")
+        ' names in a single file name. Where "/" is the system's own folder separator, the slashes
+        ' are the folders of the path and stay.
+        If IO.Path.DirectorySeparatorChar <> "/"c Then path = path.Replace("/", "-")
         'white space gets compressed to one space
         Do Until path.Contains("  ") = False
             path = path.Replace("  ", " ")

@@ -199,9 +199,9 @@ Public Class Startup
                 progressWin.Top = Me.Top + Me.Height / 2.0 - progressWin.Height / 2.0
                 progressWin.TopMost = True
                 progressWin.Owner = Me
-                Dim thread As New System.Threading.Thread(AddressOf progressWin.Show)
-
-                thread.Start()
+                ' Shown on this thread: the work runs here, and a window made on a thread that
+                ' then ends never paints and can't be hidden again.
+                progressWin.Show()
             End If
         Catch ex As Exception
 
@@ -452,20 +452,20 @@ Public Class Startup
                         m.StartDate = rt2Meet.DateStart
                         m.EndDate = rt2Meet.DateEnd
                         If rt2Meet.Type = RTab2.Meet.Sport.CC Then
-                            m.Sport = "cc"
+                            m.Sport = "CC"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardCC
 
                         ElseIf rt2Meet.Type = RTab2.Meet.Sport.Indoor Then
-                            m.Sport = "indoor"
+                            m.Sport = "Indoor"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardTrack
                         ElseIf rt2Meet.Type = RTab2.Meet.Sport.Outdoor Then
-                            m.Sport = "outdoor"
+                            m.Sport = "Outdoor"
                             m.ScoringStyle = Meet.EnumScoringStyle.StandardTrack
                         ElseIf String.Equals(rt2Meet.Type.ToString(), "snowshoe", StringComparison.OrdinalIgnoreCase) Then
-                            m.Sport = "snowshoe"
+                            m.Sport = "Snowshoe"
                             m.ScoringStyle = Meet.EnumScoringStyle.NortheastSnowshoe
                         Else
-                            m.Sport = "road"
+                            m.Sport = "Road"
                             m.ScoringStyle = Meet.EnumScoringStyle.None
                         End If
 
@@ -485,6 +485,9 @@ Public Class Startup
                             count += 1
                         Next
 
+                        ' The new meet numbers teams, athletes and divisions afresh; what refers to
+                        ' them is matched through the version 2.0 id.
+                        Dim athleteIds As New Dictionary(Of String, Integer)
                         count = 1
                         table = rt2.GetAthletesTable("", 0)
                         ProgressStarted(table.Rows.Count, "Importing athletes...")
@@ -500,23 +503,25 @@ Public Class Startup
                             Else
                                 newAthlete.Gender = "F"
                             End If
-                            newAthlete.TeamId = row.Item("team_id")
+                            newAthlete.TeamId = m.Team_GetIDByImportID("RaceTab2", row.Item("team_id"))
                             ' The RaceTab 2 athlete id serves as both the bib number and the
                             ' import id.
                             newAthlete.BibNo = row.Item("id")
                             newAthlete.ImportSource = "RaceTab2"
                             newAthlete.ImportID = row.Item("id")
                             m.Athlete_Save(newAthlete)
+                            athleteIds(row.Item("id").ToString) = newAthlete.Id
                             count += 1
                         Next
 
+                        Dim divisionIds As New Dictionary(Of String, Integer)
                         count = 1
                         table = rt2.GetDivisionsTable()
                         ProgressStarted(table.Rows.Count, "Importing divisions...")
                         For Each row As Data.DataRow In table.Rows
                             ProgressUpdated(count, "Importing division " & count & " of " & table.Rows.Count)
                             ' Every imported division gets the same Boys, Girls and Mixed labels.
-                            m.Division_Save(New Division(row.Item("name"), "Boys", "Girls", "Mixed"))
+                            divisionIds(row.Item("id").ToString) = CType(m.Division_Save(New Division(row.Item("name"), "Boys", "Girls", "Mixed")), Division).Id
                             count += 1
                         Next
 
@@ -525,7 +530,7 @@ Public Class Startup
                         ProgressStarted(table.Rows.Count, "Importing events...")
                         For Each row As Data.DataRow In table.Rows
                             ProgressUpdated(count, "Importing event " & count & " of " & table.Rows.Count)
-                            Dim evt As New MeetEvent(CInt(row.Item("division_id")), CStr(row.Item("event_name")))
+                            Dim evt As New MeetEvent(If(divisionIds.ContainsKey(row.Item("division_id").ToString), divisionIds(row.Item("division_id").ToString), 0), CStr(row.Item("event_name")))
                             ' Anything other than M or F becomes "C".
                             If row.Item("gender").ToString.ToUpper() = "M" Then
                                 evt.Gender = "M"
@@ -537,8 +542,8 @@ Public Class Startup
 
                             evt.IsScored = row.Item("score")
 
-                            ' One round is added per count. A value of 0 adds none.
-                            For i As Integer = 1 To row.Item("rounds")
+                            ' The new event already holds its first round; the rest are added.
+                            For i As Integer = 2 To row.Item("rounds")
                                 evt.addRound(New Round())
                             Next
                             evt.ImportSource = "RaceTab2"
@@ -570,12 +575,12 @@ Public Class Startup
                                 ' Relay entries are made for the team, all other entries for the
                                 ' athlete.
                                 If evt.IsRunningRelay Then
-                                    Dim entry1 As New Entry(evt.Id, 1, heat, row2("team_id"), "A", "", "")
+                                    Dim entry1 As New Entry(evt.Id, 1, heat, m.Team_GetIDByImportID("RaceTab2", row2("team_id")), "A", "", "")
                                     entry1.Lane = lane
                                     entry1.Seed = seed
                                     m.Entry_Save(entry1, Nothing)
                                 Else
-                                    Dim entry1 As New Entry(evt.Id, 1, heat, row2("athlete_id"))
+                                    Dim entry1 As New Entry(evt.Id, 1, heat, If(athleteIds.ContainsKey(row2("athlete_id").ToString), athleteIds(row2("athlete_id").ToString), 0))
                                     entry1.Lane = lane
                                     entry1.Seed = seed
                                     m.Entry_Save(entry1, Nothing)
@@ -807,10 +812,5 @@ Public Class Startup
     End Function
 
 
-
-    Private Sub Startup_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        StopSocketServer()
-
-    End Sub
 End Class
 End Namespace

@@ -43,6 +43,8 @@ Partial Public Class frmEvents
 #Region " Events get 'saved' when user clicks 'up', 'down', edits, or reorders the event list "
 
    Private Sub EventOrderChanged()
+      ' The list shows the event numbers, so it is reloaded like after an event is saved.
+      LoadEvents()
       ' The order change is published with an empty id because no single event was saved.
       PubSub.Publish(Me, "Events.Saved", "")
    End Sub
@@ -83,11 +85,12 @@ Partial Public Class frmEvents
          If MessageBox.Show("Are you sure you want to delete this event, including all rounds, results, and entries?", "Delete Event?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = DialogResult.Yes Then
             Meet.Event_Delete(CurrentEvent.Id)
             ' Resetting the stored last event stops the deleted id from being opened again.
-            Meet.Settings.SetValue("Last Opened Event", 0)
+            Meet.Settings.SetValue("Last Event Opened", 0)
             ' The row index is looked up before the row is removed, because it is needed to pick
             ' the next selection.
             Dim index As Integer = GetRowIndexByEventId(CurrentEvent.Id)
-            Grid.Rows.RemoveAt(index)
+            ' The row is taken out of the bound list, which the grid follows.
+            DirectCast(Grid.Rows(index).DataBoundItem, DataRowView).Delete()
             RaiseEvent EventChanged(Nothing)
             Try
                ' After the delete, the row now at the same index is selected (the one that was
@@ -617,13 +620,17 @@ Partial Public Class frmEvents
 
    Private Sub ShowPhotoBrowser()
       If Meet.Photo_Count() > 0 Then
-         Dim frm As New frmPhotos With {.Meet = Meet, .CurrentEvent = CurrentEvent, .CurrentRound = CurrentRound, .CurrentHeat = CurrentHeat}
+         Dim frm As New frmPhotos With {.Meet = Meet, .Daddy = Daddy, .CurrentEvent = CurrentEvent, .CurrentRound = CurrentRound, .CurrentHeat = CurrentHeat}
          ' The photo dialog is modal, so this screen waits until it closes.
          frm.ShowDialog()
          Meet.Photo_Count()
       Else
          MessageBox.Show("There are no photos attached to this meet yet.  You can drag and drop the files into the event and they will be associated with that event.  Or you can save FinishLynx images to your default FinishLynx folder and they will automatically import.")
       End If
+   End Sub
+
+   Private Sub mnuPhotos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPhotos.Click
+      ShowPhotoBrowser()
    End Sub
 
 #End Region

@@ -21,6 +21,7 @@ Partial Class frmEvents
         Me.ResultsContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuDeleteEntry = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEntryRawData = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPhotos = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuShowSeedColumn = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuExhibition = New System.Windows.Forms.ToolStripMenuItem()
@@ -129,12 +130,14 @@ Partial Class frmEvents
         '
         'ResultsContext
         '
-        Me.ResultsContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDeleteEntry, Me.mnuEntryRawData, Me.ToolStripSeparator1, Me.mnuShowSeedColumn, Me.mnuExhibition, Me.mnuJD, Me.mnuHipNumber, Me.ToolStripSeparator10, Me.mnuRandomNames, Me.ToolStripSeparator11})
+        Me.ResultsContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDeleteEntry, Me.mnuEntryRawData, Me.mnuPhotos, Me.ToolStripSeparator1, Me.mnuShowSeedColumn, Me.mnuExhibition, Me.mnuJD, Me.mnuHipNumber, Me.ToolStripSeparator10, Me.mnuRandomNames, Me.ToolStripSeparator11})
         Me.ResultsContext.Name = "ResultsContext"
         Me.mnuDeleteEntry.Name = "mnuDeleteEntry"
         Me.mnuDeleteEntry.Text = "Delete Entry"
         Me.mnuEntryRawData.Name = "mnuEntryRawData"
         Me.mnuEntryRawData.Text = "Raw Entry Data"
+        Me.mnuPhotos.Name = "mnuPhotos"
+        Me.mnuPhotos.Text = "Photos..."
         Me.mnuShowSeedColumn.CheckOnClick = True
         Me.mnuShowSeedColumn.Name = "mnuShowSeedColumn"
         Me.mnuShowSeedColumn.Text = "Show Seed Column"
@@ -159,7 +162,7 @@ Partial Class frmEvents
         Me.Panel4.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Padding = New System.Windows.Forms.Padding(8, 0, 8, 8)
-        Me.Panel4.Size = New System.Drawing.Size(340, 900)
+        Me.Panel4.Size = New System.Drawing.Size(450, 900)
         Me.Panel4.TabIndex = 0
         '
         'Grid
@@ -207,12 +210,15 @@ Partial Class frmEvents
         Me.Panel7.Size = New System.Drawing.Size(324, 42)
         Me.Panel7.TabIndex = 0
         Me.btnAddEvent.Name = "btnAddEvent"
+        Me.btnAddEvent.Caption = "Add"
         Me.btnAddEvent.Icon = My.Resources.Resources.add_black
         Me.ToolTip1.SetToolTip(Me.btnAddEvent, "Add an event")
         Me.btnEditEvent.Name = "btnEditEvent"
+        Me.btnEditEvent.Caption = "Edit"
         Me.btnEditEvent.Icon = My.Resources.Resources.edit_black
         Me.ToolTip1.SetToolTip(Me.btnEditEvent, "Edit this event")
         Me.btnDeleteEvent.Name = "btnDeleteEvent"
+        Me.btnDeleteEvent.Caption = "Delete"
         Me.btnDeleteEvent.Icon = My.Resources.Resources.x_black
         Me.ToolTip1.SetToolTip(Me.btnDeleteEvent, "Delete this event")
         Me.btnReorderEvents.Name = "btnReorderEvents"
@@ -223,12 +229,15 @@ Partial Class frmEvents
         Me.Panel16.Name = "Panel16"
         Me.Panel16.Size = New System.Drawing.Size(2, 38)
         Me.btnPrevEvent.Name = "btnPrevEvent"
+        Me.btnPrevEvent.Caption = "<"
         Me.btnPrevEvent.Icon = My.Resources.Resources.left_black
         Me.ToolTip1.SetToolTip(Me.btnPrevEvent, "Previous event (Alt+P)")
         Me.btnNextEvent.Name = "btnNextEvent"
+        Me.btnNextEvent.Caption = ">"
         Me.btnNextEvent.Icon = My.Resources.Resources.right_black
         Me.ToolTip1.SetToolTip(Me.btnNextEvent, "Next event (Alt+N)")
         Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Caption = "Reload"
         Me.btnRefresh.Icon = My.Resources.Resources.refresh_black
         Me.ToolTip1.SetToolTip(Me.btnRefresh, "Reload the event list")
         '
@@ -354,7 +363,7 @@ Partial Class frmEvents
         Me.pnlDetails.Enabled = False
         Me.pnlDetails.Name = "pnlDetails"
         Me.pnlDetails.Padding = New System.Windows.Forms.Padding(0, 4, 0, 0)
-        Me.pnlDetails.Size = New System.Drawing.Size(700, 64)
+        Me.pnlDetails.Size = New System.Drawing.Size(700, 70)
         Me.Label2.Dock = System.Windows.Forms.DockStyle.Left
         Me.Label2.Font = New System.Drawing.Font("Calibri", 11.25!)
         Me.Label2.Name = "Label2"
@@ -478,7 +487,7 @@ Partial Class frmEvents
         Me.Label31.Size = New System.Drawing.Size(45, 22)
         Me.Label31.Text = "Wind:"
         Me.mtxtWind.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.mtxtWind.Mask = "#0.0"
+        Me.mtxtWind.Mask = "##.#"
         Me.mtxtWind.Name = "mtxtWind"
         Me.ToolTip1.SetToolTip(Me.mtxtWind, "Wind reading for this heat (Alt+W)")
         Me.chkFAT.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.CheckButton
@@ -527,9 +536,11 @@ Partial Class frmEvents
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(2, 38)
         Me.btnDeleteEntry.Name = "btnDeleteEntry"
+        Me.btnDeleteEntry.Caption = "Delete Entry"
         Me.btnDeleteEntry.Icon = My.Resources.Resources.x_black
         Me.ToolTip1.SetToolTip(Me.btnDeleteEntry, "Delete the selected entry")
         Me.btnRefreshResults.Name = "btnRefreshResults"
+        Me.btnRefreshResults.Caption = "Reload"
         Me.btnRefreshResults.Icon = My.Resources.Resources.refresh_black
         Me.ToolTip1.SetToolTip(Me.btnRefreshResults, "Reload this heat")
         Me.Panel1.BackColor = System.Drawing.Color.LightGray
@@ -557,7 +568,7 @@ Partial Class frmEvents
             Tile.CaptionAlign = System.Drawing.ContentAlignment.MiddleLeft
             Tile.CaptionColor = System.Drawing.Color.Black
             Tile.CaptionDock = System.Windows.Forms.DockStyle.Fill
-            Tile.CaptionFont = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            Tile.CaptionFont = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
             Tile.Cursor = System.Windows.Forms.Cursors.Hand
             Tile.Dock = System.Windows.Forms.DockStyle.Left
             Tile.IconAlign = System.Windows.Forms.DockStyle.Left
@@ -565,7 +576,7 @@ Partial Class frmEvents
             Tile.IconTile = System.Windows.Forms.ImageLayout.Zoom
             Tile.IconWidth = 24
             Tile.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
-            Tile.Size = New System.Drawing.Size(IIf(Tile.Caption = "", 40, 100), 38)
+            Tile.Size = New System.Drawing.Size(36 + 7 * Tile.Caption.Length, 38)
         Next
         '
         'frmEvents

@@ -1,0 +1,65 @@
+Imports System.Reflection
+
+Namespace UI
+    ''' <summary>
+    ''' One settings folder under the temp folder for the UI tests, and the account-service
+    ''' stand-in running in this process. The tests share forms and settings, so they run one at a
+    ''' time in one collection.
+    ''' </summary>
+    Public Class UiFixture
+        Implements IDisposable
+
+        Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "racetab-ui-" & Guid.NewGuid.ToString("N"))
+        Public ReadOnly Settings As RaceTab.RaceTabSettings
+        Private ReadOnly Listeners As List(Of Net.HttpListener)
+
+        Public Sub New()
+            Settings = New RaceTab.RaceTabSettings()
+            Settings.BaseFolder = Folder
+            Settings.UpdateSchema()
+            Listeners = Services.Program.StartAll()
+            Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Valley Timing", "http://valley.example", "pat@valley.example")
+            Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Hill High School", "http://hill.example", "pat@hill.example")
+        End Sub
+
+        ''' <summary>A Startup window (not shown) holding this fixture's settings, as the program's start makes it.</summary>
+        Public Function NewStartup() As RaceTab.Startup
+            Dim s As New RaceTab.Startup()
+            s.Settings = Settings
+            Return s
+        End Function
+
+        Public Shared Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+            Dim t As Type = target.GetType()
+            Dim m As MethodInfo = Nothing
+            While m Is Nothing
+                m = t.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+                t = t.BaseType
+            End While
+            Return m.Invoke(target, args)
+        End Function
+
+        Public Shared Function Find(ByVal frm As Control, ByVal name As String) As Object
+            Return frm.Controls.Find(name, True)(0)
+        End Function
+
+        ''' <summary>Closes every main window the test opened without its closing questions.</summary>
+        Public Shared Sub DisposeMainWindows()
+            For Each f In Application.OpenForms.OfType(Of RaceTab.frmMain)().ToList()
+                f.Dispose()
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            DisposeMainWindows()
+            For Each l In Listeners
+                l.Stop()
+            Next
+        End Sub
+    End Class
+
+    <CollectionDefinition("UI")>
+    Public Class UiCollection
+        Implements ICollectionFixture(Of UiFixture)
+    End Class
+End Namespace
