@@ -42,10 +42,11 @@ Public Class frmTeam
         chkPaid.Checked = Team.IsPaid
         txtPaidNote.Text = Team.PaidNote
 
-        Dim lanes As New List(Of String)
+        Dim lanes As New List(Of Integer)
         For Each lane As Object In Team.Lanes.Values
-            lanes.Add(CStr(lane))
+            lanes.Add(CInt(lane))
         Next
+        lanes.Sort()
         txtLanes.Text = String.Join(",", lanes)
 
         LoadLeagues(Team.Leagues)

@@ -7,13 +7,7 @@ Imports System.Net
 Imports System.Web.Script.Serialization
 
 Public Class TelnoTorTeams
-    Inherits Endpoint
-
-    Public Overrides ReadOnly Property Port As Integer
-        Get
-            Return 8700
-        End Get
-    End Property
+    Inherits TelnoTorEndpoint
 
     Public Overrides ReadOnly Property Prefix As String
         Get

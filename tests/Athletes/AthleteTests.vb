@@ -3,10 +3,13 @@ Namespace Athletes
     Public Class MeetFile
         Public ReadOnly Path As String
 
-        Public Sub New()
-            Dim s As New RaceTabSettings()
-            s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-athletes-" & Guid.NewGuid.ToString("N"))
-            Path = s.MeetsFolder & "\Meet.rtab"
+        ''' <param name="s">The settings whose meets folder holds the file; by default a fresh base folder.</param>
+        Public Sub New(Optional s As RaceTabSettings = Nothing)
+            If s Is Nothing Then
+                s = New RaceTabSettings()
+                s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-athletes-" & Guid.NewGuid.ToString("N"))
+            End If
+            Path = s.MeetsFolder & "\Meet " & Guid.NewGuid.ToString("N") & ".rtab"
             Dim m As New Meet(Path)
             m.Sport = "Outdoor"
             m.Database.Disconnect()
