@@ -397,6 +397,7 @@ Public Class frmTeams
         Dim f As New frmReportViewer
         f.Report = a
         f.Meet = Meet
+        f.Daddy = Daddy
         f.Show()
     End Sub
 
