@@ -37,11 +37,14 @@ Public Class TelnoTorMeetStore
         If Not Loaded Then
             Loaded = True
             Dim dir As String = Path.GetDirectoryName(GetType(TelnoTorMeetStore).Assembly.Location)
+            ' Beside the program or in a folder above it, or in stubs/Services of a folder above it.
             While dir IsNot Nothing
-                If File.Exists(Path.Combine(dir, "TelnoTorMeets.txt")) Then
-                    Load(File.ReadAllLines(Path.Combine(dir, "TelnoTorMeets.txt")))
-                    Exit While
-                End If
+                For Each f As String In {Path.Combine(dir, "TelnoTorMeets.txt"), Path.Combine(dir, "stubs", "Services", "TelnoTorMeets.txt")}
+                    If File.Exists(f) Then
+                        Load(File.ReadAllLines(f))
+                        Return Rows.Where(Function(r) r("Kind") = kind)
+                    End If
+                Next
                 dir = Path.GetDirectoryName(dir)
             End While
         End If

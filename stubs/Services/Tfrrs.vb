@@ -33,11 +33,14 @@ Public Class Tfrrs
 
     Public Sub New()
         Dim dir As String = Path.GetDirectoryName(GetType(Tfrrs).Assembly.Location)
+        ' Beside the program or in a folder above it, or in stubs/Services of a folder above it.
         While dir IsNot Nothing
-            If File.Exists(Path.Combine(dir, "Tfrrs.txt")) Then
-                Load(File.ReadAllLines(Path.Combine(dir, "Tfrrs.txt")))
-                Exit While
-            End If
+            For Each f As String In {Path.Combine(dir, "Tfrrs.txt"), Path.Combine(dir, "stubs", "Services", "Tfrrs.txt")}
+                If File.Exists(f) Then
+                    Load(File.ReadAllLines(f))
+                    Return
+                End If
+            Next
             dir = Path.GetDirectoryName(dir)
         End While
     End Sub
