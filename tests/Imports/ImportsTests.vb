@@ -252,6 +252,7 @@ Namespace ImportsAndExports
             Assert.Equal(2, Count(back, "teams"))
             Assert.Equal(2, Count(back, "athletes"))
             Assert.Equal(2, Count(back, "entries"))
+            Assert.Equal(2, Count(back, "events"))
         End Sub
 
         ' Job 6: the collegiate results file holds each college race with its finishers.
