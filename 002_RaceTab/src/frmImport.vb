@@ -504,7 +504,7 @@ Public Class frmImport
                 newRecord.RecordTypeId = recType.ID
                 newRecord.EventCode = CStr(row("EventCode"))
                 newRecord.Gender = CStr(row("Gender"))
-                newRecord.Units = evt.UnitsFromText(row("Mark").ToString().Trim())
+                newRecord.Units = evt.UnitsFromText(row("Cutoff").ToString().Trim())
 
                 Meet.Record_Save(newRecord)
             Next

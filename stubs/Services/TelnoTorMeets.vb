@@ -1,7 +1,8 @@
 ' Stand-in for the account service's meet download: the web API's meet search, "my meets" and meet
-' details (under /api/v1/meets), and the JSON API's meet details, divisions, events, teams, entries
-' and relay legs (under /meets/). Meets and their data come from the data file TelnoTorMeets.txt
-' beside this file; each answer is the part the request's path, filters and fields pick.
+' details (under /api/v1/meets), the JSON API's meet details, divisions, events, teams, entries and
+' relay legs (under /meets/), and its leaders and standards lists (under /rankings/). Meets, their
+' data and the lists come from the data file TelnoTorMeets.txt beside this file; each answer is the
+' part the request's path, filters and fields pick.
 Imports System.IO
 Imports System.Net
 Imports System.Web.Script.Serialization
@@ -17,7 +18,9 @@ Public Class TelnoTorMeetStore
         {"event", {"MeetID", "ID", "DivisionID", "Name", "Gender", "EventCode", "Note", "EventGenre", "EventType"}},
         {"team", {"MeetID", "TeamID", "TeamName", "TeamAbbreviation", "TeamCity", "TeamState", "TotalDue", "TotalPaid", "ContactName", "Email", "EveningPhone", "Fax"}},
         {"entry", {"MeetID", "ID", "EventID", "AthleteID", "FirstName", "LastName", "City", "State", "Gender", "GradYear", "TeamID", "Seed", "Note", "Letter"}},
-        {"leg", {"MeetID", "RelayID", "RealAthleteID", "FirstName", "LastName", "TeamID", "City", "State", "GradYear", "Number", "Gender"}}}
+        {"leg", {"MeetID", "RelayID", "RealAthleteID", "FirstName", "LastName", "TeamID", "City", "State", "GradYear", "Number", "Gender"}},
+        {"leader", {"Year", "Sport", "Level", "EventCode", "Gender", "Mark"}},
+        {"standard", {"ListID", "EventCode", "Gender", "Cutoff"}}}
 
     Public Shared Sub Load(ByVal lines As IEnumerable(Of String))
         For Each line As String In lines
@@ -26,7 +29,7 @@ Public Class TelnoTorMeetStore
                 Dim row As New Dictionary(Of String, Object) From {{"Kind", p(0)}}
                 For i As Integer = 0 To Columns(p(0)).Length - 1
                     Dim v As String = If(i + 1 < p.Length, p(i + 1), "")
-                    row(Columns(p(0))(i)) = If(IsNumeric(v) AndAlso Not v.Contains("."), CObj(CInt(v)), v)
+                    row(Columns(p(0))(i)) = If(IsNumeric(v) AndAlso Not v.Contains(".") AndAlso Not Columns(p(0))(i) = "EventCode", CObj(CInt(v)), v)
                 Next
                 Rows.Add(row)
             End If
@@ -152,6 +155,32 @@ Public Class TelnoTorMeetData
             If rows.Count = 0 Then Return TelnoTorAccounts.Refusal("No meet " & meetId & ".")
             Return TelnoTorMeetStore.Answer(rows(0), 1)
         End If
+        Return TelnoTorMeetStore.Answer(rows, rows.Count)
+    End Function
+End Class
+
+''' <summary>The JSON API's rankings: /rankings/leaders/YEAR/SPORT/LEVEL.json and /rankings/standards/ID.json.</summary>
+Public Class TelnoTorRankings
+    Inherits TelnoTorEndpoint
+
+    Public Overrides ReadOnly Property Prefix As String
+        Get
+            Return "/rankings/"
+        End Get
+    End Property
+
+    Public Overrides Function Handle(ByVal method As String, ByVal path As String, ByVal query As Specialized.NameValueCollection, ByVal form As Specialized.NameValueCollection, ByVal body As String, ByVal response As HttpListenerResponse) As String
+        response.ContentType = "application/json"
+        Dim parts As String() = path.Replace(".json", "").Trim("/"c).Split("/"c)
+        Dim found As List(Of Dictionary(Of String, Object))
+        If parts.Length = 4 AndAlso parts(0) = "leaders" Then
+            found = TelnoTorMeetStore.All("leader").Where(Function(r) CStr(r("Year")) = parts(1) AndAlso String.Equals(r("Sport"), parts(2), StringComparison.OrdinalIgnoreCase) AndAlso String.Equals(r("Level"), parts(3), StringComparison.OrdinalIgnoreCase)).ToList()
+        ElseIf parts.Length = 2 AndAlso parts(0) = "standards" Then
+            found = TelnoTorMeetStore.All("standard").Where(Function(r) CStr(r("ListID")) = parts(1)).ToList()
+        Else
+            Return Nothing
+        End If
+        Dim rows = TelnoTorMeetStore.Pick(found, query("fields"), Nothing)
         Return TelnoTorMeetStore.Answer(rows, rows.Count)
     End Function
 End Class
