@@ -17,7 +17,7 @@ Public Class Header
         BackButton.Dock = DockStyle.Left
         BackButton.Width = 64
         lblTitle.Dock = DockStyle.Top
-        lblTitle.Height = 44
+        lblTitle.AutoSize = True
         lblTitle.ForeColor = Color.White
         lblTitle.Font = New Font("Calibri", 20.0!)
         lblDescription.Dock = DockStyle.Fill
