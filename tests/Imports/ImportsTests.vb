@@ -3,7 +3,6 @@ Imports System.Web.Script.Serialization
 Namespace ImportsAndExports
     ''' <summary>Meets, files and the service stand-ins that the import and export tests use.</summary>
     Public Module ImportMeets
-        Private ServicesStarted As Boolean = False
 
         ''' <summary>A meet file of its own in a fresh base folder, made as the new-meet screen makes it.</summary>
         Public Function NewMeet(Optional sport As String = "Indoor") As Meet
@@ -22,13 +21,7 @@ Namespace ImportsAndExports
 
         ''' <summary>The service stand-ins (stubs/Services) answer on 127.0.0.1 while the tests run.</summary>
         Public Sub StartServices()
-            If ServicesStarted Then Return
-            ServicesStarted = True
-            Try
-                Services.Program.StartAll()
-            Catch
-                ' Already served (by an earlier test or a running stand-in program).
-            End Try
+            ServiceStandIns.EnsureStarted()
         End Sub
 
         ''' <summary>Maps each header of the first row to its column, as the import screen's headers do.</summary>

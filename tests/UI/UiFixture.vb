@@ -3,7 +3,7 @@ Imports System.Reflection
 Namespace UI
     ''' <summary>
     ''' One settings folder under the temp folder for the UI tests, and the account-service
-    ''' stand-in running in this process. The tests share forms and settings, so they run one at a
+    ''' stand-in running in this process (ServiceStandIns). The tests share forms and settings, so they run one at a
     ''' time in one collection.
     ''' </summary>
     Public Class UiFixture
@@ -11,13 +11,12 @@ Namespace UI
 
         Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "racetab-ui-" & Guid.NewGuid.ToString("N"))
         Public ReadOnly Settings As RaceTab.RaceTabSettings
-        Private ReadOnly Listeners As List(Of Net.HttpListener)
 
         Public Sub New()
             Settings = New RaceTab.RaceTabSettings()
             Settings.BaseFolder = Folder
             Settings.UpdateSchema()
-            Listeners = Services.Program.StartAll()
+            ServiceStandIns.EnsureStarted()
             Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Valley Timing", "http://valley.example", "pat@valley.example")
             Services.TelnoTorAccounts.AddUser("ui-test-user", "Secret1", "Pat Timer", "Hill High School", "http://hill.example", "pat@hill.example")
         End Sub
@@ -52,9 +51,6 @@ Namespace UI
 
         Public Sub Dispose() Implements IDisposable.Dispose
             DisposeMainWindows()
-            For Each l In Listeners
-                l.Stop()
-            Next
         End Sub
     End Class
 
