@@ -609,9 +609,11 @@ Public Class Grid
     ''' </summary>
     Sub setDataSource(ByVal Table)
 
-        ' Both calls share one Try, so if clearing the rows fails, the columns are left in place.
+        ' The old source is let go first, so the rows and columns it made can be cleared (Mono
+        ' otherwise keeps a current cell in rows that are gone and fails on the next column insert).
         ' Manually added columns must be added or shown again after each new DataSource.
         Try
+            DataGridView.DataSource = Nothing
             DataGridView.Rows.Clear()
             DataGridView.Columns.Clear()
 
