@@ -80,7 +80,7 @@ Public Class frmSourceIpicoReader
             cboSplitPoint.DisplayMember = "name"
             cboSplitPoint.ValueMember = "id"
             If SplitSource.ActiveSplitPointId > 0 Then
-                cboSplitPoint.SelectedValue = CLng(SplitSource.ActiveSplitPointId)
+                cboSplitPoint.SelectedValue = SplitSource.ActiveSplitPointId
             End If
         End If
 
