@@ -21,12 +21,12 @@ Namespace Athletes
             For i = 1 To 5
                 Application.DoEvents()
             Next
-            Dim teams = CType(UI.UiFixture.Find(f, "chklTeams"), CheckedListBox)
+            Dim teams = CType(FormHelpers.Find(f, "chklTeams"), CheckedListBox)
             Dim names = teams.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Name"))).ToList()
             Assert.Contains("Lincoln High School", names)
             Assert.DoesNotContain("Harbor High School", names)
             teams.SetItemChecked(names.IndexOf("Lincoln High School"), True)
-            UI.UiFixture.CallPrivate(f, "Import")
+            FormHelpers.CallPrivate(f, "Import")
             main.Dispose()
 
             Dim teamId = m.Team_GetIDByName("Lincoln High School", 0)

@@ -19,11 +19,11 @@ Namespace Athletes
             Dim f As New frmTeams With {.Meet = m, .Daddy = main}
             f.Show()
             Application.DoEvents()
-            Dim grid = CType(UI.UiFixture.Find(f, "DataGridView"), DataGridView)
+            Dim grid = CType(FormHelpers.Find(f, "DataGridView"), DataGridView)
             grid.CurrentCell = grid.Rows(3).Cells("name")
             Dim last = m.Team_Get(CInt(grid.Rows(3).Cells("id").Value))
 
-            UI.UiFixture.CallPrivate(f, "DeleteTeamMakeAthletesUnattached", last)
+            FormHelpers.CallPrivate(f, "DeleteTeamMakeAthletesUnattached", last)
 
             Dim names = grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToList()
             Assert.Equal({"Team 1", "Team 2", "Team 3"}, names)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Namespace Events
     ''' <summary>A track meet of its own in a fresh base folder, made as the new-meet screen makes it.</summary>
     Public Class TrackMeet
@@ -30,21 +28,6 @@ Namespace Events
             Return Meet.Entry_Save(e, ev)
         End Function
 
-        Public Shared Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
-            Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, args)
-        End Function
-
-        Public Shared Function Find(frm As Control, name As String) As Control
-            Return frm.Controls.Find(name, True)(0)
-        End Function
-
-        ''' <summary>Shows the form and lets its Load and Shown handlers run.</summary>
-        Public Shared Sub ShowAndSettle(frm As Form)
-            frm.Show()
-            For i = 1 To 20
-                Application.DoEvents()
-            Next
-        End Sub
     End Class
 
     Public Class EventsJobTests
@@ -54,9 +37,9 @@ Namespace Events
         Sub EventScreenAddsThenEditsAnEvent()
             Dim t As New TrackMeet
             Dim frm As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
-            TrackMeet.ShowAndSettle(frm)
-            CType(TrackMeet.Find(frm, "cbxName"), ComboBox).Text = "Varsity Boys 5000 Meter Run"
-            TrackMeet.CallPrivate(frm, "Save")
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "cbxName"), ComboBox).Text = "Varsity Boys 5000 Meter Run"
+            FormHelpers.CallPrivate(frm, "Save")
             frm.Close()
             Dim id = t.Meet.Event_GetIDByName("Varsity Boys 5000 Meter Run")
             Dim added = t.Meet.Event_Get(id, "id")
@@ -65,10 +48,10 @@ Namespace Events
 
             Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
             edit.OpenEvent(added)
-            TrackMeet.ShowAndSettle(edit)
-            CType(TrackMeet.Find(edit, "tileScore3"), LiveTileCheckbox).Check(True, True, False)
-            CType(TrackMeet.Find(edit, "numRounds"), NumericUpDown).Value = 2
-            TrackMeet.CallPrivate(edit, "Save")
+            FormHelpers.ShowAndSettle(edit)
+            CType(FormHelpers.Find(edit, "tileScore3"), LiveTileCheckbox).Check(True, True, False)
+            CType(FormHelpers.Find(edit, "numRounds"), NumericUpDown).Value = 2
+            FormHelpers.CallPrivate(edit, "Save")
             edit.Close()
             Dim edited = t.Meet.Event_Get(id, "id")
             Assert.Equal(t.DivisionId, edited.Division)
@@ -115,8 +98,8 @@ Namespace Events
 
             Dim main As New frmMain With {.Meet = t.Meet, .MultiPointsTable = New Hashtable, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}
             Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = main}
-            TrackMeet.ShowAndSettle(frm)
-            TrackMeet.CallPrivate(frm, "ScoreHeat")
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "ScoreHeat")
             frm.Close()
 
             Assert.Equal("1", t.Meet.Entry_Get(tieA.Id).Place)
@@ -137,8 +120,8 @@ Namespace Events
             t.Meet.FieldSeries_Save(New FieldSeries With {.EntryId = jumper.Id, .SeriesRound = 2, .WindReading = "+2.4"})
 
             Dim frm As New frmFieldSeriesHorizontal(t.Meet, New frmMain, ev, 1, 1)
-            TrackMeet.ShowAndSettle(frm)
-            Dim grid = CType(TrackMeet.Find(frm, "ResultsGrid"), Grid)
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "ResultsGrid"), Grid)
             Dim row = grid.Rows(0)
             row.Cells("attempt1").Value = "21-06"
             row.Cells("attempt2").Value = "22-01.50"
@@ -207,8 +190,8 @@ Namespace Events
             End If
 
             Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = New frmMain With {.Meet = t.Meet, .MultiPointsTable = New Hashtable, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}}
-            TrackMeet.ShowAndSettle(frm)
-            TrackMeet.CallPrivate(frm, "ScoreHeat")
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "ScoreHeat")
             frm.Close()
 
             Assert.Equal(placeA, t.Meet.Entry_Get(a.Id).Place)
@@ -236,8 +219,8 @@ Namespace Events
             Dim t As New TrackMeet
             Dim ev = t.AddEvent("Varsity Boys 800 Meter Run")
             Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = New frmMain With {.Meet = t.Meet, .MultiPointsTable = New Hashtable, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}}
-            TrackMeet.ShowAndSettle(frm)
-            CType(TrackMeet.Find(frm, "roundStatus"), ResultsStatusSelector).SelectedIndex = button
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "roundStatus"), ResultsStatusSelector).SelectedIndex = button
             frm.Close()
 
             Assert.Equal(status, t.Meet.Round_GetFromEventAndRoundNumber(ev.Id, 1).Status)

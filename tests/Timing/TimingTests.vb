@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 
 Namespace Timing
     ''' <summary>A track meet file of its own in a fresh base folder, made as the new-meet screen makes it.</summary>
@@ -36,21 +35,6 @@ Namespace Timing
             Return CStr(Meet.Entry_Get(e.Id).Place)
         End Function
 
-        Public Shared Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
-            Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, args)
-        End Function
-
-        Public Shared Function Find(frm As Control, name As String) As Control
-            Return frm.Controls.Find(name, True)(0)
-        End Function
-
-        ''' <summary>Shows the form and lets its Load and Shown handlers run.</summary>
-        Public Shared Sub ShowAndSettle(frm As Form)
-            frm.Show()
-            For i = 1 To 20
-                Application.DoEvents()
-            Next
-        End Sub
     End Class
 
     Public Class TimingTests
@@ -165,9 +149,9 @@ Namespace Timing
             Dim s = t.Meet.TimingSession_Save(New TimingSession(TimingSession.SessionTypes.Times) With {.Name = "Heat 1", .Created = Now, .Data = "1.00"})
 
             Dim frm As New frmTimingSession With {.Id = s.Id, .Meet = t.Meet, .CurrentEvent = ev}
-            TrackMeet.ShowAndSettle(frm)
-            TrackMeet.Find(frm, "txtTimes").Text = "10.90" & vbLf & "11.05"
-            TrackMeet.CallPrivate(frm, "Save")
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.Find(frm, "txtTimes").Text = "10.90" & vbLf & "11.05"
+            FormHelpers.CallPrivate(frm, "Save")
             frm.Dispose()
 
             Assert.Equal(10900, t.Meet.Entry_Get(first.Id).FinishTime)
@@ -184,8 +168,8 @@ Namespace Timing
                                                         .Behavior = SplitPoint.SplitBehavior.Finish})
 
             Dim frm As New frmSplits(t.Meet, Nothing, ev, 1, 1)
-            TrackMeet.ShowAndSettle(frm)
-            CType(TrackMeet.Find(frm, "ResultsGrid"), Grid).Rows(0).Cells("split1").Value = "4:25.30"
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "ResultsGrid"), Grid).Rows(0).Cells("split1").Value = "4:25.30"
             frm.Dispose()
 
             Assert.Equal(265300, t.Meet.Entry_Get(runner.Id).FinishTime)
@@ -205,10 +189,10 @@ Namespace Timing
             t.Meet.Photo_Import(file, ev.Id, 1, 1)
 
             Dim frm As New frmPhotos With {.Meet = t.Meet, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}
-            TrackMeet.ShowAndSettle(frm)
+            FormHelpers.ShowAndSettle(frm)
 
             Assert.Equal(1, frm.CurrentIndex)
-            Assert.StartsWith("Event #", TrackMeet.Find(frm, "lblEvent").Text)
+            Assert.StartsWith("Event #", FormHelpers.Find(frm, "lblEvent").Text)
             frm.Dispose()
         End Sub
 
@@ -220,10 +204,10 @@ Namespace Timing
             t.AddTeam("Hawks")
 
             Dim frm As New frmDataBrowser With {.Meet = t.Meet, .Daddy = New frmMain, .Query = "SELECT * FROM teams"}
-            TrackMeet.ShowAndSettle(frm)
+            FormHelpers.ShowAndSettle(frm)
 
-            Assert.Contains("timing_sessions", CType(TrackMeet.Find(frm, "lbxTables"), ListBox).Items.Cast(Of String))
-            Assert.Equal(2, CType(CType(TrackMeet.Find(frm, "Grid"), Grid).DataSource, DataTable).Rows.Count)
+            Assert.Contains("timing_sessions", CType(FormHelpers.Find(frm, "lbxTables"), ListBox).Items.Cast(Of String))
+            Assert.Equal(2, CType(CType(FormHelpers.Find(frm, "Grid"), Grid).DataSource, DataTable).Rows.Count)
             frm.Dispose()
         End Sub
 

@@ -50,10 +50,10 @@ Namespace UI
             Dim doneRaised As Boolean = False
             AddHandler frm.Done, Sub() doneRaised = True
             frm.Show()
-            Dim choice As ComboBox = UiFixture.Find(frm, "cboIdentity")
+            Dim choice As ComboBox = FormHelpers.Find(frm, "cboIdentity")
             Assert.Equal(2, choice.Items.Count)
             choice.SelectedIndex = 1
-            UiFixture.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+            FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
 
             Assert.True(doneRaised)
             Assert.Equal("Hill High School", F.Settings.GetSetting("Organization"))

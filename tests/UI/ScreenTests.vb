@@ -33,7 +33,7 @@ Namespace UI
             F.Settings.EditSetting("Window Height", h)
             Using startup = F.NewStartup()
                 Dim area = Screen.FromControl(startup).WorkingArea
-                UiFixture.CallPrivate(startup, "RecallWindowPosition")
+                FormHelpers.CallPrivate(startup, "RecallWindowPosition")
                 If kept Then
                     Assert.Equal(New Drawing.Rectangle(x, y, w, h), startup.Bounds)
                 Else
@@ -52,14 +52,14 @@ Namespace UI
             Dim startup = F.NewStartup()
             startup.LoadNewMeet(season, type)
             ' The screen the startup window loaded, shown on its own so its Shown handler runs.
-            Dim frm As Form = CType(UiFixture.Find(startup, "Window"), Control).Controls(0)
+            Dim frm As Form = CType(FormHelpers.Find(startup, "Window"), Control).Controls(0)
             frm.Parent = Nothing
             frm.TopLevel = True
             frm.Show()
             Application.DoEvents()
             Dim name As String = "UI " & season & " " & Guid.NewGuid.ToString("N").Substring(0, 6)
-            CType(UiFixture.Find(frm, "txtName"), Control).Text = name
-            UiFixture.CallPrivate(frm, "Finish")
+            CType(FormHelpers.Find(frm, "txtName"), Control).Text = name
+            FormHelpers.CallPrivate(frm, "Finish")
 
             Dim main = OpenedMain()
             Assert.Equal(name, main.Meet.MeetName)
@@ -100,10 +100,10 @@ Namespace UI
             Dim m = NewMeetFile("UI Setup")
             Dim frm As New RaceTab.frmSetup With {.Meet = m}
             frm.Show()
-            CType(UiFixture.Find(frm, "txtName"), Control).Text = "Valley Invitational"
-            CType(UiFixture.Find(frm, "txtVenue"), Control).Text = "Valley Stadium"
-            CType(UiFixture.Find(frm, "txtReferee"), Control).Text = "Sam Ref"
-            CType(UiFixture.Find(frm, "dtpStart"), DateTimePicker).Value = New Date(2024, 5, 4)
+            CType(FormHelpers.Find(frm, "txtName"), Control).Text = "Valley Invitational"
+            CType(FormHelpers.Find(frm, "txtVenue"), Control).Text = "Valley Stadium"
+            CType(FormHelpers.Find(frm, "txtReferee"), Control).Text = "Sam Ref"
+            CType(FormHelpers.Find(frm, "dtpStart"), DateTimePicker).Value = New Date(2024, 5, 4)
             frm.Save()
             frm.Dispose()
 
@@ -118,19 +118,19 @@ Namespace UI
         Public Sub Preferences_SavedValuesAreShownAgain()
             Dim frm As New RaceTab.frmPreferences
             frm.Show()
-            CType(UiFixture.Find(frm, "numPort"), NumericUpDown).Value = 8123
-            CType(UiFixture.Find(frm, "btnStartCustom"), RaceTab.LiveTileCheckbox).Check(True)
-            CType(UiFixture.Find(frm, "txtStartCustom"), Control).Text = "65"
-            CType(UiFixture.Find(frm, "chkAudioFeedback"), RaceTab.LiveTileCheckbox).Check(False)
-            UiFixture.CallPrivate(frm, "Save")
+            CType(FormHelpers.Find(frm, "numPort"), NumericUpDown).Value = 8123
+            CType(FormHelpers.Find(frm, "btnStartCustom"), RaceTab.LiveTileCheckbox).Check(True)
+            CType(FormHelpers.Find(frm, "txtStartCustom"), Control).Text = "65"
+            CType(FormHelpers.Find(frm, "chkAudioFeedback"), RaceTab.LiveTileCheckbox).Check(False)
+            FormHelpers.CallPrivate(frm, "Save")
             frm.Dispose()
 
             Dim again As New RaceTab.frmPreferences
             again.Show()
-            Assert.Equal(8123D, CType(UiFixture.Find(again, "numPort"), NumericUpDown).Value)
-            Assert.True(CType(UiFixture.Find(again, "btnStartCustom"), RaceTab.LiveTileCheckbox).Checked)
-            Assert.Equal("65", CType(UiFixture.Find(again, "txtStartCustom"), Control).Text)
-            Assert.False(CType(UiFixture.Find(again, "chkAudioFeedback"), RaceTab.LiveTileCheckbox).Checked)
+            Assert.Equal(8123D, CType(FormHelpers.Find(again, "numPort"), NumericUpDown).Value)
+            Assert.True(CType(FormHelpers.Find(again, "btnStartCustom"), RaceTab.LiveTileCheckbox).Checked)
+            Assert.Equal("65", CType(FormHelpers.Find(again, "txtStartCustom"), Control).Text)
+            Assert.False(CType(FormHelpers.Find(again, "chkAudioFeedback"), RaceTab.LiveTileCheckbox).Checked)
             again.Dispose()
         End Sub
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Namespace UI
     ''' <summary>
     ''' One settings folder under the temp folder for the UI tests, and the account-service
@@ -26,20 +24,6 @@ Namespace UI
             Dim s As New RaceTab.Startup()
             s.Settings = Settings
             Return s
-        End Function
-
-        Public Shared Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
-            Dim t As Type = target.GetType()
-            Dim m As MethodInfo = Nothing
-            While m Is Nothing
-                m = t.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
-                t = t.BaseType
-            End While
-            Return m.Invoke(target, args)
-        End Function
-
-        Public Shared Function Find(ByVal frm As Control, ByVal name As String) As Object
-            Return frm.Controls.Find(name, True)(0)
         End Function
 
         ''' <summary>Closes every main window the test opened without its closing questions.</summary>
