@@ -55,18 +55,21 @@ Partial Class frmSetup
         Me.txtNotes = New System.Windows.Forms.TextBox()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.chkTest = New System.Windows.Forms.CheckBox()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.numChips = New System.Windows.Forms.NumericUpDown()
         Me.lblSport = New System.Windows.Forms.Label()
         Me.btnSave = New RaceTab.LiveTileItem()
         Me.lnkSaveTemplate = New System.Windows.Forms.LinkLabel()
         Me.tileRecords = New RaceTab.LiveTileItem()
         Me.tileSplitPoints = New RaceTab.LiveTileItem()
         Me.pnlFields.SuspendLayout()
+        CType(Me.numChips, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'pnlFields
         '
         Me.pnlFields.AutoScroll = True
-        Me.pnlFields.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.txtName, Me.Label2, Me.dtpStart, Me.Label3, Me.dtpEnd, Me.Label4, Me.txtVenue, Me.Label5, Me.txtAddress, Me.Label6, Me.txtCity, Me.Label7, Me.txtState, Me.Label8, Me.txtZipCode, Me.Label9, Me.txtCountry, Me.Label10, Me.txtConditions, Me.Label11, Me.txtDirector, Me.Label12, Me.txtReferee, Me.Label13, Me.txtStarter, Me.Label14, Me.txtTimer, Me.Label15, Me.txtHost, Me.Label16, Me.txtNotes, Me.Label17, Me.chkTest, Me.lblSport, Me.btnSave, Me.lnkSaveTemplate, Me.tileRecords, Me.tileSplitPoints})
+        Me.pnlFields.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.txtName, Me.Label2, Me.dtpStart, Me.Label3, Me.dtpEnd, Me.Label4, Me.txtVenue, Me.Label5, Me.txtAddress, Me.Label6, Me.txtCity, Me.Label7, Me.txtState, Me.Label8, Me.txtZipCode, Me.Label9, Me.txtCountry, Me.Label10, Me.txtConditions, Me.Label11, Me.txtDirector, Me.Label12, Me.txtReferee, Me.Label13, Me.txtStarter, Me.Label14, Me.txtTimer, Me.Label15, Me.txtHost, Me.Label16, Me.txtNotes, Me.Label17, Me.chkTest, Me.Label18, Me.numChips, Me.lblSport, Me.btnSave, Me.lnkSaveTemplate, Me.tileRecords, Me.tileSplitPoints})
         Me.pnlFields.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlFields.Font = New System.Drawing.Font("Calibri", 12.0!)
         Me.pnlFields.Name = "pnlFields"
@@ -331,9 +334,25 @@ Partial Class frmSetup
         Me.chkTest.ForeColor = System.Drawing.Color.White
         Me.chkTest.Text = "This is a test meet"
         '
+        'Label18
+        '
+        Me.Label18.ForeColor = System.Drawing.Color.White
+        Me.Label18.Location = New System.Drawing.Point(80, 736)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(200, 25)
+        Me.Label18.Text = "Chips Per Athlete"
+        '
+        'numChips
+        '
+        Me.numChips.Location = New System.Drawing.Point(290, 733)
+        Me.numChips.Maximum = New Decimal(New Integer() {2, 0, 0, 0})
+        Me.numChips.Name = "numChips"
+        Me.numChips.Size = New System.Drawing.Size(80, 27)
+        Me.numChips.TabIndex = 17
+        '
         'lblSport
         '
-        Me.lblSport.Location = New System.Drawing.Point(80, 743)
+        Me.lblSport.Location = New System.Drawing.Point(80, 783)
         Me.lblSport.Name = "lblSport"
         Me.lblSport.Size = New System.Drawing.Size(700, 25)
         Me.lblSport.TabIndex = 17
@@ -341,7 +360,7 @@ Partial Class frmSetup
         '
         'btnSave
         '
-        Me.btnSave.Location = New System.Drawing.Point(290, 778)
+        Me.btnSave.Location = New System.Drawing.Point(290, 818)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(200, 60)
         Me.btnSave.TabIndex = 18
@@ -351,7 +370,7 @@ Partial Class frmSetup
         '
         'lnkSaveTemplate
         '
-        Me.lnkSaveTemplate.Location = New System.Drawing.Point(80, 848)
+        Me.lnkSaveTemplate.Location = New System.Drawing.Point(80, 888)
         Me.lnkSaveTemplate.Name = "lnkSaveTemplate"
         Me.lnkSaveTemplate.Size = New System.Drawing.Size(400, 25)
         Me.lnkSaveTemplate.TabIndex = 19
@@ -389,6 +408,7 @@ Partial Class frmSetup
         Me.Name = "frmSetup"
         Me.Text = "Meet Setup"
         Me.pnlFields.ResumeLayout(False)
+        CType(Me.numChips, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
@@ -427,6 +447,8 @@ Partial Class frmSetup
     Friend WithEvents txtNotes As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents chkTest As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents numChips As System.Windows.Forms.NumericUpDown
     Friend WithEvents lblSport As System.Windows.Forms.Label
     Friend WithEvents btnSave As RaceTab.LiveTileItem
     Friend WithEvents lnkSaveTemplate As System.Windows.Forms.LinkLabel

@@ -26,6 +26,7 @@ Public Class frmSetup
         txtHost.Text = Meet.MeetHostName
         txtNotes.Text = Meet.Notes
         chkTest.Checked = Meet.IsTestMode
+        numChips.Value = Meet.ChipsPerAthlete
         lblSport.Text = Meet.Sport & "  (" & Meet.FileName & ")"
     End Sub
 
@@ -47,6 +48,7 @@ Public Class frmSetup
         Meet.MeetHostName = txtHost.Text
         Meet.Notes = txtNotes.Text
         Meet.IsTestMode = chkTest.Checked
+        Meet.ChipsPerAthlete = numChips.Value
     End Sub
 
     Private Sub btnSave_ClickTile(Tile As LiveTileItem) Handles btnSave.ClickTile

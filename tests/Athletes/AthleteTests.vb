@@ -99,6 +99,25 @@ Namespace Athletes
             Assert.Equal(201, m.LastBibAssigned)
         End Sub
 
+        ' Job 3: chips per athlete set on the Setup tab lets the Chips screen tie a chip to the athlete with its bib.
+        <Fact>
+        Sub ChipsPerAthleteFromSetupLetsChipsBeAssignedByBib()
+            Dim m = New MeetFile().Open()
+            Dim anna = MeetFile.AddAthlete(m, "Anna", "Berg", "F", 0, "101")
+            m.Chip_Add("E101", 101)
+            Dim main As New frmMain With {.Meet = m}
+            Dim setup As New frmSetup With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(setup)
+            CType(FormHelpers.Find(setup, "numChips"), NumericUpDown).Value = 1
+            setup.Save()
+            Dim chips As New frmChips With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(chips)
+            FormHelpers.CallPrivate(chips, "AssignByBib")
+            main.Dispose()
+
+            Assert.Equal(anna.Id, m.Athlete_GetIDByChipRfid("E101"))
+        End Sub
+
         ' Job 4: clearing athletes (with their entries) leaves the teams and events.
         <Fact>
         Sub ClearingAthletesTakesTheirEntriesAndLeavesTeams()
