@@ -150,6 +150,18 @@ Public Class TelnoTorMeetData
             Case Else : Return Nothing
         End Select
         Dim found = TelnoTorMeetStore.All(kind).Where(Function(r) If(kind = "meet", r("ID"), r("MeetID")) = meetId).ToList()
+        If kind = "entry" Then
+            ' An entry carries its team's name, abbreviation and state from the meet's team record.
+            found = found.Select(Function(r) New Dictionary(Of String, Object)(r)).ToList()
+            For Each r In found
+                Dim team = TelnoTorMeetStore.All("team").FirstOrDefault(Function(t) t("MeetID") = meetId AndAlso t("TeamID") = r("TeamID"))
+                If team IsNot Nothing Then
+                    For Each f As String In {"TeamName", "TeamAbbreviation", "TeamState"}
+                        r(f) = team(f)
+                    Next
+                End If
+            Next
+        End If
         Dim rows = TelnoTorMeetStore.Pick(found, query("fields"), Names)
         If kind = "meet" Then
             If rows.Count = 0 Then Return TelnoTorAccounts.Refusal("No meet " & meetId & ".")

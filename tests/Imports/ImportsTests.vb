@@ -175,6 +175,21 @@ Namespace ImportsAndExports
             Assert.Equal(5, Count(m, "athletes"))
         End Sub
 
+        ' Job 5: the re-import screen brings the open meet's entries from the account service, a relay's team with them.
+        <Fact>
+        Sub ReimportScreenBringsTheMeetsEntries()
+            StartServices()
+            Dim m = NewMeet()
+            m.TelnoTorID = 6001
+            Dim main As New frmMain With {.Meet = m}
+            Dim f As New frmReimportFromTelnoTor With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(f)
+            FormHelpers.CallPrivate(f, "btnImport_ClickTile", FormHelpers.Find(f, "btnImport"))
+            main.Dispose()
+            Assert.Equal(7, Count(m, "entries"))
+            Assert.Equal(5, Count(m, "athletes"))
+        End Sub
+
         ' Job 5: the collegiate results service: log in, choose a meet, import its teams and athletes.
         <Fact>
         Sub CollegiateServiceMeetDownloads()
