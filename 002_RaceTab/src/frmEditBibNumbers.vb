@@ -183,7 +183,8 @@ Public Class frmEditBibNumbers
     Private Sub DrawRichTextBoxLineNumbers(ByRef g As Graphics)
         Dim fltYPos As Single
         With RichTextBox1
-            Dim fltLineHeight As Single = .GetPositionFromCharIndex(.GetFirstCharIndexFromLine(2)).Y - .GetPositionFromCharIndex(.GetFirstCharIndexFromLine(1)).Y
+            ' With fewer than three lines there is no line 2 to measure by, so the font's height is taken.
+            Dim fltLineHeight As Single = If(.GetFirstCharIndexFromLine(2) < 0, .Font.Height, .GetPositionFromCharIndex(.GetFirstCharIndexFromLine(2)).Y - .GetPositionFromCharIndex(.GetFirstCharIndexFromLine(1)).Y)
 
             If fltLineHeight = 0 Then
                 Exit Sub
