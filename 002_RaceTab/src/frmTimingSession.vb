@@ -53,7 +53,11 @@ Public Class frmTimingSession
             ' Re-import only when an event is selected and the raw box text differs from what was
             ' shown; edits to name, tag or type alone never re-import.
             If CurrentEvent IsNot Nothing And txtTimes.Text <> OriginalTimes Then
-                Meet.TimingSession_ImportTimes(times, CurrentEvent, CurrentRound, CurrentHeat, True)
+                If Session.Type = TimingSession.SessionTypes.Bibs Then
+                    Meet.TimingSession_ImportBibs(times, CurrentEvent, CurrentRound, CurrentHeat, True)
+                Else
+                    Meet.TimingSession_ImportTimes(times, CurrentEvent, CurrentRound, CurrentHeat, True)
+                End If
                 RaiseEvent ImportTimes(CurrentEvent.Id, CurrentRound, CurrentHeat)
             End If
         End If

@@ -158,6 +158,25 @@ Namespace Timing
             Assert.Equal(11050, t.Meet.Entry_Get(second.Id).FinishTime)
         End Sub
 
+        ' A capture set of bibs saved from its editor enters those athletes in the heat, with no times.
+        <Fact>
+        Sub EditedBibsCaptureEntersTheAthletes()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = "A", .LastName = "Bib", .Gender = "M", .TeamId = t.AddTeam("Eagles").Id, .BibNo = 106})
+            Dim s = t.Meet.TimingSession_Save(New TimingSession(TimingSession.SessionTypes.Bibs) With {.Name = "Finish", .Created = Now, .Data = "1"})
+
+            Dim frm As New frmTimingSession With {.Id = s.Id, .Meet = t.Meet, .CurrentEvent = ev}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.Find(frm, "txtTimes").Text = "106"
+            FormHelpers.CallPrivate(frm, "Save")
+            frm.Dispose()
+
+            Dim entries = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.ID, False)
+            Assert.Equal(a.Id, CInt(entries.Rows(0)("athlete_id")))
+            Assert.Equal(0, t.Meet.Entry_Get(entries.Rows(0)("id")).FinishTime)
+        End Sub
+
         ' Job 4: a time typed in the event's finish split point column is kept as a read and becomes the finish time.
         <Fact>
         Sub FinishSplitBecomesTheFinishTime()
