@@ -209,7 +209,7 @@ Partial Public Class Results
             Return ""
         End If
 
-        Dim rows() As DataRow = tc.getDataRows(ev)
+        Dim rows() As DataRow = tc.getDataRows
 
         If rows.Length > 0 Then
 

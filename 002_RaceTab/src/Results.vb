@@ -539,10 +539,15 @@ Partial Public Class Results
 
 
     Private Function PrintEventTeamScores(ByVal Key As String, ByVal ev As MeetEvent)
-        ' Only the Northeast snowshoe style uses the Key. Every other style goes to cross-country
-        ' scoring for the event.
+        ' The Northeast snowshoe style prints each collection of the event by its own key (the
+        ' event id, or "<id>_m" and "<id>_f" with genders split), found as cross-country finds
+        ' them. Every other style goes to cross-country scoring for the event.
         If Me.Meet.ScoringStyle = RaceTab.Meet.EnumScoringStyle.NortheastSnowshoe Then
-            Return PrintSnowshoeTeamScores(Key, ev)
+            Dim ret As String = ""
+            For Each k As String In TeamScores.Keys
+                If TeamScores(k).ThisEvent Is ev Then ret &= PrintSnowshoeTeamScores(k, ev)
+            Next
+            Return ret
         Else
             Return PrintCrossCountryTeamScores(ev)
         End If

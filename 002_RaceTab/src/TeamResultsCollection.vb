@@ -134,11 +134,11 @@ Public Class TeamResultsCollection
     Private ReadOnly Property sortOrder As String
         Get
             ' In cross-country the lowest units rank first, then the lowest points. Standard track
-            ' puts the highest points first. Other styles rank on the lowest points, then the
-            ' lowest tie-breaker.
+            ' and snowshoe put the highest points first. Other styles rank on the lowest points,
+            ' then the lowest tie-breaker.
             If Me.Rules.Style = Meet.EnumScoringStyle.TeamTotalCC Or Me.Rules.Style = Meet.EnumScoringStyle.TeamAverageCC Then
                 Return "units ASC, points ASC"
-            ElseIf Me.Rules.Style = Meet.EnumScoringStyle.StandardTrack Then
+            ElseIf Me.Rules.Style = Meet.EnumScoringStyle.StandardTrack Or Me.Rules.Style = Meet.EnumScoringStyle.NortheastSnowshoe Then
                 Return "points DESC"
             Else
                 Return "points ASC, tie_breaker ASC"
