@@ -51,7 +51,7 @@ Public Class ImportTable
     Private Function GetGender(ByVal Row As DataRow)
         Dim r = GetValue(Row, "Gender")
         If r.Length = 0 Then
-            Dim e = GetValue(Row, "Event")
+            Dim e = GetValue(Row, "Event", GetValue(Row, "Event#"))
             If e.Length > 0 Then
                 ' An event found by ImportEvents decides the gender by its own Gender field. A
                 ' cached Nothing, meaning the event was not found, leaves the result empty.
@@ -349,7 +349,7 @@ Public Class ImportTable
                 r("event_id") = 0
                 r("event_key") = ""
                 Try
-                    Dim mEvent As String = GetValue(r, "Event")
+                    Dim mEvent As String = GetValue(r, "Event", GetValue(r, "Event#"))
                     If mEvent.Length > 0 Then
                         LastEventName = mEvent
                         r("event_key") = mEvent

@@ -291,6 +291,17 @@ Namespace ImportsAndExports
             Assert.Equal("Anna|Berg", CStr(m.Database.GetOne("SELECT fname || '|' || lname FROM athletes")))
         End Sub
 
+        ' An Event# column puts each row on the event of that number, not on the default event.
+        <Fact>
+        Sub EventNumberColumnPicksTheEvent()
+            Dim m = NewMeet()
+            Dim div = m.Division_Save(New Division("Varsity"))
+            Dim first = m.Event_Save(New MeetEvent(div.Id, "Boys 1600 Meter Run"))
+            Dim second = m.Event_Save(New MeetEvent(div.Id, "Boys 3200 Meter Run"))
+            Import(m, Parse("First Name,Last Name,Gender,Team,Event#" & vbCrLf & "Leo,Brandt,M,Lakeside," & second.EventNumber, ","), ImportTable.TypeOfImport.Entries, first)
+            Assert.Equal(second.Id, CInt(m.Database.GetOne("SELECT event_id FROM entries")))
+        End Sub
+
         ' Delimited text: quotes are stripped and a double space counts as a tab.
         <Fact>
         Sub QuotesAndDoubleSpacesSplitCells()
