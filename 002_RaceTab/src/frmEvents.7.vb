@@ -40,6 +40,13 @@ Partial Public Class frmEvents
                         Dim dr As DataRow = Results.DataSource.NewRow
                         dr("bib_no") = Line
                         Results.DataSource.Rows.Add(dr)
+                        ' Mono's grid shows no row for the first row added to an empty table (it moves
+                        ' into its new-row line and starts a row of its own there), so the table is
+                        ' bound again before its row is read.
+                        PauseUpdates = True
+                        Results.DataSource = Results.DataSource
+                        ReformatResultsColumns()
+                        PauseUpdates = False
                         ' The appended table row's index is used as its grid row index, which
                         ' assumes both lists are in the same order.
                         Results_CellValueChanged(Me, New DataGridViewCellEventArgs(Results.DataGridView.Columns("bib_no").Index, Results.DataSource.Rows.Count - 1))
