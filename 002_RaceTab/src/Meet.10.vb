@@ -229,6 +229,8 @@ Partial Public Class Meet
             ' team and letter in this event in the same or any later round. Removing a first-round
             ' entry therefore removes every round it advanced to.
             Dim sql As String = "SELECT id FROM entries WHERE event_id=" & EntryRow("event_id") & " AND round >= " & EntryRow("round") & " AND athlete_id=" & EntryRow("athlete_id") & " AND team_id=" & EntryRow("team_id") & " AND team_letter=" & Database.Escape(CStr(EntryRow("team_letter")), Nothing, False)
+            ' A blank entry (no athlete, no team) stands for no one else: only it is deleted.
+            If EntryRow("athlete_id") = 0 AndAlso EntryRow("team_id") = 0 Then sql = "SELECT id FROM entries WHERE id=" & id
             Dim entryIds As List(Of String) = Database.GetCol(sql, "")
             If entryIds.Count > 0 Then
                 Database.Execute("DELETE FROM entries WHERE id IN (" & String.Join(",", entryIds) & ")", Nothing)
