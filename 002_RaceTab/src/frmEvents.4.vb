@@ -207,24 +207,21 @@ Partial Public Class frmEvents
             Dim PlaceValue As Object = Cell.Value
             If PlaceValue Is DBNull.Value Then
                 Cell.Value = ""
-                ' Combo index maps to declaration as index minus 2, so index 2 is 0. A blank or
-                ' real place forces at least index 2, clearing a scratch or alternate status.
-                If cboDeclaration.SelectedIndex < 2 Then cboDeclaration.SelectedIndex = 2
+                ' A blank or real place clears a scratch or alternate status (declaration below 0).
+                If Util.IfNull(Row.Cells("declaration").Value, 0) < 0 Then Row.Cells("declaration").Value = 0
             ElseIf PlaceValue = "SCR" Then
                 Results.Rows(e.RowIndex).Cells("declaration").Value = -1
-                cboDeclaration.SelectedIndex = 1
                 ' Scratched and alternate entries give up their lane and alley.
                 Results.Rows(e.RowIndex).Cells("lane").Value = 0
                 Results.Rows(e.RowIndex).Cells("alley").Value = ""
                 Results.Rows(e.RowIndex).Cells("lane_alley").Value = "0"
             ElseIf PlaceValue = "ALT" Then
                 Results.Rows(e.RowIndex).Cells("declaration").Value = -2
-                cboDeclaration.SelectedIndex = 0
                 Results.Rows(e.RowIndex).Cells("lane").Value = 0
                 Results.Rows(e.RowIndex).Cells("alley").Value = ""
                 Results.Rows(e.RowIndex).Cells("lane_alley").Value = "0"
             Else
-                If cboDeclaration.SelectedIndex < 2 Then cboDeclaration.SelectedIndex = 2
+                If Util.IfNull(Row.Cells("declaration").Value, 0) < 0 Then Row.Cells("declaration").Value = 0
             End If
         ElseIf FieldName = "exh" Then
             If Cell.Value Then
@@ -368,6 +365,13 @@ Partial Public Class frmEvents
         Item.Declaration = IIf(Row.Cells("declaration").Value Is DBNull.Value, 0, Row.Cells("declaration").Value)
         Item.Place = IIf(Row.Cells("heat_place").Value Is DBNull.Value, "", Row.Cells("heat_place").Value)
         Item.RelayID = IIf(Row.Cells("team_id").Value Is DBNull.Value, 0, Row.Cells("team_id").Value)
+        ' A row that holds no entry yet is saved only once it names an athlete or a relay team, so
+        ' a cell committed in an empty row (Mono commits cells that were only clicked) makes no
+        ' blank entry.
+        If Item.Id = 0 AndAlso Item.AthleteID = 0 AndAlso Item.RelayID = 0 Then
+            PauseUpdates = False
+            Return
+        End If
         Item.RelayLetter = IIf(Row.Cells("team_letter").Value Is DBNull.Value, "", Row.Cells("team_letter").Value)
         Item.StartTime = IIf(Row.Cells("start_time").Value Is DBNull.Value, 0, Row.Cells("start_time").Value)
         Item.Seed = CurrentEvent.UnitsFromText(IIf(Row.Cells("seed").Value Is DBNull.Value, 0, Row.Cells("seed").Value))
@@ -386,17 +390,12 @@ Partial Public Class frmEvents
         Item.JudgeDecision = IIf(Row.Cells("judge_decision").Value Is DBNull.Value, 0, Row.Cells("judge_decision").Value)
         Item.WindReading = IIf(Row.Cells("wind_reading").Value Is DBNull.Value, "", Row.Cells("wind_reading").Value)
 
-        ' When enabled, the combo overrides the row's declaration. SCR and ALT set the combo as
-        ' well, to index 1 (-1) and index 0 (-2).
-        If cboDeclaration.Enabled Then
-            Item.Declaration = cboDeclaration.SelectedIndex - 2
-            Row.Cells("declaration").value = Item.Declaration
-        End If
-
-        ' No combo selection gives index -1, and -1 - 2 = -3, which lands here as NotDeclared.
         If Item.Declaration < -2 Then
             Item.Declaration = Entry.Status.NotDeclared
         End If
+        ' The declaration is the saved row's own; the combo shows it when that row is the selected
+        ' one (combo index = declaration + 2).
+        If cboDeclaration.Enabled AndAlso Row Is Results.CurrentRow Then cboDeclaration.SelectedIndex = Item.Declaration + 2
         'The multi-points are a special case.  Track events have extra special fields.
         If FieldName = "time" And Meet.IsTrack Then
             Item.MultiPoints = CurrentEvent.GetMultiPointsFromUnits(Item.FinishTime, Daddy.MultiPointsTable)
