@@ -1,0 +1,76 @@
+Namespace Events
+    ''' <summary>The Events tab's results grid as the user types into it (entries, bibs, declarations).</summary>
+    Public Class EventsTabTests
+
+        Private Shared Function Open(t As TrackMeet, ev As MeetEvent) As frmEvents
+            Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = New frmMain With {.Meet = t.Meet, .MultiPointsTable = New Hashtable, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}}
+            FormHelpers.ShowAndSettle(frm)
+            Return frm
+        End Function
+
+        Private Shared Function Results(frm As frmEvents) As DataGridView
+            Return CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "Results"), Control), "DataGridView"), DataGridView)
+        End Function
+
+        ' Job 1: bibs imported from the Bibs screen into an empty event make entries for those athletes.
+        <Fact>
+        Sub ImportedBibsMakeEntriesForTheirAthletes()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Al", .LastName = "Smith", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 501})
+            Dim b = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Bo", .LastName = "Adams", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 502})
+            Dim frm = Open(t, ev)
+
+            FormHelpers.CallPrivate(frm, "ImportBibNumbers", "501" & vbLf & "502", 0)
+            frm.Close()
+
+            Dim athletes = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("athlete_id"))).OrderBy(Function(i) i)
+            Assert.Equal({a.Id, b.Id}, athletes)
+        End Sub
+
+        ' Job 2: a time committed in an empty row of the results grid makes no blank entry (athlete 0).
+        <Fact>
+        Sub TimeInAnEmptyRowMakesNoBlankEntry()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            t.Enter(ev, "Fast")
+            Dim frm = Open(t, ev)
+            Dim grid = Results(frm)
+            CType(grid.DataSource, DataTable).Rows.Add()
+            grid.Rows(1).Cells("time").Value = "12.00"
+            frm.Close()
+
+            Assert.Equal(1, t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Count)
+        End Sub
+
+        ' Job 2: deleting one blank entry leaves the other blank entries of the event alone.
+        <Fact>
+        Sub DeletingABlankEntryDeletesOnlyIt()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim first = t.Meet.Entry_Save(New Entry(ev.Id, 1, 1), ev)
+            Dim second = t.Meet.Entry_Save(New Entry(ev.Id, 1, 1), ev)
+
+            t.Meet.Entry_Delete(first.Id, ev)
+
+            Assert.NotNull(t.Meet.Entry_Get(second.Id))
+        End Sub
+
+        ' Job 3: with the last row selected, after scoring, a cell of the winner's row committed again (as Mono does when it is left) keeps its declaration.
+        <Fact>
+        Sub ScoringKeepsTheDeclarations()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim winner = t.Enter(ev, "Fast", mark:="11.20")
+            t.Enter(ev, "Gone")
+            Dim frm = Open(t, ev)
+            Dim grid = Results(frm)
+            grid.CurrentCell = grid.Rows(1).Cells("time")
+            FormHelpers.CallPrivate(frm, "ScoreHeat")
+            grid.Rows(0).Cells("time").Value = grid.Rows(0).Cells("time").Value
+            frm.Close()
+
+            Assert.Equal(Entry.Status.NotDeclared, CType(t.Meet.Entry_Get(winner.Id).Declaration, Entry.Status))
+        End Sub
+    End Class
+End Namespace
