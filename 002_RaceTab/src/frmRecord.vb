@@ -104,7 +104,9 @@ Public Class frmRecord
         ' Mark is an unbound column added after binding and filled from units, so it only shows
         ' what was stored.
         RecordsGrid.DataGridView.Columns.Add("mark", "Mark")
-        RecordsGrid.DataGridView.Columns("mark").FillWeight = 2
+        ' Shown like the others, right after Date, so Tab goes from Date to Mark (not on to a hidden
+        ' column, from which Mono's grid jumps back to Event Code).
+        RecordsGrid.ShowColumn("mark", "Mark", 4, 2, 60, False)
 
         For Each dr As DataGridViewRow In RecordsGrid.DataGridView.Rows
             Try
@@ -158,6 +160,10 @@ Public Class frmRecord
         ' get its ID.
         RecordType = Meet.RecordType_Save(RecordType)
 
+        ' The cell and row still being typed in are committed first (frmBarHeights ends its edit
+        ' the same way), or the typed record is not among the changes.
+        RecordsGrid.DataGridView.EndEdit()
+        RecordsGrid.DataGridView.BindingContext(RecordsGrid.DataSource).EndCurrentEdit()
         ' GetChanges returns only rows added or edited since the grid was bound, or Nothing when
         ' there are none.
         Dim DT As DataTable = CType(RecordsGrid.DataSource, DataTable).GetChanges
