@@ -1,0 +1,24 @@
+Namespace Events
+    Public Class RecordTests
+        ' Job 4: Tab from a record's Date goes on to its Mark, and a mark typed there is stored by Save without leaving the cell.
+        <Fact>
+        Sub MarkTypedAfterTheDateIsStoredOnSave()
+            Dim t As New TrackMeet
+            Dim rt = t.Meet.RecordType_Save(New RecordType With {.Name = "Meet Record", .Symbol = "MR"})
+            t.Meet.Record_Save(New RaceTab.Record With {.RecordTypeId = rt.ID, .EventCode = "100m", .RecordHolder = "Al Smith"})
+            Dim f As New frmRecord With {.Meet = t.Meet, .RecordType = rt}
+            FormHelpers.ShowAndSettle(f)
+            Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(f, "RecordsGrid"), Control), "DataGridView"), DataGridView)
+            grid.CurrentCell = grid.Rows(0).Cells("record_date")
+            FormHelpers.CallPrivate(grid, "ProcessTabKey", Keys.Tab)
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "11.10"
+            FormHelpers.CallPrivate(f, "Save")
+            f.Close()
+
+            Dim stored = t.Meet.Record_GetByRecordType(rt.ID).Rows(0)
+            Assert.Equal("100m", stored("event_code"))
+            Assert.Equal(New MeetEvent("100m").UnitsFromText("11.10"), CInt(stored("units")))
+        End Sub
+    End Class
+End Namespace
