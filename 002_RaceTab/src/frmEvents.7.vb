@@ -42,14 +42,14 @@ Partial Public Class frmEvents
                         Results.DataSource.Rows.Add(dr)
                         ' Mono's grid shows no row for the first row added to an empty table (it moves
                         ' into its new-row line and starts a row of its own there), so the table is
-                        ' bound again before its row is read.
+                        ' bound again, and the grid row showing the added row is looked up (Mono
+                        ' does not keep the table's order in the grid).
                         PauseUpdates = True
                         Results.DataSource = Results.DataSource
                         ReformatResultsColumns()
                         PauseUpdates = False
-                        ' The appended table row's index is used as its grid row index, which
-                        ' assumes both lists are in the same order.
-                        Results_CellValueChanged(Me, New DataGridViewCellEventArgs(Results.DataGridView.Columns("bib_no").Index, Results.DataSource.Rows.Count - 1))
+                        Dim AddedRow As DataGridViewRow = Results.DataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) Not r.IsNewRow AndAlso CType(r.DataBoundItem, DataRowView).Row Is dr)
+                        Results_CellValueChanged(Me, New DataGridViewCellEventArgs(Results.DataGridView.Columns("bib_no").Index, AddedRow.Index))
                     End If
                 End If
                 ' Blank lines still advance EntryNumber, so they skip a row. Comment lines

@@ -19,13 +19,14 @@ Namespace Events
             Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
             Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Al", .LastName = "Smith", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 501})
             Dim b = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Bo", .LastName = "Adams", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 502})
+            Dim c = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Cy", .LastName = "Brown", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 503})
             Dim frm = Open(t, ev)
 
-            FormHelpers.CallPrivate(frm, "ImportBibNumbers", "501" & vbLf & "502", 0)
+            FormHelpers.CallPrivate(frm, "ImportBibNumbers", "501" & vbLf & "502" & vbLf & "503", 0)
             frm.Close()
 
             Dim athletes = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("athlete_id"))).OrderBy(Function(i) i)
-            Assert.Equal({a.Id, b.Id}, athletes)
+            Assert.Equal({a.Id, b.Id, c.Id}, athletes)
         End Sub
 
         ' Job 2: a time committed in an empty row of the results grid makes no blank entry (athlete 0).
