@@ -24,4 +24,26 @@ Public Module FormHelpers
             Application.DoEvents()
         Next
     End Sub
+
+    ''' <summary>
+    ''' Answers the next modal box the program opens (a name box, a file dialog, a message): types the text into its
+    ''' text or file-name box and presses its default button. Disposing the timer it gives back stops it waiting.
+    ''' </summary>
+    Public Function AnswerNextDialog(ByVal text As String) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                               If dlg Is Nothing Then Return
+                               t.Dispose()
+                               Dim box = AllControls(dlg).FirstOrDefault(Function(c) c.GetType() Is GetType(TextBox) OrElse (c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
+                               If box IsNot Nothing Then box.Text = text
+                               If dlg.AcceptButton IsNot Nothing Then dlg.AcceptButton.PerformClick() Else dlg.Close()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
 End Module

@@ -70,7 +70,7 @@ Public Class frmNewMeetType
         Dim meetname As String = InputBox("What do you want to call the meet?", "Meet Name")
         ' InputBox returns an empty string on Cancel, so Cancel and a blank name both do nothing.
         If meetname.Length > 0 Then
-            Dim file As String = Daddy.Settings.MeetsFolder & ""
+            Dim file As String = Daddy.Settings.MeetsFolder & "\"
             ' "A/B Relays" becomes "<year> A-B Relays".
             file = file & Today.Year & " " & meetname.Replace("\", "-").Replace("/", "-")
             ' OrElse asks only when the file exists; No and Cancel both abort.

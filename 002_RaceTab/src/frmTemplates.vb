@@ -118,7 +118,7 @@ Public Class frmTemplates
 
         If Name.Length > 0 Then
             ' New file
-            Dim FileName As String = Daddy.Settings.MeetsFolder & ""
+            Dim FileName As String = Daddy.Settings.MeetsFolder & "\"
             ' Slashes become dashes so the name can't add folder levels. For example,
             ' "Relay/Sprint" becomes "<year> Relay-Sprint".
             FileName &= Today.Year & " " & Name.Replace("\", "-").Replace("/", "-")

@@ -1,0 +1,29 @@
+Namespace UI
+    ''' <summary>A blank meet, an RTQL meet import and the collegiate service's sign-in, from the start screens.</summary>
+    <Collection("UI")>
+    Public Class MeetFilesTests
+        Private ReadOnly F As UiFixture
+
+        Public Sub New(ByVal fixture As UiFixture)
+            F = fixture
+        End Sub
+
+        ' Issue 17, job 1: "Skip this Step" and "Create Blank Meet Instead" write "<year> <name>.rtab" in the meets folder.
+        <Theory>
+        <InlineData(GetType(RaceTab.frmNewMeetType))>
+        <InlineData(GetType(RaceTab.frmTemplates))>
+        Public Sub BlankMeet_IsWrittenInTheMeetsFolder(ByVal screen As Type)
+            Dim startup = F.NewStartup()
+            Dim frm As Object = Activator.CreateInstance(screen)
+            frm.Daddy = startup
+            Dim name As String = "Blank " & Guid.NewGuid.ToString("N").Substring(0, 6)
+            FormHelpers.AnswerNextDialog(name)
+            FormHelpers.CallPrivate(frm, "tileSkip_ClickTile", New Object() {Nothing})
+            Dim main = Application.OpenForms.OfType(Of RaceTab.frmMain)().Last()
+            Assert.Equal(F.Settings.MeetsFolder & "\" & Today.Year & " " & name & ".rtab", main.Meet.FileName)
+            Assert.True(File.Exists(main.Meet.FileName))
+            UiFixture.DisposeMainWindows()
+            startup.Dispose()
+        End Sub
+    End Class
+End Namespace
