@@ -272,7 +272,7 @@ Public Class Rtql
         Dim Sql As String = ""
         If TableName = "meta" Then
             Sql = "UPDATE " & TableName
-            Sql &= " SET value=" & Meet.Database.Escape(Hash.Item("value"), Nothing, False)
+            Sql &= " SET value=" & Meet.Database.Escape(Hash.Item("value"), Nothing, True)
             Sql &= " WHERE name=" & Meet.Database.Escape(Hash.Item("name"), Nothing, False) & ";"
         Else
             Sql = "REPLACE INTO " & TableName & " ("

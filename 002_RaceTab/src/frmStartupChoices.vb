@@ -166,7 +166,7 @@ Public Class frmStartupChoices
                     My.Computer.FileSystem.MoveFile(d & n, target, True)
                     n = target
                 Else
-                    My.Computer.FileSystem.RenameFile(d & n, d & t & ".rtab")
+                    My.Computer.FileSystem.RenameFile(d & n, t & ".rtab")
                     n = d & t & ".rtab"
                 End If
             Catch

@@ -25,5 +25,28 @@ Namespace UI
             UiFixture.DisposeMainWindows()
             startup.Dispose()
         End Sub
+
+        ' Issue 17, job 2: an RTQL file of a whole meet imports back ("RTQL File") as that meet, in "<year> <name>.rtab".
+        <Fact>
+        Public Sub RtqlFile_ImportsBackWithItsNameAndFileName()
+            Dim name As String = "Rtql " & Guid.NewGuid.ToString("N").Substring(0, 6)
+            Dim m As New RaceTab.Meet(F.Settings.MeetsFolder & "\" & name & " source.rtab")
+            m.MeetName = name
+            m.StartDate = New Date(2024, 5, 4)
+            m.MeetDirectorName = "Dana Director"
+            Dim rtql As String = Path.Combine(Path.GetTempPath(), name & ".rtql")
+            File.WriteAllText(rtql, New RaceTab.RtqlExport(m).Render())
+
+            Dim startup = F.NewStartup()
+            Dim frm As New RaceTab.frmStartupChoices With {.Daddy = startup}
+            FormHelpers.AnswerNextDialog(rtql)
+            FormHelpers.CallPrivate(frm, "tileRTQL_ClickTile", New Object() {Nothing})
+            Dim main = Application.OpenForms.OfType(Of RaceTab.frmMain)().Last()
+            Assert.Equal(name, main.Meet.MeetName)
+            Assert.Equal("Dana Director", main.Meet.MeetDirectorName)
+            Assert.Equal(F.Settings.MeetsFolder & "\2024 " & name & ".rtab", main.Meet.FileName)
+            UiFixture.DisposeMainWindows()
+            startup.Dispose()
+        End Sub
     End Class
 End Namespace
