@@ -93,8 +93,8 @@ Public Class TfrrsJsonClient
     End Function
 
     ''' <summary>
-    ''' Success depends only on the request not throwing and on the response table having no "err"
-    ''' key after this response is merged in.
+    ''' Success depends only on the request not throwing and on this response having no "err" key;
+    ''' an earlier response's "err" is dropped before it is merged in.
     ''' </summary>
     Function CallMethod(ByVal FunctionName As String, Optional ByVal PostData As Hashtable = Nothing) As Boolean
         Dim sURL As String = Url & "/" & FunctionName
@@ -133,6 +133,7 @@ Public Class TfrrsJsonClient
             Return False
         End Try
 
+        HashTable.Remove("err")
         ' A response that is not a JSON object throws here, outside the Try, so the exception
         ' reaches the caller.
         Deserialize(LastResponse)

@@ -48,5 +48,25 @@ Namespace UI
             UiFixture.DisposeMainWindows()
             startup.Dispose()
         End Sub
+
+        ' Issue 17, job 3: on the collegiate service's sign-in, a refused (blank) password and then the right one signs in.
+        <Fact>
+        Public Sub CollegiateSignIn_RightPasswordAfterAWrongOneSignsIn()
+            Dim frm As New RaceTab.frmDaLogin
+            Dim signedIn As Boolean = False
+            AddHandler frm.LoginSucceeded, Sub(c) signedIn = True
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "txtUser"), Control).Text = "coach1"
+            CType(FormHelpers.Find(frm, "txtPassword"), Control).Text = ""
+            FormHelpers.AnswerNextDialog("")
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", New Object() {Nothing})
+            Assert.False(signedIn)
+            CType(FormHelpers.Find(frm, "txtPassword"), Control).Text = "secret"
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(frm, "btnNext_ClickTile", New Object() {Nothing})
+            End Using
+            Assert.True(signedIn)
+            frm.Dispose()
+        End Sub
     End Class
 End Namespace
