@@ -39,6 +39,14 @@ Public Class iconFatCamera
             Lynx = New Lynx(Meet, _source)
             ' Folder events are handled on the window's thread, like the rest of the meet's edits.
             If Lynx.Watcher IsNot Nothing Then Lynx.Watcher.SynchronizingObject = Me
+            ' The camera reads the results script, events, schedule, people and teams from the folder.
+            If Lynx.Enabled Then
+                Lynx.WriteLynxLss()
+                Lynx.WriteLynxEvt()
+                Lynx.WriteLynxSch()
+                Lynx.WriteLynxPpl()
+                Lynx.WriteLynxAfl()
+            End If
         End Set
     End Property
 

@@ -4,8 +4,9 @@
 '   laid out by the results script (racetab.lss) that the program writes into the camera's folder;
 ' - the chip reader, a TCP server that streams one line for each tag read to whoever connects.
 ' Usage:
-'   Devices camera <port> <racetab.lss> <results.lif> [host]
-'       sends every result of the .lif file, each over its own connection, as the camera does.
+'   Devices camera <port> <folder> <results.lif> [host]
+'       sends every result of the .lif file, each over its own connection, as the camera does,
+'       laid out by the racetab.lss in the camera's folder.
 '   Devices reader <port> [--every <ms>] <reads> ...
 '       listens on 127.0.0.1:<port> and streams the reads to each client that connects, one line
 '       every half second (or every <ms>), then keeps the connection open until stopped. A read is
@@ -23,13 +24,13 @@ Public Module Program
 
     Function Main(ByVal args As String()) As Integer
         If args.Length < 2 Then
-            Console.Error.WriteLine("Usage: Devices camera <port> <racetab.lss> <results.lif> [host] | reader <port> <reads>... | readsfile <file> <tag=time>...")
+            Console.Error.WriteLine("Usage: Devices camera <port> <folder> <results.lif> [host] | reader <port> <reads>... | readsfile <file> <tag=time>...")
             Return 2
         End If
         Select Case args(0)
             Case "camera"
                 Dim host As String = If(args.Length > 4, args(4), "127.0.0.1")
-                Dim lines = CameraLines(File.ReadAllText(args(2)), File.ReadAllText(args(3)))
+                Dim lines = CameraLines(File.ReadAllText(Path.Combine(args(2), "racetab.lss")), File.ReadAllText(args(3)))
                 For Each line As String In lines
                     Using client As New TcpClient(host, CInt(args(1)))
                         Dim bytes = Encoding.ASCII.GetBytes(line & vbCrLf)

@@ -66,6 +66,11 @@ Public Module DevicesMeet
         End Using
     End Sub
 
+    ''' <summary>Runs the device stand-in (stubs/Devices) with the arguments given, as it is run from the command line.</summary>
+    Public Sub RunDevice(ParamArray args As String())
+        AppDomain.CurrentDomain.ExecuteAssembly(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "Devices", "bin", "Debug", "net48", "Devices.exe"), args)
+    End Sub
+
     ''' <summary>A chip read as the reader streams it: tag, then date and time, hundredths in hex.</summary>
     Public Function ReaderLine(ByVal tag As String, ByVal time As Date) As String
         Return "3601" & tag & "0001" & time.ToString("yyMMddHHmmss") & (time.Millisecond \ 10).ToString("X2") & "00377"
@@ -177,6 +182,27 @@ Public Class DevicesJobTests
         Dim r As DataTable = DevicesMeet.Results(m, ev)
         Assert.Equal({591230L, 605500L}, r.Rows.Cast(Of DataRow).Select(Function(x) CLng(x("finish_time"))).ToArray())
         Assert.Equal({"1001", "1002"}, r.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("fname"))).ToArray())
+    End Sub
+
+    ' Issue 15, job 1: a camera source's icon writes the camera's files into the source's folder,
+    ' and the camera lays out the result lines it sends with the results script it finds there.
+    <Fact>
+    Sub CameraSendsResultsLaidOutByTheScriptInTheSourceFolder()
+        Dim m As Meet = DevicesMeet.Create()
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Boys 400 Meter Dash", 12)
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-lynx-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Dim port As Integer = DevicesMeet.FreePort()
+        Dim icon As New iconFatCamera(m, m.SplitSource_Save(New SplitSource With {.Name = "Finish Camera", .Vendor = SplitSource.Vendors.Lynx, .Port = port, .FilePath = folder}), Nothing)
+        Assert.Equal({"fldlynx.sch", "lynx.afl", "lynx.evt", "lynx.ppl", "lynx.sch", "racetab.lss"}, IO.Directory.GetFiles(folder).Select(Function(f) IO.Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
+
+        Dim lif As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(lif, "12,1,1,Varsity Boys 400 Meter Dash,," & vbCrLf & "1,104,2,Runner,Ann,Springfield High,49.87,,0.000,0.180" & vbCrLf)
+        DevicesMeet.RunDevice("camera", CStr(port), folder, lif)
+
+        Assert.True(DevicesMeet.WaitFor(Function() DevicesMeet.Results(m, ev).Rows.Count = 1))
+        Assert.Equal(49870L, CLng(DevicesMeet.Results(m, ev).Rows(0)("finish_time")))
+        icon.Dispose()
     End Sub
 
     ' Job 4: the live results post carries the meet's results as the results service is sent them.
