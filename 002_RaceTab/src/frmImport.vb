@@ -185,7 +185,7 @@ Public Class frmImport
                     ' sends the whole content to the Ipico form. The tests run in this order for
                     ' each line, and the first line that matches any of them decides the format.
                     If line.StartsWith("aa") And line.Length <= 38 And Not line.Contains(" ") Then
-                        Dim ipicoForm As New frmIpico With {.Meet = Meet, .Content = Content}
+                        Dim ipicoForm As New frmIpico With {.Meet = Meet, .Content = Content, .Daddy = Daddy}
                         Daddy.LoadDialog(ipicoForm)
                         Return True
                     End If

@@ -13,7 +13,7 @@
 '       a file of reader lines, or tag=time (time as yyyy-MM-ddTHH:mm:ss.ff) for which the line is
 '       built.
 '   Devices readsfile <file> <tag=time> ...
-'       writes the reader lines for the reads into a file, as a reader's log.
+'       writes the reader lines for the reads into a file, as a reader's log (CR LF after each).
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -57,7 +57,7 @@ Public Module Program
                     t.Start()
                 Loop
             Case "readsfile"
-                File.WriteAllLines(args(1), ReaderLines(args.Skip(2)))
+                File.WriteAllText(args(1), String.Join(vbCrLf, ReaderLines(args.Skip(2))) & vbCrLf)
             Case Else
                 Console.Error.WriteLine("Unknown device " & args(0))
                 Return 2
@@ -112,13 +112,13 @@ Public Module Program
     End Function
 
     ''' <summary>
-    ''' One read as the reader sends it: header, reader id, 12-digit tag, IRQ, the date and time as
-    ''' two digits each (hundredths in hex), a checksum over all but the header, and the reader type.
+    ''' One read as the reader sends it: header "aa", reader id, 12-digit tag, IRQ, the date and time
+    ''' as two digits each (hundredths in hex) and a checksum over all but the header.
     ''' </summary>
     Public Function ReaderLine(ByVal tag As String, ByVal time As Date) As String
         Dim body As String = "01" & tag.PadLeft(12, "0"c).Substring(0, 12) & "0001" & time.ToString("yyMMddHHmmss") & (time.Millisecond \ 10).ToString("X2")
         Dim sum As Integer = body.Sum(Function(c) AscW(c)) Mod 256
-        Return "36" & body & sum.ToString("X2") & "377"
+        Return "aa" & body & sum.ToString("X2")
     End Function
 
     Private Sub Stream(ByVal client As TcpClient, ByVal lines As List(Of String), ByVal every As Integer)

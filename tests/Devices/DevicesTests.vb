@@ -73,7 +73,7 @@ Public Module DevicesMeet
 
     ''' <summary>A chip read as the reader streams it: tag, then date and time, hundredths in hex.</summary>
     Public Function ReaderLine(ByVal tag As String, ByVal time As Date) As String
-        Return "3601" & tag & "0001" & time.ToString("yyMMddHHmmss") & (time.Millisecond \ 10).ToString("X2") & "00377"
+        Return "aa01" & tag & "0001" & time.ToString("yyMMddHHmmss") & (time.Millisecond \ 10).ToString("X2") & "00"
     End Function
 End Module
 
@@ -203,6 +203,32 @@ Public Class DevicesJobTests
         Assert.True(DevicesMeet.WaitFor(Function() DevicesMeet.Results(m, ev).Rows.Count = 1))
         Assert.Equal(49870L, CLng(DevicesMeet.Results(m, ev).Rows(0)("finish_time")))
         icon.Dispose()
+    End Sub
+
+    ' Issue 15, job 2: a reads file written by the chip reader, chosen on the Import screen, opens
+    ' the chip-import screen, and its reads become finish times counted from the heat's gun time.
+    <Fact>
+    Sub ReaderReadsFileOpensTheChipImportAndLandsAsFinishes()
+        Dim m As Meet = DevicesMeet.Create()
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Boys 3200 Meter Run", 1)
+        Dim gun As Date = Today.AddHours(10)
+        Dim heat As HeatData = m.HeatData_Get(ev.Id, 1, 1)
+        heat.StartTime = gun
+        m.HeatData_Save(heat, ev)
+        Dim reads As String = IO.Path.GetTempFileName()
+        DevicesMeet.RunDevice("readsfile", reads, "000000001001=" & gun.AddMilliseconds(591230).ToString("yyyy-MM-ddTHH:mm:ss.ff"),
+                              "000000001002=" & gun.AddMilliseconds(605500).ToString("yyyy-MM-ddTHH:mm:ss.ff"))
+
+        Dim main As New frmMain With {.Meet = m, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}
+        Dim import As New frmImport With {.Meet = m, .Daddy = main}
+        import.DropFiles({reads})
+        Dim ipico As frmIpico = main.Controls.OfType(Of Panel).SelectMany(Function(p) p.Controls.OfType(Of frmIpico)).Single()
+        ' Mono makes no window for a screen on a main window that isn't shown, so its Load runs here.
+        FormHelpers.CallPrivate(ipico, "frmIpico_Load", ipico, EventArgs.Empty)
+        FormHelpers.CallPrivate(ipico, "Import")
+
+        Assert.Equal({591230L, 605500L}, DevicesMeet.Results(m, ev).Rows.Cast(Of DataRow).Select(Function(x) CLng(x("finish_time"))).ToArray())
+        main.Dispose()
     End Sub
 
     ' Job 4: the live results post carries the meet's results as the results service is sent them.
