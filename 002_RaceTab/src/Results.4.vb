@@ -208,7 +208,7 @@ Partial Public Class Results
                 End If
                 ' The row positions must match the "cols" index map built at the end of
                 ' PrintEvent. Reordering or adding a value here needs the same change there.
-                OutString += "[" & Line.Round & "," & Line.Heat & "," & Line.LaneAndAlley & ","
+                OutString += "[" & Line.Round & "," & Line.Heat & ",""" & Line.LaneAndAlley & ""","
                 OutString += Line.TeamId & ","
                 If ev.IsRunningRelay Then
                     OutString += """" & Line.TeamLetter & ""","

@@ -231,6 +231,20 @@ Public Class DevicesJobTests
         main.Dispose()
     End Sub
 
+    ' Issue 15, job 3: the live results file's results of a road race (no lanes) read as JSON.
+    <Fact>
+    Sub RoadRaceResultsJsonParses()
+        Dim m As Meet = DevicesMeet.Create()
+        m.Sport = "Road"
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "5K Run", 1)
+        Dim a As Athlete = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Runner", .Gender = "F", .BibNo = "101"})
+        m.Entry_Save(New Entry With {.EventId = ev.Id, .Round = 1, .Heat = 1, .AthleteID = a.Id, .FinishTime = 1065300, .Place = "1"}, ev)
+
+        Dim json As String = New Results(m) With {.PrintFormat = TextDocument.TextDocument_Format.Json}.Print()
+        Dim parsed = New Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(json)
+        Assert.Equal("17:45.30", parsed("r" & ev.Id)("rows")(0)(6))
+    End Sub
+
     ' Job 4: the live results post carries the meet's results as the results service is sent them.
     <Fact>
     Sub LiveResultsPayloadCarriesTheMeetsResults()
