@@ -4,15 +4,16 @@
 '   laid out by the results script (racetab.lss) that the program writes into the camera's folder;
 ' - the chip reader, a TCP server that streams one line for each tag read to whoever connects.
 ' Usage:
-'   Devices camera <port> <racetab.lss> <results.lif> [host]
-'       sends every result of the .lif file, each over its own connection, as the camera does.
+'   Devices camera <port> <folder> <results.lif> [host]
+'       sends every result of the .lif file, each over its own connection, as the camera does,
+'       laid out by the racetab.lss in the camera's folder.
 '   Devices reader <port> [--every <ms>] <reads> ...
 '       listens on 127.0.0.1:<port> and streams the reads to each client that connects, one line
 '       every half second (or every <ms>), then keeps the connection open until stopped. A read is
 '       a file of reader lines, or tag=time (time as yyyy-MM-ddTHH:mm:ss.ff) for which the line is
 '       built.
 '   Devices readsfile <file> <tag=time> ...
-'       writes the reader lines for the reads into a file, as a reader's log.
+'       writes the reader lines for the reads into a file, as a reader's log (CR LF after each).
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -23,13 +24,13 @@ Public Module Program
 
     Function Main(ByVal args As String()) As Integer
         If args.Length < 2 Then
-            Console.Error.WriteLine("Usage: Devices camera <port> <racetab.lss> <results.lif> [host] | reader <port> <reads>... | readsfile <file> <tag=time>...")
+            Console.Error.WriteLine("Usage: Devices camera <port> <folder> <results.lif> [host] | reader <port> <reads>... | readsfile <file> <tag=time>...")
             Return 2
         End If
         Select Case args(0)
             Case "camera"
                 Dim host As String = If(args.Length > 4, args(4), "127.0.0.1")
-                Dim lines = CameraLines(File.ReadAllText(args(2)), File.ReadAllText(args(3)))
+                Dim lines = CameraLines(File.ReadAllText(Path.Combine(args(2), "racetab.lss")), File.ReadAllText(args(3)))
                 For Each line As String In lines
                     Using client As New TcpClient(host, CInt(args(1)))
                         Dim bytes = Encoding.ASCII.GetBytes(line & vbCrLf)
@@ -56,7 +57,7 @@ Public Module Program
                     t.Start()
                 Loop
             Case "readsfile"
-                File.WriteAllLines(args(1), ReaderLines(args.Skip(2)))
+                File.WriteAllText(args(1), String.Join(vbCrLf, ReaderLines(args.Skip(2))) & vbCrLf)
             Case Else
                 Console.Error.WriteLine("Unknown device " & args(0))
                 Return 2
@@ -111,13 +112,13 @@ Public Module Program
     End Function
 
     ''' <summary>
-    ''' One read as the reader sends it: header, reader id, 12-digit tag, IRQ, the date and time as
-    ''' two digits each (hundredths in hex), a checksum over all but the header, and the reader type.
+    ''' One read as the reader sends it: header "aa", reader id, 12-digit tag, IRQ, the date and time
+    ''' as two digits each (hundredths in hex) and a checksum over all but the header.
     ''' </summary>
     Public Function ReaderLine(ByVal tag As String, ByVal time As Date) As String
         Dim body As String = "01" & tag.PadLeft(12, "0"c).Substring(0, 12) & "0001" & time.ToString("yyMMddHHmmss") & (time.Millisecond \ 10).ToString("X2")
         Dim sum As Integer = body.Sum(Function(c) AscW(c)) Mod 256
-        Return "36" & body & sum.ToString("X2") & "377"
+        Return "aa" & body & sum.ToString("X2")
     End Function
 
     Private Sub Stream(ByVal client As TcpClient, ByVal lines As List(Of String), ByVal every As Integer)

@@ -66,9 +66,14 @@ Public Module DevicesMeet
         End Using
     End Sub
 
+    ''' <summary>Runs the device stand-in (stubs/Devices) with the arguments given, as it is run from the command line.</summary>
+    Public Sub RunDevice(ParamArray args As String())
+        AppDomain.CurrentDomain.ExecuteAssembly(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "Devices", "bin", "Debug", "net48", "Devices.exe"), args)
+    End Sub
+
     ''' <summary>A chip read as the reader streams it: tag, then date and time, hundredths in hex.</summary>
     Public Function ReaderLine(ByVal tag As String, ByVal time As Date) As String
-        Return "3601" & tag & "0001" & time.ToString("yyMMddHHmmss") & (time.Millisecond \ 10).ToString("X2") & "00377"
+        Return "aa01" & tag & "0001" & time.ToString("yyMMddHHmmss") & (time.Millisecond \ 10).ToString("X2") & "00"
     End Function
 End Module
 
@@ -177,6 +182,67 @@ Public Class DevicesJobTests
         Dim r As DataTable = DevicesMeet.Results(m, ev)
         Assert.Equal({591230L, 605500L}, r.Rows.Cast(Of DataRow).Select(Function(x) CLng(x("finish_time"))).ToArray())
         Assert.Equal({"1001", "1002"}, r.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("fname"))).ToArray())
+    End Sub
+
+    ' Issue 15, job 1: a camera source's icon writes the camera's files into the source's folder,
+    ' and the camera lays out the result lines it sends with the results script it finds there.
+    <Fact>
+    Sub CameraSendsResultsLaidOutByTheScriptInTheSourceFolder()
+        Dim m As Meet = DevicesMeet.Create()
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Boys 400 Meter Dash", 12)
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-lynx-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Dim port As Integer = DevicesMeet.FreePort()
+        Dim icon As New iconFatCamera(m, m.SplitSource_Save(New SplitSource With {.Name = "Finish Camera", .Vendor = SplitSource.Vendors.Lynx, .Port = port, .FilePath = folder}), Nothing)
+        Assert.Equal({"fldlynx.sch", "lynx.afl", "lynx.evt", "lynx.ppl", "lynx.sch", "racetab.lss"}, IO.Directory.GetFiles(folder).Select(Function(f) IO.Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
+
+        Dim lif As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(lif, "12,1,1,Varsity Boys 400 Meter Dash,," & vbCrLf & "1,104,2,Runner,Ann,Springfield High,49.87,,0.000,0.180" & vbCrLf)
+        DevicesMeet.RunDevice("camera", CStr(port), folder, lif)
+
+        Assert.True(DevicesMeet.WaitFor(Function() DevicesMeet.Results(m, ev).Rows.Count = 1))
+        Assert.Equal(49870L, CLng(DevicesMeet.Results(m, ev).Rows(0)("finish_time")))
+        icon.Dispose()
+    End Sub
+
+    ' Issue 15, job 2: a reads file written by the chip reader, chosen on the Import screen, opens
+    ' the chip-import screen, and its reads become finish times counted from the heat's gun time.
+    <Fact>
+    Sub ReaderReadsFileOpensTheChipImportAndLandsAsFinishes()
+        Dim m As Meet = DevicesMeet.Create()
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Boys 3200 Meter Run", 1)
+        Dim gun As Date = Today.AddHours(10)
+        Dim heat As HeatData = m.HeatData_Get(ev.Id, 1, 1)
+        heat.StartTime = gun
+        m.HeatData_Save(heat, ev)
+        Dim reads As String = IO.Path.GetTempFileName()
+        DevicesMeet.RunDevice("readsfile", reads, "000000001001=" & gun.AddMilliseconds(591230).ToString("yyyy-MM-ddTHH:mm:ss.ff"),
+                              "000000001002=" & gun.AddMilliseconds(605500).ToString("yyyy-MM-ddTHH:mm:ss.ff"))
+
+        Dim main As New frmMain With {.Meet = m, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}
+        Dim import As New frmImport With {.Meet = m, .Daddy = main}
+        import.DropFiles({reads})
+        Dim ipico As frmIpico = main.Controls.OfType(Of Panel).SelectMany(Function(p) p.Controls.OfType(Of frmIpico)).Single()
+        ' Mono makes no window for a screen on a main window that isn't shown, so its Load runs here.
+        FormHelpers.CallPrivate(ipico, "frmIpico_Load", ipico, EventArgs.Empty)
+        FormHelpers.CallPrivate(ipico, "Import")
+
+        Assert.Equal({591230L, 605500L}, DevicesMeet.Results(m, ev).Rows.Cast(Of DataRow).Select(Function(x) CLng(x("finish_time"))).ToArray())
+        main.Dispose()
+    End Sub
+
+    ' Issue 15, job 3: the live results file's results of a road race (no lanes) read as JSON.
+    <Fact>
+    Sub RoadRaceResultsJsonParses()
+        Dim m As Meet = DevicesMeet.Create()
+        m.Sport = "Road"
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "5K Run", 1)
+        Dim a As Athlete = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Runner", .Gender = "F", .BibNo = "101"})
+        m.Entry_Save(New Entry With {.EventId = ev.Id, .Round = 1, .Heat = 1, .AthleteID = a.Id, .FinishTime = 1065300, .Place = "1"}, ev)
+
+        Dim json As String = New Results(m) With {.PrintFormat = TextDocument.TextDocument_Format.Json}.Print()
+        Dim parsed = New Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(json)
+        Assert.Equal("17:45.30", parsed("r" & ev.Id)("rows")(0)(6))
     End Sub
 
     ' Job 4: the live results post carries the meet's results as the results service is sent them.
