@@ -119,7 +119,7 @@ Partial Public Class Meet
                 ' Non-numeric pieces are skipped silently. For example, "101, 102,x" stores chips
                 ' 101 and 102.
                 If IsNumeric(chipNo.Trim) Then
-                    Database.Execute("INSERT OR REPLACE INTO chips (athlete_id, bib_no, chip_rfid) VALUES (" & Athlete.Id & ", " & Database.Escape(Athlete.BibNo, Nothing, False) & ", " & Database.Escape(chipNo.Trim, Nothing, False) & ")", Nothing)
+                    Database.Execute("INSERT OR REPLACE INTO chips (athlete_id, bib_no, chip_rfid) VALUES (" & Athlete.Id & ", " & Database.Escape(Athlete.BibNo, Nothing, False) & ", " & Database.Escape(chipNo.Trim, True) & ")", Nothing)
                 End If
             Next
         End If

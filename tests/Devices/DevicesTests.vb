@@ -215,6 +215,7 @@ Public Class DevicesJobTests
         Dim heat As HeatData = m.HeatData_Get(ev.Id, 1, 1)
         heat.StartTime = gun
         m.HeatData_Save(heat, ev)
+        m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Runner", .Gender = "M", .BibNo = "101", .Chips = "000000001001"})
         Dim reads As String = IO.Path.GetTempFileName()
         DevicesMeet.RunDevice("readsfile", reads, "000000001001=" & gun.AddMilliseconds(591230).ToString("yyyy-MM-ddTHH:mm:ss.ff"),
                               "000000001002=" & gun.AddMilliseconds(605500).ToString("yyyy-MM-ddTHH:mm:ss.ff"))
@@ -228,6 +229,8 @@ Public Class DevicesJobTests
         FormHelpers.CallPrivate(ipico, "Import")
 
         Assert.Equal({591230L, 605500L}, DevicesMeet.Results(m, ev).Rows.Cast(Of DataRow).Select(Function(x) CLng(x("finish_time"))).ToArray())
+        ' The chip saved on the athlete's record, leading zeros and all, finds her.
+        Assert.Equal("Ann", CStr(DevicesMeet.Results(m, ev).Rows(0)("fname")))
         main.Dispose()
     End Sub
 
