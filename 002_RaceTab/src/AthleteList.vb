@@ -215,13 +215,14 @@ Public Class AthleteList
             Dim Teams As DataTable = Meet.Team_GetAll(0)
             If Teams.Rows.Count > 0 Then
                 For Each Team As DataRow In Teams.Rows
-                    ' TeamID is overwritten on the instance for each pass and still holds the last
-                    ' team's id afterward.
+                    ' TeamID is overwritten on the instance for each pass and goes back to 0
+                    ' afterward, so a saved report holds no team filter.
                     Me.TeamID = Team.Item("id")
                     Dim SubList = PrintList(GetAthletes, Team.Item("name") & " Athlete Sign-In")
                     Output &= SubList
                     Output &= "--page break--" & LineBreak(1)
                 Next
+                Me.TeamID = 0
             Else
                 Dim Athletes = GetAthletes()
                 Output = PrintList(Athletes)
@@ -593,14 +594,14 @@ Public Class AthleteList
     End Function
 
     Public Overrides Sub LoadSettings(Content As String)
-        ' Each line is trimmed, so leading and trailing spaces, tabs and any leftover line-break
-        ' characters are dropped from keys and values.
+        ' Only the start of each line is trimmed, which drops the line feed left over from the
+        ' split; a value of spaces, such as Term_Blank's, is kept.
         For Each Line In Content.Split(vbCrLf)
-            Line = Line.Trim
+            Line = Line.TrimStart
             ' Lines starting with ; are comments. The ATHLETE LIST line has no =, fails the
             ' two-part test below and is skipped.
             If Not Line.StartsWith(";") Then
-                Dim Parts() As String = Line.Trim.Split("=")
+                Dim Parts() As String = Line.Split("=")
                 ' A value containing = splits into more than two parts, and the whole line is
                 ' ignored.
                 If Parts.Length = 2 Then

@@ -144,7 +144,8 @@ Public Class PerformanceList
         If Events.Rows.Count > 0 Then
             ' Per-team mode repeats the whole event list under each team's banner. TeamID is
             ' overwritten for each team, so GetEventResults returns only that team's entries, and
-            ' events where the team has none print nothing.
+            ' events where the team has none print nothing. It goes back to 0 after the last team,
+            ' so a saved report holds no team filter.
             If SeparateByTeam Then
                 Td = Meet.Team_GetAll(0)
                 For Each T In Td.Rows
@@ -176,6 +177,7 @@ Public Class PerformanceList
                     ' break.
                     If Not OneEventPerPage Then Print &= "--page break--" & LineBreak(1)
                 Next
+                TeamID = 0
             Else
 
                 'loop through events
@@ -808,8 +810,10 @@ Public Class PerformanceList
                         Case "Grade" : Grade = CInt(Data(1))
                         Case "Wave" : Wave = CInt(Data(1))
                         Case "ReportName" : ReportName = Data(1)
-                        ' Only "Y" turns an option on. Anything else turns it off.
-                        Case "SeparateByHeats" : SeparateByHeats = IIf(Data(1) = "Y", True, False)
+                        ' Only "Y" turns an option on, or "1" for the two separate-by lines that
+                        ' ToString writes only when they are on. Anything else turns it off.
+                        Case "SeparateByHeat" : SeparateByHeats = IIf(Data(1) = "1", True, False)
+                        Case "SeparateByTeam" : SeparateByTeam = IIf(Data(1) = "1", True, False)
                         Case "OneEventPerPage" : OneEventPerPage = IIf(Data(1) = "Y", True, False)
                         Case "ShowRelayLegs" : ShowRelayLegs = IIf(Data(1) = "Y", True, False)
                         Case "ShowHeader" : ShowHeader = IIf(Data(1) = "Y", True, False)

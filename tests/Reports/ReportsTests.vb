@@ -246,6 +246,27 @@ Namespace Reports
             Assert.DoesNotContain("Al Smith", text)
         End Sub
 
+        ' Custom reports: a report saved after it was shown keeps its settings, and reopened from the
+        ' saved text (as the Publish tab opens it) prints as it was shown.
+        <Theory>
+        <InlineData("entries by team"), InlineData("girls by team")>
+        Public Sub SavedCustomReportReopensAsShown(kind As String)
+            Dim m = NewMeet()
+            Dim report As Object, reopened As Object
+            If kind = "entries by team" Then
+                report = New PerformanceList(m) With {.SeparateByTeam = True}
+                reopened = New PerformanceList(m)
+            Else
+                report = New AthleteList(m) With {.Gender = "F", .SeparateBy = AthleteList.SeparateSetting.Team}
+                reopened = New AthleteList(m)
+            End If
+            Dim settings As String = report.ToString()
+            Dim shown As String = report.Print()
+            Assert.Equal(settings, report.ToString())
+            reopened.LoadSettings(report.ToString())
+            Assert.Equal(shown, reopened.Print())
+        End Sub
+
         ' AP style: one paragraph per event, places and teams in the newspaper form, team scores last.
         <Fact>
         Public Sub ApStyleReadsAsParagraphs()
