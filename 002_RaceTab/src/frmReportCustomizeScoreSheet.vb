@@ -159,6 +159,7 @@ Public Class frmReportCustomizeScoreSheet
     Private Sub Save()
         Report.OneEventPerPage = chkNewPagePerEvent.Checked
         Report.OneHeatPerPage = chkNewPagePerHeat.Checked
+        Report.ShowEventNumber = chkShowEventNumber.Checked
 
         ' Gender is written only when exactly one box is checked. With both or neither checked,
         ' Report.Gender keeps its previous value.

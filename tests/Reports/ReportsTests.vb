@@ -267,6 +267,20 @@ Namespace Reports
             Assert.Equal(shown, reopened.Print())
         End Sub
 
+        ' The score sheet's customizing screen saves "Show Event #" with the report.
+        <Fact>
+        Public Sub ScoreSheetScreenSavesShowEventNumber()
+            Dim m = NewMeet()
+            Dim r = PublishReport(m, "scoresheet")
+            Dim f As New frmReportCustomizeScoreSheet With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            CType(Find(f, "chkShowEventNumber"), LiveTileCheckbox).Checked = True
+            CallPrivate(f, "Save")
+            Dim reopened As New ScoreSheet(m)
+            reopened.LoadSettings(r.ToString())
+            Assert.Contains("Event #2 - Varsity Boys Long Jump", reopened.Print())
+        End Sub
+
         ' AP style: one paragraph per event, places and teams in the newspaper form, team scores last.
         <Fact>
         Public Sub ApStyleReadsAsParagraphs()
