@@ -439,7 +439,7 @@ Public Class frmPublish
     End Sub
 
     Private Sub mnuDeleteCustomReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeleteCustomReport.Click
-        Dim c As LinkLabel = ActiveControl
+        Dim c As LinkLabel = CustomDelete.SourceControl
         ' Tag holds the full path stored in InitCustomReports.
         Dim i = My.Computer.FileSystem.GetFileInfo(c.Tag)
         If MessageBox.Show("Delete custom report " & i.Name & "?", "Delete Report", MessageBoxButtons.YesNo) = DialogResult.Yes Then
