@@ -153,17 +153,18 @@ Public Class ScoreSheet
                 End If
 
                 If PrintThisEvent = True Then
+                    Dim LengthBefore As Integer = report.Length
                     If BlankOnly Then
                         report &= PrintBlankEvent(ev)
                     Else
                         report &= PrintEvent(ev)
                     End If
                     ' With OneEventPerPage, events are separated by a "--page break--" marker
-                    ' line; otherwise by two blank lines.
+                    ' line; otherwise by two blank lines. An event that printed nothing adds neither.
                     If Me.OneEventPerPage Then
-                        report &= "--page break--" & Me.LineBreak(1)
+                        If report.Length > LengthBefore Then report &= "--page break--" & Me.LineBreak(1)
                     Else
-                        report &= Me.LineBreak(2)
+                        If report.Length > LengthBefore Then report &= Me.LineBreak(2)
                     End If
                 End If
                 ' This is set after every event row, including rows skipped by the genre filter

@@ -281,6 +281,15 @@ Namespace Reports
             Assert.Contains("Event #2 - Varsity Boys Long Jump", reopened.Print())
         End Sub
 
+        ' Field score sheets: a page for each event with entries, none for a field event without any.
+        <Fact>
+        Public Sub ScoreSheetsBreakPagesOnlyAfterPrintedEvents()
+            Dim m = NewMeet()
+            m.Event_Save(New MeetEvent(m.Division_GetAll().Rows(0)("id"), "Varsity Girls Shot Put"))
+            Dim text = PublishReport(m, "scoresheet").Print()
+            Assert.Equal(1, text.Split({"--page break--"}, StringSplitOptions.None).Length - 1)
+        End Sub
+
         ' AP style: one paragraph per event, places and teams in the newspaper form, team scores last.
         <Fact>
         Public Sub ApStyleReadsAsParagraphs()
