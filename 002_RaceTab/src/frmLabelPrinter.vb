@@ -89,6 +89,10 @@ Public Class frmLabelPrinter
         ' PrintPage continues from PrintCount, so it must be reset before each print or preview
         ' run.
         PrintCount = 0
+        ' So must the print controller under Mono: its print dialog and its preview each keep the
+        ' one the other left, so a preview after a print would print and a print after a preview
+        ' would only preview.
+        PrintDocument.PrintController = New StandardPrintController
     End Sub
 
     Private Sub frmLabelPrinter_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -451,8 +455,8 @@ Public Class frmLabelPrinter
     '----------------------------------------------------------
 
     Private Sub PrintDocument_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument.QueryPageSettings
-        e.PageSettings.Margins.Left = numLabelWidth.Value * 100
-        e.PageSettings.Margins.Top = numLabelHeight.Value * 100
+        e.PageSettings.Margins.Left = numMarginLeft.Value * 100
+        e.PageSettings.Margins.Top = numMarginTop.Value * 100
     End Sub
 
     '----------------------------------------------------------
@@ -480,6 +484,14 @@ Public Class frmLabelPrinter
         Dim NumLabelsHeight As Integer = Math.Floor(H / LabelH)
 
         Dim g As Graphics = e.Graphics
+        ' Mono draws printed text at the numbers given taken as points, whatever the page unit, so
+        ' a printer's page is drawn in points (hundredths of an inch times 0.72). Preview pages are
+        ' pictures, drawn in hundredths as they are.
+        Dim UnitScale As Single = 1
+        If Not PrintDocument.PrintController.IsPreview Then
+            g.PageUnit = GraphicsUnit.Point
+            UnitScale = 0.72F
+        End If
 
         For y As Integer = 0 To NumLabelsHeight - 1
             ' PrintCount carries over between PrintPage calls, so each page starts at the first
@@ -495,7 +507,7 @@ Public Class frmLabelPrinter
                 Dim row As DataRow = Data(PrintCount)
 
                 'Build fields
-                g.DrawString(GetField(row), PrintFont, Brushes.Black, LabelML + (LabelW * x) + (LabelS * x) + LabelP, LabelMT + (LabelH * y) + (LabelL * y) + LabelP)
+                g.DrawString(GetField(row), PrintFont, Brushes.Black, (LabelML + (LabelW * x) + (LabelS * x) + LabelP) * UnitScale, (LabelMT + (LabelH * y) + (LabelL * y) + LabelP) * UnitScale)
 
                 'Generate and add barcode if option is set
                 If cboBarcode.SelectedIndex > 0 Then
@@ -504,7 +516,9 @@ Public Class frmLabelPrinter
                     ' 10 = 310 and its barcode at 310 + 125 = 435.
                     Dim NewX As Integer = LabelML + (LabelW * x) + (LabelS * x) + LabelP + (LabelW * 0.5)
                     Dim NewY As Integer = LabelMT + (LabelH * y) + (LabelL * y) + LabelP
-                    g.DrawImage(GetBarcode(row), NewX, NewY)
+                    ' One pixel of the barcode is a hundredth of an inch, as on the page on screen.
+                    Dim Barcode As Bitmap = GetBarcode(row)
+                    g.DrawImage(Barcode, NewX * UnitScale, NewY * UnitScale, Barcode.Width * UnitScale, Barcode.Height * UnitScale)
                 End If
 
                 PrintCount += 1

@@ -35,11 +35,12 @@ Namespace Neodynamic.WinControls.BarcodeProfessional
         Public Property DisplayChecksum As Boolean
         Public Property Rotate As Rotate = Rotate.None
 
-        ''' <summary>The barcode drawn on a bitmap: one narrow or wide bar for each bit of each character.</summary>
+        ''' <summary>The barcode drawn on a bitmap: one narrow or wide bar (1 or 2 pixels) for each bit of each
+        ''' character, so a bib number fits the half of a label that the label printer leaves it.</summary>
         Public ReadOnly Property Image As Bitmap
             Get
                 Dim code As String = If(Me.Code, "")
-                Dim module_ As Integer = 2
+                Dim module_ As Integer = 1
                 Dim width As Integer = Math.Max(20, (code.Length * 8 + 4) * module_ * 2)
                 Dim height As Integer = 60
                 Dim bmp As New Bitmap(width, height)

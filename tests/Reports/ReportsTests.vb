@@ -290,6 +290,36 @@ Namespace Reports
             Assert.Equal(1, text.Split({"--page break--"}, StringSplitOptions.None).Length - 1)
         End Sub
 
+        ' Labels/Barcodes: on a page drawn as the preview draws it, each label's text and barcode (here
+        ' turned upright) stay inside the boxes of the labels printed.
+        <Fact>
+        Public Sub LabelsPrintInsideTheirBoxes()
+            Dim m = NewMeet()
+            Dim f As New frmLabelPrinter With {.Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            For Each setting In {"numLabelWidth=2.5", "numLabelHeight=1", "numLabelSpacing=0.25", "numLabelLeading=0", "numPadding=0.1", "numMarginLeft=0.25", "numMarginTop=0.5"}
+                CType(Find(f, setting.Split("="c)(0)), NumericUpDown).Value = CDec(setting.Split("="c)(1))
+            Next
+            CType(Find(f, "rdoVertical"), LiveTileCheckbox).Checked = True
+            CallPrivate(f, "GetData")
+            CType(CallPrivate(f, "get_PrintDocument"), PrintDocument).PrintController = New PreviewPrintController
+            Using bmp As New Bitmap(850, 1100)
+                bmp.SetResolution(100, 100)
+                Using g = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    CallPrivate(f, "PrintDocument_PrintPage", f, New PrintPageEventArgs(g, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
+                End Using
+                ' Seven athletes on three columns of 2.50 x 1.00 inch labels.
+                Dim boxes = Enumerable.Range(0, 7).Select(Function(i) New Rectangle(25 + (i Mod 3) * 275, 50 + (i \ 3) * 100, 250, 100)).ToList()
+                For x = 0 To 849
+                    For y = 0 To 1099
+                        If bmp.GetPixel(x, y).R < 128 Then Assert.True(boxes.Any(Function(b) b.Contains(x, y)), $"ink at {x},{y}")
+                    Next
+                Next
+            End Using
+            f.Dispose()
+        End Sub
+
         ' AP style: one paragraph per event, places and teams in the newspaper form, team scores last.
         <Fact>
         Public Sub ApStyleReadsAsParagraphs()
