@@ -246,6 +246,80 @@ Namespace Reports
             Assert.DoesNotContain("Al Smith", text)
         End Sub
 
+        ' Custom reports: a report saved after it was shown keeps its settings, and reopened from the
+        ' saved text (as the Publish tab opens it) prints as it was shown.
+        <Theory>
+        <InlineData("entries by team"), InlineData("girls by team")>
+        Public Sub SavedCustomReportReopensAsShown(kind As String)
+            Dim m = NewMeet()
+            Dim report As Object, reopened As Object
+            If kind = "entries by team" Then
+                report = New PerformanceList(m) With {.SeparateByTeam = True}
+                reopened = New PerformanceList(m)
+            Else
+                report = New AthleteList(m) With {.Gender = "F", .SeparateBy = AthleteList.SeparateSetting.Team}
+                reopened = New AthleteList(m)
+            End If
+            Dim settings As String = report.ToString()
+            Dim shown As String = report.Print()
+            Assert.Equal(settings, report.ToString())
+            reopened.LoadSettings(report.ToString())
+            Assert.Equal(shown, reopened.Print())
+        End Sub
+
+        ' The score sheet's customizing screen saves "Show Event #" with the report.
+        <Fact>
+        Public Sub ScoreSheetScreenSavesShowEventNumber()
+            Dim m = NewMeet()
+            Dim r = PublishReport(m, "scoresheet")
+            Dim f As New frmReportCustomizeScoreSheet With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            CType(Find(f, "chkShowEventNumber"), LiveTileCheckbox).Checked = True
+            CallPrivate(f, "Save")
+            Dim reopened As New ScoreSheet(m)
+            reopened.LoadSettings(r.ToString())
+            Assert.Contains("Event #2 - Varsity Boys Long Jump", reopened.Print())
+        End Sub
+
+        ' Field score sheets: a page for each event with entries, none for a field event without any.
+        <Fact>
+        Public Sub ScoreSheetsBreakPagesOnlyAfterPrintedEvents()
+            Dim m = NewMeet()
+            m.Event_Save(New MeetEvent(m.Division_GetAll().Rows(0)("id"), "Varsity Girls Shot Put"))
+            Dim text = PublishReport(m, "scoresheet").Print()
+            Assert.Equal(1, text.Split({"--page break--"}, StringSplitOptions.None).Length - 1)
+        End Sub
+
+        ' Labels/Barcodes: on a page drawn as the preview draws it, each label's text and barcode (here
+        ' turned upright) stay inside the boxes of the labels printed.
+        <Fact>
+        Public Sub LabelsPrintInsideTheirBoxes()
+            Dim m = NewMeet()
+            Dim f As New frmLabelPrinter With {.Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            For Each setting In {"numLabelWidth=2.5", "numLabelHeight=1", "numLabelSpacing=0.25", "numLabelLeading=0", "numPadding=0.1", "numMarginLeft=0.25", "numMarginTop=0.5"}
+                CType(Find(f, setting.Split("="c)(0)), NumericUpDown).Value = CDec(setting.Split("="c)(1))
+            Next
+            CType(Find(f, "rdoVertical"), LiveTileCheckbox).Checked = True
+            CallPrivate(f, "GetData")
+            CType(CallPrivate(f, "get_PrintDocument"), PrintDocument).PrintController = New PreviewPrintController
+            Using bmp As New Bitmap(850, 1100)
+                bmp.SetResolution(100, 100)
+                Using g = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    CallPrivate(f, "PrintDocument_PrintPage", f, New PrintPageEventArgs(g, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
+                End Using
+                ' Seven athletes on three columns of 2.50 x 1.00 inch labels.
+                Dim boxes = Enumerable.Range(0, 7).Select(Function(i) New Rectangle(25 + (i Mod 3) * 275, 50 + (i \ 3) * 100, 250, 100)).ToList()
+                For x = 0 To 849
+                    For y = 0 To 1099
+                        If bmp.GetPixel(x, y).R < 128 Then Assert.True(boxes.Any(Function(b) b.Contains(x, y)), $"ink at {x},{y}")
+                    Next
+                Next
+            End Using
+            f.Dispose()
+        End Sub
+
         ' AP style: one paragraph per event, places and teams in the newspaper form, team scores last.
         <Fact>
         Public Sub ApStyleReadsAsParagraphs()
