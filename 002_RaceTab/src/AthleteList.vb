@@ -169,14 +169,15 @@ Public Class AthleteList
             ' title.
             If Leagues.Rows.Count > 0 Then
                 For Each League As DataRow In Leagues.Rows
-                    ' LeagueID is overwritten on the instance for each pass and still holds the
-                    ' last league's id when Print returns.
+                    ' LeagueID is overwritten on the instance for each pass and goes back to 0
+                    ' afterward, so a saved report holds no league filter.
                     LeagueID = League.Item("id")
                     Dim SubList = PrintList(GetAthletes, League.Item("name") & " Athlete Sign-In")
                     Output &= SubList
                     ' A marker follows every sub-list, the last one included.
                     Output &= "--page break--" & LineBreak(1)
                 Next
+                LeagueID = 0
             Else
                 Dim Athletes = GetAthletes()
                 Output = PrintList(Athletes)
@@ -185,13 +186,14 @@ Public Class AthleteList
             Dim Groups As DataTable = Meet.Groups.GetAll
             If Groups.Rows.Count > 0 Then
                 For Each Group As DataRow In Groups.Rows
-                    ' GroupID is overwritten on the instance for each pass and still holds the
-                    ' last group's id afterward.
+                    ' GroupID is overwritten on the instance for each pass and goes back to 0
+                    ' afterward, so a saved report holds no group filter.
                     GroupID = Group.Item("id")
                     Dim SubList = PrintList(GetAthletes, Group.Item("name") & " Athlete Sign-In")
                     Output &= SubList
                     Output &= "--page break--" & LineBreak(1)
                 Next
+                GroupID = 0
             Else
                 Dim Athletes = GetAthletes()
                 Output = PrintList(Athletes)
@@ -200,13 +202,14 @@ Public Class AthleteList
             Dim Waves As DataTable = Meet.Waves.GetAll
             If Waves.Rows.Count > 0 Then
                 For Each WaveRow As DataRow In Waves.Rows
-                    ' Wave is overwritten on the instance for each pass and still holds the last
-                    ' wave's id afterward.
+                    ' Wave is overwritten on the instance for each pass and goes back to 0
+                    ' afterward, so a saved report holds no wave filter.
                     Me.Wave = WaveRow.Item("id")
                     Dim SubList = PrintList(GetAthletes, WaveRow.Item("name") & " Athlete Sign-In")
                     Output &= SubList
                     Output &= "--page break--" & LineBreak(1)
                 Next
+                Me.Wave = 0
             Else
                 Dim Athletes = GetAthletes()
                 Output = PrintList(Athletes)
