@@ -636,4 +636,56 @@ Public Class Grid
     End Sub
 
 End Class
+
+''' <summary>
+''' The grid inside Grid, and used on its own where a screen edits rows straight in a grid. It
+''' mends two things Mono's grid does otherwise than Windows.
+''' </summary>
+Friend Class GridView
+    Inherits DataGridView
+
+    ''' <summary>
+    ''' The cell whose edit began last, and the formatted value it had then.
+    ''' </summary>
+    Dim EditStart As DataGridViewCell = Nothing
+    Dim EditStartValue As Object = Nothing
+
+    Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+        EditStart = Rows(e.RowIndex).Cells(e.ColumnIndex)
+        EditStartValue = EditStart.FormattedValue
+        MyBase.OnCellBeginEdit(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono commits the cell being edited whenever it is left or the data source is swapped, and
+    ''' raises CellValueChanged even when nothing was typed; such a commit is not passed on.
+    ''' </summary>
+    Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+        If IsCurrentCellInEditMode AndAlso EditStart Is CurrentCell AndAlso EditStart.RowIndex = e.RowIndex AndAlso EditStart.ColumnIndex = e.ColumnIndex AndAlso Equals(EditStart.FormattedValue, EditStartValue) Then Exit Sub
+        MyBase.OnCellValueChanged(e)
+    End Sub
+
+    ''' <summary>
+    ''' When the new-row line of a bound grid becomes current, Mono swaps that line for a pending
+    ''' data row while it is still the current row: two rows are added, and a later new row is
+    ''' left without a data row, so what is typed there is never committed. A plain row is added
+    ''' to the table instead and the edit goes on in it, with the new-row line kept below it as on
+    ''' Windows (where this is raised once a key is typed in a row that already has its data row).
+    ''' </summary>
+    Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+        Dim View As DataView = Nothing
+        If DataSource IsNot Nothing AndAlso Not IsCurrentCellDirty Then View = TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView)
+        If View IsNot Nothing Then
+            Dim Row As DataRow = View.Table.NewRow()
+            View.Table.Rows.Add(Row)
+            For i = 0 To View.Count - 1
+                If View(i).Row Is Row Then
+                    CurrentCell = Rows(i).Cells(CurrentCell.ColumnIndex)
+                    Exit Sub
+                End If
+            Next
+        End If
+        MyBase.OnUserAddedRow(e)
+    End Sub
+End Class
 End Namespace
