@@ -57,10 +57,19 @@ Public Class frmTeams
         End If
 
         PubSub.Subscribe(Me, "Teams.Saved", "updateList")
+        AddHandler Daddy.TabClosing, AddressOf TabClosing
         ' Set only after the first load. Selection changes during the first load skip LoadRoster,
         ' so it is called once here instead.
         IsLoaded = True
         LoadRoster()
+    End Sub
+
+    ''' <summary>
+    ''' The main window makes a new frmTeams for each visit to the tab, so the one being left lets
+    ''' go as it does on closing.
+    ''' </summary>
+    Private Sub TabClosing(ByRef NewForm As Form)
+        frmTeams_FormClosing(Me, Nothing)
     End Sub
 
     Public Sub updateList(m As PubSub.Message)
