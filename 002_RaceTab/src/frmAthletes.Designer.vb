@@ -30,7 +30,7 @@ Partial Class frmAthletes
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.pnlAthleteGrid = New System.Windows.Forms.Panel()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New RaceTab.GridView()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuContextNew = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuContextEdit = New System.Windows.Forms.ToolStripMenuItem()

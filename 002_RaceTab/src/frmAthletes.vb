@@ -15,12 +15,13 @@ Public Class frmAthletes
     Dim AutoCompleteTeamSource As New AutoCompleteStringCollection
 
     ''' <summary>
-    ''' 0 is returned when no row is selected, and callers pass it on as the athlete id.
+    ''' 0 is returned when no row is selected, or the row is a new one not saved yet, and callers
+    ''' pass it on as the athlete id.
     ''' </summary>
     Public ReadOnly Property CurrentAthlete() As Integer
         Get
             If Grid.SelectedRows.Count > 0 Then
-                Return CInt(Grid.SelectedRows(0).Cells("id").Value)
+                Return CInt(Util.IfNull(Grid.SelectedRows(0).Cells("id").Value, 0))
             Else
                 Return 0
             End If
@@ -443,7 +444,7 @@ Public Class frmAthletes
         End If
     End Sub
     Private Sub LoadEventsEntered()
-        If Grid.SelectedRows.Count > 0 And pnlRightCol.Visible Then
+        If Grid.SelectedRows.Count > 0 And pnlRightCol.Visible And CurrentAthlete > 0 Then
             ' PauseUpdates is set while the entries grid is rebuilt, so filling it does not fire
             ' saves in EventEntered_CellValueChanged.
             PauseUpdates = True

@@ -54,7 +54,7 @@ Partial Class frmTeams
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuEntryList = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel4 = New System.Windows.Forms.Panel()
-        Me.dgvRoster = New System.Windows.Forms.DataGridView()
+        Me.dgvRoster = New RaceTab.GridView()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.lblRoster = New System.Windows.Forms.Label()
         Me.pnlRelays = New System.Windows.Forms.Panel()

@@ -15,7 +15,7 @@ Public Class frmTeams
     Private ReadOnly Property CurrentTeam() As Integer
         Get
             If Grid.SelectedRows.Count > 0 AndAlso Not Grid.SelectedRows(0).IsNewRow() Then
-                Return Grid.SelectedRows(0).Cells("id").Value
+                Return Util.IfNull(Grid.SelectedRows(0).Cells("id").Value, 0)
             End If
             Return 0
         End Get
@@ -128,7 +128,7 @@ Public Class frmTeams
 
     Private Sub LoadRoster()
 
-        If IsLoaded AndAlso Grid.SelectedRows.Count > 0 AndAlso Not Grid.SelectedRows(0).IsNewRow Then
+        If IsLoaded AndAlso CurrentTeam > 0 Then
             lblRoster.Text = Grid.SelectedRows(0).Cells("name").Value & " Roster"
             dgvRoster.DataSource = Meet.Athlete_GetByTeam(Grid.SelectedRows(0).Cells("id").Value, "")
             'configure roster columns
