@@ -152,9 +152,10 @@ Public Class frmAthletes
             'everyone
         End If
         If Filter.Length > 0 Then
-            ' With a filter, DataViewRowState.Unchanged shows only rows not added or modified
-            ' since the table was loaded. The unfiltered view below shows the default row states.
-            DView = New DataView(AthletesTable, Filter, "", DataViewRowState.Unchanged)
+            ' With a filter, only rows not added since the table was loaded are shown. Modified
+            ' rows count too: Mono commits a cell that was only clicked, which marks its row
+            ' modified. The unfiltered view below shows the default row states.
+            DView = New DataView(AthletesTable, Filter, "", DataViewRowState.Unchanged Or DataViewRowState.ModifiedCurrent)
         Else
             DView = New DataView(AthletesTable)
         End If
