@@ -206,7 +206,10 @@ Public Class DelimitedFile
                 Next
                 Lines(RowIndex) = NewRow
 
-                Table.AcceptChanges()
+                ' Only this row is accepted: accepting the whole table resets the grid's rows, and
+                ' Mono then commits the open cell again while it is still committing it, over and
+                ' over.
+                RowArray.AcceptChanges()
             End If
         End If
     End Sub
