@@ -17,6 +17,20 @@ Public Module FormHelpers
         Return frm.Controls.Find(name, True)(0)
     End Function
 
+    ''' <summary>Clicks a cell of a grid with the mouse (row -1 is the grid's new-row line).</summary>
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As String, ByVal row As Integer)
+        If row = -1 Then row = grid.NewRowIndex
+        Dim r = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, False)
+        CallPrivate(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
+    End Sub
+
+    ''' <summary>Types into the current cell of a grid (a key starts the edit where a click does not) and presses Enter.</summary>
+    Public Sub TypeAndEnter(ByVal grid As DataGridView, ByVal text As String)
+        If grid.EditingControl Is Nothing Then grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        CallPrivate(grid, "ProcessDialogKey", Keys.Enter)
+    End Sub
+
     ''' <summary>Shows the form and lets its Load and Shown handlers run.</summary>
     Public Sub ShowAndSettle(ByVal frm As Form)
         frm.Show()
