@@ -15,7 +15,7 @@ Public Class frmTeams
     Private ReadOnly Property CurrentTeam() As Integer
         Get
             If Grid.SelectedRows.Count > 0 AndAlso Not Grid.SelectedRows(0).IsNewRow() Then
-                Return Grid.SelectedRows(0).Cells("id").Value
+                Return Util.IfNull(Grid.SelectedRows(0).Cells("id").Value, 0)
             End If
             Return 0
         End Get
@@ -57,10 +57,19 @@ Public Class frmTeams
         End If
 
         PubSub.Subscribe(Me, "Teams.Saved", "updateList")
+        AddHandler Daddy.TabClosing, AddressOf TabClosing
         ' Set only after the first load. Selection changes during the first load skip LoadRoster,
         ' so it is called once here instead.
         IsLoaded = True
         LoadRoster()
+    End Sub
+
+    ''' <summary>
+    ''' The main window makes a new frmTeams for each visit to the tab, so the one being left lets
+    ''' go as it does on closing.
+    ''' </summary>
+    Private Sub TabClosing(ByRef NewForm As Form)
+        frmTeams_FormClosing(Me, Nothing)
     End Sub
 
     Public Sub updateList(m As PubSub.Message)
@@ -119,7 +128,7 @@ Public Class frmTeams
 
     Private Sub LoadRoster()
 
-        If IsLoaded AndAlso Grid.SelectedRows.Count > 0 AndAlso Not Grid.SelectedRows(0).IsNewRow Then
+        If IsLoaded AndAlso CurrentTeam > 0 Then
             lblRoster.Text = Grid.SelectedRows(0).Cells("name").Value & " Roster"
             dgvRoster.DataSource = Meet.Athlete_GetByTeam(Grid.SelectedRows(0).Cells("id").Value, "")
             'configure roster columns
