@@ -86,7 +86,6 @@ Public Class frmNewMeetType
                 NewMeet.StartDate = Today
                 NewMeet.EndDate = Today
                 NewMeet.Sport = Sport
-                NewMeet.Database.BeginTransaction()
                 Daddy.Settings.AddRecentDocument(file & ".rtab")
                 Daddy.OpenMeet(NewMeet)
             End If

@@ -153,8 +153,6 @@ Public Class frmTemplates
                 M.Sport = "Indoor"
             End If
 
-            M.Database.BeginTransaction()
-
             Daddy.Settings.AddRecentDocument(FileName & ".rtab")
 
             Daddy.OpenMeet(M)

@@ -8,7 +8,8 @@ Namespace UI
             F = fixture
         End Sub
 
-        ' Issue 17, job 1: "Skip this Step" and "Create Blank Meet Instead" write "<year> <name>.rtab" in the meets folder.
+        ' Issue 17, job 1: "Skip this Step" and "Create Blank Meet Instead" write "<year> <name>.rtab" in the meets folder,
+        ' and what is then typed into the meet stays in it.
         <Theory>
         <InlineData(GetType(RaceTab.frmNewMeetType))>
         <InlineData(GetType(RaceTab.frmTemplates))>
@@ -22,6 +23,10 @@ Namespace UI
             Dim main = Application.OpenForms.OfType(Of RaceTab.frmMain)().Last()
             Assert.Equal(F.Settings.MeetsFolder & "\" & Today.Year & " " & name & ".rtab", main.Meet.FileName)
             Assert.True(File.Exists(main.Meet.FileName))
+            ' What is typed into the meet is in its file once the meet is closed.
+            main.Meet.Team_Save(New RaceTab.Team With {.Name = "Central High"})
+            main.Meet.Database.Disconnect()
+            Assert.Equal(1, New RaceTab.Meet(main.Meet.FileName).Team_GetAll(0).Rows.Count)
             UiFixture.DisposeMainWindows()
             startup.Dispose()
         End Sub
