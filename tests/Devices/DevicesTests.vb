@@ -226,6 +226,9 @@ Public Class DevicesJobTests
         Dim ipico As frmIpico = main.Controls.OfType(Of Panel).SelectMany(Function(p) p.Controls.OfType(Of frmIpico)).Single()
         ' Mono makes no window for a screen on a main window that isn't shown, so its Load runs here.
         FormHelpers.CallPrivate(ipico, "frmIpico_Load", ipico, EventArgs.Empty)
+        ' Its preview grid ends above the bottom bar that holds Import Results (Mono left the grid at its
+        ' designed size when the screen scaled down, and its anchors stretched it over the bar).
+        Assert.True(CType(FormHelpers.Find(ipico, "grdPreview"), Control).Bottom <= CType(FormHelpers.Find(ipico, "Panel7"), Control).Top)
         FormHelpers.CallPrivate(ipico, "Import")
 
         Assert.Equal({591230L, 605500L}, DevicesMeet.Results(m, ev).Rows.Cast(Of DataRow).Select(Function(x) CLng(x("finish_time"))).ToArray())
