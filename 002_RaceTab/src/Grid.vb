@@ -639,7 +639,7 @@ End Class
 
 ''' <summary>
 ''' The grid inside Grid, and used on its own where a screen edits rows straight in a grid. It
-''' mends two things Mono's grid does otherwise than Windows.
+''' mends three things Mono's grid does otherwise than Windows.
 ''' </summary>
 Friend Class GridView
     Inherits DataGridView
@@ -687,5 +687,25 @@ Friend Class GridView
         End If
         MyBase.OnUserAddedRow(e)
     End Sub
+
+    ''' <summary>
+    ''' Mono cannot commit an empty cell of a number column, such as a bib in the row added above
+    ''' (it does not take the empty text for a null value), so every click or key that would leave
+    ''' it is refused and the edit stays there. The edit of an empty cell with nothing typed in it
+    ''' is cancelled first instead.
+    ''' </summary>
+    Private Sub CancelUntypedEdit()
+        If IsCurrentCellInEditMode AndAlso Not CurrentRow.IsNewRow AndAlso CurrentCell.Value Is DBNull.Value AndAlso Equals(CurrentCell.EditedFormattedValue, "") Then CancelEdit()
+    End Sub
+
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        CancelUntypedEdit()
+        MyBase.OnMouseDown(e)
+    End Sub
+
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+        CancelUntypedEdit()
+        Return MyBase.ProcessDataGridViewKey(e)
+    End Function
 End Class
 End Namespace
