@@ -170,6 +170,9 @@ Public Class frmRecord
 
         If DT IsNot Nothing Then
             For Each DR As DataRow In DT.Rows
+                ' A row with nothing typed in it (the grid adds one under Mono when its new-row line
+                ' is gone to, as Enter on the last row does) is no record.
+                If DR.ItemArray.All(Function(v) Util.IfNull(v, "").ToString.Length = 0) Then Continue For
                 Dim r As New Record
                 ' Rows added in the grid have no id and are saved with 0.
                 r.Id = Util.IfNullInteger(DR.Item("id"), 0)
