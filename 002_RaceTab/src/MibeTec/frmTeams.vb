@@ -93,9 +93,10 @@ Public Class frmTeams
         Dim Dv As DataView
         If Filter.Length > 0 Then
             ' Quotes are doubled so a name like O'Neil gives "name LIKE '%O''Neil%'" and does not
-            ' break the filter expression. With a filter, only rows in the Unchanged state are
-            ' shown.
-            Dv = New DataView(TeamsTable, "name LIKE '%" & Filter.Replace("'", "''") & "%'", "", DataViewRowState.Unchanged)
+            ' break the filter expression. With a filter, only rows not added since the table was
+            ' loaded are shown. Modified rows count too: Mono commits a cell that was only clicked,
+            ' which marks its row modified.
+            Dv = New DataView(TeamsTable, "name LIKE '%" & Filter.Replace("'", "''") & "%'", "", DataViewRowState.Unchanged Or DataViewRowState.ModifiedCurrent)
         Else
             Dv = New DataView(TeamsTable)
         End If
