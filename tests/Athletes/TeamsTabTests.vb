@@ -29,5 +29,23 @@ Namespace Athletes
             Assert.Equal({"Team 1", "Team 2", "Team 3"}, names)
             main.Dispose()
         End Sub
+
+        ' The Teams filter finds a team whose row was only gone to (clicked).
+        <Fact>
+        Sub FilterFindsATeamThatWasClicked()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            m.Team_Save(New Team With {.Name = "Central", .Abbreviation = "CEN"})
+            m.Team_Save(New Team With {.Name = "Eastside", .Abbreviation = "EAS"})
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            Dim f As New frmTeams With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(f)
+            Dim grid = CType(FormHelpers.Find(f, "DataGridView"), DataGridView)
+            FormHelpers.ClickCell(grid, "name", 0)
+            FormHelpers.ClickCell(grid, "name", 1)
+            CType(FormHelpers.Find(f, "txtFilter"), LiveTextBox).Text = "Cen"
+
+            Assert.Equal({"Central"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
+            main.Dispose()
+        End Sub
     End Class
 End Namespace

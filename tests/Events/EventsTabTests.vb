@@ -44,6 +44,28 @@ Namespace Events
             Assert.Equal(1, t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Count)
         End Sub
 
+        ' Job 2: bibs typed one after the other into the new-row line make entries for their athletes, and a DNF typed
+        ' in the first athlete's Time cell, clicked from the empty line that Enter went on to, lands on that entry.
+        <Fact>
+        Sub BibsTypedInTheNewRowLineThenADnfOnTheFirstAthlete()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Al", .LastName = "Smith", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 501})
+            Dim b = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Bo", .LastName = "Adams", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 502})
+            Dim frm = Open(t, ev)
+            Dim grid = Results(frm)
+            FormHelpers.ClickCell(grid, "bib_no", -1)
+            FormHelpers.TypeAndEnter(grid, "501")
+            FormHelpers.TypeAndEnter(grid, "502")
+            FormHelpers.ClickCell(grid, "time", grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Equals(r.Cells("athlete_id").Value, a.Id)).Index)
+            FormHelpers.TypeAndEnter(grid, "DNF")
+            frm.Close()
+
+            Dim entries = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Cast(Of DataRow)
+            Assert.Equal({a.Id, b.Id}, entries.Select(Function(r) CInt(r("athlete_id"))).OrderBy(Function(i) i))
+            Assert.Equal("DNF", entries.First(Function(r) CInt(r("athlete_id")) = a.Id)("heat_place"))
+        End Sub
+
         ' Job 2: deleting one blank entry leaves the other blank entries of the event alone.
         <Fact>
         Sub DeletingABlankEntryDeletesOnlyIt()

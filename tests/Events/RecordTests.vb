@@ -20,5 +20,21 @@ Namespace Events
             Assert.Equal("100m", stored("event_code"))
             Assert.Equal(New MeetEvent("100m").UnitsFromText("11.10"), CInt(stored("units")))
         End Sub
+
+        ' Job 4: a record typed in the new-row line and entered (Enter goes on to a fresh line) is stored once by Save, with no blank record.
+        <Fact>
+        Sub RecordTypedInTheNewRowLineIsStoredOnce()
+            Dim t As New TrackMeet
+            Dim rt = t.Meet.RecordType_Save(New RecordType With {.Name = "Meet Record", .Symbol = "MR"})
+            Dim f As New frmRecord With {.Meet = t.Meet, .RecordType = rt}
+            FormHelpers.ShowAndSettle(f)
+            Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(f, "RecordsGrid"), Control), "DataGridView"), DataGridView)
+            FormHelpers.ClickCell(grid, "record_holder", -1)
+            FormHelpers.TypeAndEnter(grid, "Al Smith")
+            FormHelpers.CallPrivate(f, "Save")
+            f.Close()
+
+            Assert.Equal({"Al Smith"}, t.Meet.Record_GetByRecordType(rt.ID).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("record_holder"))))
+        End Sub
     End Class
 End Namespace
