@@ -26,6 +26,14 @@ Public Module DevicesMeet
         Return m.Event_Save(ev)
     End Function
 
+    ''' <summary>Sets the gun time of the event's first heat and gives it back.</summary>
+    Public Function StartHeat(ByVal m As Meet, ByVal ev As MeetEvent, ByVal gun As Date) As Date
+        Dim heat As HeatData = m.HeatData_Get(ev.Id, 1, 1)
+        heat.StartTime = gun
+        m.HeatData_Save(heat, ev)
+        Return gun
+    End Function
+
     ''' <summary>The event's entries with their athletes, fastest first.</summary>
     Public Function Results(ByVal m As Meet, ByVal ev As MeetEvent) As DataTable
         Return m.Database.GetAll("SELECT e.finish_time, e.heat_place, e.lane, a.fname, a.lname, a.bib_no FROM entries e LEFT JOIN athletes a ON a.id=e.athlete_id WHERE e.event_id=" & ev.Id & " ORDER BY e.finish_time")
@@ -146,10 +154,7 @@ Public Class DevicesJobTests
     Sub ChipReadsStreamedByTheReaderLandAsFinishes()
         Dim m As Meet = DevicesMeet.Create()
         Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Boys 3200 Meter Run", 1)
-        Dim gun As Date = Today.AddHours(10)
-        Dim heat As HeatData = m.HeatData_Get(ev.Id, 1, 1)
-        heat.StartTime = gun
-        m.HeatData_Save(heat, ev)
+        Dim gun As Date = DevicesMeet.StartHeat(m, ev, Today.AddHours(10))
         Dim point As SplitPoint = m.SplitPoint_Save(New SplitPoint With {.Name = "Finish", .EventID = ev.Id, .Behavior = SplitPoint.SplitBehavior.Finish})
         Dim source As SplitSource = m.SplitSource_Save(New SplitSource With {.Name = "Reader", .Vendor = SplitSource.Vendors.Ipico})
 
@@ -211,10 +216,7 @@ Public Class DevicesJobTests
     Sub ReaderReadsFileOpensTheChipImportAndLandsAsFinishes()
         Dim m As Meet = DevicesMeet.Create()
         Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Boys 3200 Meter Run", 1)
-        Dim gun As Date = Today.AddHours(10)
-        Dim heat As HeatData = m.HeatData_Get(ev.Id, 1, 1)
-        heat.StartTime = gun
-        m.HeatData_Save(heat, ev)
+        Dim gun As Date = DevicesMeet.StartHeat(m, ev, Today.AddHours(10))
         m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Runner", .Gender = "M", .BibNo = "101", .Chips = "000000001001"})
         Dim reads As String = IO.Path.GetTempFileName()
         DevicesMeet.RunDevice("readsfile", reads, "000000001001=" & gun.AddMilliseconds(591230).ToString("yyyy-MM-ddTHH:mm:ss.ff"),

@@ -17,9 +17,9 @@ Namespace Events
         Sub ImportedBibsMakeEntriesForTheirAthletes()
             Dim t As New TrackMeet
             Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
-            Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Al", .LastName = "Smith", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 501})
-            Dim b = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Bo", .LastName = "Adams", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 502})
-            Dim c = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Cy", .LastName = "Brown", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 503})
+            Dim a = Global.Tests.Athletes.MeetFile.AddAthlete(t.Meet, "Al", "Smith", "M", t.Team.Id, "501")
+            Dim b = Global.Tests.Athletes.MeetFile.AddAthlete(t.Meet, "Bo", "Adams", "M", t.Team.Id, "502")
+            Dim c = Global.Tests.Athletes.MeetFile.AddAthlete(t.Meet, "Cy", "Brown", "M", t.Team.Id, "503")
             Dim frm = Open(t, ev)
 
             FormHelpers.CallPrivate(frm, "ImportBibNumbers", "501" & vbLf & "502" & vbLf & "503", 0)
@@ -50,8 +50,8 @@ Namespace Events
         Sub BibsTypedInTheNewRowLineThenADnfOnTheFirstAthlete()
             Dim t As New TrackMeet
             Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
-            Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Al", .LastName = "Smith", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 501})
-            Dim b = t.Meet.Athlete_Save(New Athlete With {.FirstName = "Bo", .LastName = "Adams", .Gender = "M", .TeamId = t.Team.Id, .BibNo = 502})
+            Dim a = Global.Tests.Athletes.MeetFile.AddAthlete(t.Meet, "Al", "Smith", "M", t.Team.Id, "501")
+            Dim b = Global.Tests.Athletes.MeetFile.AddAthlete(t.Meet, "Bo", "Adams", "M", t.Team.Id, "502")
             Dim frm = Open(t, ev)
             Dim grid = Results(frm)
             FormHelpers.ClickCell(grid, "bib_no", -1)
