@@ -40,14 +40,8 @@ Partial Public Class frmEvents
                         Dim dr As DataRow = Results.DataSource.NewRow
                         dr("bib_no") = Line
                         Results.DataSource.Rows.Add(dr)
-                        ' Mono's grid shows no row for the first row added to an empty table (it moves
-                        ' into its new-row line and starts a row of its own there), so the table is
-                        ' bound again, and the grid row showing the added row is looked up (Mono
-                        ' does not keep the table's order in the grid).
-                        PauseUpdates = True
-                        Results.DataSource = Results.DataSource
-                        ReformatResultsColumns()
-                        PauseUpdates = False
+                        ' The grid row showing the added row is looked up (Mono does not keep the
+                        ' table's order in the grid).
                         Dim AddedRow As DataGridViewRow = Results.DataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) Not r.IsNewRow AndAlso CType(r.DataBoundItem, DataRowView).Row Is dr)
                         Results_CellValueChanged(Me, New DataGridViewCellEventArgs(Results.DataGridView.Columns("bib_no").Index, AddedRow.Index))
                     End If
