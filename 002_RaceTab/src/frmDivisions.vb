@@ -113,7 +113,7 @@ Public Class frmDivisions
                     CurrentDivision.IsMetric = Row.Cells("is_metric").Value
                 End If
 
-                CurrentDivision.Level = Row.Cells("level").Value
+                CurrentDivision.Level = Util.IfNull(Row.Cells("level").Value, 0)
                 Meet.Division_Save(CurrentDivision)
 
             Else
@@ -121,8 +121,6 @@ Public Class frmDivisions
                 ' later edits take the Known path.
                 If Name.Length > 0 Then
                     Dim Division = New Division(Name, "Boys", "Girls", "Mixed")
-                    Division = Meet.Division_Save(Division)
-                    Row.Cells("id").Value = Division.Id
                     If Meet.IsTrack Then
                         Division.IsMetric = Row.Cells("is_metric").Value
                     End If
@@ -130,6 +128,8 @@ Public Class frmDivisions
                     Division.FemaleName = Row.Cells("female_name").Value
                     Division.MixedName = Row.Cells("mixed_name").Value
                     Division.Level = Util.IfNull(Row.Cells("level").Value, 0)
+                    Division = Meet.Division_Save(Division)
+                    Row.Cells("id").Value = Division.Id
                     SelectDivision(Division.Id)
                 End If
             End If

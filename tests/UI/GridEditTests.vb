@@ -76,8 +76,8 @@ Namespace UI
             athletes.Close()
         End Sub
 
-        ' Job 3: divisions typed one after the other in the Divisions grid's new-row line are each saved, and the
-        ' division there before keeps its names.
+        ' Job 3: divisions typed one after the other in the Divisions grid's new-row line are each saved with the names
+        ' the grid fills in, and the division there before keeps its names.
         <Fact>
         Sub DivisionsTypedInTheNewRowLineAreSaved()
             Dim m = NewMeet()
@@ -92,7 +92,25 @@ Namespace UI
 
             Dim divisions = m.Division_GetAll()
             Assert.Equal({"Freshman", "Junior", "Varsity"}, Names(divisions, "name"))
-            Assert.Equal({"Boys", "Boys", "Boys"}, Names(divisions, "male_name"))
+            Assert.Equal({"Boys", "Men", "Men"}, Names(divisions, "male_name"))
+        End Sub
+
+        ' Issue 21, job 3: a division typed in the new-row line and then given another Male Name keeps it, a division
+        ' typed after it is saved too, and each is stored with the names and metric the grid shows.
+        <Fact>
+        Sub DivisionEditedAfterItWasTypedIsStoredAsShown()
+            Dim frm As New frmDivisions With {.Meet = NewMeet(), .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = Inner(frm, "List")
+            FormHelpers.ClickCell(grid, "name", -1)
+            FormHelpers.TypeAndEnter(grid, "Freshman")
+            FormHelpers.ClickCell(grid, "male_name", 0)
+            FormHelpers.TypeAndEnter(grid, "Soph Boys")
+            FormHelpers.ClickCell(grid, "name", -1)
+            FormHelpers.TypeAndEnter(grid, "Senior")
+
+            Dim stored = frm.Meet.Division_GetAll().Rows.Cast(Of DataRow).Select(Function(r) String.Join("/", r("name"), r("male_name"), r("female_name"), r("mixed_name"), r("is_metric")))
+            Assert.Equal({"Freshman/Soph Boys/Women/Mixed/1", "Senior/Men/Women/Mixed/1"}, stored)
         End Sub
 
         ' Job 4: the second league or classification typed in a sitting is saved as well as the first.
