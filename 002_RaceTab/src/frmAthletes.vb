@@ -152,10 +152,9 @@ Public Class frmAthletes
             'everyone
         End If
         If Filter.Length > 0 Then
-            ' With a filter, only rows not added since the table was loaded are shown. Modified
-            ' rows count too: Mono commits a cell that was only clicked, which marks its row
-            ' modified. The unfiltered view below shows the default row states.
-            DView = New DataView(AthletesTable, Filter, "", DataViewRowState.Unchanged Or DataViewRowState.ModifiedCurrent)
+            ' Rows added (typed) and modified since the table was loaded are shown too, as in the
+            ' unfiltered view below.
+            DView = New DataView(AthletesTable, Filter, "", DataViewRowState.CurrentRows)
         Else
             DView = New DataView(AthletesTable)
         End If

@@ -159,6 +159,30 @@ Namespace UI
             Assert.Equal({"Who, Cindy"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("full_name").Value)))
         End Sub
 
+        ' Issue 21, job 5: a team or an athlete typed in this visit of its tab is found by the tab's filter, which keeps
+        ' the focus while the grid rebinds.
+        <Theory>
+        <InlineData("Teams", "name", "Horton High", "Horton High"), InlineData("Athletes", "full_name", "Jim Horton", "Horton, Jim")>
+        Sub FilterFindsARowTypedInThisVisit(ByVal tab As String, ByVal column As String, ByVal typed As String, ByVal listed As String)
+            Dim m = NewMeet()
+            Dim frm As Form = If(tab = "Teams", New frmTeams With {.Meet = m, .Daddy = New frmMain}, New frmAthletes With {.Meet = m, .Daddy = New frmMain})
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, If(tab = "Teams", "DataGridView", "Grid")), DataGridView)
+            Dim filter = CType(FormHelpers.Find(frm, "txtFilter"), LiveTextBox)
+            filter.Text = "" ' what an earlier test left in the settings
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells(column)
+            FormHelpers.TypeAndEnter(grid, typed)
+            filter.Focus()
+            filter.Text = "Hor"
+            Dim focused = filter.ContainsFocus
+            Dim shown = grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value)).ToList()
+            filter.Text = ""
+            frm.Close()
+
+            Assert.Equal({listed}, shown)
+            Assert.True(focused)
+        End Sub
+
         ' Job 7: a cell edited in the delimited import's preview grid, then left for another cell, goes into the
         ' file's line.
         <Fact>

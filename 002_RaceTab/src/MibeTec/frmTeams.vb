@@ -93,10 +93,9 @@ Public Class frmTeams
         Dim Dv As DataView
         If Filter.Length > 0 Then
             ' Quotes are doubled so a name like O'Neil gives "name LIKE '%O''Neil%'" and does not
-            ' break the filter expression. With a filter, only rows not added since the table was
-            ' loaded are shown. Modified rows count too: Mono commits a cell that was only clicked,
-            ' which marks its row modified.
-            Dv = New DataView(TeamsTable, "name LIKE '%" & Filter.Replace("'", "''") & "%'", "", DataViewRowState.Unchanged Or DataViewRowState.ModifiedCurrent)
+            ' break the filter expression. Rows added (typed) and modified since the table was loaded
+            ' are shown too.
+            Dv = New DataView(TeamsTable, "name LIKE '%" & Filter.Replace("'", "''") & "%'", "", DataViewRowState.CurrentRows)
         Else
             Dv = New DataView(TeamsTable)
         End If
@@ -478,6 +477,9 @@ Public Class frmTeams
     Private Sub txtFilter_TextChanged(Element As LiveTextBox, Text As String) Handles txtFilter.TextChanged
         If IsLoaded Then
             LoadTeams(txtFilter.Text, False)
+            ' Rebinding the grid starts an edit in its current cell (EditOnEnter), which takes the
+            ' focus; typing goes on in the filter.
+            txtFilter.Focus()
             Daddy.Settings.EditSetting("Teams Tab Filter", txtFilter.Text)
         End If
     End Sub
