@@ -76,8 +76,8 @@ Namespace UI
             athletes.Close()
         End Sub
 
-        ' Job 3: divisions typed one after the other in the Divisions grid's new-row line are each saved, and the
-        ' division there before keeps its names.
+        ' Job 3: divisions typed one after the other in the Divisions grid's new-row line are each saved with the names
+        ' the grid fills in, and the division there before keeps its names.
         <Fact>
         Sub DivisionsTypedInTheNewRowLineAreSaved()
             Dim m = NewMeet()
@@ -92,7 +92,25 @@ Namespace UI
 
             Dim divisions = m.Division_GetAll()
             Assert.Equal({"Freshman", "Junior", "Varsity"}, Names(divisions, "name"))
-            Assert.Equal({"Boys", "Boys", "Boys"}, Names(divisions, "male_name"))
+            Assert.Equal({"Boys", "Men", "Men"}, Names(divisions, "male_name"))
+        End Sub
+
+        ' Issue 21, job 3: a division typed in the new-row line and then given another Male Name keeps it, a division
+        ' typed after it is saved too, and each is stored with the names and metric the grid shows.
+        <Fact>
+        Sub DivisionEditedAfterItWasTypedIsStoredAsShown()
+            Dim frm As New frmDivisions With {.Meet = NewMeet(), .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = Inner(frm, "List")
+            FormHelpers.ClickCell(grid, "name", -1)
+            FormHelpers.TypeAndEnter(grid, "Freshman")
+            FormHelpers.ClickCell(grid, "male_name", 0)
+            FormHelpers.TypeAndEnter(grid, "Soph Boys")
+            FormHelpers.ClickCell(grid, "name", -1)
+            FormHelpers.TypeAndEnter(grid, "Senior")
+
+            Dim stored = frm.Meet.Division_GetAll().Rows.Cast(Of DataRow).Select(Function(r) String.Join("/", r("name"), r("male_name"), r("female_name"), r("mixed_name"), r("is_metric")))
+            Assert.Equal({"Freshman/Soph Boys/Women/Mixed/1", "Senior/Men/Women/Mixed/1"}, stored)
         End Sub
 
         ' Job 4: the second league or classification typed in a sitting is saved as well as the first.
@@ -139,6 +157,30 @@ Namespace UI
             CType(FormHelpers.Find(frm, "txtFilter"), LiveTextBox).Text = "Who"
 
             Assert.Equal({"Who, Cindy"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("full_name").Value)))
+        End Sub
+
+        ' Issue 21, job 5: a team or an athlete typed in this visit of its tab is found by the tab's filter, which keeps
+        ' the focus while the grid rebinds.
+        <Theory>
+        <InlineData("Teams", "name", "Horton High", "Horton High"), InlineData("Athletes", "full_name", "Jim Horton", "Horton, Jim")>
+        Sub FilterFindsARowTypedInThisVisit(ByVal tab As String, ByVal column As String, ByVal typed As String, ByVal listed As String)
+            Dim m = NewMeet()
+            Dim frm As Form = If(tab = "Teams", New frmTeams With {.Meet = m, .Daddy = New frmMain}, New frmAthletes With {.Meet = m, .Daddy = New frmMain})
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, If(tab = "Teams", "DataGridView", "Grid")), DataGridView)
+            Dim filter = CType(FormHelpers.Find(frm, "txtFilter"), LiveTextBox)
+            filter.Text = "" ' what an earlier test left in the settings
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells(column)
+            FormHelpers.TypeAndEnter(grid, typed)
+            filter.Focus()
+            filter.Text = "Hor"
+            Dim focused = filter.ContainsFocus
+            Dim shown = grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value)).ToList()
+            filter.Text = ""
+            frm.Close()
+
+            Assert.Equal({listed}, shown)
+            Assert.True(focused)
         End Sub
 
         ' Job 7: a cell edited in the delimited import's preview grid, then left for another cell, goes into the
