@@ -41,6 +41,8 @@ Public Class frmIpico
         If ThisEvent IsNot Nothing Then
             cboEvent.SelectedValue = ThisEvent.Id
         End If
+        ' The gun time shown starts as the chosen event's stored one, since the import keeps it.
+        If cboEvent.SelectedValue IsNot Nothing Then SetEvent(cboEvent.SelectedValue)
 
         cboSplitPoint.DataSource = Meet.SplitPoint_GetAll(0)
         cboSplitPoint.DisplayMember = "name"
@@ -97,6 +99,8 @@ Public Class frmIpico
         If SplitPoint Is Nothing Then
             Import = False
         Else
+            ' The reads are timed from the heat's start, so the gun time on the screen is kept there.
+            If SplitPoint.isEventSpecific Then Meet.HeatData_SetStartTime(Meet.Event_Get(SplitPoint.EventID, "id"), SplitPoint.Round, SplitPoint.Heat, StartTime)
 
             'Then we do the import...
             Importer = New IpicoImporter(Meet, Nothing, Daddy.CurrentEventId, Daddy.CurrentRound, Daddy.CurrentHeat)
