@@ -391,15 +391,21 @@ Public Class frmAthletes
         AddNewAthlete()
     End Sub
     Private Sub DeleteAthlete()
-        If Grid.SelectedRows.Count > 0 Then
+        If CurrentAthlete > 0 Then
             ' This dialog is Yes/No/Cancel, and only Yes deletes.
             If MessageBox.Show("Are you sure you want to delete this athlete, including all results and entries?", "Delete Event?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 Dim AID As Integer = CInt(Grid.SelectedRows(0).Cells("id").Value)
                 Meet.Athlete_Delete(AID)
                 PubSub.Publish(Me, "Athletes.Deleted", CStr(AID))
                 ' The row is removed here rather than reloaded, because updateList ignores this
-                ' tab's own Deleted message.
-                Grid.Rows.RemoveAt(Grid.SelectedRows(0).Index)
+                ' tab's own Deleted message. Its item is deleted from the view: Mono's Rows.RemoveAt
+                ' takes only the grid row away, and each row below then shows the athlete above it.
+                ' The current cell leaves the row first, with its edit dropped, or Mono moves it
+                ' (and the edit) onto the row below while the rows are still off by one.
+                Dim Item As DataRowView = Grid.SelectedRows(0).DataBoundItem
+                Grid.CancelEdit()
+                Grid.CurrentCell = Nothing
+                Item.Delete()
 
             End If
         Else

@@ -79,6 +79,26 @@ Namespace Events
             Assert.NotNull(t.Meet.Entry_Get(second.Id))
         End Sub
 
+        ' Job 2: Delete Entry on a runner takes the runner off the grid, and a time typed on that row then is stored
+        ' on the next runner's entry, which the row shows.
+        <Fact>
+        Sub DeleteEntryThenATimeOnTheNextRunner()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            t.Enter(ev, "Able", mark:="11.00")
+            t.Enter(ev, "Baker", mark:="12.00")
+            Dim cole = t.Enter(ev, "Cole", mark:="13.00")
+            Dim frm = Open(t, ev)
+            Dim grid = Results(frm)
+            FormHelpers.ClickCell(grid, "time", 1)
+            FormHelpers.CallPrivate(frm, "DeleteCurrentEntry")
+            FormHelpers.ClickCell(grid, "time", 1)
+            FormHelpers.TypeAndEnter(grid, "12.50")
+            frm.Close()
+
+            Assert.Equal(ev.UnitsFromText("12.50"), t.Meet.Entry_Get(cole.Id).FinishTime)
+        End Sub
+
         ' Job 3: with the last row selected, after scoring, a cell of the winner's row committed again (as Mono does when it is left) keeps its declaration.
         <Fact>
         Sub ScoringKeepsTheDeclarations()

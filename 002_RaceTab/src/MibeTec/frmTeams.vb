@@ -282,7 +282,7 @@ Public Class frmTeams
 
 
     Private Sub DeleteSelectedTeam()
-        If Grid.SelectedRows.Count > 0 Then
+        If CurrentTeam > 0 Then
             ' The dialog raises one of the two events below, and the chosen handler does the
             ' delete and reloads the list.
             Dim f As New frmDeleteTeam(Meet, Grid.SelectedRows(0).Cells("id").Value)
