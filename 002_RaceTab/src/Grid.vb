@@ -651,6 +651,10 @@ Friend Class GridView
     Dim EditStartValue As Object = Nothing
 
     Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+        If Rows(e.RowIndex).IsNewRow AndAlso AddDataRow(e.ColumnIndex) Then
+            e.Cancel = True
+            Exit Sub
+        End If
         EditStart = Rows(e.RowIndex).Cells(e.ColumnIndex)
         EditStartValue = EditStart.FormattedValue
         MyBase.OnCellBeginEdit(e)
@@ -668,25 +672,50 @@ Friend Class GridView
     ''' <summary>
     ''' When the new-row line of a bound grid becomes current, Mono swaps that line for a pending
     ''' data row while it is still the current row: two rows are added, and a later new row is
-    ''' left without a data row, so what is typed there is never committed. A plain row is added
-    ''' to the table instead and the edit goes on in it, with the new-row line kept below it as on
-    ''' Windows (where this is raised once a key is typed in a row that already has its data row).
+    ''' left without a data row, so what is typed there is never committed. Nothing is added then;
+    ''' as on Windows, the line gets its data row once an edit begins in it (AddDataRow), so the
+    ''' line that Enter goes on to stays the new-row line and no blank row is left in the table.
+    ''' Mono also moves the current cell to the last data row on the way (the list's position
+    ''' cannot pass it), so it is put back on the line.
     ''' </summary>
     Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
-        Dim View As DataView = Nothing
-        If DataSource IsNot Nothing AndAlso Not IsCurrentCellDirty Then View = TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView)
-        If View IsNot Nothing Then
-            Dim Row As DataRow = View.Table.NewRow()
-            View.Table.Rows.Add(Row)
-            For i = 0 To View.Count - 1
-                If View(i).Row Is Row Then
-                    CurrentCell = Rows(i).Cells(CurrentCell.ColumnIndex)
-                    Exit Sub
-                End If
-            Next
+        If BoundView() Is Nothing Then
+            MyBase.OnUserAddedRow(e)
+        ElseIf CurrentCell.RowIndex <> NewRowIndex Then
+            CurrentCell = Rows(NewRowIndex).Cells(CurrentCell.ColumnIndex)
         End If
-        MyBase.OnUserAddedRow(e)
     End Sub
+
+    Private Function BoundView() As DataView
+        If DataSource Is Nothing OrElse IsCurrentCellDirty Then Return Nothing
+        Return TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView)
+    End Function
+
+    ''' <summary>
+    ''' Adds a plain row to the table of a bound grid and makes its cell in the given column the
+    ''' current cell, where the edit goes on, with the new-row line kept below it. A filtered view
+    ''' would hide the row, so the view is shown whole first, with no edit begun between its changes
+    ''' (Mono's grid loses rows when a change comes while a cell is in edit).
+    ''' </summary>
+    Private Function AddDataRow(ByVal ColumnIndex As Integer) As Boolean
+        Dim View As DataView = BoundView()
+        If View Is Nothing Then Return False
+        Dim Mode As DataGridViewEditMode = EditMode
+        EditMode = DataGridViewEditMode.EditProgrammatically
+        If View.RowFilter <> "" Then View.RowFilter = ""
+        If View.RowStateFilter <> DataViewRowState.CurrentRows Then View.RowStateFilter = DataViewRowState.CurrentRows
+        EditMode = Mode
+        Dim Row As DataRow = View.Table.NewRow()
+        View.Table.Rows.Add(Row)
+        For i = 0 To View.Count - 1
+            If View(i).Row Is Row Then
+                CurrentCell = Rows(i).Cells(ColumnIndex)
+                BeginEdit(True)
+                Exit For
+            End If
+        Next
+        Return True
+    End Function
 
     ''' <summary>
     ''' Mono cannot commit an empty cell of a number column, such as a bib in the row added above

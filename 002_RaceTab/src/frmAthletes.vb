@@ -411,7 +411,7 @@ Public Class frmAthletes
         DeleteAthlete()
     End Sub
     Private Sub EditAthlete()
-        If Grid.SelectedRows.Count > 0 Then
+        If CurrentAthlete > 0 Then
             Dim win As New frmAthlete
             win.Meet = Meet
             win.Daddy = Daddy
@@ -753,7 +753,7 @@ Public Class frmAthletes
 
     End Sub
     Private Sub Merge()
-        If Grid.SelectedRows.Count > 0 Then
+        If CurrentAthlete > 0 Then
             ' Merge takes two clicks. MergeFromId 0 means none chosen yet, and the first click
             ' stores the athlete to merge from.
             If MergeFromId = 0 Then

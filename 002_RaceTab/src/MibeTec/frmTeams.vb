@@ -297,7 +297,7 @@ Public Class frmTeams
     End Sub
 
     Private Sub EditTeam()
-        If Grid.SelectedRows.Count > 0 Then
+        If CurrentTeam > 0 Then
             Dim f As New frmTeam
             f.Meet = Meet
             f.Daddy = Daddy
@@ -312,7 +312,7 @@ Public Class frmTeams
 
     Private Sub MergeTeams()
         'first make sure they selected a team
-        If Grid.SelectedRows.Count > 0 Then
+        If CurrentTeam > 0 Then
             'are we already merging?
             If MergeFromId = 0 Then 'no we are not
                 ' First click: remember the source team. The second click picks the target.
