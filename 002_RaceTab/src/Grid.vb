@@ -693,18 +693,22 @@ Friend Class GridView
 
     ''' <summary>
     ''' Adds a plain row to the table of a bound grid and makes its cell in the given column the
-    ''' current cell, where the edit goes on, with the new-row line kept below it. A filtered view
-    ''' would hide the row, so the view is shown whole first, with no edit begun between its changes
-    ''' (Mono's grid loses rows when a change comes while a cell is in edit).
+    ''' current cell, where the edit goes on, with the new-row line kept below it. A sorted view
+    ''' would move the row away from the line being typed in, and a filtered one would hide it
+    ''' (Mono then commits the edit into whichever row took its place), so the view is shown whole
+    ''' and unsorted first, with no edit begun between its changes (Mono's grid loses rows when a
+    ''' change comes while a cell is in edit).
     ''' </summary>
     Private Function AddDataRow(ByVal ColumnIndex As Integer) As Boolean
         Dim View As DataView = BoundView()
         If View Is Nothing Then Return False
         Dim Mode As DataGridViewEditMode = EditMode
         EditMode = DataGridViewEditMode.EditProgrammatically
+        If View.Sort <> "" Then View.Sort = ""
         If View.RowFilter <> "" Then View.RowFilter = ""
         If View.RowStateFilter <> DataViewRowState.CurrentRows Then View.RowStateFilter = DataViewRowState.CurrentRows
         EditMode = Mode
+        If SortedColumn IsNot Nothing Then SortedColumn.HeaderCell.SortGlyphDirection = SortOrder.None
         Dim Row As DataRow = View.Table.NewRow()
         View.Table.Rows.Add(Row)
         For i = 0 To View.Count - 1

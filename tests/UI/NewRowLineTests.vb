@@ -1,7 +1,7 @@
 Namespace UI
     ''' <summary>
-    ''' Rows typed in the new-row line of the program's bound grids (GridView), then the screen's tiles clicked,
-    ''' as a user does, with the UI fixture's settings.
+    ''' Rows typed in the new-row line of the program's bound grids (GridView), then the screen's tiles clicked, or
+    ''' in a sorted grid, as a user does, with the UI fixture's settings.
     ''' </summary>
     <Collection("UI")>
     Public Class NewRowLineTests
@@ -33,6 +33,28 @@ Namespace UI
             Assert.Equal(2, CType(grid.DataSource, DataView).Table.Rows.Count)
             teams.Close()
             main.Dispose()
+        End Sub
+
+        ' Issue 21, job 4: a division typed in the new-row line of the Divisions grid, sorted by a click on its Name
+        ' header, is saved as typed, and each row shows the division it stands for.
+        <Fact>
+        Sub DivisionTypedInASortedGridIsSavedAsTyped()
+            Dim m = New Athletes.MeetFile(Fixture.Settings).Open()
+            m.Division_Save(New Division("Varsity", "Boys", "Girls", "Mixed"))
+            m.Division_Save(New Division("Freshman", "Boys", "Girls", "Mixed"))
+            Dim frm As New frmDivisions With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = Inner(frm, "List")
+            Dim r = grid.GetCellDisplayRectangle(grid.Columns("name").Index, -1, False)
+            Dim click As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+            FormHelpers.CallPrivate(grid, "OnMouseDown", click)
+            FormHelpers.CallPrivate(grid, "OnMouseClick", click)
+            FormHelpers.ClickCell(grid, "name", -1)
+            FormHelpers.TypeAndEnter(grid, "Senior")
+
+            Assert.Equal({"Freshman", "Senior", "Varsity"}, m.Division_GetAll().Rows.Cast(Of DataRow).Select(Function(d) CStr(d("name"))).OrderBy(Function(n) n))
+            Assert.All(grid.Rows.Cast(Of DataGridViewRow).Where(Function(row) Not row.IsNewRow), Sub(row) Assert.Equal(m.Division_Get(CInt(row.Cells("id").Value)).Name, CStr(row.Cells("name").Value)))
+            frm.Close()
         End Sub
     End Class
 End Namespace
