@@ -740,5 +740,60 @@ Friend Class GridView
         CancelUntypedEdit()
         Return MyBase.ProcessDataGridViewKey(e)
     End Function
+
+    ''' <summary>
+    ''' Mono's Rows.Remove (and RemoveAt, which calls it) takes only the grid row out of a bound
+    ''' grid and leaves its item in the list, so each row below then shows the item above it. As on
+    ''' Windows, the row's item is deleted instead (DeleteItem).
+    ''' </summary>
+    Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+        Return New BoundRows(Me)
+    End Function
+
+    Private Class BoundRows
+        Inherits DataGridViewRowCollection
+
+        Public Sub New(ByVal Grid As GridView)
+            MyBase.New(Grid)
+        End Sub
+
+        Public Overrides Sub Remove(ByVal Row As DataGridViewRow)
+            Dim Item As DataRowView = TryCast(Row.DataBoundItem, DataRowView)
+            If Item Is Nothing Then MyBase.Remove(Row) Else CType(DataGridView, GridView).DeleteItem(Item)
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Set while Mono commits the cell being edited (it raises CellValidated only there, just
+    ''' before the value is set and CellValueChanged raised).
+    ''' </summary>
+    Dim Committing As Boolean = False
+
+    ''' <summary>
+    ''' Deletes a row's item, with the current cell taken off the row first and its edit dropped,
+    ''' or Mono moves it (in edit) onto the row below while the rows are still off by one. From a
+    ''' handler of the commit, the delete waits until the commit is over, because Mono's EndEdit
+    ''' goes on with the cell of the row.
+    ''' </summary>
+    Private Sub DeleteItem(ByVal Item As DataRowView)
+        If Committing Then
+            Committing = False
+            BeginInvoke(New Action(Of DataRowView)(AddressOf DeleteItem), Item)
+            Exit Sub
+        End If
+        CancelEdit()
+        CurrentCell = Nothing
+        Item.Delete()
+    End Sub
+
+    Protected Overrides Sub OnCellValidated(ByVal e As DataGridViewCellEventArgs)
+        Committing = True
+        MyBase.OnCellValidated(e)
+    End Sub
+
+    Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+        Committing = False
+        MyBase.OnCellEndEdit(e)
+    End Sub
 End Class
 End Namespace

@@ -397,14 +397,8 @@ Public Class frmAthletes
                 Meet.Athlete_Delete(AID)
                 PubSub.Publish(Me, "Athletes.Deleted", CStr(AID))
                 ' The row is removed here rather than reloaded, because updateList ignores this
-                ' tab's own Deleted message. Its item is deleted from the view: Mono's Rows.RemoveAt
-                ' takes only the grid row away, and each row below then shows the athlete above it.
-                ' The current cell leaves the row first, with its edit dropped, or Mono moves it
-                ' (and the edit) onto the row below while the rows are still off by one.
-                Dim Item As DataRowView = Grid.SelectedRows(0).DataBoundItem
-                Grid.CancelEdit()
-                Grid.CurrentCell = Nothing
-                Item.Delete()
+                ' tab's own Deleted message.
+                Grid.Rows.RemoveAt(Grid.SelectedRows(0).Index)
 
             End If
         Else

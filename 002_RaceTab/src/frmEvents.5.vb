@@ -563,14 +563,7 @@ Partial Public Class frmEvents
                 End If
             End If
             If DeleteEntry = True Then
-                ' The row's item is deleted from the grid's table: Mono's Rows.Remove takes only the
-                ' grid row away, and each row below then shows the entry above it. The current cell
-                ' leaves the row first, with its edit dropped, or Mono moves it (and the edit) onto
-                ' the row below while the rows are still off by one.
-                Dim Item As DataRowView = Me.Results.CurrentRow.DataBoundItem
-                Me.Results.DataGridView.CancelEdit()
-                Me.Results.DataGridView.CurrentCell = Nothing
-                Item.Delete()
+                Me.Results.DataGridView.Rows.Remove(Me.Results.CurrentRow)
             End If
         Else
             MessageBox.Show("No result was selected.")

@@ -115,5 +115,41 @@ Namespace Events
 
             Assert.Equal(Entry.Status.NotDeclared, CType(t.Meet.Entry_Get(winner.Id).Declaration, Entry.Status))
         End Sub
+
+        ' Job 2: an athlete's bib typed again in the heat's new-row line and answered No leaves no entry for it, and the
+        ' grid shows each entered runner once, on its own row.
+        <Fact>
+        Sub DuplicateBibAnsweredNoLeavesTheGrid()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Global.Tests.Athletes.MeetFile.AddAthlete(t.Meet, "Al", "Smith", "M", t.Team.Id, "501")
+            t.Enter(ev, "Able")
+            Dim frm = Open(t, ev)
+            Dim grid = Results(frm)
+            FormHelpers.ClickCell(grid, "bib_no", -1)
+            FormHelpers.TypeAndEnter(grid, "501")
+            FormHelpers.ClickCell(grid, "bib_no", -1)
+            Using AnswerNo()
+                FormHelpers.TypeAndEnter(grid, "501")
+            End Using
+            Application.DoEvents()
+
+            Assert.Equal({"Able, A", "Smith, Al"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("athlete_name").Value))
+            Assert.Equal(2, t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Count)
+            frm.Close()
+        End Sub
+
+        ''' <summary>Answers the next Yes/No box with No.</summary>
+        Private Shared Function AnswerNo() As Timer
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                                   If dlg Is Nothing Then Return
+                                   t.Dispose()
+                                   dlg.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "No").PerformClick()
+                               End Sub
+            t.Start()
+            Return t
+        End Function
     End Class
 End Namespace
