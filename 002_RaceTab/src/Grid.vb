@@ -639,7 +639,7 @@ End Class
 
 ''' <summary>
 ''' The grid inside Grid, and used on its own where a screen edits rows straight in a grid. It
-''' mends three things Mono's grid does otherwise than Windows.
+''' mends what Mono's grid does otherwise than Windows.
 ''' </summary>
 Friend Class GridView
     Inherits DataGridView
@@ -651,7 +651,7 @@ Friend Class GridView
     Dim EditStartValue As Object = Nothing
 
     Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
-        If Rows(e.RowIndex).IsNewRow AndAlso AddDataRow(e.ColumnIndex) Then
+        If Not Columns(e.ColumnIndex).Visible OrElse Rows(e.RowIndex).IsNewRow AndAlso AddDataRow(e.ColumnIndex) Then
             e.Cancel = True
             Exit Sub
         End If
@@ -722,6 +722,62 @@ Friend Class GridView
     End Function
 
     ''' <summary>
+    ''' Mono begins an edit (EditOnEnter) in the first cell whenever a grid is bound, though the grid
+    ''' does not have the focus (Windows does not). That cell is the id column, which the screens
+    ''' hide next: its text box stayed over the first shown cell, and what was typed went into the
+    ''' id. The edit begun by binding is ended here, and none begins in a hidden cell
+    ''' (OnCellBeginEdit).
+    ''' </summary>
+    Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+        If IsCurrentCellInEditMode Then CancelEdit()
+        MyBase.OnDataSourceChanged(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's combo cells map no value to its item: they showed the stored id, opened on the first
+    ''' item and committed the chosen item's name, which a number column refuses (a DataError). A
+    ''' combo cell shows its item's name (blank where no item has the value), opens on it, and
+    ''' stores the chosen item's value.
+    ''' </summary>
+    Private Function ItemColumn(ByVal ColumnIndex As Integer) As DataGridViewComboBoxColumn
+        If ColumnIndex < 0 Then Return Nothing
+        Dim Col = TryCast(Columns(ColumnIndex), DataGridViewComboBoxColumn)
+        If Col Is Nothing OrElse Not TypeOf Col.DataSource Is DataTable OrElse Col.ValueMember = "" Then Return Nothing
+        Return Col
+    End Function
+
+    Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+        Dim Col = ItemColumn(e.ColumnIndex)
+        If Col IsNot Nothing AndAlso e.RowIndex >= 0 Then
+            Dim Item = CType(Col.DataSource, DataTable).Rows.Cast(Of DataRow).FirstOrDefault(Function(r) r(Col.ValueMember).ToString() = Convert.ToString(e.Value))
+            e.Value = If(Item Is Nothing, "", Item(Col.DisplayMember))
+            e.FormattingApplied = True
+        End If
+        MyBase.OnCellFormatting(e)
+    End Sub
+
+    Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
+        If ItemColumn(CurrentCell.ColumnIndex) IsNot Nothing Then CType(e.Control, ComboBox).SelectedIndex = CType(e.Control, ComboBox).FindStringExact(CStr(CurrentCell.FormattedValue))
+        MyBase.OnEditingControlShowing(e)
+    End Sub
+
+    Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
+        If (e.Context And DataGridViewDataErrorContexts.Commit) = 0 OrElse Not CommitChoice() Then MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
+    End Sub
+
+    ''' <summary>
+    ''' Stores the item chosen in a combo cell being edited and ends the edit. A click that leaves
+    ''' the cell does this first, as Mono's failed commit would also lose the click.
+    ''' </summary>
+    Private Function CommitChoice() As Boolean
+        Dim Choice = TryCast(EditingControl, ComboBox)
+        If Choice Is Nothing OrElse ItemColumn(CurrentCell.ColumnIndex) Is Nothing Then Return False
+        If Choice.SelectedIndex >= 0 Then CurrentCell.Value = Choice.SelectedValue
+        CancelEdit()
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Mono cannot commit an empty cell of a number column, such as a bib in the row added above
     ''' (it does not take the empty text for a null value), so every click or key that would leave
     ''' it is refused and the edit stays there. The edit of an empty cell with nothing typed in it
@@ -732,6 +788,7 @@ Friend Class GridView
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        CommitChoice()
         CancelUntypedEdit()
         MyBase.OnMouseDown(e)
     End Sub

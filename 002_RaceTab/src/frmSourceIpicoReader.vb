@@ -47,7 +47,6 @@ Public Class frmSourceIpicoReader
 			txtComputerAlias.Visible = False
 		End If
 
-		AddHandler grdPoints.DataGridView.CellFormatting, AddressOf grdPoints_CellFormatting
 		' Points are listed only for a source that already has an id; a new source hides the list.
 		If SplitSource.Id > 0 Then
             LoadPoints()
@@ -154,29 +153,6 @@ Public Class frmSourceIpicoReader
 
     Private Sub List_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPoints.CellValueChanged
         RowEdited(e)
-    End Sub
-
-    ' Mono's combo cells map no ids to names: they show the stored id, open on the first item and
-    ' commit the chosen name, which the number column refuses (the edit then stays in the cell). The
-    ' Event and Behavior cells show the name (blank where no item has the id), open on it, and store
-    ' the chosen item's id.
-    Private Sub grdPoints_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
-        Dim col = TryCast(grdPoints.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
-        If col Is Nothing OrElse e.RowIndex < 0 Then Exit Sub
-        Dim item = CType(col.DataSource, DataTable).Rows.Cast(Of DataRow).FirstOrDefault(Function(r) r(col.ValueMember).ToString() = Convert.ToString(e.Value))
-        e.Value = If(item Is Nothing, "", item(col.DisplayMember))
-        e.FormattingApplied = True
-    End Sub
-
-    Private Sub grdPoints_EnterCellEditMode(sender As Object, Cell As DataGridViewCell, control As Control) Handles grdPoints.EnterCellEditMode
-        If TypeOf control Is ComboBox Then CType(control, ComboBox).SelectedIndex = CType(control, ComboBox).FindStringExact(CStr(Cell.FormattedValue))
-    End Sub
-
-    Private Sub grdPoints_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles grdPoints.DataError
-        Dim cbo = TryCast(grdPoints.DataGridView.EditingControl, ComboBox)
-        If cbo Is Nothing Then Exit Sub
-        If cbo.SelectedIndex >= 0 Then grdPoints.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = cbo.SelectedValue
-        grdPoints.DataGridView.CancelEdit()
     End Sub
 
     Private Sub btnDelete_ClickTile(Tile As LiveTileItem) Handles btnDelete.ClickTile
