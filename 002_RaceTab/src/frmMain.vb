@@ -432,6 +432,12 @@ Public Class frmMain
 #End Region
 
     Private Sub Main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ' The closed meet's window stops taking source messages and closes its sources' links, so
+        ' only the next meet's sources act.
+        PubSub.UnsubscribeByCaller(Me)
+        For Each sourceIcon As Control In pnlSources.Controls.OfType(Of Control).ToList
+            removeSource(sourceIcon)
+        Next
         If closeMeetOnly Then
             If Not silentClose Then
                 RaiseEvent MeetClosed()
