@@ -117,9 +117,10 @@ Partial Public Class Meet
             Dim chipNos As String() = Athlete.Chips.Split(","c)
             For Each chipNo As String In chipNos
                 ' Non-numeric pieces are skipped silently. For example, "101, 102,x" stores chips
-                ' 101 and 102.
+                ' 101 and 102. A chip tied here is out, so not returned: meet files made before
+                ' chips.is_returned had its default of 0 would give it NULL.
                 If IsNumeric(chipNo.Trim) Then
-                    Database.Execute("INSERT OR REPLACE INTO chips (athlete_id, bib_no, chip_rfid) VALUES (" & Athlete.Id & ", " & Database.Escape(Athlete.BibNo, Nothing, False) & ", " & Database.Escape(chipNo.Trim, True) & ")", Nothing)
+                    Database.Execute("INSERT OR REPLACE INTO chips (athlete_id, bib_no, chip_rfid, is_returned) VALUES (" & Athlete.Id & ", " & Database.Escape(Athlete.BibNo, Nothing, False) & ", " & Database.Escape(chipNo.Trim, True) & ", 0)", Nothing)
                 End If
             Next
         End If
