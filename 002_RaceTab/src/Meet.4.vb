@@ -62,7 +62,7 @@ Partial Class Meet
         If Read.Id > 0 Then
             Sql = "UPDATE split_reads Set timestamp=" & Database.Escape(Read.Timestamp) & ", split_time=" & Read.SplitTime
             Sql &= ", chip_no=" & Database.Escape(Read.ChipNo)
-            Sql &= ", entry_id=" & Read.EntryID
+            Sql &= ", entry_id=" & IIf(Read.EntryID = 0, "NULL", Read.EntryID)
             Sql &= ", split_point_id=" & Read.PointID
             Sql &= ", split_source_id=" & Read.SourceID
             Sql &= ", lap_split=" & Read.LapSplit & ", interval_split=" & Read.IntervalSplit & ", place=" & Read.Place
@@ -75,7 +75,9 @@ Partial Class Meet
             Database.Execute(Sql)
         Else
             ' REPLACE differs from INSERT only when a uniqueness constraint conflicts. In that
-            ' case the conflicting row is deleted before the new one is written.
+            ' case the conflicting row is deleted before the new one is written. The constraint
+            ' is one read per entry and split point; a read with no entry (0) is stored as NULL,
+            ' which the constraint never matches, so such reads are all kept.
             Sql &= IIf(isFirstRead, "INSERT", "REPLACE") & " INTO split_reads ("
             Sql &= "timestamp, split_time, chip_no, entry_id, split_point_id, split_source_id,"
             Sql &= " lap_split, interval_split, place, place_momentum, delta"
@@ -83,7 +85,7 @@ Partial Class Meet
             Sql &= Database.Escape(Read.Timestamp) & ", "
             Sql &= Read.SplitTime & ", "
             Sql &= Database.Escape(Read.ChipNo) & ", "
-            Sql &= Read.EntryID & ", "
+            Sql &= IIf(Read.EntryID = 0, "NULL", Read.EntryID) & ", "
             Sql &= Read.PointID & ", "
             Sql &= Read.SourceID & ", "
             Sql &= Read.LapSplit & ", "

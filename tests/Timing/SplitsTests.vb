@@ -1,0 +1,30 @@
+Namespace Timing
+    Public Class SplitsTests
+
+        ' Issue 22, job 4: a split typed over one already saved replaces it; the next column keeps its own split.
+        <Fact>
+        Sub CorrectedSplitReplacesTheOldOne()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            t.Enter(ev, "Runner", t.AddTeam("Eagles"), lane:=1)
+            For Each d In {800, 1200}
+                t.Meet.SplitPoint_Save(New SplitPoint With {.Name = d & "m", .ShortName = CStr(d), .EventID = ev.Id, .Distance = d, .Behavior = SplitPoint.SplitBehavior.Split})
+            Next
+
+            Dim frm As New frmSplits(t.Meet, Nothing, ev, 1, 1)
+            FormHelpers.ShowAndSettle(frm)
+            Dim row = CType(FormHelpers.Find(frm, "ResultsGrid"), Grid).Rows(0)
+            row.Cells("split1").Value = "2:10.00"
+            row.Cells("split2").Value = "3:20.00"
+            row.Cells("split1").Value = "2:09.00"
+            frm.Dispose()
+
+            frm = New frmSplits(t.Meet, Nothing, ev, 1, 1)
+            FormHelpers.ShowAndSettle(frm)
+            row = CType(FormHelpers.Find(frm, "ResultsGrid"), Grid).Rows(0)
+            Assert.Equal({"2:09.00", "3:20.00"}, {CStr(row.Cells("split1").Value), CStr(row.Cells("split2").Value)})
+            frm.Dispose()
+        End Sub
+
+    End Class
+End Namespace
