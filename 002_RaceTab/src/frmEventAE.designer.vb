@@ -896,6 +896,8 @@ Partial Class frmEvent
         DataGridViewCellStyle16.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle16.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Rounds.DefaultCellStyle = DataGridViewCellStyle16
+        ' Rows tall enough for the 12pt cell font: Mono draws no text in a cell lower than its line.
+        Me.Rounds.DataGridView.RowTemplate.Height = 28
         Me.Rounds.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Rounds.GridBackgroundColor = System.Drawing.Color.White
         Me.Rounds.Location = New System.Drawing.Point(6, 56)
@@ -2133,6 +2135,8 @@ Partial Class frmEvent
         DataGridViewCellStyle6.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.gridSubEvents.DefaultCellStyle = DataGridViewCellStyle6
+        ' Rows tall enough for the 12pt cell font: Mono draws no text in a cell lower than its line.
+        Me.gridSubEvents.DataGridView.RowTemplate.Height = 28
         Me.gridSubEvents.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gridSubEvents.GridBackgroundColor = System.Drawing.Color.White
         Me.gridSubEvents.Location = New System.Drawing.Point(6, 98)
@@ -2446,6 +2450,8 @@ Partial Class frmEvent
         DataGridViewCellStyle8.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.grdPoints.DefaultCellStyle = DataGridViewCellStyle8
+        ' Rows tall enough for the 12pt cell font: Mono draws no text in a cell lower than its line.
+        Me.grdPoints.DataGridView.RowTemplate.Height = 28
         Me.grdPoints.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPoints.GridBackgroundColor = System.Drawing.Color.White
         Me.grdPoints.Location = New System.Drawing.Point(6, 98)

@@ -1,0 +1,39 @@
+Namespace Events
+    ''' <summary>The Rounds and Split Points grids of the event's edit screen (Events tab, Edit).</summary>
+    Public Class EventScreenGridsTests
+
+        Private Shared Function Open(t As TrackMeet, ev As MeetEvent) As frmEvent
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(t.Meet.Event_Get(ev.Id, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            Return edit
+        End Function
+
+        Private Shared Function Inner(frm As frmEvent, grid As String) As DataGridView
+            Return CType(FormHelpers.Find(CType(FormHelpers.Find(frm, grid), Control), "DataGridView"), DataGridView)
+        End Function
+
+        ''' <summary>How many pixels of a cell, as the grid paints it, are dark enough to be its text.</summary>
+        Private Shared Function InkIn(grid As DataGridView, column As String, row As Integer) As Integer
+            Using shot As New Drawing.Bitmap(grid.Width, grid.Height)
+                grid.DrawToBitmap(shot, New Drawing.Rectangle(0, 0, grid.Width, grid.Height))
+                Dim r = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, False)
+                Return Enumerable.Range(r.Left, r.Width).Sum(Function(x) Enumerable.Range(r.Top, r.Height).Count(Function(y) shot.GetPixel(x, y).GetBrightness() < 0.4))
+            End Using
+        End Function
+
+        ' Job 1: the screen shows the event's round and split point in their grids (their 12pt text was not drawn in
+        ' Mono's 22-pixel rows, so the cells stayed blank).
+        <Fact>
+        Sub GridsShowTheRoundAndTheSplitPoint()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            t.Meet.SplitPoint_Save(New SplitPoint With {.Name = "Mile", .ShortName = "M", .Distance = 1600, .EventID = ev.Id})
+            Dim edit = Open(t, ev)
+
+            Assert.True(InkIn(Inner(edit, "Rounds"), "name", 0) > 0, "the round's name is not drawn")
+            Assert.True(InkIn(Inner(edit, "grdPoints"), "short_name", 0) > 0, "the split point's short name is not drawn")
+            edit.Close()
+        End Sub
+    End Class
+End Namespace
