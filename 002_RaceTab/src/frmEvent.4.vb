@@ -284,6 +284,20 @@ Partial Public Class frmEvent
         LoadPoints()
     End Sub
 
+    Private Sub grdPoints_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPoints.CellValueChanged
+        ' A value typed in a shown cell is saved to the row's split point. The hidden id cell is
+        ' left out: Mono can leave it current, in edit, over the Name cell.
+        If e.RowIndex < 0 OrElse Not grdPoints.Columns(e.ColumnIndex).Visible Then Exit Sub
+        Dim r As DataGridViewRow = grdPoints.Rows(e.RowIndex)
+        Dim p As SplitPoint = Meet.SplitPoint_Get(IfNullInteger(r.Cells("id").Value, 0))
+        If p Is Nothing Then Exit Sub
+        p.Name = IfNull(r.Cells("name").Value, "")
+        p.ShortName = IfNull(r.Cells("short_name").Value, "")
+        p.Distance = IfNullInteger(r.Cells("distance").Value, 0)
+        p.Behavior = IfNullInteger(r.Cells("behavior").Value, p.Behavior)
+        Meet.SplitPoint_Save(p)
+    End Sub
+
 #End Region
 
 #Region "Rounds Methods"

@@ -35,5 +35,20 @@ Namespace Events
             Assert.True(InkIn(Inner(edit, "grdPoints"), "short_name", 0) > 0, "the split point's short name is not drawn")
             edit.Close()
         End Sub
+
+        ' Job 2: a name typed over a split point's name in the Split Points grid is stored.
+        <Fact>
+        Sub NameTypedInTheSplitPointsGridIsStored()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            Dim point = t.Meet.SplitPoint_Save(New SplitPoint With {.Name = "Mile", .ShortName = "M", .Distance = 1600, .EventID = ev.Id})
+            Dim edit = Open(t, ev)
+            Dim grid = Inner(edit, "grdPoints")
+            FormHelpers.ClickCell(grid, "name", 0)
+            FormHelpers.TypeAndEnter(grid, "Bell Lap")
+            edit.Close()
+
+            Assert.Equal("Bell Lap", t.Meet.SplitPoint_Get(point.Id).Name)
+        End Sub
     End Class
 End Namespace
