@@ -472,11 +472,14 @@ Partial Public Class frmEvent
     End Sub
 
     Private Sub ReloadDivisions()
-        ' DataSource is set before ValueMember and DisplayMember. PreviousDivision then takes the
-        ' current text, so a later name rewrite replaces the right division.
+        ' DataSource is set before ValueMember and DisplayMember, and the event's division is chosen
+        ' again (a new DataSource starts on the first one). PreviousDivision then takes the current
+        ' text, so a later name rewrite replaces the right division.
+        Dim Selected As Object = Me.cbxDivision.SelectedValue
         Me.cbxDivision.DataSource = Me.Meet.Division_GetAll()
         Me.cbxDivision.ValueMember = "id"
         Me.cbxDivision.DisplayMember = "name"
+        If Selected IsNot Nothing Then Me.cbxDivision.SelectedValue = Selected
         PreviousDivision = Me.cbxDivision.Text
     End Sub
 

@@ -50,5 +50,19 @@ Namespace Events
 
             Assert.Equal("Bell Lap", t.Meet.SplitPoint_Get(point.Id).Name)
         End Sub
+
+        ' The event's division stays chosen when the Divisions dialog, opened from this screen, adds a division
+        ' (the reloaded list started on the first division by name, and Save moved the event there).
+        <Fact>
+        Sub DivisionStaysChosenWhenTheDivisionsChange()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            Dim edit = Open(t, ev)
+            t.Meet.Division_Save(New Division("Freshman"))
+            FormHelpers.CallPrivate(edit, "ReloadDivisions")
+
+            Assert.Equal(t.DivisionId, CInt(CType(FormHelpers.Find(edit, "cbxDivision"), ComboBox).SelectedValue))
+            edit.Close()
+        End Sub
     End Class
 End Namespace
