@@ -706,7 +706,6 @@ Friend Class GridView
         EditMode = DataGridViewEditMode.EditProgrammatically
         If View.Sort <> "" Then View.Sort = ""
         If View.RowFilter <> "" Then View.RowFilter = ""
-        If View.RowStateFilter <> DataViewRowState.CurrentRows Then View.RowStateFilter = DataViewRowState.CurrentRows
         EditMode = Mode
         If SortedColumn IsNot Nothing Then SortedColumn.HeaderCell.SortGlyphDirection = SortOrder.None
         Dim Row As DataRow = View.Table.NewRow()

@@ -285,9 +285,8 @@ Partial Public Class frmEvent
     End Sub
 
     Private Sub grdPoints_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPoints.CellValueChanged
-        ' A value typed in a shown cell is saved to the row's split point. The hidden id cell is
-        ' left out: Mono can leave it current, in edit, over the Name cell.
-        If e.RowIndex < 0 OrElse Not grdPoints.Columns(e.ColumnIndex).Visible Then Exit Sub
+        ' A value typed in the grid is saved to the row's split point.
+        If e.RowIndex < 0 Then Exit Sub
         Dim r As DataGridViewRow = grdPoints.Rows(e.RowIndex)
         Dim p As SplitPoint = Meet.SplitPoint_Get(IfNullInteger(r.Cells("id").Value, 0))
         If p Is Nothing Then Exit Sub
