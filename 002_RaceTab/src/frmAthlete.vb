@@ -240,10 +240,11 @@ Public Class frmAthlete
         cboGroup.DisplayMember = "name"
         cboGroup.ValueMember = "id"
 
-        ' After a reload from the groups editor, the athlete's group is selected again. On first
-        ' load OpenAthlete does that instead.
-        If blnLoaded AndAlso Athlete.GroupId > 0 Then
-            cboGroup.SelectedValue = Athlete.GroupId
+        ' After a reload from the groups editor, the athlete's group is selected again as the meet
+        ' file now holds it (the editor may have assigned one; 0, and a new athlete, take the blank
+        ' row). On first load OpenAthlete does that instead.
+        If blnLoaded Then
+            cboGroup.SelectedValue = If(AthleteId <> 0, Meet.Athlete_Get(AthleteId).GroupId, 0)
         End If
     End Sub
     Private Sub LoadWaves()
@@ -252,8 +253,9 @@ Public Class frmAthlete
         cboWaves.DisplayMember = "name"
         cboWaves.ValueMember = "id"
 
-        If blnLoaded AndAlso Athlete.WaveId > 0 Then
-            cboWaves.SelectedValue = Athlete.WaveId
+        ' The same for waves: 0 matches no wave, which leaves the box empty.
+        If blnLoaded Then
+            cboWaves.SelectedValue = If(AthleteId <> 0, Meet.Athlete_Get(AthleteId).WaveId, 0)
         End If
     End Sub
 

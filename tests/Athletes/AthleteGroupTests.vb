@@ -1,0 +1,38 @@
+Namespace Athletes
+    ''' <summary>The athlete form with the Groups dialog it opens, in a shown main window (the UI fixture's settings).</summary>
+    <Collection("UI")>
+    Public Class AthleteGroupTests
+        Private ReadOnly Fixture As UI.UiFixture
+
+        Public Sub New(ByVal fixture As UI.UiFixture)
+            Me.Fixture = fixture
+        End Sub
+
+        ' Issue 25, item 1: the group that the Groups dialog, opened from Ann's form, gives her is the one her form shows
+        ' and saves (the reloaded list sat on the first group by name, and Save stored her there).
+        <Fact>
+        Sub GroupGivenInTheGroupsDialogIsKeptOnSave()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F")
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            FormHelpers.ShowAndSettle(main)
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = main, .AthleteId = ann.Id}
+            main.LoadDialog(frm)
+            FormHelpers.CallPrivate(frm, "lnkEditGroups_LinkClicked", Nothing, Nothing)
+            Dim groups = CType(FormHelpers.Find(main, "frmGroups"), frmGroups)
+            Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(groups, "List"), Control), "DataGridView"), DataGridView)
+            FormHelpers.ClickCell(grid, "name", -1)
+            FormHelpers.TypeAndEnter(grid, "Sprinters")
+            FormHelpers.TypeAndEnter(grid, "Distance")
+            FormHelpers.ClickCell(grid, "name", 0)
+            CType(FormHelpers.Find(groups, "cboGender"), ComboBox).SelectedIndex = 2
+            FormHelpers.CallPrivate(groups, "Assign")
+            groups.Close()
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+            main.Dispose()
+
+            Assert.Equal("Sprinters", m.Group_Get(m.Athlete_Get(ann.Id).GroupId)?.Name)
+        End Sub
+
+    End Class
+End Namespace
