@@ -267,8 +267,8 @@ Partial Public Class frmImportDelimited
                 Imported.Meet = Meet
                 Imported.RowStart = CInt(numStartRow.Value)
                 Imported.DefaultEvent = Daddy.CurrentEvent
-                Imported.DefaultHeat = Daddy.CurrentHeat
-                Imported.DefaultRound = Daddy.CurrentRound
+                Imported.DefaultHeat = CInt(numHeat.Value)
+                Imported.DefaultRound = CInt(numRound.Value)
                 Imported.OverlayIfDuplicate = chkOverlay.Checked
                 Imported.Type = ImportTable.TypeOfImport.Entries
                 Imported.AddToAgeGroups = chkAgeGroups.Checked
@@ -288,8 +288,8 @@ Partial Public Class frmImportDelimited
                 Imported.Meet = Meet
                 Imported.RowStart = CInt(numStartRow.Value)
                 Imported.DefaultEvent = Daddy.CurrentEvent
-                Imported.DefaultHeat = Daddy.CurrentHeat
-                Imported.DefaultRound = Daddy.CurrentRound
+                Imported.DefaultHeat = CInt(numHeat.Value)
+                Imported.DefaultRound = CInt(numRound.Value)
                 Imported.OverlayIfDuplicate = chkOverlay.Checked
                 Imported.Type = ImportTable.TypeOfImport.Times
                 ' For Times and Chips, a failure to start the progress display is swallowed so the
@@ -334,8 +334,8 @@ Partial Public Class frmImportDelimited
                 Imported.Meet = Meet
                 Imported.RowStart = CInt(numStartRow.Value)
                 Imported.DefaultEvent = Daddy.CurrentEvent
-                Imported.DefaultHeat = Daddy.CurrentHeat
-                Imported.DefaultRound = Daddy.CurrentRound
+                Imported.DefaultHeat = CInt(numHeat.Value)
+                Imported.DefaultRound = CInt(numRound.Value)
                 Imported.OverlayIfDuplicate = chkOverlay.Checked
                 Imported.Type = ImportTable.TypeOfImport.Results
                 Imported.AddToAgeGroups = chkAgeGroups.Checked

@@ -81,6 +81,23 @@ Namespace ImportsAndExports
             Assert.Contains("xx:yy", times.ReportEntries.Exceptions(0))
         End Sub
 
+        ' Job 1: results with no Heat column, imported before any event is picked on the Events tab, go to the round
+        ' and heat the import screen shows.
+        <Fact>
+        Sub DelimitedResultsGoToTheHeatTheScreenShows()
+            Dim m = NewMeet()
+            m.Event_Save(New MeetEvent(m.Division_Save(New Division("Varsity")).Id, "Girls 1600 Meter Run"))
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImportDelimited(m) With {.Daddy = main, .PreloadText = "First Name,Last Name,Gender,Team,Event,Time/Mark" & vbCrLf & "Maya,Olsen,F,Prairie View,Girls 1600 Meter Run,5:20.10"}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "chkResults"), LiveTileCheckbox).ToggleCheck()
+            CType(FormHelpers.Find(frm, "chkComma"), CheckBox).Checked = True
+            CType(FormHelpers.Find(frm, "numStartRow"), NumericUpDown).Value = 2
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            main.Dispose()
+            Assert.Equal("1|1", CStr(m.Database.GetOne("SELECT round || '|' || heat FROM entries")))
+        End Sub
+
         ' Job 2: a workbook's sheet is read through the Excel screen into the same mapping.
         <Fact>
         Sub ExcelSheetIsImportedThroughTheSameMapping()
