@@ -651,7 +651,7 @@ Friend Class GridView
     Dim EditStartValue As Object = Nothing
 
     Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
-        If Not Columns(e.ColumnIndex).Visible OrElse Rows(e.RowIndex).IsNewRow AndAlso AddDataRow(e.ColumnIndex) Then
+        If DataSource IsNot BoundSource OrElse Not Columns(e.ColumnIndex).Visible OrElse Rows(e.RowIndex).IsNewRow AndAlso AddDataRow(e.ColumnIndex) Then
             e.Cancel = True
             Exit Sub
         End If
@@ -723,12 +723,14 @@ Friend Class GridView
     ''' <summary>
     ''' Mono begins an edit (EditOnEnter) in the first cell whenever a grid is bound, though the grid
     ''' does not have the focus (Windows does not). That cell is the id column, which the screens
-    ''' hide next: its text box stayed over the first shown cell, and what was typed went into the
-    ''' id. The edit begun by binding is ended here, and none begins in a hidden cell
-    ''' (OnCellBeginEdit).
+    ''' hide next, and its new text box, made over a grid that another window covers (the Events
+    ''' grid behind the Field Series), could wait forever to be drawn. No edit begins until the
+    ''' binding is over, when the source is noted here, and none in a hidden cell (OnCellBeginEdit).
     ''' </summary>
+    Dim BoundSource As Object = Nothing
+
     Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
-        If IsCurrentCellInEditMode Then CancelEdit()
+        BoundSource = DataSource
         MyBase.OnDataSourceChanged(e)
     End Sub
 

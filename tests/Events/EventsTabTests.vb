@@ -139,6 +139,25 @@ Namespace Events
             frm.Close()
         End Sub
 
+        ' Job 5: each attempt saved in the Field Series reloads the results grid behind it; the reload begins no edit there
+        ' (Mono's edit box, made over the covered grid, could wait forever to be drawn), and a click on a cell still does.
+        <Fact>
+        Sub ReloadingTheResultsBeginsNoEdit()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys Long Jump")
+            t.Enter(ev, "Able")
+            Dim frm = Open(t, ev)
+            Dim grid = Results(frm)
+            Dim edits = 0
+            AddHandler grid.EditingControlShowing, Sub() edits += 1
+            FormHelpers.CallPrivate(frm, "ReloadResults")
+            Assert.Equal(0, edits)
+            FormHelpers.ClickCell(grid, "time", 0)
+            frm.Close()
+
+            Assert.Equal(1, edits)
+        End Sub
+
         ''' <summary>Answers the next Yes/No box with No.</summary>
         Private Shared Function AnswerNo() As Timer
             Dim t As New Timer With {.Interval = 100}
