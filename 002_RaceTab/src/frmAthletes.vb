@@ -829,9 +829,6 @@ Public Class frmAthletes
         ' Before Shown, text changes neither reload nor overwrite the saved filter.
         If IsLoaded Then
             LoadAthletes(False)
-            ' Rebinding the grid starts an edit in its current cell (EditOnEnter), which takes the
-            ' focus; typing goes on in the filter.
-            txtFilter.Focus()
             Daddy.Settings.EditSetting("Athletes Tab Filter", txtFilter.Text)
         End If
     End Sub

@@ -477,9 +477,6 @@ Public Class frmTeams
     Private Sub txtFilter_TextChanged(Element As LiveTextBox, Text As String) Handles txtFilter.TextChanged
         If IsLoaded Then
             LoadTeams(txtFilter.Text, False)
-            ' Rebinding the grid starts an edit in its current cell (EditOnEnter), which takes the
-            ' focus; typing goes on in the filter.
-            txtFilter.Focus()
             Daddy.Settings.EditSetting("Teams Tab Filter", txtFilter.Text)
         End If
     End Sub
