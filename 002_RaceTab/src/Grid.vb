@@ -372,6 +372,7 @@ Public Class Grid
         AddHandler DataGridView.DataError, AddressOf HandleDataError
 
         DataGridView.Columns.Insert(InsertIndex, Col)
+        DataGridView.PerformLayout()
         Return Col
     End Function
     Private Sub HandleDataError(sender As Object, e As DataGridViewDataErrorEventArgs)
@@ -430,6 +431,7 @@ Public Class Grid
         ' unchanged.
         If minwidth >= 2 Then Columns(ColName).MinimumWidth = minwidth
         Columns(ColName).ReadOnly = NoEdit
+        DataGridView.PerformLayout()
     End Sub
 
     Public Sub RemoveColumn(ByVal name As String)
@@ -469,11 +471,7 @@ Public Class Grid
             Columns(name).ReadOnly = NoEdit
         Catch
         End Try
-        ' Hidden columns go to the end of the display order: Mono counts the widths of hidden
-        ' columns placed before the shown ones when it scrolls a cell into view.
-        For Each col As DataGridViewColumn In DataGridView.Columns
-            If Not col.Visible Then col.DisplayIndex = DataGridView.Columns.Count - 1
-        Next
+        DataGridView.PerformLayout()
     End Sub
 
     Private Sub DataGridView_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellContentDoubleClick
@@ -850,6 +848,22 @@ Friend Class GridView
     Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
         Committing = False
         MyBase.OnCellEndEdit(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono fills the width with the Fill columns only when a column is added or removed or the
+    ''' grid is laid out, not when one is shown, hidden or weighted, so the Grid lays the grid out
+    ''' once it has set its columns up (set up again on a shown screen, they kept the widths they
+    ''' had while all of the table's columns were shown). Hidden columns go last first: Mono counts
+    ''' their widths when it scrolls a shown cell after them into view, and the grid scrolled its
+    ''' first columns out of sight. Mono takes an index past the last column; one in range ties
+    ''' with the column there, which may then stay after it.
+    ''' </summary>
+    Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+        For Each Col As DataGridViewColumn In Columns
+            If Not Col.Visible Then Col.DisplayIndex = Columns.Count
+        Next
+        MyBase.OnLayout(e)
     End Sub
 End Class
 End Namespace

@@ -64,5 +64,39 @@ Namespace Events
             Assert.Equal(t.DivisionId, CInt(CType(FormHelpers.Find(edit, "cbxDivision"), ComboBox).SelectedValue))
             edit.Close()
         End Sub
+
+        ' Next (saved, then the next event) sets the Rounds grid up again on the shown screen: its Name column keeps the
+        ' width it had on opening (Mono left the columns as wide as while all of the table's columns were shown: "Na…").
+        <Fact>
+        Sub RoundsGridKeepsItsWidthsAfterNext()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            t.AddEvent("Varsity Girls 1600 Meter Run")
+            Dim edit = Open(t, ev)
+            Dim grid = Inner(edit, "Rounds")
+            Dim opened = grid.Columns("name").Width
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(edit, "SaveAndNext")
+            End Using
+
+            Assert.Equal(opened, grid.Columns("name").Width)
+            edit.Close()
+        End Sub
+
+        ' Opening the Behavior cell of the second split point keeps the Name column in view (the Behavior column, added
+        ' after the shown ones, sat among the hidden columns, and Mono scrolled past their widths).
+        <Fact>
+        Sub OpeningABehaviorCellKeepsTheNameInView()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            t.Meet.SplitPoint_Save(New SplitPoint With {.Name = "Lap", .ShortName = "L", .Distance = 400, .EventID = ev.Id})
+            t.Meet.SplitPoint_Save(New SplitPoint With {.Name = "Mile", .ShortName = "M", .Distance = 1600, .EventID = ev.Id})
+            Dim edit = Open(t, ev)
+            Dim grid = Inner(edit, "grdPoints")
+            FormHelpers.ClickCell(grid, "behavior", 1)
+
+            Assert.True(grid.GetColumnDisplayRectangle(grid.Columns("name").Index, False).Width > 0, "the Name column left the view")
+            edit.Close()
+        End Sub
     End Class
 End Namespace
