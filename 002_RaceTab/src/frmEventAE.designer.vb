@@ -454,7 +454,7 @@ Partial Class frmEvent
         Me.btnLapSplits.Location = New System.Drawing.Point(172, 3)
         Me.btnLapSplits.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.btnLapSplits.Name = "btnLapSplits"
-        Me.btnLapSplits.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.btnLapSplits.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.btnLapSplits.Size = New System.Drawing.Size(219, 37)
         Me.btnLapSplits.TabIndex = 144
         Me.ToolTip1.SetToolTip(Me.btnLapSplits, "Create lap splits")
