@@ -859,12 +859,15 @@ Friend Class GridView
     ''' had while all of the table's columns were shown). Hidden columns go last first: Mono counts
     ''' their widths when it scrolls a shown cell after them into view, and the grid scrolled its
     ''' first columns out of sight. Mono takes an index past the last column; one in range ties
-    ''' with the column there, which may then stay after it.
+    ''' with the column there, which may then stay after it. Windows refuses such an index, and
+    ''' needs none of this.
     ''' </summary>
     Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
-        For Each Col As DataGridViewColumn In Columns
-            If Not Col.Visible Then Col.DisplayIndex = Columns.Count
-        Next
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            For Each Col As DataGridViewColumn In Columns
+                If Not Col.Visible Then Col.DisplayIndex = Columns.Count
+            Next
+        End If
         MyBase.OnLayout(e)
     End Sub
 End Class
