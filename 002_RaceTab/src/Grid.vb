@@ -852,6 +852,8 @@ Friend Class GridView
         MyBase.OnCellEndEdit(e)
     End Sub
 
+    Shared ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
     ''' <summary>
     ''' Mono fills the width with the Fill columns only when a column is added or removed or the
     ''' grid is laid out, not when one is shown, hidden or weighted, so the Grid lays the grid out
@@ -863,7 +865,7 @@ Friend Class GridView
     ''' needs none of this.
     ''' </summary>
     Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+        If OnMono Then
             For Each Col As DataGridViewColumn In Columns
                 If Not Col.Visible Then Col.DisplayIndex = Columns.Count
             Next
