@@ -110,7 +110,7 @@ Partial Public Class Meet
             ' A NULL exhibition flag reads as not exhibition.
             c.IsExhibition = Util.IfNull(row("is_exhibition"), False)
             ' A NULL paid flag reads as paid.
-            c.Paid = Util.IfNull(row("is_paid"), True)
+            c.Paid = IIf(row("is_paid") Is DBNull.Value, True, row("is_paid"))
             c.PaidNote = Util.IfNull(row("paid_note"), "")
             c.Phone = Util.IfNull(row("phone"), "")
             c.Gender = Util.IfNull(row("gender"), "")

@@ -1,5 +1,5 @@
 Namespace Athletes
-    ''' <summary>The athlete form with the Groups dialog it opens, in a shown main window (the UI fixture's settings).</summary>
+    ''' <summary>The athlete form, and the Groups dialog it opens, in a shown main window (the UI fixture's settings).</summary>
     <Collection("UI")>
     Public Class AthleteGroupTests
         Private ReadOnly Fixture As UI.UiFixture
@@ -32,6 +32,23 @@ Namespace Athletes
             main.Dispose()
 
             Assert.Equal("Sprinters", m.Group_Get(m.Athlete_Get(ann.Id).GroupId)?.Name)
+        End Sub
+
+        ' Issue 28, item 4: an athlete saved unpaid opens with Paid unticked, and Save keeps her unpaid (is_paid 0 was read as paid).
+        <Fact>
+        Sub UnpaidAthleteStaysUnpaidOnHerForm()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            Dim ann = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Berg", .Gender = "F", .Paid = False})
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            FormHelpers.ShowAndSettle(main)
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = main, .AthleteId = ann.Id}
+            main.LoadDialog(frm)
+            Dim shown = CType(FormHelpers.Find(frm, "chkPaid"), CheckBox).Checked
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+            main.Dispose()
+
+            Assert.False(shown)
+            Assert.False(m.Athlete_Get(ann.Id).Paid)
         End Sub
 
     End Class
