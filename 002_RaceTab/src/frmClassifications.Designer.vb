@@ -296,7 +296,6 @@ Partial Class frmClassifications
         Me.pnlAthletes.Name = "pnlAthletes"
         Me.pnlAthletes.Size = New System.Drawing.Size(488, 658)
         Me.pnlAthletes.TabIndex = 138
-        Me.pnlAthletes.Visible = False
         '
         'Panel3
         '

@@ -12,6 +12,7 @@ Public Class frmClassifications
 
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles Me.Load
 
+        pnlAthletes.Visible = False
         Daddy.TrackAnalytics("Feature", "Classifications", 0)
 
     End Sub
