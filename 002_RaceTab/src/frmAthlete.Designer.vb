@@ -526,7 +526,7 @@ Partial Class frmAthlete
         Me.lnkLeagues.TabIndex = 16
         Me.lnkLeagues.TabStop = True
         Me.lnkLeagues.Text = "Classification"
-        Me.lnkLeagues.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lnkLeagues.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.ToolTip1.SetToolTip(Me.lnkLeagues, "Edit the lsit of classifications")
         '
         'chkAutoAssignBib
