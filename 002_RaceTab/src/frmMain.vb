@@ -432,8 +432,9 @@ Public Class frmMain
 #End Region
 
     Private Sub Main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
-        ' The closed meet's window stops taking source messages and closes its sources' links, so
-        ' only the next meet's sources act.
+        ' The closed meet's window stops taking source messages and closes its sources' links, and
+        ' its shown tab lets go as on a tab change, so only the next meet's sources and tabs act.
+        RaiseEvent TabClosing(Nothing)
         PubSub.UnsubscribeByCaller(Me)
         For Each sourceIcon As Control In pnlSources.Controls.OfType(Of Control).ToList
             removeSource(sourceIcon)

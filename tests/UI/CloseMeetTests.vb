@@ -36,5 +36,31 @@ Namespace UI
             frm.Dispose()
             UiFixture.DisposeMainWindows()
         End Sub
+
+        ' Issue 28, job 1: after Close Meet with the Teams tab shown, a team typed in the next meet's Teams grid no longer
+        ' reloads the closed meet's Teams tab (it saved the closed meet's relay entries, failing and retrying, 2 s a cell).
+        <Fact>
+        Public Sub CloseMeet_ATeamTypedInTheNextMeetLeavesTheClosedTeamsTabAlone()
+            Dim closed As New RaceTab.frmMain With {.Meet = New Athletes.MeetFile(F.Settings).Open()}
+            closed.Meet.Team_Save(New RaceTab.Team With {.Name = "Central", .Abbreviation = "CEN"})
+            FormHelpers.ShowAndSettle(closed)
+            Dim closedTeams As New RaceTab.frmTeams
+            closed.LoadContent(closedTeams)
+            Dim closedGrid = CType(FormHelpers.Find(closedTeams, "DataGridView"), DataGridView)
+            Dim closedList = closedGrid.DataSource
+            FormHelpers.AnswerNextDialog("")
+            FormHelpers.CallPrivate(closed, "btnCloseMeet_ClickTile", New Object() {Nothing})
+
+            Dim main As New RaceTab.frmMain With {.Meet = New Athletes.MeetFile(F.Settings).Open()}
+            FormHelpers.ShowAndSettle(main)
+            Dim teams As New RaceTab.frmTeams
+            main.LoadContent(teams)
+            Dim grid = CType(FormHelpers.Find(teams, "DataGridView"), DataGridView)
+            FormHelpers.ClickCell(grid, "name", -1)
+            FormHelpers.TypeAndEnter(grid, "Westside")
+
+            Assert.Same(closedList, closedGrid.DataSource)
+            UiFixture.DisposeMainWindows()
+        End Sub
     End Class
 End Namespace
