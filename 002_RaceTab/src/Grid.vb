@@ -786,7 +786,14 @@ Friend Class GridView
         If IsCurrentCellInEditMode AndAlso Not CurrentRow.IsNewRow AndAlso CurrentCell.Value Is DBNull.Value AndAlso Equals(CurrentCell.EditedFormattedValue, "") Then CancelEdit()
     End Sub
 
+    ''' <summary>
+    ''' Mono gives the focus to a clicked grid before the mouse-down, but a grid left in edit ends
+    ''' it then, and the removal of its editing control gives the focus back to that grid: the
+    ''' click ran in a grid without the focus, and the keys typed next were lost. As on Windows, a
+    ''' grid takes the focus before it handles the click.
+    ''' </summary>
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        If Not ContainsFocus Then Focus()
         CommitChoice()
         CancelUntypedEdit()
         MyBase.OnMouseDown(e)

@@ -47,5 +47,52 @@ Namespace Athletes
             Assert.Equal({"Central"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
             main.Dispose()
         End Sub
+
+        ' Issue 28, job 2: after a team is clicked (its grid goes into edit), one click on the roster's new-row line
+        ' and the name typed there add the athlete to the team.
+        <Fact>
+        Sub NameTypedAfterOneClickOnTheRosterLineIsSaved()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            Dim central = m.Team_Save(New Team With {.Name = "Central", .Abbreviation = "CEN"})
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            Dim f As New frmTeams With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(f)
+            Dim roster = CType(FormHelpers.Find(f, "dgvRoster"), DataGridView)
+            Press(CType(FormHelpers.Find(f, "DataGridView"), DataGridView), "name", 0)
+            Press(roster, "full_name", -1)
+            For Each c In "Ann Lee"
+                TypeKey(f, c)
+            Next
+            FormHelpers.CallPrivate(roster, "ProcessDialogKey", Keys.Enter)
+
+            Assert.Equal({"Lee, Ann"}, m.Athlete_GetByTeam(central.Id).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("full_name"))))
+            f.Close()
+            main.Dispose()
+        End Sub
+
+        ''' <summary>Presses and lets go of the mouse on a cell of a grid as the window system sends it (row -1 is the new-row line).</summary>
+        Private Shared Sub Press(ByVal grid As DataGridView, ByVal column As String, ByVal row As Integer)
+            If row = -1 Then row = grid.NewRowIndex
+            Dim r = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, False)
+            Dim at = New IntPtr((r.Y + r.Height \ 2) << 16 Or (r.X + r.Width \ 2))
+            FormHelpers.CallPrivate(grid, "WndProc", Message.Create(grid.Handle, &H201, New IntPtr(1), at))
+            FormHelpers.CallPrivate(grid, "WndProc", Message.Create(grid.Handle, &H202, IntPtr.Zero, at))
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>
+        ''' Types a key as the keyboard does, into the control that has the focus (Mono's SendKeys types only into an
+        ''' active window, and no window manager makes one here).
+        ''' </summary>
+        Private Shared Sub TypeKey(ByVal frm As Form, ByVal key As Char)
+            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static
+            GetType(SendKeys).GetMethod("Parse", flags).Invoke(Nothing, {key.ToString()})
+            Dim keys = CType(GetType(SendKeys).GetField("keys", flags).GetValue(Nothing), Queue)
+            GetType(SendKeys).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("SendInput", flags).Invoke(Nothing, {frm.Handle, keys})
+            keys.Clear()
+            For i = 1 To 5
+                Application.DoEvents()
+            Next
+        End Sub
     End Class
 End Namespace
