@@ -801,7 +801,27 @@ Friend Class GridView
 
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
         CancelUntypedEdit()
+        If TabToNextRow(e.KeyData) Then Return True
         Return MyBase.ProcessDataGridViewKey(e)
+    End Function
+
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        If TabToNextRow(keyData) Then Return True
+        Return MyBase.ProcessDialogKey(keyData)
+    End Function
+
+    ''' <summary>
+    ''' Under Mono, Tab from the last shown column of a grid with hidden columns kept the grid on
+    ''' the same row, where the next name typed replaced the row's name. As on Windows, Tab there
+    ''' goes to the first shown cell of the next row, with a list cell's choice stored first.
+    ''' </summary>
+    Private Function TabToNextRow(ByVal KeyData As Keys) As Boolean
+        If KeyData <> Keys.Tab OrElse CurrentCell Is Nothing OrElse CurrentCell.RowIndex >= Rows.Count - 1 Then Return False
+        Dim Shown = Columns.Cast(Of DataGridViewColumn).Where(Function(Col) Col.Visible).OrderBy(Function(Col) Col.DisplayIndex).ToList
+        If Shown.Last.Index <> CurrentCell.ColumnIndex Then Return False
+        CommitChoice()
+        CurrentCell = Rows(CurrentCell.RowIndex + 1).Cells(Shown.First.Index)
+        Return True
     End Function
 
     ''' <summary>

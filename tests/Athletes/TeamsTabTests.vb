@@ -70,6 +70,28 @@ Namespace Athletes
             main.Dispose()
         End Sub
 
+        ' Issue 28, job 1: teams typed one after another, with Tab through the League cell, each get a row of their own
+        ' (under Mono, Tab from League stayed on the row, and the next name typed replaced the team before it).
+        <Fact>
+        Sub TeamsTypedWithTabThroughTheLeagueGetRowsOfTheirOwn()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            Dim f As New frmTeams With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(f)
+            Dim grid = CType(FormHelpers.Find(f, "DataGridView"), DataGridView)
+            Press(grid, "name", -1)
+            For Each typed In {"Alpha High", vbTab, "AH", vbTab, vbTab, "Bravo Academy", vbTab, "BA", vbTab, vbTab}
+                If typed = vbTab Then FormHelpers.CallPrivate(grid, "ProcessDialogKey", Keys.Tab)
+                For Each c In typed.Trim(vbTab)
+                    TypeKey(f, c)
+                Next
+            Next
+
+            Assert.Equal({"Alpha High AH", "Bravo Academy BA"}, m.Team_GetAll(0).Rows.Cast(Of DataRow).Select(Function(r) r("name") & " " & r("abbreviation")))
+            f.Close()
+            main.Dispose()
+        End Sub
+
         ''' <summary>Presses and lets go of the mouse on a cell of a grid as the window system sends it (row -1 is the new-row line).</summary>
         Private Shared Sub Press(ByVal grid As DataGridView, ByVal column As String, ByVal row As Integer)
             If row = -1 Then row = grid.NewRowIndex
