@@ -409,6 +409,8 @@ Public Class Startup
         Me.ApiServer.setMeet(Nothing)
         LoadStartupChoices()
         Me.Show()
+        ' Under Mono the window is shown again at its windowed size, so borderless (maximized) mode is set again.
+        If FormBorderStyle = FormBorderStyle.None Then Maximize()
     End Sub
 
     Sub OpenRtabFile(ByVal FilePath As String)
