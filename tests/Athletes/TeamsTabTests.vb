@@ -48,6 +48,23 @@ Namespace Athletes
             main.Dispose()
         End Sub
 
+        ' The Teams tab opens on its first team with that team's relay entries beside its roster (they were listed only
+        ' once another team was clicked).
+        <Fact>
+        Sub TeamsTabOpensWithTheFirstTeamsRelayEntries()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            Dim central = m.Team_Save(New Team With {.Name = "Central", .Abbreviation = "CEN"})
+            m.Entry_Save(New Entry(MeetFile.AddEvent(m, "Girls 4x100 Meter Relay").Id, 1, 0, central.Id, "A"))
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            Dim f As New frmTeams With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(f)
+            Dim relays = CType(FormHelpers.Find(CType(FormHelpers.Find(f, "Relays"), Control), "DataGridView"), DataGridView)
+
+            Assert.Equal({"Girls 4x100 Meter Relay"}, relays.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("event_name").Value)))
+            f.Close()
+            main.Dispose()
+        End Sub
+
         ' Issue 28, job 2: after a team is clicked (its grid goes into edit), one click on the roster's new-row line
         ' and the name typed there add the athlete to the team.
         <Fact>

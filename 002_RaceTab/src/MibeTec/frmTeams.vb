@@ -58,10 +58,11 @@ Public Class frmTeams
 
         PubSub.Subscribe(Me, "Teams.Saved", "updateList")
         AddHandler Daddy.TabClosing, AddressOf TabClosing
-        ' Set only after the first load. Selection changes during the first load skip LoadRoster,
-        ' so it is called once here instead.
+        ' Set only after the first load. Selection changes during the first load skip LoadRoster
+        ' and LoadRelayEntries, so they are called once here instead.
         IsLoaded = True
         LoadRoster()
+        LoadRelayEntries()
     End Sub
 
     ''' <summary>
