@@ -318,7 +318,7 @@ Partial Class frmEmail
         Me.lnkDistributionList.TabIndex = 143
         Me.lnkDistributionList.TabStop = True
         Me.lnkDistributionList.Text = "Edit distribution list..."
-        Me.lnkDistributionList.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lnkDistributionList.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'frmEmail
         '
