@@ -805,11 +805,6 @@ Friend Class GridView
         Return MyBase.ProcessDataGridViewKey(e)
     End Function
 
-    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
-        If TabToNextRow(keyData) Then Return True
-        Return MyBase.ProcessDialogKey(keyData)
-    End Function
-
     ''' <summary>
     ''' Under Mono, Tab from the last shown column of a grid with hidden columns kept the grid on
     ''' the same row, where the next name typed replaced the row's name. As on Windows, Tab there
