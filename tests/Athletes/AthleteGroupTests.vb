@@ -14,10 +14,8 @@ Namespace Athletes
         Sub GroupGivenInTheGroupsDialogIsKeptOnSave()
             Dim m = New MeetFile(Fixture.Settings).Open()
             Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F")
-            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
-            FormHelpers.ShowAndSettle(main)
-            Dim frm As New frmAthlete With {.Meet = m, .Daddy = main, .AthleteId = ann.Id}
-            main.LoadDialog(frm)
+            Dim frm = OpenForm(m, ann.Id)
+            Dim main = frm.Daddy
             FormHelpers.CallPrivate(frm, "lnkEditGroups_LinkClicked", Nothing, Nothing)
             Dim groups = CType(FormHelpers.Find(main, "frmGroups"), frmGroups)
             Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(groups, "List"), Control), "DataGridView"), DataGridView)
@@ -39,10 +37,8 @@ Namespace Athletes
         Sub UnpaidAthleteStaysUnpaidOnHerForm()
             Dim m = New MeetFile(Fixture.Settings).Open()
             Dim ann = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Berg", .Gender = "F", .Paid = False})
-            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
-            FormHelpers.ShowAndSettle(main)
-            Dim frm As New frmAthlete With {.Meet = m, .Daddy = main, .AthleteId = ann.Id}
-            main.LoadDialog(frm)
+            Dim frm = OpenForm(m, ann.Id)
+            Dim main = frm.Daddy
             Dim shown = CType(FormHelpers.Find(frm, "chkPaid"), CheckBox).Checked
             FormHelpers.CallPrivate(frm, "SaveAndClose")
             main.Dispose()
@@ -60,10 +56,8 @@ Namespace Athletes
             Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F")
             m.Athlete_AddToClassification(ann.Id, m.Classification_Save(New Classification("F20")).Id)
             m.Classification_Save(New Classification("T11"))
-            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
-            FormHelpers.ShowAndSettle(main)
-            Dim frm As New frmAthlete With {.Meet = m, .Daddy = main, .AthleteId = ann.Id}
-            main.LoadDialog(frm)
+            Dim frm = OpenForm(m, ann.Id)
+            Dim main = frm.Daddy
             FormHelpers.CallPrivate(frm, "lnkLeagues_LinkClicked", Nothing, Nothing)
             Dim classifications = CType(FormHelpers.Find(main, "frmClassifications"), frmClassifications)
             Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(classifications, "Athletes"), Control), "DataGridView"), DataGridView)
@@ -73,5 +67,13 @@ Namespace Athletes
             Assert.Equal({"Bib", "Name", "Team", "Gender"}, shown)
         End Sub
 
+        ''' <summary>Loads the athlete's form into a shown main window, as the Athletes tab does.</summary>
+        Private Function OpenForm(ByVal m As Meet, ByVal athleteId As Integer) As frmAthlete
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            FormHelpers.ShowAndSettle(main)
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = main, .AthleteId = athleteId}
+            main.LoadDialog(frm)
+            Return frm
+        End Function
     End Class
 End Namespace
