@@ -89,7 +89,10 @@ Partial Public Class frmEvents
             ' The row index is looked up before the row is removed, because it is needed to pick
             ' the next selection.
             Dim index As Integer = GetRowIndexByEventId(CurrentEvent.Id)
-            ' The row is taken out of the bound list, which the grid follows.
+            ' The current cell is taken off the row first; on Mono that also clears the selection,
+            ' which otherwise keeps the deleted row, and the next rebind fails on it. Then the row
+            ' is taken out of the bound list, which the grid follows.
+            Grid.CurrentCell = Nothing
             DirectCast(Grid.Rows(index).DataBoundItem, DataRowView).Delete()
             RaiseEvent EventChanged(Nothing)
             Try

@@ -133,6 +133,32 @@ Namespace Events
             Assert.Equal(ev.UnitsFromText("21-06"), e.TieBreaker1)
             Assert.Equal("+2.4", e.WindReading)
         End Sub
+
+        ' Issue 31: deleting the event in the list's first row, then Score All (overwrite) reloads the list and closes.
+        <Fact>
+        Sub DeleteTheFirstEventThenScoreAllOverwrite()
+            Dim t As New TrackMeet
+            Dim first = t.AddEvent("Varsity Boys 100 Meter Dash")
+            t.AddEvent("Varsity Boys 200 Meter Dash")
+            t.AddEvent("Varsity Boys 400 Meter Dash")
+            Dim main As New frmMain With {.Meet = t.Meet, .MultiPointsTable = New Hashtable, .CurrentEvent = first, .CurrentRound = 1, .CurrentHeat = 1}
+            Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = main}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            Assert.Equal(first.Id, CInt(grid.Rows(0).Cells("id").Value))
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(frm, "btnDeleteEvent_ClickTile", New Object() {Nothing})
+            End Using
+
+            FormHelpers.CallPrivate(frm, "lnkScoreAll_ClickTile", New Object() {Nothing})
+            Dim scoreAll = CType(FormHelpers.Find(main, "frmScoreAll"), frmScoreAll)
+            FormHelpers.CallPrivate(scoreAll, "tileAllOverwrite_ClickTile", New Object() {Nothing})
+
+            Assert.True(scoreAll.IsDisposed)
+            Assert.Equal(2, grid.Rows.Count)
+            Assert.Equal(1, grid.SelectedRows.Count)
+            frm.Close()
+        End Sub
     End Class
 
     Public Class EventsRulesTests
