@@ -780,10 +780,11 @@ Friend Class GridView
     ''' Mono cannot commit an empty cell of a number column, such as a bib in the row added above
     ''' (it does not take the empty text for a null value), so every click or key that would leave
     ''' it is refused and the edit stays there. The edit of an empty cell with nothing typed in it
-    ''' is cancelled first instead.
+    ''' is cancelled first instead, and the grid takes back the focus that Mono's CancelEdit leaves
+    ''' nowhere (keys typed on the new-row line that Tab or Down goes on to were lost).
     ''' </summary>
     Private Sub CancelUntypedEdit()
-        If IsCurrentCellInEditMode AndAlso Not CurrentRow.IsNewRow AndAlso CurrentCell.Value Is DBNull.Value AndAlso Equals(CurrentCell.EditedFormattedValue, "") Then CancelEdit()
+        If IsCurrentCellInEditMode AndAlso Not CurrentRow.IsNewRow AndAlso CurrentCell.Value Is DBNull.Value AndAlso Equals(CurrentCell.EditedFormattedValue, "") Then CancelEdit() : Focus()
     End Sub
 
     ''' <summary>
