@@ -30,12 +30,14 @@ Namespace Athletes
             main.Dispose()
         End Sub
 
-        ' The Teams filter finds a team whose row was only gone to (clicked).
+        ' The Teams filter finds a team whose row was only gone to (clicked), and the roster and relays beside it follow
+        ' to the team it highlights (issue 31, job 3: they kept the clicked team's under Mono).
         <Fact>
-        Sub FilterFindsATeamThatWasClicked()
+        Sub FilterFindsATeamThatWasClickedAndShowsItsRosterAndRelays()
             Dim m = New MeetFile(Fixture.Settings).Open()
-            m.Team_Save(New Team With {.Name = "Central", .Abbreviation = "CEN"})
+            Dim central = m.Team_Save(New Team With {.Name = "Central", .Abbreviation = "CEN"})
             m.Team_Save(New Team With {.Name = "Eastside", .Abbreviation = "EAS"})
+            m.Entry_Save(New Entry(MeetFile.AddEvent(m, "Girls 4x100 Meter Relay").Id, 1, 0, central.Id, "A"))
             Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
             Dim f As New frmTeams With {.Meet = m, .Daddy = main}
             FormHelpers.ShowAndSettle(f)
@@ -45,6 +47,10 @@ Namespace Athletes
             CType(FormHelpers.Find(f, "txtFilter"), LiveTextBox).Text = "Cen"
 
             Assert.Equal({"Central"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
+            Assert.Equal("Central Roster", CType(FormHelpers.Find(f, "lblRoster"), Label).Text)
+            Dim relays = CType(FormHelpers.Find(CType(FormHelpers.Find(f, "Relays"), Control), "DataGridView"), DataGridView)
+            Assert.Equal({"Girls 4x100 Meter Relay"}, relays.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("event_name").Value)))
+            f.Close()
             main.Dispose()
         End Sub
 
