@@ -31,6 +31,21 @@ Public Module FormHelpers
         CallPrivate(grid, "ProcessDialogKey", Keys.Enter)
     End Sub
 
+    ''' <summary>
+    ''' Types a key as the keyboard does, into the control that has the focus (Mono's SendKeys types only into an
+    ''' active window, and no window manager makes one here).
+    ''' </summary>
+    Public Sub TypeKey(ByVal frm As Form, ByVal key As Char)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static
+        GetType(SendKeys).GetMethod("Parse", flags).Invoke(Nothing, {key.ToString()})
+        Dim keys = CType(GetType(SendKeys).GetField("keys", flags).GetValue(Nothing), Queue)
+        GetType(SendKeys).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("SendInput", flags).Invoke(Nothing, {frm.Handle, keys})
+        keys.Clear()
+        For i = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+
     ''' <summary>Shows the form and lets its Load and Shown handlers run.</summary>
     Public Sub ShowAndSettle(ByVal frm As Form)
         frm.Show()

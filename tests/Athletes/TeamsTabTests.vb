@@ -84,7 +84,7 @@ Namespace Athletes
             Press(CType(FormHelpers.Find(f, "DataGridView"), DataGridView), "name", 0)
             Press(roster, "full_name", -1)
             For Each c In "Ann Lee"
-                TypeKey(f, c)
+                FormHelpers.TypeKey(f, c)
             Next
             FormHelpers.CallPrivate(roster, "ProcessDialogKey", Keys.Enter)
 
@@ -106,7 +106,7 @@ Namespace Athletes
             For Each typed In {"Alpha High", vbTab, "AH", vbTab, vbTab, "Bravo Academy", vbTab, "BA", vbTab, vbTab}
                 If typed = vbTab Then FormHelpers.CallPrivate(grid, "ProcessDialogKey", Keys.Tab)
                 For Each c In typed.Trim(vbTab)
-                    TypeKey(f, c)
+                    FormHelpers.TypeKey(f, c)
                 Next
             Next
 
@@ -123,21 +123,6 @@ Namespace Athletes
             FormHelpers.CallPrivate(grid, "WndProc", Message.Create(grid.Handle, &H201, New IntPtr(1), at))
             FormHelpers.CallPrivate(grid, "WndProc", Message.Create(grid.Handle, &H202, IntPtr.Zero, at))
             Application.DoEvents()
-        End Sub
-
-        ''' <summary>
-        ''' Types a key as the keyboard does, into the control that has the focus (Mono's SendKeys types only into an
-        ''' active window, and no window manager makes one here).
-        ''' </summary>
-        Private Shared Sub TypeKey(ByVal frm As Form, ByVal key As Char)
-            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static
-            GetType(SendKeys).GetMethod("Parse", flags).Invoke(Nothing, {key.ToString()})
-            Dim keys = CType(GetType(SendKeys).GetField("keys", flags).GetValue(Nothing), Queue)
-            GetType(SendKeys).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("SendInput", flags).Invoke(Nothing, {frm.Handle, keys})
-            keys.Clear()
-            For i = 1 To 5
-                Application.DoEvents()
-            Next
         End Sub
     End Class
 End Namespace

@@ -172,23 +172,13 @@ Namespace Events
             FormHelpers.TypeAndEnter(grid, "501")
             FormHelpers.ClickCell(grid, "heat_place", 0)
             FormHelpers.CallPrivate(grid, "ProcessDialogKey", Keys.Tab)
-            TypeKeys(frm, "502")
+            For Each c In "502"
+                FormHelpers.TypeKey(frm, c)
+            Next
             FormHelpers.CallPrivate(grid, "ProcessDialogKey", Keys.Enter)
             frm.Close()
 
             Assert.Contains(b.Id, t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("athlete_id"))))
-        End Sub
-
-        ''' <summary>Types text as the keyboard does, into the control that has the focus (Application.DoEvents hands no key to ProcessDialogKey, so Tab and Enter are pressed through it).</summary>
-        Private Shared Sub TypeKeys(ByVal frm As Form, ByVal text As String)
-            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static
-            GetType(SendKeys).GetMethod("Parse", flags).Invoke(Nothing, {text})
-            Dim keys = CType(GetType(SendKeys).GetField("keys", flags).GetValue(Nothing), Queue)
-            GetType(SendKeys).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("SendInput", flags).Invoke(Nothing, {frm.Handle, keys})
-            keys.Clear()
-            For i = 1 To 20
-                Application.DoEvents()
-            Next
         End Sub
 
         ''' <summary>Answers the next Yes/No box with No.</summary>
