@@ -110,6 +110,17 @@ Public Class LiveTileItem
     End Property
 
     ''' <summary>
+    ''' Mono draws no caption line that does not fit its label whole, and it keeps the padding when
+    ''' a form scales the tile down (Windows scales it, and draws a clipped line). A filled caption
+    ''' takes the padding it needs to fit its line.
+    ''' </summary>
+    Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+        Dim Spare As Integer = Math.Max(0, (Height - Label.PreferredHeight) \ 2)
+        If Label.Dock = DockStyle.Fill AndAlso Spare < Padding.Top Then Padding = New Padding(Padding.Left, Spare, Padding.Right, Spare)
+        MyBase.OnLayout(e)
+    End Sub
+
+    ''' <summary>
     ''' Only the caption and icon raise ClickTile; clicks on the 4-pixel padding around them do not.
     ''' </summary>
     Private Sub Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label.Click, PictureBox.Click

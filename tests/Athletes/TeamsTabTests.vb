@@ -54,6 +54,23 @@ Namespace Athletes
             main.Dispose()
         End Sub
 
+        ' The Merge and Clear tiles show their captions (Mono drew none: the tab scaled the tiles down and kept their padding,
+        ' and a caption line that does not fit its label whole is not drawn).
+        <Fact>
+        Sub MergeAndClearTilesHaveRoomForTheirCaptions()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            Dim f As New frmTeams With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(f)
+
+            For Each tile In {"btnMerge", "btnClear"}
+                Dim caption = CType(FormHelpers.Find(CType(FormHelpers.Find(f, tile), Control), "Label"), Label)
+                Assert.True(caption.Height >= caption.PreferredHeight, tile & ": " & caption.Height & " < " & caption.PreferredHeight)
+            Next
+            f.Close()
+            main.Dispose()
+        End Sub
+
         ' The Teams tab opens on its first team with that team's relay entries beside its roster (they were listed only
         ' once another team was clicked).
         <Fact>
