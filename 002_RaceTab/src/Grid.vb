@@ -666,8 +666,30 @@ Friend Class GridView
     ''' raises CellValueChanged even when nothing was typed; such a commit is not passed on.
     ''' </summary>
     Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+        If Validated IsNot Nothing AndAlso Committing Then
+            Dim Value = Validated
+            Validated = Nothing
+            CurrentCell.Value = Value
+            Exit Sub
+        End If
         If IsCurrentCellInEditMode AndAlso EditStart Is CurrentCell AndAlso EditStart.RowIndex = e.RowIndex AndAlso EditStart.ColumnIndex = e.ColumnIndex AndAlso Equals(EditStart.FormattedValue, EditStartValue) Then Exit Sub
         MyBase.OnCellValueChanged(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono reads the typed text before it raises CellValidating and commits that, so the text a
+    ''' handler leaves in the editing control there (the Athletes tab makes a typed gender M or F and
+    ''' an age whole) was lost. As on Windows, the cell takes the text the control holds after
+    ''' CellValidating: its value is noted here and set in place of Mono's (OnCellValueChanged).
+    ''' </summary>
+    Dim Validated As Object = Nothing
+
+    Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
+        MyBase.OnCellValidating(e)
+        Validated = Nothing
+        If Not OnMono OrElse e.Cancel OrElse Not TypeOf EditingControl Is TextBox Then Exit Sub
+        Dim Value = CurrentCell.ParseFormattedValue(EditingControl.Text, CurrentCell.InheritedStyle, Nothing, Nothing)
+        If Not Equals(Value, e.FormattedValue) Then Validated = Value
     End Sub
 
     ''' <summary>

@@ -180,5 +180,22 @@ Namespace Athletes
             Assert.Equal(dash.Id, CInt(m.Entry_GetByAthlete(kept.Id, True, False).Rows(0)("event_id")))
             Assert.Equal(kept.Id, CInt(m.RelayLegs_GetByEntry(relay.Id).Rows(0)("athlete_id")))
         End Sub
+
+        ' A gender typed in the Athletes grid other than F is saved as M, as the grid's check makes it (Mono committed
+        ' the text as typed: "x" was saved as gender X, and she was offered no events).
+        <Fact>
+        Sub GenderTypedInTheAthletesGridIsSavedAsMOrF()
+            Dim m = New MeetFile().Open()
+            Dim cara = MeetFile.AddAthlete(m, "Cara", "Diaz", "F")
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            grid.CurrentCell = grid.Rows(0).Cells("gender")
+            FormHelpers.TypeAndEnter(grid, "x")
+            frm.Close()
+
+            Assert.Equal("M", m.Athlete_Get(cara.Id).Gender)
+        End Sub
+
     End Class
 End Namespace
