@@ -136,6 +136,8 @@ Public Class frmAthlete
         If Athlete.Birthdate <> Nothing Then
             dtpBirthdate.Checked = True
             dtpBirthdate.Value = Athlete.Birthdate
+        Else
+            dtpBirthdate.Checked = False
         End If
         txtCity.Text = Athlete.Hometown
         cboState.Text = Athlete.Homestate
@@ -166,6 +168,9 @@ Public Class frmAthlete
             Else
                 txtChip2.Text = ""
             End If
+        Else
+            txtChip1.Text = ""
+            txtChip2.Text = ""
         End If
 
         txtTelnoTorId.Text = Athlete.TelnoTorId

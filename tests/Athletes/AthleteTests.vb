@@ -197,5 +197,22 @@ Namespace Athletes
             Assert.Equal("M", m.Athlete_Get(cara.Id).Gender)
         End Sub
 
+        ' Next on the athlete form opens the next athlete without the birthdate and chip of the one saved before her
+        ' (they stayed on the form, and her Save took them).
+        <Fact>
+        Sub NextAthleteDoesNotTakeTheBirthdateAndChipOfTheOneBefore()
+            Dim m = New MeetFile().Open()
+            m.ChipsPerAthlete = 1
+            Dim ann = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Berg", .Gender = "F", .BibNo = "101", .Birthdate = #3/22/2008#, .Chips = "1001"})
+            Dim bea = MeetFile.AddAthlete(m, "Bea", "Cole", "F", 0, "102")
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m}, .AthleteId = ann.Id}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "SaveAndNext")
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+
+            Assert.Equal(Nothing, m.Athlete_Get(bea.Id).Birthdate)
+            Assert.Equal(ann.Id, m.Athlete_GetIDByChipRfid("1001"))
+        End Sub
+
     End Class
 End Namespace
