@@ -117,6 +117,7 @@ Public Class frmAthlete
         AthleteId = id
 
         txtFirstName.Text = Athlete.FirstName
+        txtMiddle.Text = Athlete.MiddleName
         txtLastName.Text = Athlete.LastName
         ' The gender handler forces anything but "M" to "F".
         txtGender.Text = Athlete.Gender.ToUpper

@@ -214,5 +214,18 @@ Namespace Athletes
             Assert.Equal(ann.Id, m.Athlete_GetIDByChipRfid("1001"))
         End Sub
 
+        ' An athlete's middle name (from an import) is kept when her form is saved (the form never showed it and
+        ' saved it blank).
+        <Fact>
+        Sub MiddleNameIsKeptWhenTheAthleteFormIsSaved()
+            Dim m = New MeetFile().Open()
+            Dim ann = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .MiddleName = "Marie", .LastName = "Berg", .Gender = "F"})
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m}, .AthleteId = ann.Id}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+
+            Assert.Equal("Marie", m.Athlete_Get(ann.Id).MiddleName)
+        End Sub
+
     End Class
 End Namespace
