@@ -94,7 +94,7 @@ Public Class frmAthlete
             NewAthlete()
         End If
         ''''''''''''''''''' SECONDARY ''''''''''''''''''
-        If (Not Settings.GetSetting("Use Middle Name", "")) Then
+        If Settings.GetSetting("Use Middle Name", "") <> "1" Then
             pnlMiddle.Visible = False
         End If
         ''''''''''''''''''' SECONDARY ''''''''''''''''''

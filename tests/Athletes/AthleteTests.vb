@@ -227,5 +227,20 @@ Namespace Athletes
             Assert.Equal("Marie", m.Athlete_Get(ann.Id).MiddleName)
         End Sub
 
+        ' Show Middle Name in the preferences shows the athlete form's middle-name box (it was always hidden).
+        <Fact>
+        Sub MiddleNameBoxShowsWhenThePreferenceIsOn()
+            Dim s As New RaceTabSettings With {.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-athletes-" & Guid.NewGuid.ToString("N"))}
+            s.UpdateSchema()
+            s.EditSetting("Use Middle Name", "1")
+            Dim m = New MeetFile(s).Open()
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m, .Settings = s}, .Settings = s}
+            FormHelpers.ShowAndSettle(frm)
+            Dim shown = CType(FormHelpers.Find(frm, "pnlMiddle"), Control).Visible
+            frm.Close()
+
+            Assert.True(shown)
+        End Sub
+
     End Class
 End Namespace
