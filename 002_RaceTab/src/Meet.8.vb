@@ -116,10 +116,10 @@ Partial Public Class Meet
         If Athlete.Chips.Length > 0 Then
             Dim chipNos As String() = Athlete.Chips.Split(","c)
             For Each chipNo As String In chipNos
-                ' Non-numeric pieces are skipped silently. For example, "101, 102,x" stores chips
-                ' 101 and 102. A chip tied here is out, so not returned: meet files made before
-                ' chips.is_returned had its default of 0 would give it NULL.
-                If IsNumeric(chipNo.Trim) Then
+                ' Empty pieces are skipped. For example, "101, E102," stores chips 101 and E102 (an
+                ' RFID may hold letters). A chip tied here is out, so not returned: meet files made
+                ' before chips.is_returned had its default of 0 would give it NULL.
+                If chipNo.Trim.Length > 0 Then
                     Database.Execute("INSERT OR REPLACE INTO chips (athlete_id, bib_no, chip_rfid, is_returned) VALUES (" & Athlete.Id & ", " & Database.Escape(Athlete.BibNo, Nothing, False) & ", " & Database.Escape(chipNo.Trim, True) & ", 0)", Nothing)
                 End If
             Next

@@ -242,5 +242,21 @@ Namespace Athletes
             Assert.True(shown)
         End Sub
 
+        ' A chip whose RFID has letters, tied on the Chips screen, stays the athlete's when her form is saved (only
+        ' number-only chips were written back, and hers was let go).
+        <Fact>
+        Sub ChipWithLettersStaysTheAthletesWhenHerFormIsSaved()
+            Dim m = New MeetFile().Open()
+            m.ChipsPerAthlete = 1
+            Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F", 0, "101")
+            m.Chip_Add("E101", 101)
+            m.Chip_AssignToAthlete("E101", ann.Id)
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m}, .AthleteId = ann.Id}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+
+            Assert.Equal(ann.Id, m.Athlete_GetIDByChipRfid("E101"))
+        End Sub
+
     End Class
 End Namespace
