@@ -258,5 +258,35 @@ Namespace Athletes
             Assert.Equal(ann.Id, m.Athlete_GetIDByChipRfid("E101"))
         End Sub
 
+        ' A relay taken out of an athlete's Events Entered takes her leg with it: the leg was left behind, and the next
+        ' entry made (which SQLite gives the freed id) was listed as hers.
+        <Fact>
+        Sub RelayTakenOutOfEventsEnteredLeavesNoLegBehind()
+            Dim m = New MeetFile().Open()
+            Dim t = m.Team_Save(New Team With {.Name = "Lincoln", .Abbreviation = "LIN"})
+            Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F", t.Id)
+            MeetFile.AddAthlete(m, "Bea", "Cole", "F", t.Id)
+            Dim div = m.Division_Save(New Division("Varsity"))
+            Dim relay = m.Event_Save(New MeetEvent(div.Id, "Girls 4x100 Meter Relay") With {.IsRelay = True})
+            Dim dash = m.Event_Save(New MeetEvent(div.Id, "Girls 100 Meter Dash"))
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            Dim available = CType(FormHelpers.Find(frm, "PossibleEvents"), ListView)
+            Dim enter = Sub(row As Integer, ev As MeetEvent)
+                            grid.CurrentCell = grid.Rows(row).Cells("full_name")
+                            available.Items(CStr(ev.Id)).Selected = True
+                            FormHelpers.CallPrivate(frm, "PossibleEvents_DoubleClick", available, EventArgs.Empty)
+                        End Sub
+            enter(0, relay)
+            FormHelpers.CallPrivate(frm, "btnDeleteEventEntered_ClickTile", CType(Nothing, LiveTileItem))
+            enter(1, dash)
+            grid.CurrentCell = grid.Rows(0).Cells("full_name")
+            Dim entered = CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "EventEntered"), Control), "DataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+            frm.Close()
+
+            Assert.Equal(0, entered)
+            Assert.Equal(0, m.Entry_GetByAthlete(ann.Id, True, True).Rows.Count)
+        End Sub
     End Class
 End Namespace
