@@ -94,7 +94,7 @@ Public Class frmAthlete
             NewAthlete()
         End If
         ''''''''''''''''''' SECONDARY ''''''''''''''''''
-        If (Not Settings.GetSetting("Use Middle Name", "")) Then
+        If Settings.GetSetting("Use Middle Name", "") <> "1" Then
             pnlMiddle.Visible = False
         End If
         ''''''''''''''''''' SECONDARY ''''''''''''''''''
@@ -117,6 +117,7 @@ Public Class frmAthlete
         AthleteId = id
 
         txtFirstName.Text = Athlete.FirstName
+        txtMiddle.Text = Athlete.MiddleName
         txtLastName.Text = Athlete.LastName
         ' The gender handler forces anything but "M" to "F".
         txtGender.Text = Athlete.Gender.ToUpper
@@ -136,6 +137,8 @@ Public Class frmAthlete
         If Athlete.Birthdate <> Nothing Then
             dtpBirthdate.Checked = True
             dtpBirthdate.Value = Athlete.Birthdate
+        Else
+            dtpBirthdate.Checked = False
         End If
         txtCity.Text = Athlete.Hometown
         cboState.Text = Athlete.Homestate
@@ -166,6 +169,9 @@ Public Class frmAthlete
             Else
                 txtChip2.Text = ""
             End If
+        Else
+            txtChip1.Text = ""
+            txtChip2.Text = ""
         End If
 
         txtTelnoTorId.Text = Athlete.TelnoTorId

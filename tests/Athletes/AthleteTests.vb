@@ -180,5 +180,113 @@ Namespace Athletes
             Assert.Equal(dash.Id, CInt(m.Entry_GetByAthlete(kept.Id, True, False).Rows(0)("event_id")))
             Assert.Equal(kept.Id, CInt(m.RelayLegs_GetByEntry(relay.Id).Rows(0)("athlete_id")))
         End Sub
+
+        ' A gender typed in the Athletes grid other than F is saved as M, as the grid's check makes it (Mono committed
+        ' the text as typed: "x" was saved as gender X, and she was offered no events).
+        <Fact>
+        Sub GenderTypedInTheAthletesGridIsSavedAsMOrF()
+            Dim m = New MeetFile().Open()
+            Dim cara = MeetFile.AddAthlete(m, "Cara", "Diaz", "F")
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            grid.CurrentCell = grid.Rows(0).Cells("gender")
+            FormHelpers.TypeAndEnter(grid, "x")
+            frm.Close()
+
+            Assert.Equal("M", m.Athlete_Get(cara.Id).Gender)
+        End Sub
+
+        ' Next on the athlete form opens the next athlete without the birthdate and chip of the one saved before her
+        ' (they stayed on the form, and her Save took them).
+        <Fact>
+        Sub NextAthleteDoesNotTakeTheBirthdateAndChipOfTheOneBefore()
+            Dim m = New MeetFile().Open()
+            m.ChipsPerAthlete = 1
+            Dim ann = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Berg", .Gender = "F", .BibNo = "101", .Birthdate = #3/22/2008#, .Chips = "1001"})
+            Dim bea = MeetFile.AddAthlete(m, "Bea", "Cole", "F", 0, "102")
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m}, .AthleteId = ann.Id}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "SaveAndNext")
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+
+            Assert.Equal(Nothing, m.Athlete_Get(bea.Id).Birthdate)
+            Assert.Equal(ann.Id, m.Athlete_GetIDByChipRfid("1001"))
+        End Sub
+
+        ' An athlete's middle name (from an import) is kept when her form is saved (the form never showed it and
+        ' saved it blank).
+        <Fact>
+        Sub MiddleNameIsKeptWhenTheAthleteFormIsSaved()
+            Dim m = New MeetFile().Open()
+            Dim ann = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .MiddleName = "Marie", .LastName = "Berg", .Gender = "F"})
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m}, .AthleteId = ann.Id}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+
+            Assert.Equal("Marie", m.Athlete_Get(ann.Id).MiddleName)
+        End Sub
+
+        ' Show Middle Name in the preferences shows the athlete form's middle-name box (it was always hidden).
+        <Fact>
+        Sub MiddleNameBoxShowsWhenThePreferenceIsOn()
+            Dim s As New RaceTabSettings With {.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-athletes-" & Guid.NewGuid.ToString("N"))}
+            s.UpdateSchema()
+            s.EditSetting("Use Middle Name", "1")
+            Dim m = New MeetFile(s).Open()
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m, .Settings = s}, .Settings = s}
+            FormHelpers.ShowAndSettle(frm)
+            Dim shown = CType(FormHelpers.Find(frm, "pnlMiddle"), Control).Visible
+            frm.Close()
+
+            Assert.True(shown)
+        End Sub
+
+        ' A chip whose RFID has letters, tied on the Chips screen, stays the athlete's when her form is saved (only
+        ' number-only chips were written back, and hers was let go).
+        <Fact>
+        Sub ChipWithLettersStaysTheAthletesWhenHerFormIsSaved()
+            Dim m = New MeetFile().Open()
+            m.ChipsPerAthlete = 1
+            Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F", 0, "101")
+            m.Chip_Add("E101", 101)
+            m.Chip_AssignToAthlete("E101", ann.Id)
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m}, .AthleteId = ann.Id}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+
+            Assert.Equal(ann.Id, m.Athlete_GetIDByChipRfid("E101"))
+        End Sub
+
+        ' A relay taken out of an athlete's Events Entered takes her leg with it: the leg was left behind, and the next
+        ' entry made (which SQLite gives the freed id) was listed as hers.
+        <Fact>
+        Sub RelayTakenOutOfEventsEnteredLeavesNoLegBehind()
+            Dim m = New MeetFile().Open()
+            Dim t = m.Team_Save(New Team With {.Name = "Lincoln", .Abbreviation = "LIN"})
+            Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F", t.Id)
+            MeetFile.AddAthlete(m, "Bea", "Cole", "F", t.Id)
+            Dim div = m.Division_Save(New Division("Varsity"))
+            Dim relay = m.Event_Save(New MeetEvent(div.Id, "Girls 4x100 Meter Relay") With {.IsRelay = True})
+            Dim dash = m.Event_Save(New MeetEvent(div.Id, "Girls 100 Meter Dash"))
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            Dim available = CType(FormHelpers.Find(frm, "PossibleEvents"), ListView)
+            Dim enter = Sub(row As Integer, ev As MeetEvent)
+                            grid.CurrentCell = grid.Rows(row).Cells("full_name")
+                            available.Items(CStr(ev.Id)).Selected = True
+                            FormHelpers.CallPrivate(frm, "PossibleEvents_DoubleClick", available, EventArgs.Empty)
+                        End Sub
+            enter(0, relay)
+            FormHelpers.CallPrivate(frm, "btnDeleteEventEntered_ClickTile", CType(Nothing, LiveTileItem))
+            enter(1, dash)
+            grid.CurrentCell = grid.Rows(0).Cells("full_name")
+            Dim entered = CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "EventEntered"), Control), "DataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+            frm.Close()
+
+            Assert.Equal(0, entered)
+            Assert.Equal(0, m.Entry_GetByAthlete(ann.Id, True, True).Rows.Count)
+        End Sub
     End Class
 End Namespace
