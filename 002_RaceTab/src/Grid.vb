@@ -511,9 +511,6 @@ Public Class Grid
 
     Private Sub DataGridView_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.CurrentCellChanged
         If Disabled Then Exit Sub
-        ' Mono makes the first row of a newly bound grid current before it selects that row, and
-        ' handlers read the selection; the row is selected first, as on Windows.
-        If CurrentRow IsNot Nothing AndAlso SelectionMode = DataGridViewSelectionMode.FullRowSelect AndAlso SelectedRows.Count = 0 Then CurrentRow.Selected = True
         ' SelectedRowChanged is raised when either the previous or the new current cell is
         ' Nothing, such as the first selection or after the grid is cleared. Otherwise it is
         ' raised only when the row index differs, so moving between columns on the same row raises
@@ -701,6 +698,16 @@ Friend Class GridView
     ''' Mono also moves the current cell to the last data row on the way (the list's position
     ''' cannot pass it), so it is put back on the line.
     ''' </summary>
+    ''' <summary>
+    ''' Mono makes the first row of a newly bound grid current before it selects that row, and the
+    ''' handlers of RowEnter and CurrentCellChanged read the selection; the row is selected first,
+    ''' as on Windows.
+    ''' </summary>
+    Protected Overrides Sub OnRowEnter(ByVal e As DataGridViewCellEventArgs)
+        If SelectionMode = DataGridViewSelectionMode.FullRowSelect AndAlso SelectedRows.Count = 0 Then Rows(e.RowIndex).Selected = True
+        MyBase.OnRowEnter(e)
+    End Sub
+
     Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
         If BoundView() Is Nothing Then
             MyBase.OnUserAddedRow(e)

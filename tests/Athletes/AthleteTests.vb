@@ -197,6 +197,26 @@ Namespace Athletes
             Assert.Equal("M", m.Athlete_Get(cara.Id).Gender)
         End Sub
 
+        ' After the list is bound again (a filter), the Events Entered panel follows the athlete it highlights (under
+        ' Mono it kept the athlete clicked before, and an event double-clicked went to the highlighted one).
+        <Fact>
+        Sub EventsEnteredFollowTheAthleteHighlightedAfterAFilter()
+            Dim m = New MeetFile().Open()
+            Dim ann = MeetFile.AddAthlete(m, "Ann", "Berg", "F")
+            MeetFile.AddAthlete(m, "Bea", "Cole", "F")
+            m.Entry_Save(New Entry(MeetFile.AddEvent(m, "Girls 100 Meter Dash").Id, 1, 1, ann.Id))
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            grid.CurrentCell = grid.Rows(1).Cells("full_name")
+            CType(FormHelpers.Find(frm, "txtFilter"), LiveTextBox).Text = "Berg"
+
+            Assert.Equal("Berg, Ann:  Events Entered", CType(FormHelpers.Find(frm, "lblEventsEntered"), Label).Text)
+            Dim entered = CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "EventEntered"), Control), "DataGridView"), DataGridView)
+            Assert.Equal(1, entered.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            frm.Close()
+        End Sub
+
         ' Next on the athlete form opens the next athlete without the birthdate and chip of the one saved before her
         ' (they stayed on the form, and her Save took them).
         <Fact>
