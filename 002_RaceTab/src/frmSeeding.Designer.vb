@@ -670,6 +670,8 @@ Partial Class frmSeeding
         DataGridViewCellStyle14.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle14.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.EventGrid.DefaultCellStyle = DataGridViewCellStyle14
+        ' Rows tall enough for the 12pt cell font: Mono draws no text in a cell lower than its line.
+        Me.EventGrid.DataGridView.RowTemplate.Height = 28
         Me.EventGrid.Dock = System.Windows.Forms.DockStyle.Fill
         Me.EventGrid.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.EventGrid.GridBackgroundColor = System.Drawing.Color.White

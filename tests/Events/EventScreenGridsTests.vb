@@ -14,7 +14,7 @@ Namespace Events
         End Function
 
         ''' <summary>How many pixels of a cell, as the grid paints it, are dark enough to be its text.</summary>
-        Private Shared Function InkIn(grid As DataGridView, column As String, row As Integer) As Integer
+        Friend Shared Function InkIn(grid As DataGridView, column As String, row As Integer) As Integer
             Using shot As New Drawing.Bitmap(grid.Width, grid.Height)
                 grid.DrawToBitmap(shot, New Drawing.Rectangle(0, 0, grid.Width, grid.Height))
                 Dim r = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, False)
