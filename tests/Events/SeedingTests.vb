@@ -22,5 +22,33 @@ Namespace Events
             Assert.True(EventScreenGridsTests.InkIn(grid, "name", 1) > 0, "the event's name is not drawn")
             frm.Close()
         End Sub
+
+        ' Finals from two heats, one by place then the rest by time into 8 lanes: the six places left go to the six
+        ' fastest times, so the fast heat's fifth (4:34) goes on and the slow heat's fourth (5:40) does not.
+        <Fact>
+        Sub TheRestAdvanceByTime()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            ev.getRound(1).NumberOfHeats = 2
+            ev.getRound(1).Status = Round.RoundStatus.Unofficial
+            ev.getRound(2)
+            t.Meet.Event_Save(ev)
+            For place = 1 To 5
+                For Each heat In {1, 2}
+                    Dim e = t.Enter(ev, "H" & heat & "P" & place, heat, mark:=If(heat = 1, "4:3" & (place - 1), "5:" & place & "0") & ".00")
+                    e.Place = place
+                    t.Meet.Entry_Save(e, ev)
+                Next
+            Next
+            Dim frm = Open(t, ev)
+            FormHelpers.CallPrivate(frm, "btnSeed_ClickTile", New Object() {Nothing})
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+            End Using
+            frm.Close()
+
+            Dim finalists = t.Meet.Entry_GetHeat(ev, 2, 0, Meet.Entry_SortOrder.Name, False).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("lname")))
+            Assert.Equal({"H1P1", "H1P2", "H1P3", "H1P4", "H1P5", "H2P1", "H2P2", "H2P3"}, finalists)
+        End Sub
     End Class
 End Namespace

@@ -155,7 +155,7 @@ Public Class HeatSeeder
         ' with 6 "Q" leave 2 "q".
         If AssignTable.Rows.Count < Rules.TotalAvailableSlots Then
             'find any fast losers the thinking here is simple. If an athlete has a finish place, and didn't advance by place, get until there are enough to fill the seats.
-            For Each row As DataRow In InputTable.Select(FastestLosersFilterQuery, SortQuery)
+            For Each row As DataRow In InputTable.Select(FastestLosersFilterQuery, "finish_time " & SortOrder & ", sort_randomizer ASC")
                 If Not (DanceCard.ContainsKey(row("id"))) Then
                     If AssignTable.Rows.Count >= Rules.TotalAvailableSlots Then Exit For
                     row("qualify_char") = "q"
