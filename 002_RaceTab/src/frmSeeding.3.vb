@@ -383,7 +383,7 @@ Partial Public Class frmSeeding
             ThisRound.NumberOfLanes = Me.NumberOfLanes
             ThisRound.NumberPerLane = Me.NumberPerLane
             ThisRound.isSeeded = True
-            ThisRound.Breakpoint = numBreakPointFastHeat.Value
+            ThisRound.Breakpoint = IIf(chkBreakpoint.Checked, numBreakPointFastHeat.Value, 0)
             ThisRound.HeatAssignment = HeatAssignment
             ThisRound.HeatFill = HeatFill
             ThisRound.HeatOrder = HeatOrder

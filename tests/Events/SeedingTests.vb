@@ -50,5 +50,29 @@ Namespace Events
             Dim finalists = t.Meet.Entry_GetHeat(ev, 2, 0, Meet.Entry_SortOrder.Name, False).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("lname")))
             Assert.Equal({"H1P1", "H1P2", "H1P3", "H1P4", "H1P5", "H2P1", "H2P2", "H2P3"}, finalists)
         End Sub
+
+        ' A heat seeded and saved with no breakpoint is seeded again into 4 lanes: the save kept the breakpoint box's
+        ' 8 though it was not ticked, so the screen came back with a fast heat of 8 (two to a lane) and, with no
+        ' other heat to fill, Seed Round divided by zero.
+        <Fact>
+        Sub SeededAgainIntoFewerLanes()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            For i = 1 To 3
+                t.Enter(ev, "Runner" & i, 0, "4:3" & i & ".00")
+            Next
+            For Each lanes In {8, 4}
+                Dim frm = Open(t, ev)
+                CType(FormHelpers.Find(frm, "numLanes"), NumericUpDown).Value = lanes
+                FormHelpers.CallPrivate(frm, "btnSeed_ClickTile", New Object() {Nothing})
+                Using FormHelpers.AnswerNextDialog("")
+                    FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+                End Using
+                frm.Close()
+            Next
+
+            Dim heat = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.Lane, False).Rows.Cast(Of DataRow)
+            Assert.Equal({"1", "2", "3"}, heat.Select(Function(r) CStr(r("lane"))).OrderBy(Function(l) l))
+        End Sub
     End Class
 End Namespace
