@@ -214,15 +214,15 @@ Public Class frmFieldSeriesHorizontal
         End If
 
         ' Writes only when an entry id is passed in, which happens after an edit. A plain refresh
-        ' never saves entries. It also needs at least one attempt with a positive mark.
-        If entryId > 0 And attemptCounter > 0 And firstAttemptIndex >= 0 Then
+        ' never saves entries. With no positive mark among the attempts, the entry has no mark.
+        If entryId > 0 And attemptCounter > 0 Then
             'Update the entry with the best mark
             Dim bestEntry As Entry = Me.Meet.Entry_Get(entryId)
             bestEntry.FinishTime = firstAttempt
             bestEntry.TieBreaker1 = secondAttempt
             bestEntry.TieBreaker2 = thirdAttempt
             ' The wind saved with the entry is the wind of the best attempt.
-            bestEntry.WindReading = Util.IfNull(Row.Cells("attempt" & firstAttemptIndex & "_wind").Value, "")
+            bestEntry.WindReading = If(firstAttemptIndex >= 0, Util.IfNull(Row.Cells("attempt" & firstAttemptIndex & "_wind").Value, ""), "")
             Me.Meet.Entry_Save(bestEntry, Nothing)
 
             RaiseEvent ResultsUpdated()

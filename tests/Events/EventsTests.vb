@@ -134,6 +134,25 @@ Namespace Events
             Assert.Equal("+2.4", e.WindReading)
         End Sub
 
+        ' Job 3 (field): a mark typed over with a foul leaves the entry no mark, when no other attempt has one.
+        <Fact>
+        Sub FieldSeriesOfFoulsLeavesNoMark()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys Long Jump")
+            Dim jumper = t.Enter(ev, "Jumper")
+
+            Dim frm As New frmFieldSeriesHorizontal(t.Meet, New frmMain, ev, 1, 1)
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "ResultsGrid"), Control), "DataGridView"), DataGridView)
+            FormHelpers.ClickCell(grid, "attempt1", 0)
+            FormHelpers.TypeAndEnter(grid, "18-00")
+            FormHelpers.ClickCell(grid, "attempt1", 0)
+            FormHelpers.TypeAndEnter(grid, "X")
+            frm.Close()
+
+            Assert.Equal(0, t.Meet.Entry_Get(jumper.Id).FinishTime)
+        End Sub
+
         ' Issue 31: deleting the event in the list's first row, then Score All (overwrite) reloads the list and closes.
         <Fact>
         Sub DeleteTheFirstEventThenScoreAllOverwrite()
