@@ -521,8 +521,9 @@ Partial Public Class Meet
         End If
         Dim lines() As String = Times.Split(vbCr)
 
-        ' Get the current entries
-        Dim ExistingEntries As DataTable = Me.Entry_GetHeat(ThisEvent, Round, Heat, Meet.Entry_SortOrder.ID, False)
+        ' Get the current entries by time, as the Events tab lists a heat's times to be edited; entries
+        ' with no time yet come after, in the order they were entered
+        Dim ExistingEntries As DataTable = Me.Entry_GetHeat(ThisEvent, Round, Heat, Meet.Entry_SortOrder.Time, False)
 
         ' Start an index
         Dim index As Integer = 0

@@ -153,6 +153,27 @@ Namespace Events
             Assert.Equal(0, t.Meet.Entry_Get(jumper.Id).FinishTime)
         End Sub
 
+        ' Job 2 (Time): a time corrected in the Events tab's times list lands on the runner whose row it was, and the
+        ' other runners keep theirs (the list is in the grid's order, by time, and was put back in the order of entry).
+        <Fact>
+        Sub CorrectedTimeLandsOnItsRunner()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 400 Meter Dash")
+            Dim slow = t.Enter(ev, "Slow", mark:="55.00")
+            Dim fast = t.Enter(ev, "Fast", mark:="51.00")
+            Dim main As New frmMain With {.Meet = t.Meet, .MultiPointsTable = New Hashtable, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}
+            Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = main}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "btnEditTimes_ClickTile", New Object() {Nothing})
+            Dim times = CType(FormHelpers.Find(main, "frmTimingSession"), frmTimingSession)
+            FormHelpers.Find(times, "txtTimes").Text = "50.50" & vbCrLf & "55.00"
+            FormHelpers.CallPrivate(times, "btnFinish_ClickTile", New Object() {Nothing})
+            frm.Close()
+
+            Assert.Equal(ev.UnitsFromText("50.50"), t.Meet.Entry_Get(fast.Id).FinishTime)
+            Assert.Equal(ev.UnitsFromText("55.00"), t.Meet.Entry_Get(slow.Id).FinishTime)
+        End Sub
+
         ' Issue 31: deleting the event in the list's first row, then Score All (overwrite) reloads the list and closes.
         <Fact>
         Sub DeleteTheFirstEventThenScoreAllOverwrite()
