@@ -1,0 +1,78 @@
+Namespace Events
+    ''' <summary>The seeding screen (Events tab, Seed): its event list, and a round seeded from the one before.</summary>
+    Public Class SeedingTests
+
+        Private Shared Function Open(t As TrackMeet, ev As MeetEvent) As frmSeeding
+            Dim frm As New frmSeeding With {.Meet = t.Meet, .ThisEvent = t.Meet.Event_Get(ev.Id, "id"), .Daddy = New frmMain With {.Meet = t.Meet}}
+            FormHelpers.ShowAndSettle(frm)
+            Return frm
+        End Function
+
+        ' The event list shows the events' names (its 12pt text was not drawn in Mono's 22-pixel rows).
+        <Fact>
+        Sub EventListShowsTheEventNames()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            t.AddEvent("Varsity Girls 1600 Meter Run")
+            t.Enter(ev, "Runner")
+            Dim frm = Open(t, ev)
+            Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "EventGrid"), Control), "DataGridView"), DataGridView)
+
+            ' The second row: the first, selected, has light text.
+            Assert.True(EventScreenGridsTests.InkIn(grid, "name", 1) > 0, "the event's name is not drawn")
+            frm.Close()
+        End Sub
+
+        ' Finals from two heats, one by place then the rest by time into 8 lanes: the six places left go to the six
+        ' fastest times, so the fast heat's fifth (4:34) goes on and the slow heat's fourth (5:40) does not.
+        <Fact>
+        Sub TheRestAdvanceByTime()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            ev.getRound(1).NumberOfHeats = 2
+            ev.getRound(1).Status = Round.RoundStatus.Unofficial
+            ev.getRound(2)
+            t.Meet.Event_Save(ev)
+            For place = 1 To 5
+                For Each heat In {1, 2}
+                    Dim e = t.Enter(ev, "H" & heat & "P" & place, heat, mark:=If(heat = 1, "4:3" & (place - 1), "5:" & place & "0") & ".00")
+                    e.Place = place
+                    t.Meet.Entry_Save(e, ev)
+                Next
+            Next
+            Dim frm = Open(t, ev)
+            FormHelpers.CallPrivate(frm, "btnSeed_ClickTile", New Object() {Nothing})
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+            End Using
+            frm.Close()
+
+            Dim finalists = t.Meet.Entry_GetHeat(ev, 2, 0, Meet.Entry_SortOrder.Name, False).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("lname")))
+            Assert.Equal({"H1P1", "H1P2", "H1P3", "H1P4", "H1P5", "H2P1", "H2P2", "H2P3"}, finalists)
+        End Sub
+
+        ' A heat seeded and saved with no breakpoint is seeded again into 4 lanes: the save kept the breakpoint box's
+        ' 8 though it was not ticked, so the screen came back with a fast heat of 8 (two to a lane) and, with no
+        ' other heat to fill, Seed Round divided by zero.
+        <Fact>
+        Sub SeededAgainIntoFewerLanes()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            For i = 1 To 3
+                t.Enter(ev, "Runner" & i, 0, "4:3" & i & ".00")
+            Next
+            For Each lanes In {8, 4}
+                Dim frm = Open(t, ev)
+                CType(FormHelpers.Find(frm, "numLanes"), NumericUpDown).Value = lanes
+                FormHelpers.CallPrivate(frm, "btnSeed_ClickTile", New Object() {Nothing})
+                Using FormHelpers.AnswerNextDialog("")
+                    FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+                End Using
+                frm.Close()
+            Next
+
+            Dim heat = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.Lane, False).Rows.Cast(Of DataRow)
+            Assert.Equal({"1", "2", "3"}, heat.Select(Function(r) CStr(r("lane"))).OrderBy(Function(l) l))
+        End Sub
+    End Class
+End Namespace
