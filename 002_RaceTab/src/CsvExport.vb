@@ -4,7 +4,7 @@ Public Class CsvExport
 	Public TableName As String
 	Public IncludedFields As New Dictionary(Of String, String)
 	Public ExcludeFields As New List(Of String) From {"is_dirty"}
-	Public Filters As List(Of RtqlExport.Filter)
+	Public Filters As New List(Of RtqlExport.Filter)
 	Public Delimeter As String = vbTab
 	Public includeColumnHeaders As Boolean = False
 	Public escapeFieldsWithQuotes As Boolean = False
@@ -36,8 +36,6 @@ Public Class CsvExport
 	Public Sub Reset()
 		IncludedFields = New Dictionary(Of String, String)
 		ExcludeFields = New List(Of String) From {"is_dirty"}
-		' Filters starts as Nothing; assign a list before calling Reset, AddFilter or
-		' ClearFilters.
 		Filters.Clear()
 	End Sub
 	Public Sub AddFilter(ByVal Filter As RtqlExport.Filter)

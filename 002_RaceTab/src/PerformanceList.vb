@@ -169,8 +169,9 @@ Public Class PerformanceList
                         End If
                         If AddEvent Then
                             'Does this event have any results?
+                            Dim LengthBefore As Integer = Print.Length
                             Print &= PrintEvent(Ev)
-                            If OneEventPerPage Then Print &= "--page break--" & LineBreak(1)
+                            If OneEventPerPage And Print.Length > LengthBefore Then Print &= "--page break--" & LineBreak(1)
                         End If
                     Next
                     ' Each team starts a new page, unless every event already ended with a page
@@ -194,8 +195,9 @@ Public Class PerformanceList
                     End If
                     If AddEvent Then
                         'Does this event have any results?
+                        Dim LengthBefore As Integer = Print.Length
                         Print &= PrintEvent(Ev)
-                        If OneEventPerPage Then Print &= "--page break--" & LineBreak(1)
+                        If OneEventPerPage And Print.Length > LengthBefore Then Print &= "--page break--" & LineBreak(1)
                     End If
                 Next
             End If

@@ -72,7 +72,6 @@ Public Class SendEmail
     End Sub
 
     Public Sub SendWithSendGrid()
-        Try
             Dim msg As New System.Net.Mail.MailMessage
             msg.Subject = Subject
             msg.From = New System.Net.Mail.MailAddress(FromEmail, FromName)
@@ -95,8 +94,6 @@ Public Class SendEmail
                 Net.Mail.AlternateView.CreateAlternateViewFromString(Html, Nothing, System.Net.Mime.MediaTypeNames.Text.Html))
 
             smtp.Send(msg)
-        Catch ex As Exception
-        End Try
     End Sub
 End Class
 End Namespace

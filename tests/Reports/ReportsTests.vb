@@ -58,6 +58,32 @@ Namespace Reports
             Return CType(f.Controls.Find("txtReport", True)(0), TextBox).Text
         End Function
 
+        ''' <summary>Prints the viewer's report as its Print tile does, on letter pages, and counts the pages.</summary>
+        Private Shared Function PrintedPages(f As frmReportViewer) As Integer
+            Dim doc As PrintDocument = f.GetPrintDocument()
+            Dim pages As Integer = 0
+            Using bmp As New Bitmap(850, 1100), g = Graphics.FromImage(bmp)
+                CallPrivate(f, "doc_BeginPrint", doc, New PrintEventArgs())
+                Dim e As PrintPageEventArgs
+                Do
+                    e = New PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
+                    CallPrivate(f, "doc_PrintPage", doc, e)
+                    pages += 1
+                Loop While e.HasMorePages AndAlso pages < 40
+            End Using
+            Return pages
+        End Function
+
+        ''' <summary>A main window, shown, for the screens that open inside it.</summary>
+        Private Shared Function ShownMain(m As Meet) As frmMain
+            Dim s As New RaceTabSettings()
+            s.BaseFolder = Path.Combine(Path.GetTempPath(), "racetab-reports-" & Guid.NewGuid.ToString("N"))
+            s.UpdateSchema()
+            Dim main As New frmMain With {.Meet = m, .Settings = s}
+            ShowAndSettle(main)
+            Return main
+        End Function
+
         ' Job 1: each built-in report opens in the viewer and shows the meet's data.
         <Theory>
         <InlineData("results", "Al Smith"), InlineData("ap", "VARSITY BOYS LONG JUMP -- 1. B Adams (HIL) 6.48m"),
@@ -146,20 +172,7 @@ Namespace Reports
             Dim r = PublishReport(m, "performance")
             CType(r, PerformanceList).OneEventPerPage = True
             Dim f = ShowInViewer(r, m)
-            Dim doc As PrintDocument = f.GetPrintDocument()
-            Dim pages As Integer = 0
-            Using bmp As New Bitmap(850, 1100), g = Graphics.FromImage(bmp)
-                Dim begin = GetType(frmReportViewer).GetMethod("doc_BeginPrint", BindingFlags.Instance Or BindingFlags.NonPublic)
-                Dim page = GetType(frmReportViewer).GetMethod("doc_PrintPage", BindingFlags.Instance Or BindingFlags.NonPublic)
-                begin.Invoke(f, {doc, New PrintEventArgs()})
-                Dim e As PrintPageEventArgs
-                Do
-                    e = New PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
-                    page.Invoke(f, {doc, e})
-                    pages += 1
-                Loop While e.HasMorePages AndAlso pages < 10
-            End Using
-            Assert.Equal(3, pages)
+            Assert.Equal(3, PrintedPages(f))
             f.Close()
         End Sub
 
@@ -327,6 +340,57 @@ Namespace Reports
             Dim text = PublishReport(m, "ap").Print()
             Assert.StartsWith("VARSITY BOYS 100 METER DASH -- 1. A Smith (VAL) 11.23; 2. C Brown (VAL) 11.50; 2. B Adams (HIL) 11.50;", text)
             Assert.Contains("VARSITY BOYS TEAMS -- 1. Valley High 35; 2. Hill High 22;", text)
+        End Sub
+
+        ' Publish, Score Sheets, Track Events: a page for each track event with entries, none for one without
+        ' (each track event with no entries printed as a blank page).
+        <Fact>
+        Public Sub TrackScoreSheetsPrintNoBlankPages()
+            Dim m = NewMeet()
+            m.Event_Save(New MeetEvent(m.Division_GetAll().Rows(0)("id"), "Varsity Girls 100 Meter Dash"))
+            Dim main = ShownMain(m)
+            CallPrivate(New frmPublish With {.Meet = m, .Daddy = main}, "lnkScoreTrack_LinkClicked", Nothing, Nothing)
+            Dim viewer = CType(Find(main, "frmReportViewer"), frmReportViewer)
+            Assert.Equal(2, PrintedPages(viewer))
+            main.Dispose()
+        End Sub
+
+        ' Export, Delimited / CSV File: the athletes of one gender are written (the gender or team choice threw, and
+        ' the screen went dead).
+        <Fact>
+        Public Sub CsvExportOfOneGendersAthletes()
+            Dim m = NewMeet()
+            Dim main = ShownMain(m)
+            CallPrivate(New frmExport With {.Meet = m, .Daddy = main}, "btnCsv_ClickTile", New Object() {Nothing})
+            Dim csv = CType(Find(main, "frmExportCsv"), frmExportCsv)
+            CType(Find(csv, "rdoAthletes"), LiveTileCheckbox).ToggleCheck()
+            CType(Find(csv, "chkFemale"), LiveTileCheckbox).ToggleCheck()
+            Dim file = Path.Combine(Path.GetTempPath(), "racetab-boys-" & Guid.NewGuid.ToString("N") & ".csv")
+            Using AnswerNextDialog(file)
+                CallPrivate(csv, "btnSave_ClickTile", New Object() {Nothing})
+            End Using
+            Dim text = IO.File.ReadAllText(file)
+            Assert.Contains("Smith", text)
+            Assert.DoesNotContain("Hall", text)
+            main.Dispose()
+        End Sub
+
+        ' Email from the report viewer with the mail relay out of reach: the email screen says so and stays open with
+        ' its text (it said "Email sent!" and closed).
+        <Fact>
+        Public Sub EmailThatFailsKeepsItsScreen()
+            Dim m = NewMeet()
+            Dim main = ShownMain(m)
+            Dim viewer As New frmReportViewer With {.Report = PublishReport(m, "results"), .Meet = m, .Daddy = main}
+            main.LoadDialog(viewer)
+            CallPrivate(viewer, "btnEmail_ClickTile", New Object() {Nothing})
+            Dim mail = CType(Find(main, "frmEmail"), frmEmail)
+            Using AnswerNextDialog("")
+                CallPrivate(mail, "btnSend_ClickTile", New Object() {Nothing})
+            End Using
+            Assert.False(mail.IsDisposed)
+            Assert.Contains("Al Smith", CType(Find(mail, "txtBody"), TextBox).Text)
+            main.Dispose()
         End Sub
     End Class
 End Namespace
