@@ -124,6 +124,8 @@ Public Class frmRelayLegs
             Meet.RelayLegs.Replace("entry_id, number, athlete_id", EntryID & ", " & tempNum & "," & Item.Tag)
             tempNum += 1
         Next
+        ' Numbers past the last leg listed, left from a longer line-up, go.
+        Meet.RelayLegs.DeleteAll("entry_id=" & EntryID & " AND number>=" & tempNum)
 
         RaiseEvent ChangesSaved()
 
@@ -284,6 +286,7 @@ Public Class frmRelayLegs
                     .Tag = tempAthlete.Id
                 End With
                 LegsHash.Add(tempAthlete.Id, True)
+                DeletedHash.Remove(tempAthlete.Id)
                 For Each Item As ListViewItem In lvRoster.Items
                     If Item.Tag = tempAthlete.Id Then Item.Remove()
                 Next

@@ -93,4 +93,65 @@ Namespace Athletes
             Assert.Equal(0, got.PrimaryLeagueId)
         End Sub
     End Class
+
+    ''' <summary>The Teams tab's right-click menu on the team list.</summary>
+    <Collection("UI")>
+    Public Class TeamMenuTests
+        Private ReadOnly Fixture As UI.UiFixture
+
+        Public Sub New(ByVal fixture As UI.UiFixture)
+            Me.Fixture = fixture
+        End Sub
+
+        ' A right-click on a team opens the team menu (New, Edit, Delete, Merge, Print Entry List...); the menu was
+        ' joined to no control, so nothing opened.
+        <Fact>
+        Sub RightClickOnATeamOpensTheTeamMenu()
+            Dim teams = ShowTeamsTab()
+
+            Dim menu = RightClick(teams, 0)
+
+            Assert.True(menu.Visible)
+            menu.Close()
+            UI.UiFixture.DisposeMainWindows()
+        End Sub
+
+        ' Print Entry List... chosen on the blank new-row line prints nothing (it threw, and the tab went dead).
+        <Fact>
+        Sub PrintEntryListOnTheNewRowLineDoesNothing()
+            Dim teams = ShowTeamsTab()
+
+            RightClick(teams, -1).Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Print Entry List...").PerformClick()
+
+            Assert.Empty(Application.OpenForms.OfType(Of frmReportViewer)())
+            UI.UiFixture.DisposeMainWindows()
+        End Sub
+
+        ''' <summary>Shows the main window with its Teams tab on a meet with one team.</summary>
+        Private Function ShowTeamsTab() As frmTeams
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            m.Team_Save(New Team With {.Name = "Central", .Abbreviation = "CEN"})
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            FormHelpers.ShowAndSettle(main)
+            Dim teams As New frmTeams
+            main.LoadContent(teams)
+            Application.DoEvents()
+            Return teams
+        End Function
+
+        ''' <summary>
+        ''' Presses and lets go of the right mouse button on a team's row (-1 is the new-row line) as the window system
+        ''' sends it, and gives the team menu.
+        ''' </summary>
+        Private Shared Function RightClick(ByVal teams As frmTeams, ByVal row As Integer) As ContextMenuStrip
+            Dim grid = CType(FormHelpers.Find(teams, "DataGridView"), DataGridView)
+            If row = -1 Then row = grid.NewRowIndex
+            Dim r = grid.GetCellDisplayRectangle(grid.Columns("name").Index, row, False)
+            Dim at = New IntPtr((r.Y + r.Height \ 2) << 16 Or (r.X + r.Width \ 2))
+            FormHelpers.CallPrivate(grid, "WndProc", Message.Create(grid.Handle, &H204, New IntPtr(2), at))
+            FormHelpers.CallPrivate(grid, "WndProc", Message.Create(grid.Handle, &H205, IntPtr.Zero, at))
+            Application.DoEvents()
+            Return CType(FormHelpers.CallPrivate(teams, "get_ContextMenuStrip1"), ContextMenuStrip)
+        End Function
+    End Class
 End Namespace

@@ -111,6 +111,7 @@ Partial Class frmTeams
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.Grid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.Grid.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Grid.DataSource = Nothing
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.WhiteSmoke

@@ -366,7 +366,7 @@ Public Class frmTeams
     End Sub
 
     Private Sub EditRelay()
-        If Relays.CurrentRow IsNot Nothing Then
+        If Relays.CurrentRow IsNot Nothing AndAlso Not Relays.CurrentRow.IsNewRow Then
             Dim f As New frmRelayLegs
             f.Meet = Meet
             f.EntryID = Relays.CurrentRow.Cells("id").Value
@@ -399,6 +399,7 @@ Public Class frmTeams
     End Sub
 
     Private Sub mnuEntryList_Click(sender As Object, e As EventArgs) Handles mnuEntryList.Click
+        If CurrentTeam = 0 Then Exit Sub
 
         Dim a As New PerformanceList(Meet)
         a.TeamID = Grid.SelectedRows(0).Cells("id").Value
