@@ -234,7 +234,7 @@ Partial Public Class Meet
             Dim entryIds As List(Of String) = Database.GetCol(sql, "")
             If entryIds.Count > 0 Then
                 Database.Execute("DELETE FROM entries WHERE id IN (" & String.Join(",", entryIds) & ")", Nothing)
-                Database.Execute("DELETE FROM relay_legs WHERE entry_id IN (" & String.Join(",", entryIds) & ")", Nothing)
+                Database.Execute("DELETE FROM relay_legs WHERE entry_id NOT IN (SELECT id FROM entries)", Nothing)
                 Database.Execute("DELETE FROM field_series WHERE entry_id IN (" & String.Join(",", entryIds) & ")", Nothing)
                 Database.Execute("DELETE FROM split_reads WHERE entry_id IN (" & String.Join(",", entryIds) & ")", Nothing)
                 DeletedRows_Save("entries", entryIds)

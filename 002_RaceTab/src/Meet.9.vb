@@ -271,6 +271,7 @@ Partial Public Class Meet
         Dim deleteEntries As List(Of String) = Me.Database.GetCol("SELECT id FROM entries WHERE team_id=" & Id, "")
         If (deleteEntries.Count > 0) Then
             Database.Execute("DELETE FROM entries WHERE team_id=" & Id, Nothing)
+            Database.Execute("DELETE FROM relay_legs WHERE entry_id NOT IN (SELECT id FROM entries)", Nothing)
             DeletedRows_Save("entries", String.Join(",", deleteEntries))
         End If
 

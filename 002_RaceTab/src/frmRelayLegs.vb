@@ -125,7 +125,7 @@ Public Class frmRelayLegs
             tempNum += 1
         Next
         ' Numbers past the last leg listed, left from a longer line-up, go.
-        Meet.RelayLegs.DeleteAll("entry_id=" & EntryID & " AND number>=" & tempNum)
+        Meet.Database.Execute("DELETE FROM relay_legs WHERE entry_id=@entry AND number>=@number", {New System.Data.SQLite.SQLiteParameter("@entry", EntryID), New System.Data.SQLite.SQLiteParameter("@number", tempNum)})
 
         RaiseEvent ChangesSaved()
 

@@ -65,6 +65,19 @@ Namespace Athletes
             UI.UiFixture.DisposeMainWindows()
         End Sub
 
+        ' A deleted team's relay takes its legs with it (they stayed, and the next relay entered, given the freed id,
+        ' showed them as its own).
+        <Fact>
+        Sub DeletedTeamsRelayLeavesNoLegsForTheNextRelay()
+            Dim m As Meet = Nothing, runners As List(Of Athlete) = Nothing
+            Dim relay = RelayWithFourLegs(m, runners)
+            m.Team_Delete(runners(0).TeamId)
+            Dim other = m.Team_Save(New Team With {.Name = "Eastside", .Abbreviation = "EAS"})
+            Dim nextRelay = m.Entry_Save(New Entry(relay.EventId, 1, 0, other.Id, "A"))
+
+            Assert.Equal(0, m.RelayLegs_GetByEntry(nextRelay.Id).Rows.Count)
+        End Sub
+
         ''' <summary>A team of four girls with a 4x100 relay entry whose legs are the four in order.</summary>
         Private Function RelayWithFourLegs(ByRef m As Meet, ByRef runners As List(Of Athlete)) As Entry
             Dim meet = New MeetFile(Fixture.Settings).Open()
