@@ -308,9 +308,11 @@ Partial Public Class Results
 
 							' The first record that passes every filter wins, so the order of
 							' Records sets priority.
-							If ret.Length > 0 Then Exit For
+							If ret.Length > 0 Then Return " " & Right(ret, 2)
 						End If
 					Next
+					' A record the mark meets but whose filters it fails gives no symbol.
+					ret = ""
 				End If
 			Catch ex As Exception
 			End Try
