@@ -1951,7 +1951,7 @@ Partial Class frmPreferences
         Me.chkMiddleName.CaptionColor = System.Drawing.Color.Black
         Me.chkMiddleName.CaptionFont = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkMiddleName.Checked = False
-        Me.chkMiddleName.GroupName = "SaveAndAdd"
+        Me.chkMiddleName.GroupName = ""
         Me.chkMiddleName.Location = New System.Drawing.Point(18, 322)
         Me.chkMiddleName.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.chkMiddleName.Name = "chkMiddleName"
@@ -1965,7 +1965,7 @@ Partial Class frmPreferences
         'chkEnableAutoFill
         '
         Me.chkEnableAutoFill.BackColor = System.Drawing.Color.DarkGreen
-        Me.chkEnableAutoFill.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.RadioButton
+        Me.chkEnableAutoFill.Behavior = RaceTab.LiveTileCheckbox.CheckBehavior.CheckButton
         Me.chkEnableAutoFill.Caption = "Auto-Fill"
         Me.chkEnableAutoFill.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chkEnableAutoFill.CaptionColor = System.Drawing.Color.White

@@ -40,4 +40,23 @@ Public Class SettingsTests
         Assert.Equal(0, f.Settings.GetRecentDocuments(0).Rows.Count)
     End Sub
 
+    ' Edit Preferences (start screen): Clear Data after "Save and Add Another", Show Middle Name and Auto-Fill off are
+    ' saved as ticked (ticking Show Middle Name unticked Clear Data and the other way round, and Auto-Fill's tile
+    ' could not be unticked).
+    <Fact>
+    Sub PreferencesTilesAreSavedAsTicked()
+        Dim f As New DataFolder
+        Dim frm As New frmPreferences
+        FormHelpers.ShowAndSettle(frm)
+        For Each tile In {"tileClear", "chkMiddleName", "chkEnableAutoFill"}
+            FormHelpers.CallPrivate(FormHelpers.Find(CType(FormHelpers.Find(frm, tile), Control), "TextLabel"), "OnClick", EventArgs.Empty)
+        Next
+        FormHelpers.CallPrivate(frm, "Save")
+        frm.Dispose()
+
+        Assert.Equal("1", f.Settings.GetSetting("Clear Form Data on Save and Add New Athlete"))
+        Assert.Equal("1", f.Settings.GetSetting("Use Middle Name"))
+        Assert.Equal("0", f.Settings.GetSetting("Enable Auto-Fill"))
+    End Sub
+
 End Class
