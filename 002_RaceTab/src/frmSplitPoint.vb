@@ -34,7 +34,7 @@ Public Class frmSplitPoint
     End Sub
 
     Private Sub frmSplitPoint_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Me.cboEvents.DataSource = Meet.Event_GetAll("", MeetEvent.EventGenre.Run, 0)
+        Me.cboEvents.DataSource = Meet.Event_GetAll()
         Me.cboEvents.DisplayMember = "name"
         Me.cboEvents.ValueMember = "id"
 
@@ -96,6 +96,8 @@ Public Class frmSplitPoint
             LoadSplits()
         Else
             Me.pnlSplits.Visible = False
+            ' A new point added from an event's screen comes with that event.
+            If SplitPoint.EventID > 0 Then Me.cboEvents.SelectedValue = SplitPoint.EventID
         End If
 
         ' This runs for both new and existing points. Enabled is set directly here because

@@ -68,4 +68,29 @@ Public Class MeetFileTests
         Assert.Equal(77, New Meet(f.MeetFile("Original")).TelnoTorID)
     End Sub
 
+    ' Setup, Split Points: a split point added from a dash's edit screen (Split Points, Add) is kept in that event (it
+    ' went to the first distance run, as the screen's event list held runs only).
+    <Fact>
+    Sub SplitPointAddedFromAnEventIsKeptInIt()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Splits"))
+        Dim div = m.Division_Save(New Division("Varsity")).Id
+        m.Event_Save(New MeetEvent(div, "Varsity Boys 1600 Meter Run"))
+        Dim dash = m.Event_Save(New MeetEvent(div, "Varsity Boys 400 Meter Dash"))
+        Dim main As New frmMain With {.Meet = m}
+        main.Settings.UpdateSchema()
+        FormHelpers.ShowAndSettle(main)
+        Dim edit As New frmEvent With {.Meet = m, .Daddy = main}
+        edit.OpenEvent(dash)
+        FormHelpers.ShowAndSettle(edit)
+        FormHelpers.CallPrivate(edit, "btnAddPoint_ClickTile", New Object() {Nothing})
+        Dim point = CType(FormHelpers.Find(main, "frmSplitPoint"), frmSplitPoint)
+        CType(FormHelpers.Find(point, "txtName"), Control).Text = "200 Meters"
+        FormHelpers.CallPrivate(point, "btnSave_ClickTile", New Object() {Nothing})
+        edit.Close()
+        main.Dispose()
+
+        Assert.Equal({"200 Meters"}, m.SplitPoint_GetAllByEvent(dash.Id).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("name"))))
+    End Sub
+
 End Class
