@@ -167,8 +167,8 @@ Public Class frmNewMeet2
         Me.Meet.City = txtCity.Text
         Me.Meet.State = cboState.Text
         Me.Meet.Country = cboCountry.Text
-        Me.Meet.StartDate = dtpStart.Value
-        Me.Meet.EndDate = dtpEnd.Value
+        Me.Meet.StartDate = dtpStart.Value.Date
+        Me.Meet.EndDate = dtpEnd.Value.Date
         Me.Meet.IsTestMode = chkTest.Checked
         ' Only "CC", "Indoor" and "Snowshoe" are kept. Every other Sport is stored as Outdoor with
         ' StandardTrack scoring, and the Add*Division methods branch on this stored value, not on

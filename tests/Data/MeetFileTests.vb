@@ -93,4 +93,23 @@ Public Class MeetFileTests
         Assert.Equal({"200 Meters"}, m.SplitPoint_GetAllByEvent(dash.Id).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("name"))))
     End Sub
 
+    ' Indoor Track & Field, new meet: the meet's dates are kept without the time of day the meet was made (the reports'
+    ' heading printed the meet as "Indoor Open - 12/15/2026 12:40:52 PM").
+    <Fact>
+    Sub NewMeetKeepsItsDatesWithoutTheTimeOfDay()
+        Dim f As New DataFolder
+        f.Settings.UpdateSchema()
+        Dim name As String = "Indoor Open " & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim frm As New frmNewMeet2 With {.Daddy = New Startup With {.Settings = f.Settings}, .Sport = "Indoor", .Type = "High School"}
+        FormHelpers.ShowAndSettle(frm)
+        CType(FormHelpers.Find(frm, "txtName"), Control).Text = name
+        FormHelpers.CallPrivate(frm, "tileFinish_ClickTile", New Object() {Nothing})
+        Dim main = Application.OpenForms.OfType(Of frmMain)().Last()
+        Dim heading As String = New EventList(main.Meet).Heading
+        main.Dispose()
+        frm.Dispose()
+
+        Assert.Equal(name & " - " & Today.ToShortDateString(), heading.Split({vbCrLf}, StringSplitOptions.None).First(Function(l) l.Contains(name)).Trim())
+    End Sub
+
 End Class
