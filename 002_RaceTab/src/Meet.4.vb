@@ -102,7 +102,8 @@ Partial Class Meet
     End Function
 
     Public Function SplitPointRead_GetAll(ByVal pointId As Integer, Optional ByVal offset As Integer = 0, Optional ByVal limit As Integer = 0) As DataTable
-        Dim Sql As String = "SELECT r.*, e.athlete_id, a.bib_no, a.lname || ', ' || a.fname AS full_name,"
+        ' The athlete's bib comes first, so it is the one named bib_no (the read's own, seldom filled, is bib_no1).
+        Dim Sql As String = "SELECT a.bib_no, r.*, e.athlete_id, a.lname || ', ' || a.fname AS full_name,"
         Sql &= " t.name AS team_name"
         Sql &= " FROM split_reads r"
         Sql &= " LEFT OUTER JOIN entries e ON r.entry_id=e.id"

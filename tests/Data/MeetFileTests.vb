@@ -112,4 +112,26 @@ Public Class MeetFileTests
         Assert.Equal(name & " - " & Today.ToShortDateString(), heading.Split({vbCrLf}, StringSplitOptions.None).First(Function(l) l.Contains(name)).Trim())
     End Sub
 
+    ' Setup, Split Points, Edit: a read typed with an athlete's bib shows that bib when the point is opened again (the
+    ' Bib No column came back empty, so Export wrote the reads without bibs).
+    <Fact>
+    Sub SplitPointReadShowsItsBibWhenOpenedAgain()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Reads"))
+        Dim ev = Global.Tests.Athletes.MeetFile.AddEvent(m, "Varsity Boys 1600 Meter Run")
+        Global.Tests.Athletes.MeetFile.AddAthlete(m, "Al", "Smith", "M", 0, "501")
+        Dim point = m.SplitPoint_Save(New SplitPoint With {.Name = "Mile", .EventID = ev.Id})
+        Dim reads = Function(frm As frmSplitPoint) CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "grdReads"), Control), "DataGridView"), DataGridView)
+        Dim typed As New frmSplitPoint(point.Id) With {.Meet = m, .Daddy = New frmMain}
+        FormHelpers.ShowAndSettle(typed)
+        FormHelpers.ClickCell(reads(typed), "bib_no", -1)
+        FormHelpers.TypeAndEnter(reads(typed), "501")
+        typed.Close()
+
+        Dim again As New frmSplitPoint(point.Id) With {.Meet = m, .Daddy = New frmMain}
+        FormHelpers.ShowAndSettle(again)
+        Assert.Equal("501", CStr(reads(again).Rows(0).Cells("bib_no").Value))
+        again.Close()
+    End Sub
+
 End Class
