@@ -68,4 +68,70 @@ Public Class MeetFileTests
         Assert.Equal(77, New Meet(f.MeetFile("Original")).TelnoTorID)
     End Sub
 
+    ' Setup, Split Points: a split point added from a dash's edit screen (Split Points, Add) is kept in that event (it
+    ' went to the first distance run, as the screen's event list held runs only).
+    <Fact>
+    Sub SplitPointAddedFromAnEventIsKeptInIt()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Splits"))
+        Dim div = m.Division_Save(New Division("Varsity")).Id
+        m.Event_Save(New MeetEvent(div, "Varsity Boys 1600 Meter Run"))
+        Dim dash = m.Event_Save(New MeetEvent(div, "Varsity Boys 400 Meter Dash"))
+        Dim main As New frmMain With {.Meet = m}
+        main.Settings.UpdateSchema()
+        FormHelpers.ShowAndSettle(main)
+        Dim edit As New frmEvent With {.Meet = m, .Daddy = main}
+        edit.OpenEvent(dash)
+        FormHelpers.ShowAndSettle(edit)
+        FormHelpers.CallPrivate(edit, "btnAddPoint_ClickTile", New Object() {Nothing})
+        Dim point = CType(FormHelpers.Find(main, "frmSplitPoint"), frmSplitPoint)
+        CType(FormHelpers.Find(point, "txtName"), Control).Text = "200 Meters"
+        FormHelpers.CallPrivate(point, "btnSave_ClickTile", New Object() {Nothing})
+        edit.Close()
+        main.Dispose()
+
+        Assert.Equal({"200 Meters"}, m.SplitPoint_GetAllByEvent(dash.Id).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("name"))))
+    End Sub
+
+    ' Indoor Track & Field, new meet: the meet's dates are kept without the time of day the meet was made (the reports'
+    ' heading printed the meet as "Indoor Open - 12/15/2026 12:40:52 PM").
+    <Fact>
+    Sub NewMeetKeepsItsDatesWithoutTheTimeOfDay()
+        Dim f As New DataFolder
+        f.Settings.UpdateSchema()
+        Dim name As String = "Indoor Open " & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim frm As New frmNewMeet2 With {.Daddy = New Startup With {.Settings = f.Settings}, .Sport = "Indoor", .Type = "High School"}
+        FormHelpers.ShowAndSettle(frm)
+        CType(FormHelpers.Find(frm, "txtName"), Control).Text = name
+        FormHelpers.CallPrivate(frm, "tileFinish_ClickTile", New Object() {Nothing})
+        Dim main = Application.OpenForms.OfType(Of frmMain)().Last()
+        Dim heading As String = New EventList(main.Meet).Heading
+        main.Dispose()
+        frm.Dispose()
+
+        Assert.Equal(name & " - " & Today.ToShortDateString(), heading.Split({vbCrLf}, StringSplitOptions.None).First(Function(l) l.Contains(name)).Trim())
+    End Sub
+
+    ' Setup, Split Points, Edit: a read typed with an athlete's bib shows that bib when the point is opened again (the
+    ' Bib No column came back empty, so Export wrote the reads without bibs).
+    <Fact>
+    Sub SplitPointReadShowsItsBibWhenOpenedAgain()
+        Dim f As New DataFolder
+        Dim m As New Meet(f.MeetFile("Reads"))
+        Dim ev = Global.Tests.Athletes.MeetFile.AddEvent(m, "Varsity Boys 1600 Meter Run")
+        Global.Tests.Athletes.MeetFile.AddAthlete(m, "Al", "Smith", "M", 0, "501")
+        Dim point = m.SplitPoint_Save(New SplitPoint With {.Name = "Mile", .EventID = ev.Id})
+        Dim reads = Function(frm As frmSplitPoint) CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "grdReads"), Control), "DataGridView"), DataGridView)
+        Dim typed As New frmSplitPoint(point.Id) With {.Meet = m, .Daddy = New frmMain}
+        FormHelpers.ShowAndSettle(typed)
+        FormHelpers.ClickCell(reads(typed), "bib_no", -1)
+        FormHelpers.TypeAndEnter(reads(typed), "501")
+        typed.Close()
+
+        Dim again As New frmSplitPoint(point.Id) With {.Meet = m, .Daddy = New frmMain}
+        FormHelpers.ShowAndSettle(again)
+        Assert.Equal("501", CStr(reads(again).Rows(0).Cells("bib_no").Value))
+        again.Close()
+    End Sub
+
 End Class
