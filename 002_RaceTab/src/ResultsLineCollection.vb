@@ -265,10 +265,10 @@ Namespace RaceTab
 
                 If _meet.ScoringStyle <> Meet.EnumScoringStyle.StandardTrack Then
                     For Each l As ResultsLine In Me.Lines
-                        ' Every finals placer of the same gender is loaded before scoring so a
-                        ' team's size is known up front; scoreXc uses it to decide whether the
-                        ' team can score at all.
-                        If l.isFinals AndAlso l.isPlacer AndAlso l.TeamId > 0 And line.SortGender = l.SortGender Then
+                        ' Every finals runner of the same gender who can score (no exhibition
+                        ' runner) is loaded before scoring so a team's size is known up front;
+                        ' scoreXc uses it to decide whether the team can score at all.
+                        If l.isFinals AndAlso l.getsTeamScore AndAlso l.TeamId > 0 And line.SortGender = l.SortGender Then
                             results.GetOrCreateTeam(l).Add(l)
                         End If
                     Next
@@ -312,8 +312,9 @@ Namespace RaceTab
                             thisTeamResultsCollection.Temp.isTie(l)
                             ' PointsOnTable only advances for runners that score or displace, so
                             ' runners from incomplete teams and runners past a team's displacer
-                            ' limit take no place.
-                            l.TeamPoints = thisTeamResultsCollection.Temp.PointsOnTable - thisTeamResultsCollection.Temp.TieCount
+                            ' limit take no place. Tied runners all take the first place of their
+                            ' tie (TieCount counts the whole tied group).
+                            l.TeamPoints = thisTeamResultsCollection.Temp.PointsOnTable - Math.Max(thisTeamResultsCollection.Temp.TieCount - 1, 0)
                             If thisTeam.PingCount <= _rules.NumberOfScorers Then
                                 'Team is trying to score this runner... add him to the scorers & total 
                                 thisTeam.AddCCScorer(CDbl(l.TeamPoints), l.Units, l.DataRow)
