@@ -61,7 +61,7 @@ Partial Class Meet
         ' its Id is filled in.
         If Read.Id > 0 Then
             Sql = "UPDATE split_reads Set timestamp=" & Database.Escape(Read.Timestamp) & ", split_time=" & Read.SplitTime
-            Sql &= ", chip_no=" & Database.Escape(Read.ChipNo)
+            Sql &= ", chip_no=" & Database.Escape(Read.ChipNo, True)
             Sql &= ", entry_id=" & IIf(Read.EntryID = 0, "NULL", Read.EntryID)
             Sql &= ", split_point_id=" & Read.PointID
             Sql &= ", split_source_id=" & Read.SourceID
@@ -84,7 +84,7 @@ Partial Class Meet
             Sql &= ") VALUES("
             Sql &= Database.Escape(Read.Timestamp) & ", "
             Sql &= Read.SplitTime & ", "
-            Sql &= Database.Escape(Read.ChipNo) & ", "
+            Sql &= Database.Escape(Read.ChipNo, True) & ", "
             Sql &= IIf(Read.EntryID = 0, "NULL", Read.EntryID) & ", "
             Sql &= Read.PointID & ", "
             Sql &= Read.SourceID & ", "

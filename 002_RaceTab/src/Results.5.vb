@@ -225,11 +225,12 @@ Partial Public Class Results
 
             ' Precedence: ExcludeOverall wins, e.g. 3 keeps places 4 and later. NumberOfPlaces is
             ' ignored while team scores are shown. The finishers-only filter applies only when
-            ' there is no split point and neither non-finishers nor non-starters are shown.
+            ' there is no split point and neither non-finishers nor non-starters are shown. Places
+            ' are stored as text, so they are compared as numbers ("10" after "9", not before "2").
             If Me.ExcludeOverall > 0 Then
-                sql &= " AND e.heat_place > " & Me.ExcludeOverall
+                sql &= " AND CAST(e.heat_place AS INTEGER) > " & Me.ExcludeOverall
             ElseIf Me.NumberOfPlaces > 0 And Me.ShowTeamScores = False Then
-                sql &= " AND (e.heat_place BETWEEN 1 AND " & Me.NumberOfPlaces & ")"
+                sql &= " AND (CAST(e.heat_place AS INTEGER) BETWEEN 1 AND " & Me.NumberOfPlaces & ")"
             ElseIf Me.SplitPointID <= 0 And Me.ShowNonFinishers = False And Me.ShowNonStarters = False Then
                 sql &= " AND heat_place > 0 And e.finish_time > 0"
             End If

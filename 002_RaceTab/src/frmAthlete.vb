@@ -719,7 +719,8 @@ Public Class frmAthlete
 
     Private Sub mtxtAge_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtxtAge.TextChanged
         Try
-            Dim age As Integer = CInt(mtxtAge.Text)
+            ' Mono's masked box still holds its prompt characters while this event runs ("28_").
+            Dim age As Integer = CInt(mtxtAge.Text.Replace(mtxtAge.PromptChar, ""))
             ' Picks a group whose age range holds the age, skipping top-finisher groups. When
             ' several match, the highest age_start wins. Example: age 34 with groups 30–39 and
             ' 0–99 selects 30–39.

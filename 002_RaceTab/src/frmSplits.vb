@@ -79,15 +79,14 @@ Public Class frmSplits
             Dim EntryID As Integer = row("id")
             Dim ReadRows As DataRow() = readtable.Select("entry_id=" & EntryID)
 
-            Dim x As Integer = 1
-            ' Reads fill split columns in the order returned. Reads beyond the number of points
-            ' are dropped, and zero or null times stay blank.
+            ' Each read goes in the column of its own split point, so a missed read leaves its
+            ' column blank. Reads of other points are dropped, and zero or null times stay blank.
             For Each dr In ReadRows
-                If Points.Rows.Count < x Then Exit For
-                If IfNullInteger(dr("split_time"), 0) > 0 Then
-                    row("split" & x) = ThisEvent.UnitsToText(dr("split_time"), 2, MeetEvent.UnitsOfMeasure.EventDefault, False)
-                End If
-                x = x + 1
+                For x As Integer = 1 To Points.Rows.Count
+                    If Points.Rows(x - 1)("id") = dr("split_point_id") AndAlso IfNullInteger(dr("split_time"), 0) > 0 Then
+                        row("split" & x) = ThisEvent.UnitsToText(dr("split_time"), 2, MeetEvent.UnitsOfMeasure.EventDefault, False)
+                    End If
+                Next
             Next
         Next
 
