@@ -82,7 +82,7 @@ Public Class HytekExport
                     ElseIf CInt(Util.IfNull(e("athlete_id"), 0)) > 0 AndAlso TeamWanted(e("team")) And GenderWanted(e("gender")) Then
                         out.Append(String.Join(";", New String() {"D", Text(e("lname")), Text(e("fname")), Text(e("mname")), Text(e("gender")).ToUpper,
                             DateText(e("birthdate")), Text(e("team_abbreviation")), Text(e("team_name")), AgeText(e("age")), Text(e("grade")),
-                            ev.HytekEventCode, Seed, Metric, CStr(ev.Division), "", Text(e("bib_no")), "", Text(e("note"))}) & vbCrLf)
+                            ev.HytekEventCode, Seed, Metric, CStr(ev.Division), Text(e("bib_no")), "", "", Text(e("note"))}) & vbCrLf)
                     End If
                 End If
             Next

@@ -287,6 +287,7 @@ Public Class ImportHytekCsv
         If ID = 0 Then
             [Event] = New MeetEvent(1, Code.EventName)
             [Event].Genre = Code.EventGenre
+            [Event].Gender = Gender
             [Event].IsMetric = IsMetric
             If [Event].IsRace Then
                 ' Races get precision 2 when the meet is FAT-timed and 1 otherwise.

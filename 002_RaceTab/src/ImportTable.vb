@@ -127,9 +127,7 @@ Public Class ImportTable
         TimeStart = Now
         Groups = Meet.Groups.GetAll
         Waves = Meet.Waves.GetAll
-        ' Classifications is filled from the same source as Waves, so classification names are
-        ' looked up among the wave rows.
-        Classifications = Meet.Waves.GetAll
+        Classifications = Meet.Classifications.GetAll
         If Type = TypeOfImport.Results Or Type = TypeOfImport.Entries Then
             Meet.Database.BeginTransaction()
             ImportEvents()

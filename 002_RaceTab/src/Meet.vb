@@ -794,7 +794,7 @@ Partial Public Class Meet
     ''' throws. Backslashes are never removed, so folder separators stay. For example,
     ''' C:\Meets\Fall: Open??.db becomes C:\Meets\Fall Open.db.
     ''' </summary>
-    Private Function CleanOutIllegalCharactersFromFileName(path As String) As String
+    Friend Shared Function CleanOutIllegalCharactersFromFileName(path As String) As String
         'drive is OK. Not going to touch it and need to restore it later
         Dim drive As String = path.Substring(0, 3)
         path = path.Substring(3)

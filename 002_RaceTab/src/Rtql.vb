@@ -46,14 +46,14 @@ Public Class Rtql
                         If TableName = "events" Then ShouldAddRounds = True
                         Line = Line.Substring(1, Line.LastIndexOf("}") - 1).Trim
 
-                        ' Split it on semicolons to get the name=value pairs
-                        Dim Cols() As String = Line.Split(";")
+                        ' Split it on semicolons to get the name=value pairs (not on those inside a quoted value)
+                        Dim Cols() As String = System.Text.RegularExpressions.Regex.Split(Line, ";(?=(?:[^""]*""[^""]*"")*[^""]*$)")
 
                         Dim Hash As New Hashtable
                         For Each Col As String In Cols
                             If Col.Trim.Length > 0 Then
                                 ' Get the key=value
-                                Dim Pieces() As String = Col.Split("=")
+                                Dim Pieces() As String = Col.Split(New Char() {"="c}, 2)
                                 Dim Key As String = Pieces(0).ToString.Trim
                                 Dim Value As String = Pieces(1).ToString.Trim
                                 If Not Hash.ContainsKey(Key) Then

@@ -759,6 +759,9 @@ Partial Public Class frmImportDelimited
         For Each Column As DataGridViewColumn In Me.Grid.Columns
             Me.Columns.Add(Column.HeaderText)
         Next
+        ' Mono does not repaint a column header whose text is changed, so the grid kept showing the
+        ' old column names until something covered it.
+        Me.Grid.Invalidate()
 
     End Sub
 

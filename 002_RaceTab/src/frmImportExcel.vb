@@ -160,9 +160,9 @@ Public Class frmImportExcel
                             Dim seconds As String = dt.ToString("ss")
                             Dim hour As String = dt.ToString("HH")
 
-                            ' Daddy must be set before importing. If it is Nothing, the exception
-                            ' is caught below and the cell keeps its original text.
-                            If Daddy.CurrentEvent.NumberOfMeters >= 4000 Then
+                            ' Daddy must be set before importing. With no current event the time
+                            ' is read as a short race's.
+                            If Daddy.CurrentEvent IsNot Nothing AndAlso Daddy.CurrentEvent.NumberOfMeters >= 4000 Then
                                 If hour < 12 Then
                                     cellValue = hour + 24 & ":" & dt.ToString("mm.ss")
                                 Else

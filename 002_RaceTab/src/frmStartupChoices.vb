@@ -159,6 +159,9 @@ Public Class frmStartupChoices
                 ' Slashes become dashes so the meet name cannot add folders to the path. For
                 ' example, a 2024 meet named "A/B Invite" becomes "2024 A-B Invite.rtab".
                 Dim t As String = mdate.Year & " " & m.MeetName.Trim().Replace("\", "-").Replace("/", "-")
+                ' A meet file is opened under its name without the characters Meet.New takes out (a
+                ' name like "Lakes Open, Day 1" opened a new blank meet), so the file gets that name.
+                t = Meet.CleanOutIllegalCharactersFromFileName(d & t).Substring(d.Length)
                 ' If that name is taken, the tick count is appended rather than overwriting the
                 ' existing meet.
                 If My.Computer.FileSystem.FileExists(d & t & ".rtab") Then

@@ -98,6 +98,24 @@ Namespace ImportsAndExports
             Assert.Equal("1|1", CStr(m.Database.GetOne("SELECT round || '|' || heat FROM entries")))
         End Sub
 
+        ' Job 1: switching the import screen to Entries repaints the column headers it renames (under Mono the grid kept
+        ' showing the old names while the import used the new ones).
+        <Fact>
+        Sub ImportKindChangeRepaintsTheColumnHeaders()
+            Dim m = NewMeet("Outdoor")
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImportDelimited(m) With {.Daddy = main, .PreloadText = "First Name,Last Name,Gender,Team" & vbCrLf & "Maya,Olsen,F,Prairie View"}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "chkComma"), CheckBox).Checked = True
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            Dim repainted = False
+            AddHandler grid.Invalidated, Sub(s, e) repainted = repainted OrElse e.InvalidRect.Top < grid.ColumnHeadersHeight
+            CType(FormHelpers.Find(frm, "chkEntries"), LiveTileCheckbox).ToggleCheck()
+            main.Dispose()
+            Assert.Equal("Team", grid.Columns(0).HeaderText)
+            Assert.True(repainted)
+        End Sub
+
         ' Job 2: a workbook's sheet is read through the Excel screen into the same mapping.
         <Fact>
         Sub ExcelSheetIsImportedThroughTheSameMapping()
@@ -137,6 +155,63 @@ Namespace ImportsAndExports
             Assert.Equal(144500, CInt(m.Database.GetOne("SELECT seed_time FROM entries")))
         End Sub
 
+        ' Job 2: a time cell of a workbook (a seed of 2:31) comes through the Excel screen into the entry, with no event
+        ' picked on the Events tab (it came in as the cell's date text and gave a seed of 2:00).
+        <Fact>
+        Sub ExcelTimeCellIsReadWithNoCurrentEvent()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N") & ".xlsx")
+            IO.File.WriteAllBytes(file, Convert.FromBase64String(
+            "UEsDBBQAAAAIANhoj13ziwlWFAEAAC8DAAATAAAAW0NvbnRlbnRfVHlwZXNdLnhtbK1SS08CMRD+K02vhBY8GGNYOPg4qon4A8Z2" &
+            "lm3oK50B4d9bFjTGoFz2NGm/ZyYzW+yCF1ss5FJs5FRNpMBoknVx1ci35eP4RgpiiBZ8itjIPZJczGfLfUYSVRupkR1zvtWaTIcB" &
+            "SKWMsSJtKgG4PstKZzBrWKG+mkyutUmRMfKYDx5yPrvHFjaexcOufh97FPQkxd2ReMhqJOTsnQGuuN5G+ytlfEpQVdlzqHOZRpUg" &
+            "9dmEA/J3wEn3XBdTnEXxAoWfIFSW3nn9kcr6PaW1+t/kTMvUts6gTWYTqkRRLgiWOkQOXvVTBXBxdDm/J5Pux3TgIt/+F3pQBwXt" &
+            "K5d6LDT4Mn54X+rBe4+DF+hNv5J1f/DzT1BLAwQUAAAACADYaI9dmNrri64AAAAnAQAACwAAAF9yZWxzLy5yZWxzjc/BDoIwDAbg" &
+            "V1l6l4EHYwyDizHhavAB5lYGAdZlmwpv745iPHhs+vf707Je5ok90YeBrIAiy4GhVaQHawTc2svuCCxEabWcyKKAFQPUVXnFScZ0" &
+            "EvrBBZYMGwT0MboT50H1OMuQkUObNh35WcY0esOdVKM0yPd5fuD+04CtyRotwDe6ANauDv+xqesGhWdSjxlt/FHxlUiy9AajgGXi" &
+            "L/LjnWjMEgq8KvnmweoNUEsDBBQAAAAIANhoj11di29GuAAAABwBAAAPAAAAeGwvd29ya2Jvb2sueG1sjY9JDsIwDEWvEnlPU1gg" &
+            "VLVlA0js4QChcWlEY1d2mG5PxLBn5Un/+/16/YijuaFoYGpgXpRgkDr2gc4NHA+72QqMJkfejUzYwBMV1m19Z7mcmC8my0kbGFKa" &
+            "Kmu1GzA6LXhCypeeJbqURzlbnQSd1wExxdEuynJpowsEH4dK/vHgvg8dbri7RqT0MREcXcrwOoRJoa3fH/RbDbmYobeUJGRw817u" &
+            "fQ4KRqqQG9n7Odi2tj+d/UVrX1BLAwQUAAAACADYaI9dL42PAtUAAAA0AgAAGgAAAHhsL19yZWxzL3dvcmtib29rLnhtbC5yZWxz" &
+            "rZHNasMwDIBfxei+OOlgjFG3lzHotT8PIGwlDk1sY2nt8vY1hW0NlLFDT0IS+vQhLddf46BOlLmPwUBT1aAo2Oj60Bk47D+eXkGx" &
+            "YHA4xEAGJmJYr5ZbGlDKCPs+sSqMwAa8SHrTmq2nEbmKiULptDGPKCXNnU5oj9iRXtT1i863DJgz1cYZyBvXgNpPif7Djm3bW3qP" &
+            "9nOkIHdW6HPMR/ZEUqCYOxIDPyXW19BUhQr6vszikTLsMZPbSS6X5l+hWfkvmeeHysg00K3FNf9er2ffXl0AUEsDBBQAAAAIANho" &
+            "j13uf7ku+AAAAGgCAAAYAAAAeGwvd29ya3NoZWV0cy9zaGVldDEueG1sXdLtTsMgFAbgWyH8t3y4tdVQFnXrbkAvgLS4NrbQAOn0" &
+            "7sWpzYGEH3AeSHgPiMPnPKFVOz9a02BWUIy06Ww/mkuD317buxojH5Tp1WSNbvCX9vggxdW6Dz9oHVA8b3yDhxCWR0J8N+hZ+cIu" &
+            "2kR5t25WIS7dhfjFadXfDs0T4ZSWZFajwVLcakcVlBTOXpGL94jV7mfyxDAKDfZxvUoqyCoF6f7sGRpL7QUaT+0I7T61E7Rdai20" &
+            "fWpnaOVmJObZQvEtFAebqywUtDoLBe0hCwWNZZ06JZi1qk0w69U5ov99j9j/glJW7aqy3rP/wbOsBDwm2X6J/AZQSwMEFAAAAAgA" &
+            "2GiPXZZh1+DgAAAAwgEAABQAAAB4bC9zaGFyZWRTdHJpbmdzLnhtbHWR0UrEMBBFfyXk3U2rIIukWURcfdB90PUDhma2DTSTmpku" &
+            "+vdGBIUGH++5M3cujN19xEmdMXNI1Ol202iF1CcfaOj023F/sdWKBcjDlAg7/Ymsd84yiyqbxJ0eReYbY7gfMQJv0oxUnFPKEaTI" &
+            "PBieM4LnEVHiZC6b5tpECKRVnxaScvVKq4XC+4J3v6CcCM6KOyJEa8RZ861/2P0ZSdbwCUqlA0RcG/uQ/3EekDzmimbw1egrol+z" &
+            "Q8oyqscwjFVEyBOrbdOoZxTM6mWhqm6gKvDWQ1V+Ddr2j5jyBfcFUEsDBBQAAAAIANhoj10jpu5RNQEAAKACAAANAAAAeGwvc3R5" &
+            "bGVzLnhtbJ2SwWrDMAyGX8X4vjoto4zipIdCYJdd2sGubqKsAVs2tluaPf3kOOuS29hJ0m/p47dsub8bzW7gQ2+x5OtVwRlgY9se" &
+            "P0v+fqqfXjgLUWGrtEUo+QCB7ysZ4qDheAGIjAAYSn6J0e2ECM0FjAor6wDppLPeqEil/xTBeVBtSENGi01RbIVRPfJK4tXUJgbW" &
+            "2CtGcvGQWA6vLYnbZ84y7mBbcmLMLoRVUXBRSTERKtlZXIKSQH6/2E1pUtapHZWBXB+U7s++Hxm5cwwJ1Gu9BJFQSadiBI81FWzK" &
+            "T4MjO0jryZixbwyEOVvf0nbnoCyl1umwkg1ofUwr/egWrfdutoEi3R8fKfGnNGNykbBzWmbPsJt/Ydm9e/AX09Oz/HmeKef08HY1" &
+            "Z/D1+Jrppj+uR8Pi93NV31BLAQIUAxQAAAAIANhoj13ziwlWFAEAAC8DAAATAAAAAAAAAAAAAACAAQAAAABbQ29udGVudF9UeXBl" &
+            "c10ueG1sUEsBAhQDFAAAAAgA2GiPXZja64uuAAAAJwEAAAsAAAAAAAAAAAAAAIABRQEAAF9yZWxzLy5yZWxzUEsBAhQDFAAAAAgA" &
+            "2GiPXV2Lb0a4AAAAHAEAAA8AAAAAAAAAAAAAAIABHAIAAHhsL3dvcmtib29rLnhtbFBLAQIUAxQAAAAIANhoj10vjY8C1QAAADQC" &
+            "AAAaAAAAAAAAAAAAAACAAQEDAAB4bC9fcmVscy93b3JrYm9vay54bWwucmVsc1BLAQIUAxQAAAAIANhoj13uf7ku+AAAAGgCAAAY" &
+            "AAAAAAAAAAAAAACAAQ4EAAB4bC93b3Jrc2hlZXRzL3NoZWV0MS54bWxQSwECFAMUAAAACADYaI9dlmHX4OAAAADCAQAAFAAAAAAA" &
+            "AAAAAAAAgAE8BQAAeGwvc2hhcmVkU3RyaW5ncy54bWxQSwECFAMUAAAACADYaI9dI6buUTUBAACgAgAADQAAAAAAAAAAAAAAgAFO" &
+            "BgAAeGwvc3R5bGVzLnhtbFBLBQYAAAAABwAHAMIBAACuBwAAAAA="))
+            Dim m = NewMeet("Outdoor")
+            Dim s As New RaceTabSettings()
+            s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N"))
+            s.UpdateSchema()
+            Dim main As New frmMain With {.Meet = m, .Settings = s}
+            FormHelpers.ShowAndSettle(main)
+            Dim frm As New frmImportDelimited(m) With {.Daddy = main, .PreloadFiles = {file}}
+            main.LoadDialog(frm)
+            Dim excel = CType(CType(FormHelpers.Find(main, "CheckedListBox1"), Control).FindForm, frmImportExcel)
+            CType(FormHelpers.Find(excel, "CheckedListBox1"), CheckedListBox).SetItemChecked(0, True)
+            FormHelpers.CallPrivate(excel, "btnNext_ClickTile", FormHelpers.Find(excel, "btnNext"))
+            CType(FormHelpers.Find(frm, "chkEntries"), LiveTileCheckbox).ToggleCheck()
+            CType(FormHelpers.Find(frm, "numStartRow"), NumericUpDown).Value = 2
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            main.Dispose()
+            Assert.Equal(151000, CInt(m.Database.GetOne("SELECT seed_time FROM entries")))
+        End Sub
+
         ' Job 3: a meet-manager semicolon export brings in athletes, entries and a relay.
         <Fact>
         Sub MeetManagerCsvImportsRostersAndEntries()
@@ -151,6 +226,39 @@ Namespace ImportsAndExports
             Assert.Equal("301", CStr(m.Database.GetOne("SELECT bib_no FROM athletes WHERE lname='Stone'")))
             Assert.Equal(281200, CInt(m.Database.GetOne("SELECT e.seed_time FROM entries e JOIN events ev ON ev.id=e.event_id WHERE ev.name='1600 Meter Run'")))
             Assert.Equal("A", CStr(m.Database.GetOne("SELECT e.team_letter FROM entries e JOIN events ev ON ev.id=e.event_id WHERE ev.name='4x400 Meter Relay'")))
+        End Sub
+
+        ' Job 3: the meet-manager import screen puts the lines of one event and gender in one event (each line made
+        ' an event of its own, with no gender).
+        <Fact>
+        Sub MeetManagerEntriesOfOneEventShareIt()
+            Dim m = NewMeet("Outdoor")
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImportHytekCsv("D;Quist;Nora;;F;;VAL;Valley High;;11;100;12.85;E;1" & vbCrLf &
+                                             "D;Mora;Tess;;F;;RDG;Ridge Academy;;10;100;13.10;E;1" & vbCrLf &
+                                             "D;Banks;Eli;;M;;VAL;Valley High;;12;100;11.02;E;1", m, main)
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "rdoEntries"), LiveTileCheckbox).ToggleCheck()
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            main.Dispose()
+            Assert.Equal("F 2|M 1", CStr(m.Database.GetOne("SELECT group_concat(n, '|') FROM (SELECT ev.gender || ' ' || COUNT(*) AS n FROM entries e JOIN events ev ON ev.id=e.event_id GROUP BY ev.id ORDER BY ev.gender)")))
+        End Sub
+
+        ' Job 3: the import screen reads an RTQL file whose text values hold a semicolon or an equals sign (the line
+        ' was split inside the quotes and the import stopped on an exception).
+        <Fact>
+        Sub RtqlFileWithSemicolonsInTextReadsIn()
+            Dim m = NewMeet("Outdoor")
+            Dim file = TempFile("notes.rtql", "meta" & vbCrLf & "{ name=""Notes""; value=""Gates open 8am; parking in lot B""; }" & vbCrLf & vbCrLf &
+                                "teams" & vbCrLf & "{ id=1; name=""North High""; abbreviation=""NTH""; }" & vbCrLf & vbCrLf &
+                                "athletes" & vbCrLf & "{ id=1; team_id=1; gender=""F""; fname=""Ada""; lname=""Lind""; note=""PR = 2:11; lane 4 only""; }" & vbCrLf)
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImport With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(frm)
+            frm.DropFiles({file})
+            main.Dispose()
+            Assert.Equal("PR = 2:11; lane 4 only", CStr(m.Database.GetOne("SELECT note FROM athletes")))
+            Assert.Equal("Gates open 8am; parking in lot B", m.Settings.GetValue("Notes"))
         End Sub
 
         ' Job 4: Dag reads, ChampionChip reads and a chip list with a bad bib.
@@ -229,6 +337,35 @@ Namespace ImportsAndExports
         End Sub
     End Class
 
+    ''' <summary>The start screen's "Import Meets" tiles.</summary>
+    <Collection("UI")>
+    Public Class StartScreenImportTests
+        Private ReadOnly F As UI.UiFixture
+
+        Public Sub New(ByVal fixture As UI.UiFixture)
+            F = fixture
+        End Sub
+
+        ' Job 5: "RTQL File" opens the imported meet when its name holds a character a meet file name can't (the file
+        ' was renamed to the name as it was, and the meet opened under the cleaned name was a new blank one).
+        <Fact>
+        Sub RtqlMeetWithACommaInItsNameOpensWithItsData()
+            Dim name As String = "Lakes Open, Day " & Guid.NewGuid.ToString("N").Substring(0, 6)
+            Dim file = TempFile("lakes.rtql", "meta" & vbCrLf & "{ name=""Meet Name""; value=""" & name & """; }" & vbCrLf &
+                                "{ name=""Start Date""; value=""2026-04-25""; }" & vbCrLf & vbCrLf &
+                                "teams" & vbCrLf & "{ id=1; name=""North High""; abbreviation=""NTH""; }" & vbCrLf)
+            Dim startup = F.NewStartup()
+            Dim frm As New frmStartupChoices With {.Daddy = startup}
+            FormHelpers.AnswerNextDialog(file)
+            FormHelpers.CallPrivate(frm, "tileRTQL_ClickTile", New Object() {Nothing})
+            Dim main = Application.OpenForms.OfType(Of frmMain)().Last()
+            Assert.Equal(name, main.Meet.MeetName)
+            Assert.Equal(1, Count(main.Meet, "teams"))
+            UI.UiFixture.DisposeMainWindows()
+            startup.Dispose()
+        End Sub
+    End Class
+
     Public Class ExportJobTests
 
         Private Function MeetWithEntries() As Meet
@@ -280,6 +417,32 @@ Namespace ImportsAndExports
             Assert.Equal(2, Count(back, "events"))
         End Sub
 
+        ' Job 6: an athlete's bib goes out in the meet-manager entries file from the export screen and comes back in
+        ' through the import screen (the export wrote it one field later than the import reads it).
+        <Fact>
+        Sub MeetManagerEntriesExportKeepsTheBib()
+            Dim m = NewMeet("Outdoor")
+            Import(m, Parse("Bib#,First Name,Last Name,Gender,Team,Event,Seed" & vbCrLf &
+                            "301,Maya,Olsen,F,Prairie View,Girls 1600 Meter Run,5:20.1", ","), ImportTable.TypeOfImport.Entries)
+            Dim s As New RaceTabSettings()
+            s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N"))
+            s.UpdateSchema()
+            Dim main As New frmMain With {.Meet = m, .Settings = s}
+            FormHelpers.ShowAndSettle(main)
+            FormHelpers.CallPrivate(New frmExport With {.Meet = m, .Daddy = main}, "btnHytek_ClickTile", New Object() {Nothing})
+            Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N") & ".csv")
+            Using FormHelpers.AnswerNextDialog(file)
+                FormHelpers.CallPrivate(FormHelpers.Find(main, "frmExportHytek"), "btnNext_ClickTile", New Object() {Nothing})
+            End Using
+            Dim back = NewMeet("Outdoor")
+            Dim frm As New frmImportHytekCsv(IO.File.ReadAllText(file), back, main)
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "rdoEntries"), LiveTileCheckbox).ToggleCheck()
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            main.Dispose()
+            Assert.Equal("301", CStr(back.Database.GetOne("SELECT bib_no FROM athletes WHERE fname='Maya'")))
+        End Sub
+
         ' Job 6: the collegiate results file holds each college race with its finishers.
         <Fact>
         Sub CollegiateResultsFileHoldsTheRaces()
@@ -321,6 +484,22 @@ Namespace ImportsAndExports
             Dim m = NewMeet()
             Import(m, Parse("Full Name|Gender" & vbCrLf & full & "|F", "|"), ImportTable.TypeOfImport.Roster)
             Assert.Equal("Anna|Berg", CStr(m.Database.GetOne("SELECT fname || '|' || lname FROM athletes")))
+        End Sub
+
+        ' A Classification column on the import screen puts the athlete in the meet's classification of that name (it
+        ' was looked up among the waves).
+        <Fact>
+        Sub ClassificationColumnIsRead()
+            Dim m = NewMeet("Outdoor")
+            m.Classifications.Insert("name, type", """T11"", ""T""")
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImportDelimited(m) With {.Daddy = main, .PreloadText = "First Name,Last Name,Gender,Team,Classification" & vbCrLf & "Rae,Holm,F,Harbor Club,T11"}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "chkComma"), CheckBox).Checked = True
+            CType(FormHelpers.Find(frm, "numStartRow"), NumericUpDown).Value = 2
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            main.Dispose()
+            Assert.Equal(CInt(m.Database.GetOne("SELECT id FROM classifications WHERE name='T11'")), CInt(m.Database.GetOne("SELECT classification_id FROM athlete_to_classification")))
         End Sub
 
         ' An Event# column puts each row on the event of that number, not on the default event.
