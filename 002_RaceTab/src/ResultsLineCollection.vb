@@ -364,9 +364,10 @@ Namespace RaceTab
                     thisTeam.Ping()
                     thisTeamResultsCollection.Temp.isTie(l)
                     ' Points are a share of the whole field, including non-scoring rows, e.g. 50
-                    ' rows and index 4 with no tie gives 100 - 4 * 2 = 92.00. No group separators
-                    ' are used, so CDbl can parse the text back.
-                    l.TeamPoints = FormatNumber(100 - ((thisTeamResultsCollection.Temp.index - thisTeamResultsCollection.Temp.TieCount) * (100 / Me.DataTable.Rows.Count)), 2, TriState.False, TriState.False, TriState.False)
+                    ' rows and index 4 with no tie gives 100 - 4 * 2 = 92.00. Tied runners all take
+                    ' the first index of their tie (TieCount counts the whole tied group). No group
+                    ' separators are used, so CDbl can parse the text back.
+                    l.TeamPoints = FormatNumber(100 - ((thisTeamResultsCollection.Temp.index - Math.Max(thisTeamResultsCollection.Temp.TieCount - 1, 0)) * (100 / Me.DataTable.Rows.Count)), 2, TriState.False, TriState.False, TriState.False)
                     If thisTeam.PingCount <= _rules.NumberOfScorers Then
                         'Team is trying to score this runner... add him to the scorers & total 
                         thisTeam.AddCCScorer(CDbl(l.TeamPoints), l.Units, l.DataRow)
