@@ -690,15 +690,6 @@ Friend Class GridView
     End Sub
 
     ''' <summary>
-    ''' When the new-row line of a bound grid becomes current, Mono swaps that line for a pending
-    ''' data row while it is still the current row: two rows are added, and a later new row is
-    ''' left without a data row, so what is typed there is never committed. Nothing is added then;
-    ''' as on Windows, the line gets its data row once an edit begins in it (AddDataRow), so the
-    ''' line that Enter goes on to stays the new-row line and no blank row is left in the table.
-    ''' Mono also moves the current cell to the last data row on the way (the list's position
-    ''' cannot pass it), so it is put back on the line.
-    ''' </summary>
-    ''' <summary>
     ''' Mono makes the first row of a newly bound grid current before it selects that row, and the
     ''' handlers of RowEnter and CurrentCellChanged read the selection; the row is selected first,
     ''' as on Windows.
@@ -708,6 +699,15 @@ Friend Class GridView
         MyBase.OnRowEnter(e)
     End Sub
 
+    ''' <summary>
+    ''' When the new-row line of a bound grid becomes current, Mono swaps that line for a pending
+    ''' data row while it is still the current row: two rows are added, and a later new row is
+    ''' left without a data row, so what is typed there is never committed. Nothing is added then;
+    ''' as on Windows, the line gets its data row once an edit begins in it (AddDataRow), so the
+    ''' line that Enter goes on to stays the new-row line and no blank row is left in the table.
+    ''' Mono also moves the current cell to the last data row on the way (the list's position
+    ''' cannot pass it), so it is put back on the line.
+    ''' </summary>
     Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
         If BoundView() Is Nothing Then
             MyBase.OnUserAddedRow(e)
