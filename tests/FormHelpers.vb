@@ -46,6 +46,16 @@ Public Module FormHelpers
         Next
     End Sub
 
+    ''' <summary>A main window on the meet with settings of its own, shown, for the screens that open inside it.</summary>
+    Public Function ShownMain(ByVal m As Meet) As frmMain
+        Dim s As New RaceTabSettings()
+        s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-main-" & Guid.NewGuid.ToString("N"))
+        s.UpdateSchema()
+        Dim main As New frmMain With {.Meet = m, .Settings = s}
+        ShowAndSettle(main)
+        Return main
+    End Function
+
     ''' <summary>Shows the form and lets its Load and Shown handlers run.</summary>
     Public Sub ShowAndSettle(ByVal frm As Form)
         frm.Show()

@@ -195,11 +195,7 @@ Namespace ImportsAndExports
             "AAAAAAAAgAE8BQAAeGwvc2hhcmVkU3RyaW5ncy54bWxQSwECFAMUAAAACADYaI9dI6buUTUBAACgAgAADQAAAAAAAAAAAAAAgAFO" &
             "BgAAeGwvc3R5bGVzLnhtbFBLBQYAAAAABwAHAMIBAACuBwAAAAA="))
             Dim m = NewMeet("Outdoor")
-            Dim s As New RaceTabSettings()
-            s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N"))
-            s.UpdateSchema()
-            Dim main As New frmMain With {.Meet = m, .Settings = s}
-            FormHelpers.ShowAndSettle(main)
+            Dim main = FormHelpers.ShownMain(m)
             Dim frm As New frmImportDelimited(m) With {.Daddy = main, .PreloadFiles = {file}}
             main.LoadDialog(frm)
             Dim excel = CType(CType(FormHelpers.Find(main, "CheckedListBox1"), Control).FindForm, frmImportExcel)
@@ -424,11 +420,7 @@ Namespace ImportsAndExports
             Dim m = NewMeet("Outdoor")
             Import(m, Parse("Bib#,First Name,Last Name,Gender,Team,Event,Seed" & vbCrLf &
                             "301,Maya,Olsen,F,Prairie View,Girls 1600 Meter Run,5:20.1", ","), ImportTable.TypeOfImport.Entries)
-            Dim s As New RaceTabSettings()
-            s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N"))
-            s.UpdateSchema()
-            Dim main As New frmMain With {.Meet = m, .Settings = s}
-            FormHelpers.ShowAndSettle(main)
+            Dim main = FormHelpers.ShownMain(m)
             FormHelpers.CallPrivate(New frmExport With {.Meet = m, .Daddy = main}, "btnHytek_ClickTile", New Object() {Nothing})
             Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N") & ".csv")
             Using FormHelpers.AnswerNextDialog(file)

@@ -74,16 +74,6 @@ Namespace Reports
             Return pages
         End Function
 
-        ''' <summary>A main window, shown, for the screens that open inside it.</summary>
-        Private Shared Function ShownMain(m As Meet) As frmMain
-            Dim s As New RaceTabSettings()
-            s.BaseFolder = Path.Combine(Path.GetTempPath(), "racetab-reports-" & Guid.NewGuid.ToString("N"))
-            s.UpdateSchema()
-            Dim main As New frmMain With {.Meet = m, .Settings = s}
-            ShowAndSettle(main)
-            Return main
-        End Function
-
         ' Job 1: each built-in report opens in the viewer and shows the meet's data.
         <Theory>
         <InlineData("results", "Al Smith"), InlineData("ap", "VARSITY BOYS LONG JUMP -- 1. B Adams (HIL) 6.48m"),

@@ -57,10 +57,7 @@ Namespace Timing
             r.Finisher(102, "M", 34, "1", "17:45.40", g)
             r.Finisher(106, "M", 31, "2", "18:37.00", g)
             r.Finisher(104, "M", 33, "3", "22:35.00", g)
-            Dim s As New RaceTabSettings With {.BaseFolder = Path.Combine(Path.GetTempPath(), "racetab-road-" & Guid.NewGuid.ToString("N"))}
-            s.UpdateSchema()
-            Dim main As New frmMain With {.Meet = r.Meet, .Settings = s}
-            FormHelpers.ShowAndSettle(main)
+            Dim main = FormHelpers.ShownMain(r.Meet)
 
             Using FormHelpers.AnswerNextDialog("15")
                 FormHelpers.CallPrivate(New frmPublish With {.Meet = r.Meet, .Daddy = main}, "lnkResultsAwards_LinkClicked", Nothing, Nothing)
