@@ -124,8 +124,12 @@ Public Class frmTeam
         Dim frm As New frmLeagues
         frm.Meet = Meet
         frm.Daddy = Daddy
-        ' Leagues added or renamed there are listed here once it closes; the ticks stay.
-        AddHandler frm.FormClosed, Sub() LoadLeagues(CheckedLeagues())
+        ' Leagues added or renamed there are listed here once it closes. That screen stores a team's leagues at
+        ' once, so a saved team takes them (and its primary league) from the meet; a new team keeps its ticks.
+        AddHandler frm.FormClosed, Sub()
+                                       Team = If(Meet.Team_Get(TeamId), Team)
+                                       LoadLeagues(If(TeamId = 0, CheckedLeagues(), Team.Leagues))
+                                   End Sub
         Daddy.LoadDialog(frm)
     End Sub
 
