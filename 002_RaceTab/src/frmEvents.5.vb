@@ -215,6 +215,7 @@ Partial Public Class frmEvents
         dt.Columns.Add("time")
         dt.Columns.Add("seed")
         dt.Columns.Add("jd")
+        dt.Columns.Add("exh", GetType(Boolean))
         For Each r In dt.Rows
             r("time") = ""
             r("seed") = ""
@@ -236,9 +237,10 @@ Partial Public Class frmEvents
                 End Try
             End If
 
-            ' A null exhibition flag becomes 0 so the optional Exh checkbox column, bound to this
-            ' field, shows unchecked.
+            ' The optional Exh checkbox column shows the stored flag through a Boolean copy of it, as
+            ' Mono ticks a box only for a Boolean value; a null flag becomes 0 and shows unchecked.
             r("is_exhibition") = IfNull(r("is_exhibition"), 0)
+            r("exh") = r("is_exhibition") <> 0
 
             r("jd") = (IfNull(r("judge_decision"), ""))
         Next
@@ -345,13 +347,7 @@ Partial Public Class frmEvents
         End If
 
         If CBool(Me.Meet.Settings.GetValue("Results Grid - Show Exh Column", False)) = True Then
-            Dim col As DataGridViewCheckBoxColumn = Me.Results.AddCheckboxColumn("Exh", "exh")
-            col.Width = 40
-            col.FillWeight = 1
-            col.MinimumWidth = 35
-            col.DataPropertyName = "is_exhibition"
-            col.TrueValue = True
-            col.FalseValue = False
+            Me.Results.ShowColumn("exh", "Exh", 0, 1, 35, False)
         End If
 
         If CBool(Me.Meet.Settings.GetValue("Results Grid - Show JD Column", False)) = True Then
