@@ -884,7 +884,9 @@ Friend Class GridView
     ''' Deletes a row's item, with the current cell taken off the row first and its edit dropped,
     ''' or Mono moves it (in edit) onto the row below while the rows are still off by one. From a
     ''' handler of the commit, the delete waits until the commit is over, because Mono's EndEdit
-    ''' goes on with the cell of the row.
+    ''' goes on with the cell of the row. As on Windows, the row then in its place (or the last
+    ''' one) becomes current, so screens that follow the current row (the Athletes tab's Events
+    ''' Entered) no longer show the deleted item.
     ''' </summary>
     Private Sub DeleteItem(ByVal Item As DataRowView)
         If Committing Then
@@ -893,8 +895,10 @@ Friend Class GridView
             Exit Sub
         End If
         CancelEdit()
+        Dim Cell As Point = CurrentCellAddress
         CurrentCell = Nothing
         Item.Delete()
+        If Cell.Y >= 0 AndAlso Item.DataView.Count > 0 Then CurrentCell = Rows(Math.Min(Cell.Y, Item.DataView.Count - 1)).Cells(Cell.X)
     End Sub
 
     Protected Overrides Sub OnCellValidated(ByVal e As DataGridViewCellEventArgs)
