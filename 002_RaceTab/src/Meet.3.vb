@@ -29,7 +29,7 @@ Partial Public Class Meet
                 idList = idList.Substring(0, idList.Length - 1)
                 updateQuery = "UPDATE rounds SET session_id=" & sessionId & " WHERE id IN (" & idList & ")"
                 Database.Execute(updateQuery, Nothing)
-                Database.Execute("UPDATE events SET is_dirty=1 WHERE id IN (SELECT event_id FROM rounds WHERE session_id IN (" & idList & "))", Nothing)
+                Database.Execute("UPDATE events SET is_dirty=1 WHERE id IN (SELECT event_id FROM rounds WHERE id IN (" & idList & "))", Nothing)
             End If
         Else
             Database.Execute("UPDATE rounds SET session_id=" & sessionId, Nothing)

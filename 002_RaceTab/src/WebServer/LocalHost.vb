@@ -60,7 +60,7 @@ Public Class HttpRequest
             Method = RawRequest.Substring(0, methodEnd)
             URL = RawRequest.Substring(startIndex, length)
 
-            File = URL.Split("?"c)(0)
+            File = HttpUtility.UrlDecode(URL.Split("?"c)(0))
 
             If URL.Contains("?") Then
                 QueryString = HttpUtility.ParseQueryString(URL.Split("?"c)(1))

@@ -101,7 +101,7 @@ Namespace RaceTab.WebServer
                         response.NotFound("No athlete with that bib #.")
                     End If
                 ElseIf request.QueryString("fname") IsNot Nothing Or request.QueryString("lname") IsNot Nothing Then
-                    Dim search_results As DataTable = Meet.Athlete_SearchByName(request.QueryString("fname"), request.QueryString("lname"))
+                    Dim search_results As DataTable = Meet.Athlete_SearchByName(Util.IfNull(request.QueryString("fname"), ""), Util.IfNull(request.QueryString("lname"), ""))
                     If search_results IsNot Nothing Then
                         response.SendResponse(Meet.Database.DataTableToJSON(search_results), "200 OK", "application/json")
                     Else
