@@ -40,7 +40,8 @@ Public Class frmStopwatch
                 str &= "! start_time = " & StartTime & vbNewLine
             End If
 
-            str &= txtSplits.Text
+            ' Lines typed by hand may end in a bare line feed (Mono's text box), which the import does not split on.
+            str &= txtSplits.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbNewLine)
 
             If EndTime <> Nothing Then
                 str &= vbNewLine & "! end_time = " & EndTime
@@ -342,6 +343,8 @@ Public Class frmStopwatch
             Dim TimeStr As String = lblTime.Text
             Dim Bib As String = txtBibNo.Text
 
+            ' A time typed by hand at the end has no line break yet, so the split starts its own line.
+            If txtSplits.Text.Length > 0 And Not txtSplits.Text.EndsWith(vbLf) Then txtSplits.Text &= vbNewLine
             txtSplits.Text &= TimeStr
 
             If Bib.Length > 0 Then txtSplits.Text &= vbTab & Bib
