@@ -433,6 +433,7 @@ Public Class frmAthletes
             Dim win As New frmAthlete
             win.Meet = Meet
             win.AthleteId = Id
+            win.Daddy = Daddy
             Daddy.LoadDialog(win)
             LoadAthletes()
         End If
@@ -722,9 +723,9 @@ Public Class frmAthletes
 
         If HTI.RowIndex >= 0 Then
             Grid.Rows(HTI.RowIndex).Selected = True
-            ' Every mouse down on a row selects it and starts a drag. Dropping it on an event in
-            ' PossibleEvents enters that athlete.
-            Grid.DoDragDrop(Grid.Rows(HTI.RowIndex), DragDropEffects.Copy)
+            ' Every mouse down on a row selects it, and a left one starts a drag, so a right-click opens
+            ' the row's menu. Dropping it on an event in PossibleEvents enters that athlete.
+            If e.Button = MouseButtons.Left Then Grid.DoDragDrop(Grid.Rows(HTI.RowIndex), DragDropEffects.Copy)
         End If
 
     End Sub

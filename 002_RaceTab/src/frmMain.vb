@@ -468,7 +468,7 @@ Public Class frmMain
             End If
 
             'try to kill the webserver when we are closing.  For some reason there are cases where this doesn't happen.
-            If Not e.Cancel Then
+            If Not e.Cancel AndAlso Not closeMeetOnly Then
                 Try
                     Grandpa.ApiServer.Die()
                     Grandpa.SocketServer.Die()

@@ -67,6 +67,26 @@ Namespace Athletes
             Assert.Equal({"Bib", "Name", "Team", "Gender"}, shown)
         End Sub
 
+        ' The Groups link of the form opened by double-clicking an athlete on the Athletes tab opens the Groups dialog
+        ' (that form was given no main window, and the link threw).
+        <Fact>
+        Sub GroupsLinkWorksOnTheFormOpenedFromTheAthletesTab()
+            Dim m = New MeetFile(Fixture.Settings).Open()
+            MeetFile.AddAthlete(m, "Ann", "Berg", "F")
+            Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}
+            FormHelpers.ShowAndSettle(main)
+            Dim athletes As New frmAthletes
+            main.LoadContent(athletes)
+            Dim grid = CType(FormHelpers.Find(athletes, "Grid"), DataGridView)
+            grid.CurrentCell = grid.Rows(0).Cells("full_name")
+            FormHelpers.CallPrivate(athletes, "Grid_CellDoubleClick", grid, New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, 0))
+            FormHelpers.CallPrivate(FormHelpers.Find(main, "frmAthlete"), "lnkEditGroups_LinkClicked", Nothing, Nothing)
+            Dim opened = main.Controls.Find("frmGroups", True).Length
+            main.Dispose()
+
+            Assert.Equal(1, opened)
+        End Sub
+
         ''' <summary>Loads the athlete's form into a shown main window, as the Athletes tab does.</summary>
         Private Function OpenForm(ByVal m As Meet, ByVal athleteId As Integer) As frmAthlete
             Dim main As New frmMain With {.Meet = m, .Settings = Fixture.Settings}

@@ -37,6 +37,21 @@ Namespace UI
             UiFixture.DisposeMainWindows()
         End Sub
 
+        ' Close Meet leaves the program's API server running for the next meet (it was stopped, and nothing started it again).
+        <Fact>
+        Public Sub CloseMeet_LeavesTheApiServerRunning()
+            Dim main = FormHelpers.ShownMain(New Athletes.MeetFile(F.Settings).Open())
+            main.Grandpa = New RaceTab.Startup With {.Settings = main.Settings}
+            main.Settings.EditSetting("API Server Port", DevicesMeet.FreePort())
+            main.Grandpa.StartWebServer()
+            FormHelpers.AnswerNextDialog("")
+            FormHelpers.CallPrivate(main, "btnCloseMeet_ClickTile", New Object() {Nothing})
+            Dim running = main.Grandpa.ApiServer.isRunning
+            main.Grandpa.StopWebServer()
+
+            Assert.True(running)
+        End Sub
+
         ' Issue 28, job 1: after Close Meet with the Teams tab shown, a team typed in the next meet's Teams grid no longer
         ' reloads the closed meet's Teams tab (it saved the closed meet's relay entries, failing and retrying, 2 s a cell).
         <Fact>

@@ -255,6 +255,7 @@ Public Class frmTeams
             Dim f As New frmAthlete
             f.Meet = Meet
             f.AthleteId = dgvRoster.SelectedRows(0).Cells("id").Value
+            f.Daddy = Daddy
             Daddy.LoadDialog(f)
         End If
     End Sub
