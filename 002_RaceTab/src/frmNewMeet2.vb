@@ -133,11 +133,13 @@ Public Class frmNewMeet2
     ''' </summary>
     Private Sub Finish()
         ' Example: a meet starting in year Y named "North/South Relays" becomes MeetsFolder\Y
-        ' North-South Relays.rtab. Only slashes are replaced. An empty name still gives a file
-        ' named by the year and a space.
+        ' North-South Relays.rtab. Slashes are replaced, and the characters Meet.New takes out are
+        ' taken out here too, so the overwrite check and the recent list use the file it writes. An
+        ' empty name gives a file named by the year.
         Dim path As String = Daddy.Settings.MeetsFolder & "\"
         path &= CType(dtpStart.Value, Date).Year & " "
         path &= txtName.Text.Replace("\", "-").Replace("/", "-")
+        path = RaceTab.Meet.CleanOutIllegalCharactersFromFileName(path)
 
 
         If My.Computer.FileSystem.FileExists(path & ".rtab") Then

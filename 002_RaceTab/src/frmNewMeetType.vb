@@ -73,11 +73,13 @@ Public Class frmNewMeetType
             Dim file As String = Daddy.Settings.MeetsFolder & "\"
             ' "A/B Relays" becomes "<year> A-B Relays".
             file = file & Today.Year & " " & meetname.Replace("\", "-").Replace("/", "-")
+            ' The file gets the name Meet.New writes ("A, B" becomes "<year> A B").
+            file = Meet.CleanOutIllegalCharactersFromFileName(file)
             ' OrElse asks only when the file exists; No and Cancel both abort.
             If My.Computer.FileSystem.FileExists(file & ".rtab") = False OrElse _
                MessageBox.Show("Overwrite?", "Meet by that name already exists.  Do you want to overwrite it?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                 Dim NewMeet As New Meet(file & ".rtab")
-                ' The meet keeps the name as typed; only the file name has slashes replaced.
+                ' The meet keeps the name as typed; only the file name is cleaned.
                 NewMeet.MeetName = meetname
                 NewMeet.Venue = Daddy.Settings.GetSetting("Venue", "")
                 NewMeet.City = Daddy.Settings.GetSetting("City", "")

@@ -17,8 +17,9 @@ Public Class frmNewRoadRace
     End Sub
 
     Private Sub Finish()
-        ' Named like the other new meets: MeetsFolder\<year> <name>.rtab, slashes made dashes.
-        Dim path As String = Daddy.Settings.MeetsFolder & "\" & dtpDate.Value.Year & " " & txtName.Text.Replace("\", "-").Replace("/", "-") & ".rtab"
+        ' Named like the other new meets: MeetsFolder\<year> <name>.rtab, slashes made dashes and
+        ' the characters Meet.New takes out taken out.
+        Dim path As String = Meet.CleanOutIllegalCharactersFromFileName(Daddy.Settings.MeetsFolder & "\" & dtpDate.Value.Year & " " & txtName.Text.Replace("\", "-").Replace("/", "-") & ".rtab")
 
         If My.Computer.FileSystem.FileExists(path) Then
             If MessageBox.Show("Meet by that name already exists.  Do you want to overwrite it?", "Overwrite?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
@@ -41,8 +42,8 @@ Public Class frmNewRoadRace
         m.City = txtCity.Text
         m.State = cboState.Text
         m.Country = cboCountry.Text
-        m.StartDate = dtpDate.Value
-        m.EndDate = dtpDate.Value
+        m.StartDate = dtpDate.Value.Date
+        m.EndDate = dtpDate.Value.Date
         m.IsTestMode = chkTest.Checked
         m.Sport = Sport
         m.ScoringStyle = ScoringStyle

@@ -43,7 +43,8 @@ Public Class frmTemplates
 
             ' Create new meet
             If NewName.Length > 0 Then
-                Dim NewMeet As String = Daddy.Settings.MeetsFolder & "\" & NewName & ".rtab"
+                ' The copy gets the name Meet.New opens ("A, B" becomes "A B").
+                Dim NewMeet As String = Meet.CleanOutIllegalCharactersFromFileName(Daddy.Settings.MeetsFolder & "\" & NewName & ".rtab")
 
                 Dim DoIt As Boolean = True
                 If My.Computer.FileSystem.FileExists(NewMeet) Then
@@ -122,6 +123,8 @@ Public Class frmTemplates
             ' Slashes become dashes so the name can't add folder levels. For example,
             ' "Relay/Sprint" becomes "<year> Relay-Sprint".
             FileName &= Today.Year & " " & Name.Replace("\", "-").Replace("/", "-")
+            ' The file gets the name Meet.New writes ("A, B" becomes "<year> A B").
+            FileName = Meet.CleanOutIllegalCharactersFromFileName(FileName)
 
             Dim M As Meet
 
