@@ -440,6 +440,7 @@ Public Class Startup
                     ' MeetsFolder, with ".rtab" added below.
                     Dim destFile As String = Settings.MeetsFolder & "\"
                     destFile &= rt2Meet.DateStart.Year & " " & rt2Meet.Name
+                    destFile = Meet.CleanOutIllegalCharactersFromFileName(destFile)
 
                     ' With no existing file there is no prompt. Otherwise only Yes proceeds, while
                     ' No and Cancel skip the import.

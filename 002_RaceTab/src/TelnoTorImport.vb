@@ -43,7 +43,7 @@ Public Class TelnoTorImport
 
             If Me.Meet Is Nothing Then
                 ' Slashes are replaced because the meet name becomes part of a file path.
-                Dim filename As String = Settings.MeetsFolder & "\" & result.Item("name").ToString.Replace("\", "-").Replace("/", "-") & ".rtab"
+                Dim filename As String = RaceTab.Meet.CleanOutIllegalCharactersFromFileName(Settings.MeetsFolder & "\" & result.Item("name").ToString.Replace("\", "-").Replace("/", "-") & ".rtab")
                 ' Appending the tick count keeps a new meet from overwriting an existing file of
                 ' the same name.
                 If My.Computer.FileSystem.FileExists(filename) Then

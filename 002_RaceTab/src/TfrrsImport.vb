@@ -179,7 +179,7 @@ Public Class TfrrsImport
         If Me.Meet Is Nothing Then
             ' Slashes become dashes so the meet name cannot create subfolders, e.g. "A/B Invite"
             ' gives "A-B Invite.rtab".
-            Dim path = Settings.MeetsFolder + "\" + daMeet.MeetName.Replace("\", "-").Replace("/", "-") + ".rtab"
+            Dim path = RaceTab.Meet.CleanOutIllegalCharactersFromFileName(Settings.MeetsFolder + "\" + daMeet.MeetName.Replace("\", "-").Replace("/", "-") + ".rtab")
             If My.Computer.FileSystem.FileExists(path) Then
                 ' An existing file is never overwritten; the name gets a tick count instead, e.g.
                 ' "A-B Invite (<ticks>).rtab".
