@@ -170,7 +170,7 @@ Partial Public Class Meet
             HeatData_Save(d)
         Else
             SQL = " UPDATE heat_data Set "
-            SQL &= "start_time=" & Database.Escape(StartTime)
+            SQL &= "start_time=" & Database.Escape(HeatData_TimeText(StartTime))
             SQL &= " WHERE event_id=" & ev.Id
             SQL &= " AND round=" & Round
             Database.Execute(SQL)
@@ -191,13 +191,19 @@ Partial Public Class Meet
             HeatData_Save(d)
         Else
             SQL = " UPDATE heat_data Set "
-            SQL &= "end_time=" & Database.Escape(EndTime)
+            SQL &= "end_time=" & Database.Escape(HeatData_TimeText(EndTime))
             SQL &= " WHERE event_id=" & ev.Id
             SQL &= " AND round=" & Round
             Database.Execute(SQL)
         End If
 
     End Sub
+
+    ' Gun and end times are stored as CStr writes them, with the fraction of the seconds added, e.g.
+    ' "12/15/2026 2:30:44.300 PM", so StringToDateTime reads the hundredths back.
+    Private Function HeatData_TimeText(ByVal t As Date) As String
+        Return t.ToString(Globalization.DateTimeFormatInfo.CurrentInfo.ShortDatePattern & " " & Globalization.DateTimeFormatInfo.CurrentInfo.LongTimePattern.Replace("ss", "ss.fff"))
+    End Function
 
     Public Function HeatData_GetRow(ByVal eventId As Integer, ByVal round As Integer, ByVal heat As Integer) As DataRow
         Return Me.Database.GetRow("SELECT * FROM heat_data WHERE event_id=" & eventId & " And round=" & round & " And heat=" & heat)
@@ -265,8 +271,8 @@ Partial Public Class Meet
             SQL &= "is_complete=" & IIf(d.IsComplete, 1, 0) & ","
             SQL &= "is_fat=" & IIf(d.IsFat, 1, 0) & ","
             SQL &= "note=" & Database.Escape(d.Note)
-            SQL &= ", start_time=" & Database.Escape(CStr(d.StartTime)) & ","
-            SQL &= "end_time=" & Database.Escape(CStr(d.EndTime)) & ","
+            SQL &= ", start_time=" & Database.Escape(HeatData_TimeText(d.StartTime)) & ","
+            SQL &= "end_time=" & Database.Escape(HeatData_TimeText(d.EndTime)) & ","
             SQL &= "wind_reading=" & Database.Escape(d.WindReading) & ","
             SQL &= "wind_units=" & Database.Escape(d.WindUnits)
             SQL &= ", wind_direction=" & Database.Escape(d.WindDirection)
@@ -288,8 +294,8 @@ Partial Public Class Meet
             SQL &= IIf(d.IsComplete, 1, 0) & ","
             SQL &= IIf(d.IsFat, 1, 0) & ","
             SQL &= Database.Escape(d.Note) & ","
-            SQL &= Database.Escape(CStr(d.StartTime)) & ","
-            SQL &= Database.Escape(CStr(d.EndTime)) & ","
+            SQL &= Database.Escape(HeatData_TimeText(d.StartTime)) & ","
+            SQL &= Database.Escape(HeatData_TimeText(d.EndTime)) & ","
             SQL &= Database.Escape(d.WindReading) & ","
             SQL &= Database.Escape(d.WindUnits)
             SQL &= ", " & Database.Escape(d.WindDirection)
