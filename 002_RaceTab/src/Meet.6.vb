@@ -200,8 +200,8 @@ Partial Public Class Meet
     End Sub
 
     ' Gun and end times are stored as CStr writes them, with the fraction of the seconds added, e.g.
-    ' "12/15/2026 2:30:44.300 PM", so StringToDateTime reads the hundredths back.
-    Private Function HeatData_TimeText(ByVal t As Date) As String
+    ' "12/15/2026 2:30:44.300 PM", so StringToDateTime reads the hundredths back (the stopwatch's times too).
+    Friend Shared Function HeatData_TimeText(ByVal t As Date) As String
         Return t.ToString(Globalization.DateTimeFormatInfo.CurrentInfo.ShortDatePattern & " " & Globalization.DateTimeFormatInfo.CurrentInfo.LongTimePattern.Replace("ss", "ss.fff"))
     End Function
 

@@ -37,14 +37,14 @@ Public Class frmStopwatch
             ' An unset DateTime compares equal to Nothing, so the start and end lines appear only
             ' once the clock has run or stopped.
             If StartTime <> Nothing Then
-                str &= "! start_time = " & StartTime & vbNewLine
+                str &= "! start_time = " & RaceTab.Meet.HeatData_TimeText(StartTime) & vbNewLine
             End If
 
             ' Lines typed by hand may end in a bare line feed (Mono's text box), which the import does not split on.
             str &= txtSplits.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbNewLine)
 
             If EndTime <> Nothing Then
-                str &= vbNewLine & "! end_time = " & EndTime
+                str &= vbNewLine & "! end_time = " & RaceTab.Meet.HeatData_TimeText(EndTime)
             End If
 
             Return str

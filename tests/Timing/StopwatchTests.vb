@@ -56,5 +56,23 @@ Namespace Timing
             Assert.Equal(ev.UnitsFromText("12.00"), t.Meet.Entry_Get(second.Id).FinishTime)
             sw.Daddy.Dispose()
         End Sub
+
+        ' The heat's gun time taken by the stopwatch keeps its fraction of a second (the times' text dropped it).
+        <Fact>
+        Sub GunTimeFromTheStopwatchKeepsItsFraction()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            t.Enter(ev, "First", t.AddTeam("Eagles"))
+            Dim sw = OpenStopwatch(t, ev)
+            CType(Find(sw, "numSeconds"), NumericUpDown).Value = 12.3D
+            CallPrivate(sw, "btnSet_Click", Nothing, Nothing)
+            CallPrivate(sw, "btnStartStop_ClickTile", New Object() {Nothing})
+            CallPrivate(sw, "btnSplit_ClickTile", New Object() {Nothing})
+            CallPrivate(sw, "btnStartStop_ClickTile", New Object() {Nothing})
+            CallPrivate(sw, "btnApply_ClickTile", New Object() {Nothing})
+            Dim started = CDate(GetType(frmStopwatch).GetField("StartTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sw))
+            Assert.Equal(started.Millisecond, t.Meet.HeatData_Get(ev.Id, 1, 1).StartTime.Millisecond)
+            sw.Daddy.Dispose()
+        End Sub
     End Class
 End Namespace
