@@ -73,9 +73,10 @@ Partial Public Class Meet
 
     Public Sub Classification_Delete(Id As Integer)
         Database.Execute("DELETE FROM classifications WHERE id=" & Id)
-        ' Athletes that pointed at the deleted classification are reset to 0, so none keeps an id
-        ' that no longer exists.
+        ' Athletes that pointed at the deleted classification are reset to 0 and their links to it
+        ' removed, so none keeps an id that no longer exists (a new classification can reuse it).
         Database.Execute("UPDATE athletes SET classification_id=0 WHERE classification_id=" & Id)
+        Database.Execute("DELETE FROM athlete_to_classification WHERE classification_id=@id", {New SQLite.SQLiteParameter("@id", Id)})
     End Sub
 
 #End Region

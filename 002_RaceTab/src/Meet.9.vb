@@ -124,6 +124,8 @@ Partial Public Class Meet
 
     Public Sub Team_RemoveFromLeague(TeamID As Integer, LeagueID As Integer)
         Database.Execute("DELETE FROM team_to_league WHERE team_id=" & TeamID & " AND league_id=" & LeagueID, Nothing)
+        ' A team taken out of its primary league takes the first league it is still in as primary, or 0.
+        Database.Execute("UPDATE teams SET primary_league_id=IFNULL((SELECT league_id FROM team_to_league WHERE team_id=@team ORDER BY id LIMIT 1), 0) WHERE id=@team AND primary_league_id=@league", {New SQLite.SQLiteParameter("@team", TeamID), New SQLite.SQLiteParameter("@league", LeagueID)})
     End Sub
 
     Public Function Team_GetList(Optional onlyDirty As Boolean = False) As DataTable

@@ -115,6 +115,7 @@ Public Class frmDivisions
 
                 CurrentDivision.Level = Util.IfNull(Row.Cells("level").Value, 0)
                 Meet.Division_Save(CurrentDivision)
+                If ColumnName = "metric_or_english" Then Meet.Division_ChangeFieldEventMeasurement(CurrentDivision)
 
             Else
                 ' A new row is saved only once it has a name. Its new id is written back so that

@@ -37,6 +37,8 @@ Public Class frmLeagues
         Else
             ' The Double Duals button is only ever made visible here, when there are no leagues.
             btnDoubleDuals.Visible = True
+            ' With the last league deleted, its teams panel is hidden so no team is put in it.
+            SelectLeague(0)
 
         End If
         isLoaded = True
