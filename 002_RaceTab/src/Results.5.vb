@@ -344,7 +344,9 @@ Partial Public Class Results
             If Me.Meet.IndividualPoints.Length > 0 Then r.IndividualPoints = Me.Meet.IndividualPoints.Split(",")
             If Me.Meet.RelayPoints.Length > 0 Then r.RelayPoints = Me.Meet.RelayPoints.Split(",")
             r.isSplitResults = (Me.SplitPointID > 0)
-            r.TeamScoresByLeague = Me.TeamScoresByLeague
+            ' Results of one league score its teams together, whatever their primary league (a team in
+            ' several leagues, as in double duals, had a team score table of its own there).
+            r.TeamScoresByLeague = Me.TeamScoresByLeague And Me.LeagueID = 0
             r.CCTieBreaker = Me.Meet.CCTieBreaker
             r.CCAllowPhantomRunners = Me.Meet.CCUsePhantomRunners
             r.NumberOfRelayTeamScorers = Meet.TeamRelaysLimit

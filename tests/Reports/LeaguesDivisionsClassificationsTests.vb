@@ -33,6 +33,23 @@ Namespace Reports
             Assert.DoesNotMatch("(?s)East Varsity Boys Team Scores(?:(?!Team Scores).)*Hill High", text)
         End Sub
 
+        ' Results separated by league score each league's teams in one table, also a team whose primary league is
+        ' another (Hill, in East and West, was scored in a West table of its own in East's results).
+        <Fact>
+        Public Sub ResultsByLeagueScoreEachLeaguesTeamsTogether()
+            Dim m = NewMeet()
+            Dim east = m.League_New("East")
+            Dim west = m.League_New("West")
+            Dim hill = m.Team_GetAll(0).Rows.Cast(Of DataRow).First(Function(r) CStr(r("name")) = "Hill High")("id")
+            m.Team_PutInLeague(hill, west)
+            For Each t As DataRow In m.Team_GetAll(0).Rows
+                m.Team_PutInLeague(t("id"), east)
+            Next
+
+            Dim text = New RaceTab.Results(m) With {.ShowEventResults = False, .SeparateResults = RaceTab.Results.SeparateResultsSetting.League}.Print()
+            Assert.DoesNotMatch("(?s)EAST.*West Varsity Boys Team Scores.*WEST", text)
+        End Sub
+
         ' Deleting the last league on the Leagues screen hides its teams, so no team can be typed into it.
         <Fact>
         Public Sub DeletingTheLastLeagueHidesItsTeams()
