@@ -94,6 +94,8 @@ Public Class frmTeam
         Next
 
         Team.Leagues = CheckedLeagues()
+        ' A primary league that was unticked gives way to the first ticked league, or none.
+        If Array.IndexOf(Team.Leagues.Split(","), CStr(Team.PrimaryLeagueId)) < 0 Then Team.PrimaryLeagueId = CInt(Val(Team.Leagues.Split(",")(0)))
     End Sub
 
     Private Function Save() As Boolean

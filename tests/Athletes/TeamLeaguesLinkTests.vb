@@ -25,5 +25,23 @@ Namespace Athletes
             Assert.Equal(CStr(east), got.Leagues)
             Assert.Equal(east, got.PrimaryLeagueId)
         End Sub
+
+        ' Unticking a team's only league on Edit Team takes it out of the league on Save (its primary league put it
+        ' back in).
+        <Fact>
+        Sub UntickedLeagueIsLeftOnSave()
+            Dim m = New MeetFile().Open()
+            Dim t = m.Team_Save(New Team With {.Name = "Lincoln", .Leagues = CStr(m.League_New("East"))})
+            Dim main = FormHelpers.ShownMain(m)
+            Dim frm As New frmTeam With {.Meet = m, .Daddy = main, .TeamId = t.Id}
+            main.LoadDialog(frm)
+            CType(FormHelpers.Find(frm, "chklLeagues"), CheckedListBox).SetItemChecked(0, False)
+            FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+            main.Dispose()
+
+            Dim got = m.Team_Get(t.Id)
+            Assert.Equal("", got.Leagues)
+            Assert.Equal(0, got.PrimaryLeagueId)
+        End Sub
     End Class
 End Namespace
