@@ -25,15 +25,14 @@ Partial Public Class frmEvent
             AddAnother = True
             Save()
             OpenAsNew()
-            ' Unchecking and rechecking changes the tile's state instead of assigning the same
-            ' value. This lets the new event pick up the gender kept from the one just saved.
+            ' With Alternate ticked the new event takes the other gender of the one just saved.
             If chkAlt.Checked Then
                 If tileMale.Checked Then
                     tileMale.Checked = False
-                    tileMale.Checked = True
+                    tileFemale.Checked = True
                 ElseIf tileFemale.Checked Then
                     tileFemale.Checked = False
-                    tileFemale.Checked = True
+                    tileMale.Checked = True
                 End If
             End If
             AddAnother = False
@@ -139,9 +138,13 @@ Partial Public Class frmEvent
             Dt = Meet.Event_GetAll(Gender, Genre, cbxDivision.SelectedValue, "")
             ' With no candidate parents the picker stays hidden instead of showing an empty list.
             If Dt.Rows.Count > 0 Then
+                ' The new list starts on its first event, so the parent chosen (or, before the list was
+                ' filled, the event's own) is chosen again.
+                Dim Selected As Object = IIf(cboParent.SelectedIndex >= 0, cboParent.SelectedValue, CurrentEvent.ParentEventId)
                 cboParent.DataSource = Dt
                 cboParent.ValueMember = "id"
                 cboParent.DisplayMember = "name"
+                If Selected > 0 Then cboParent.SelectedValue = Selected
             Else
                 DisableAsSubEvent()
             End If
@@ -226,7 +229,8 @@ Partial Public Class frmEvent
     End Sub
 
     Private Sub EnableSplitPoints()
-        pnlSplitPoints.Visible = True
+        ' Split points are saved against the event's id, so an event not yet saved has none.
+        pnlSplitPoints.Visible = CurrentEvent.Id > 0
     End Sub
 
     Private Sub LoadPoints()
@@ -442,8 +446,8 @@ Partial Public Class frmEvent
                     dt.Rows(2)("number") = 3
                     dt.Rows(3)("number") = 4
                     dt.Rows(0)("name") = "Prelims"
-                    dt.Rows(1)("name") = "Semis"
-                    dt.Rows(2)("name") = "Quarters"
+                    dt.Rows(1)("name") = "Quarters"
+                    dt.Rows(2)("name") = "Semis"
                     dt.Rows(3)("name") = "Finals"
                     dt.Rows(0)("num_heats") = NumHeats * 16
                     dt.Rows(1)("num_heats") = NumHeats * 8

@@ -1,0 +1,73 @@
+Namespace Events
+    ''' <summary>Jobs of the event screen (Events tab, Add and Edit) found by trying them.</summary>
+    Public Class EventScreenJobsTests
+
+        Private Shared Function Multi(t As TrackMeet, name As String) As MeetEvent
+            Dim ev = t.Meet.Event_Save(New MeetEvent(t.DivisionId, name) With {.Genre = MeetEvent.EventGenre.Multi})
+            t.Meet.Event_CreateSubEvents(ev)
+            Return ev
+        End Function
+
+        ' A sub-event of the second combined event of its gender and division stays in it when edited and saved, and
+        ' goes to the combined event chosen in Subevent Of (the parent list was filled again after the parent was
+        ' chosen, so it showed the first combined event and Save moved the sub-event there).
+        <Fact>
+        Sub SubEventKeepsItsParentOnSave()
+            Dim t As New TrackMeet
+            Dim deca = Multi(t, "Varsity Boys Decathlon")
+            Dim penta = Multi(t, "Varsity Boys Pentathlon")
+            Dim subId = CInt(t.Meet.Event_GetAllByParentEvent(penta.Id).Rows(0)("id"))
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(t.Meet.Event_Get(subId, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            FormHelpers.CallPrivate(edit, "Save")
+            Assert.Equal(penta.Id, t.Meet.Event_Get(subId, "id").ParentEventId)
+
+            CType(FormHelpers.Find(edit, "cboParent"), ComboBox).SelectedValue = deca.Id
+            FormHelpers.CallPrivate(edit, "Save")
+            edit.Close()
+            Assert.Equal(deca.Id, t.Meet.Event_Get(subId, "id").ParentEventId)
+        End Sub
+        ' Save and add another, with Alternate ticked, opens the next event in the other gender (both tiles were set
+        ' back to the saved event's gender, so the next event was the same event again).
+        <Fact>
+        Sub SaveAndAddAnotherAlternatesTheGender()
+            Dim t As New TrackMeet
+            Dim frm As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "cbxName"), ComboBox).Text = "Varsity Boys Shot Put"
+            FormHelpers.CallPrivate(frm, "SaveAndNew")
+            FormHelpers.CallPrivate(frm, "Save")
+            frm.Close()
+
+            Assert.Equal("F", t.Meet.Event_Get(2, "id").Gender.ToUpper)
+        End Sub
+        ' Four rounds set on the screen are named as the event names them once saved: the quarterfinals come before
+        ' the semifinals (the screen showed Semis as round 2 and Quarters as round 3).
+        <Fact>
+        Sub FourRoundsAreNamedInOrder()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(ev)
+            FormHelpers.ShowAndSettle(edit)
+            CType(FormHelpers.Find(edit, "numRounds"), NumericUpDown).Value = 4
+            Dim rounds = CType(CType(FormHelpers.Find(edit, "Rounds"), Grid).DataSource, DataTable)
+            edit.Close()
+
+            Assert.Equal("Quarters", rounds.Rows(1)("name"))
+        End Sub
+        ' A new event's screen offers no split points until the event is saved (Create Lap Splits there stored them
+        ' under event 0, so the event saved then had none and every later new event listed them).
+        <Fact>
+        Sub NewEventOffersNoSplitPoints()
+            Dim t As New TrackMeet
+            Dim frm As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            Dim shown = CType(FormHelpers.Find(frm, "btnLapSplits"), Control).Visible
+            frm.Close()
+
+            Assert.False(shown, "Create Lap Splits is offered before the event has an id")
+        End Sub
+    End Class
+End Namespace
