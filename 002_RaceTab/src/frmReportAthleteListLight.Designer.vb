@@ -52,7 +52,7 @@ Partial Class frmReportAthleteListLight
         Me.chkMale.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chkMale.CaptionColor = System.Drawing.Color.Black
         Me.chkMale.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkMale.Checked = False
+        Me.chkMale.Checked = True
         Me.chkMale.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkMale.GroupName = "Gender"
         Me.chkMale.Location = New System.Drawing.Point(80, 12)
@@ -71,7 +71,7 @@ Partial Class frmReportAthleteListLight
         Me.chkFemale.CaptionAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chkFemale.CaptionColor = System.Drawing.Color.Black
         Me.chkFemale.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkFemale.Checked = False
+        Me.chkFemale.Checked = True
         Me.chkFemale.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkFemale.GroupName = "Gender"
         Me.chkFemale.Location = New System.Drawing.Point(143, 12)

@@ -95,9 +95,9 @@ Public Class frmReportAthletesCustom
         End Select
 
         If Report.Gender = "M" Then
-            chkFemale.Checked = False
+            chkMale.Checked = True
         ElseIf Report.Gender = "F" Then
-            chkMale.Checked = False
+            chkFemale.Checked = True
         End If
 
         ' With None or any unlisted setting, no tile is checked. Save maps that case to
@@ -226,12 +226,13 @@ Public Class frmReportAthletesCustom
         Report.Format_Paid = txtPaidformat.Text
         Report.Format_Shirt = txtTShirtformat.Text
 
-        ' Report.Gender changes only when exactly one gender tile is checked. With both or neither
-        ' checked, the previous value stays.
+        ' With both or neither gender tile checked, Gender is cleared (both genders).
         If chkFemale.Checked And chkMale.Checked = False Then
             Report.Gender = "F"
         ElseIf chkFemale.Checked = False And chkMale.Checked Then
             Report.Gender = "M"
+        Else
+            Report.Gender = ""
         End If
 
         ' An unchecked filter stores 0, which Load reads back as no filter.

@@ -37,11 +37,11 @@ Public Class frmReportCustomizeScoreSheet
         chkNewPagePerHeat.Checked = Report.OneHeatPerPage
         chkShowEventNumber.Checked = Report.ShowEventNumber
 
-        ' This only clears the opposite box. It never checks the matching one.
+        ' The matching gender box is checked; with no gender set both stay unchecked.
         If Report.Gender = "M" Then
-            chkFemale.Checked = False
+            chkMale.Checked = True
         ElseIf Report.Gender = "F" Then
-            chkMale.Checked = False
+            chkFemale.Checked = True
         End If
 
         ' An ID of 0 or less means no filter. The box then stays unchecked and its combo stays
@@ -161,12 +161,13 @@ Public Class frmReportCustomizeScoreSheet
         Report.OneHeatPerPage = chkNewPagePerHeat.Checked
         Report.ShowEventNumber = chkShowEventNumber.Checked
 
-        ' Gender is written only when exactly one box is checked. With both or neither checked,
-        ' Report.Gender keeps its previous value.
+        ' With both or neither box checked, Gender is cleared (both genders).
         If chkFemale.Checked = True And chkMale.Checked = False Then
             Report.Gender = "F"
         ElseIf chkFemale.Checked = False And chkMale.Checked = True Then
             Report.Gender = "M"
+        Else
+            Report.Gender = ""
         End If
 
         ' Unchecking the event filter resets event, heat and round to 0, so no stale selection

@@ -93,12 +93,11 @@ Public Class frmReportPerfListCustom
         numColGroup.Value = Report.Column_Group
         numPlaces.Value = Report.NumberOfPlaces
 
-        ' This only clears the opposite gender box. Neither box is set to checked here, so any
-        ' other Gender value leaves both boxes as the designer set them.
+        ' The matching gender box is checked; with no gender set both stay unchecked.
         If Report.Gender = "M" Then
-            chkFemale.Checked = False
+            chkMale.Checked = True
         ElseIf Report.Gender = "F" Then
-            chkMale.Checked = False
+            chkFemale.Checked = True
         End If
         chkSeparateByHeats.Checked = Report.SeparateByHeats
 
@@ -328,11 +327,13 @@ Public Class frmReportPerfListCustom
             Report.PrintFormat = TextDocument.TextDocument_Format.Columned
         End If
 
-        ' When both gender boxes or neither are checked, Gender keeps its previous value.
+        ' When both gender boxes or neither are checked, Gender is cleared (both genders).
         If chkFemale.Checked And chkMale.Checked = False Then
             Report.Gender = "F"
         ElseIf chkFemale.Checked = False And chkMale.Checked Then
             Report.Gender = "M"
+        Else
+            Report.Gender = ""
         End If
 
         Report.CurrentRoundOnly = chkCurrentRound.Checked

@@ -168,9 +168,9 @@ Partial Public Class frmReportResultsCustom
 
         'Gender
         If Me.Report.Gender = "M" Then
-            Me.chkFemale.Checked = False
+            Me.chkMale.Checked = True
         ElseIf Me.Report.Gender = "F" Then
-            Me.chkMale.Checked = False
+            Me.chkFemale.Checked = True
         End If
 
 
