@@ -588,9 +588,10 @@ Partial Public Class Meet
         Database.Execute("DELETE FROM relay_legs WHERE athlete_id=" & Id)
         Database.Execute("DELETE FROM athlete_to_classification WHERE athlete_id=" & Id)
         DeletedRows_Save("athletes", Id)
-        ' Photos and chips are kept but detached from the athlete by setting athlete_id to 0.
+        ' Photos and chips are kept but detached from the athlete. A photo's athlete_id becomes 0; a
+        ' chip's becomes NULL, which marks it free to hand out again.
         Database.Execute("UPDATE photos SET athlete_id=0 WHERE athlete_id=" & Id)
-        Database.Execute("UPDATE chips SET athlete_id=0 WHERE athlete_id=" & Id)
+        Database.Execute("UPDATE chips SET athlete_id=NULL WHERE athlete_id=" & Id)
 
         EntryIDs = Database.GetCol("SELECT id FROM entries WHERE athlete_id=" & Id, "")
 

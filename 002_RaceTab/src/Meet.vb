@@ -528,8 +528,9 @@ Partial Public Class Meet
     Public ReadOnly Property HighestBib() As Integer
         Get
             ' Reads the highest bib actually present among athletes. This is independent of the
-            ' stored Last Bib value.
-            Return Me.Database.GetOne("SELECT bib_no FROM athletes ORDER BY bib_no DESC LIMIT 1", Nothing, Nothing)
+            ' stored Last Bib value. Bibs are compared as numbers, so an athlete saved with an
+            ' empty bib ('') does not hide the others.
+            Return Me.Database.GetOne("SELECT MAX(CAST(bib_no AS INTEGER)) FROM athletes", Nothing, Nothing)
         End Get
     End Property
 

@@ -163,6 +163,8 @@ Public Class frmEditBibNumbers
             ' Get the char index of the end of the current line and subtract
             ' the beginning of the current line to get its length.
             [stop] = Me.RichTextBox1.Text.IndexOfAny(CType(vbNewLine & vbLf & vbCr & vbCrLf & vbNullChar & " ", Char()), start)
+            ' The last line has no line break after it and ends with the text.
+            If [stop] < 0 Then [stop] = Me.RichTextBox1.Text.Length
             If start >= 0 And [stop] > 0 And [stop] > start Then
                 results = Me.RichTextBox1.Text.Substring(start, [stop] - start).Trim
             Else
@@ -202,8 +204,8 @@ Public Class frmEditBibNumbers
                 Dim keyString As String = (I + Me.numPlaceStart.Value - 1).ToString
                 Dim txtBrush As Brush = Brushes.DarkBlue
                 Dim theFont As Font = .Font
-                If Me.LinesWithErrors.ContainsKey((keyString - 1).ToString) Then
-                    txtBrush = Me.LinesWithErrors((keyString - 1).ToString)
+                If Me.LinesWithErrors.ContainsKey((I - 1).ToString) Then
+                    txtBrush = Me.LinesWithErrors((I - 1).ToString)
                     theFont = New Font(.Font, FontStyle.Bold)
                 End If
                 fltYPos = TopCoord + 2 + (fltLineHeight * (I - firstLine - 1))
