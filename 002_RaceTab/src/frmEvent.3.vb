@@ -611,7 +611,7 @@ Partial Public Class frmEvent
                 ' IsLoaded is cleared while the box is reset so txtNum_TextChanged does not set
                 ' blnIdChanged again.
                 IsLoaded = False
-                txtNum.Text = CurrentEvent.Id
+                txtNum.Text = CurrentEvent.EventNumber
                 IsLoaded = True
             End If
         End If

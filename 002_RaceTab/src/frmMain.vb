@@ -645,7 +645,7 @@ Public Class frmMain
     End Function
 
     Public Function CreateBackupFile(fileName As String) As Meet
-        My.Computer.FileSystem.CopyFile(meet.FileName, fileName)
+        My.Computer.FileSystem.CopyFile(meet.FileName, fileName, True)
 
         Dim copiedMeet As New Meet(fileName)
 

@@ -42,6 +42,27 @@ Namespace Events
 
             Assert.Equal("F", t.Meet.Event_Get(2, "id").Gender.ToUpper)
         End Sub
+        ' An event number already taken puts the event's own number back in the box (it put the event's id there,
+        ' which Save then stored as its number).
+        <Fact>
+        Sub TakenEventNumberGivesBackTheEventsOwnNumber()
+            Dim t As New TrackMeet
+            t.AddEvent("Varsity Girls 100 Meter Dash")
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            ev.EventNumber = 7
+            t.Meet.Event_Save(ev)
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(t.Meet.Event_Get(ev.Id, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            Dim num = CType(FormHelpers.Find(edit, "txtNum"), MaskedTextBox)
+            num.Text = CStr(t.Meet.Event_Get(1, "id").EventNumber)
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(edit, "txtNum_Leave", Nothing, EventArgs.Empty)
+            End Using
+            edit.Close()
+
+            Assert.Equal("7", num.Text)
+        End Sub
         ' Four rounds set on the screen are named as the event names them once saved: the quarterfinals come before
         ' the semifinals (the screen showed Semis as round 2 and Quarters as round 3).
         <Fact>

@@ -31,6 +31,20 @@ Namespace UI
             startup.Dispose()
         End Sub
 
+        ' Backup over an earlier backup file replaces it, as the save dialog's overwrite question promised (the copy
+        ' refused a file that was there).
+        <Fact>
+        Public Sub Backup_OverAnEarlierBackupReplacesIt()
+            Dim main = FormHelpers.ShownMain(New Athletes.MeetFile(F.Settings).Open())
+            Dim file = Path.Combine(Path.GetTempPath(), "backup-" & Guid.NewGuid.ToString("N") & ".rtab")
+            main.CreateBackupFile(file).Database.Disconnect()
+            main.Meet.Team_Save(New RaceTab.Team With {.Name = "Central High"})
+            Dim copy = main.CreateBackupFile(file)
+            UiFixture.DisposeMainWindows()
+
+            Assert.Equal(1, copy.Team_GetAll(0).Rows.Count)
+        End Sub
+
         ' Issue 17, job 2: an RTQL file of a whole meet imports back ("RTQL File") as that meet, in "<year> <name>.rtab".
         <Fact>
         Public Sub RtqlFile_ImportsBackWithItsNameAndFileName()
