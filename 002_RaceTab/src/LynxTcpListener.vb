@@ -146,7 +146,7 @@ Public Class LynxTcpListener
                 an.BibNo = CStr(bib)
                 an.FirstName = "Unknown"
                 an.LastName = "Bib " & bib
-                an.Gender = CStr(IIf(_thisEvent.Gender = "M", "M", "F"))
+                an.Gender = CStr(IIf(_thisEvent.Gender = "m", "M", "F"))
                 _lynx.Meet.Athlete_Save(an)
                 aId = an.Id
             End If

@@ -53,7 +53,7 @@ Partial Public Class Meet
                 End If
             End If
         End If
-        Return CType(Database.GetOne(sql, Nothing, Nothing), Double) > 0
+        Return CType(Database.GetOne(sql, Nothing, Nothing), Double) = 0
     End Function
     Public Sub Event_UpdateMultiPointsForAll(ByVal ev As MeetEvent, ByVal MultiPointsTable As Hashtable)
         ' Only field events and non-relay races get points. The table key is the uppercased gender
