@@ -298,7 +298,7 @@ Public Class Lynx
     End Function
 
     'find or create athlete, return id
-    Private Function FindOrCreateAthlete(Line As ResultLine, TeamID As Integer) As Integer
+    Private Function FindOrCreateAthlete(Line As ResultLine, TeamID As Integer, ev As MeetEvent) As Integer
         Dim AthleteID As Integer = 0
 
         Dim hasBib As Boolean = False
@@ -318,6 +318,7 @@ Public Class Lynx
             If AthleteID = 0 Then
                 Dim at As New Athlete
                 at.TeamId = TeamID
+                at.Gender = IIf(ev.Gender = "f", "F", "M")
                 at.FirstName = Line.FirstName
                 at.LastName = Line.LastName
                 at.BibNo = Line.BibNo
@@ -383,7 +384,7 @@ Public Class Lynx
                 en.RelayID = TeamID
                 en.RelayLetter = Line.RelayLetter
             Else
-                en.AthleteID = FindOrCreateAthlete(Line, TeamID)
+                en.AthleteID = FindOrCreateAthlete(Line, TeamID, ev)
             End If
         End If
 
@@ -433,7 +434,7 @@ Public Class Lynx
         Dim TeamID As Integer = FindOrCreateTeam(Line)
         ' Unlike lif import, the athlete is always resolved again and overwritten. With no bib
         ' match and no names it becomes 0.
-        en.AthleteID = FindOrCreateAthlete(Line, TeamID)
+        en.AthleteID = FindOrCreateAthlete(Line, TeamID, ev)
 
         en.Round = Lff.Round
         en.Heat = Lff.Heat
@@ -902,7 +903,7 @@ Public Class Lynx
                                 ' both names to match or create, so a bib alone only finds
                                 ' existing athletes.
                                 If fname.Length > 0 Or lname.Length > 0 Then
-                                    ln2.AthleteID = FindOrCreateAthlete(ln2, ln2.TeamID)
+                                    ln2.AthleteID = FindOrCreateAthlete(ln2, ln2.TeamID, LastEvent)
                                 End If
 
                                 If ln2.AthleteID > 0 Then

@@ -35,4 +35,19 @@ Public Class CameraSourceTests
         lynx.stopServer()
         Assert.Equal("M", CStr(m.Database.GetOne("SELECT gender FROM athletes WHERE bib_no=105", Nothing, Nothing)))
     End Sub
+
+    ' A runner the result file names for a girls' race, not yet in the meet, is entered as a girl.
+    <Fact>
+    Sub NewRunnerInAGirlsResultFileIsEnteredAsAGirl()
+        Dim m As Meet = DevicesMeet.Create()
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Girls 100 Meter Dash", 24)
+        ev.Gender = "F"
+        m.Event_Save(ev)
+        Dim lif As String = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-" & Guid.NewGuid.ToString("N") & ".lif")
+        IO.File.WriteAllText(lif, "24,1,1,Varsity Girls 100 Meter Dash,+0.5,m/s" & vbCrLf &
+                             "1,120,3,Hill,Ivy,North High,12.40,,0.000,0.160" & vbCrLf)
+
+        Assert.True(New Lynx(m, Nothing).ImportLifFile(lif))
+        Assert.Equal("F", CStr(m.Database.GetOne("SELECT gender FROM athletes WHERE bib_no=120", Nothing, Nothing)))
+    End Sub
 End Class
