@@ -15,6 +15,10 @@ Public Class frmReportViewer
     Private PrintLineIndex As Integer
 
     Private Sub frmReportViewer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LoadOptions()
+    End Sub
+
+    Private Sub LoadOptions()
         lblTitle.Text = Report.ReportName
 
         ' TeamReport is a Results, so it is tested first.
@@ -49,6 +53,7 @@ Public Class frmReportViewer
         light.TopLevel = False
         light.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         light.Dock = DockStyle.Fill
+        pnlOptions.Controls.Clear()
         pnlOptions.Controls.Add(light)
         light.Show()
     End Sub
@@ -63,6 +68,12 @@ Public Class frmReportViewer
     Private Sub ReportChanged(ByVal Report As Object)
         Me.Report = Report
         ShowReport()
+    End Sub
+
+    ''' <summary>The quick options show what Customize set, so they don't write their old choices back.</summary>
+    Private Sub ReportCustomized(ByVal Report As Object)
+        Me.Report = Report
+        LoadOptions()
     End Sub
 
     Private Sub ShowReport()
@@ -83,19 +94,19 @@ Public Class frmReportViewer
     Private Sub btnCustomize_ClickTile(Tile As LiveTileItem) Handles btnCustomize.ClickTile
         If TypeOf Report Is Results Then
             Dim f As New frmReportResultsCustom With {.Report = Report, .Meet = Meet, .Daddy = Daddy}
-            AddHandler f.CustomReportCreated, AddressOf ReportChanged
+            AddHandler f.CustomReportCreated, AddressOf ReportCustomized
             OpenDialog(f)
         ElseIf TypeOf Report Is PerformanceList Then
             Dim f As New frmReportPerfListCustom With {.Report = Report, .Meet = Meet, .Daddy = Daddy}
-            AddHandler f.CustomReportCreated, AddressOf ReportChanged
+            AddHandler f.CustomReportCreated, AddressOf ReportCustomized
             OpenDialog(f)
         ElseIf TypeOf Report Is AthleteList Then
             Dim f As New frmReportAthletesCustom With {.Report = Report, .Meet = Meet, .Daddy = Daddy}
-            AddHandler f.CustomReportCreated, AddressOf ReportChanged
+            AddHandler f.CustomReportCreated, AddressOf ReportCustomized
             OpenDialog(f)
         ElseIf TypeOf Report Is ScoreSheet Then
             Dim f As New frmReportCustomizeScoreSheet With {.Report = Report, .Meet = Meet, .Daddy = Daddy}
-            AddHandler f.CustomReportCreated, AddressOf ReportChanged
+            AddHandler f.CustomReportCreated, AddressOf ReportCustomized
             OpenDialog(f)
         End If
     End Sub

@@ -25,6 +25,31 @@ Namespace Reports
             main.Dispose()
         End Sub
 
+        ' After Customize, the viewer's quick options show the customized report, so a girls-only report stays
+        ' girls-only when a quick option is then changed (the options kept both genders ticked and wrote them back).
+        <Fact>
+        Public Sub QuickOptionAfterCustomizeKeepsItsGender()
+            Dim m = NewMeet()
+            Dim main = ShownMain(m)
+            Dim viewer As New frmReportViewer With {.Report = New RaceTab.Results(m), .Meet = m, .Daddy = main}
+            main.LoadDialog(viewer)
+            CallPrivate(viewer, "btnCustomize_ClickTile", New Object() {Nothing})
+            Dim custom = CType(Find(main, "frmReportResultsCustom"), Control)
+            CType(Find(custom, "chkFemale"), LiveTileCheckbox).ToggleCheck()
+            CallPrivate(custom, "Save")
+            For i = 1 To 20
+                Application.DoEvents()
+            Next
+            Dim light = CType(Find(viewer, "frmReportResultsCustomLight"), Control)
+            Dim maleShown = CType(Find(light, "chkMale"), LiveTileCheckbox).Checked
+            CallPrivate(light, "updateResults")
+            Dim text = CType(Find(viewer, "txtReport"), TextBox).Text
+            main.Dispose()
+
+            Assert.False(maleShown)
+            Assert.DoesNotContain("Al Smith", text)
+        End Sub
+
         ' Performance list customizing screen: a girls-only list opens with Female ticked, and unticking it gives
         ' both genders (Female showed unticked, so a click ticked it, and no choice there gave both genders back).
         <Fact>
