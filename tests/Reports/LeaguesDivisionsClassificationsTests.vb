@@ -4,12 +4,6 @@ Imports RaceTab
 Namespace Reports
     ''' <summary>The Leagues, Divisions and Classifications screens, and what they hand on to team scores and lists.</summary>
     Public Class LeaguesDivisionsClassificationsTests
-        Private Shared Function NewMeet() As Meet
-            Dim s As New RaceTabSettings()
-            s.BaseFolder = Path.Combine(Path.GetTempPath(), "racetab-leagues-" & Guid.NewGuid.ToString("N"))
-            Return ReportsMeet.Create(s.MeetsFolder & "\Reports Test Meet.rtab")
-        End Function
-
         Private Shared Function Inner(ByVal frm As Control, ByVal name As String) As DataGridView
             Return CType(FormHelpers.Find(CType(FormHelpers.Find(frm, name), Control), "DataGridView"), DataGridView)
         End Function
@@ -17,7 +11,7 @@ Namespace Reports
         ' A team taken out of its league on the Leagues screen is no longer scored in that league.
         <Fact>
         Public Sub TeamTakenOutOfItsLeagueIsNotScoredThere()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             Dim east = m.League_New("East")
             For Each t As DataRow In m.Team_GetAll(0).Rows
                 m.Team_PutInLeague(t("id"), east)
@@ -37,7 +31,7 @@ Namespace Reports
         ' another (Hill, in East and West, was scored in a West table of its own in East's results).
         <Fact>
         Public Sub ResultsByLeagueScoreEachLeaguesTeamsTogether()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             Dim east = m.League_New("East")
             Dim west = m.League_New("West")
             Dim hill = m.Team_GetAll(0).Rows.Cast(Of DataRow).First(Function(r) CStr(r("name")) = "Hill High")("id")
@@ -53,7 +47,7 @@ Namespace Reports
         ' Deleting the last league on the Leagues screen hides its teams, so no team can be typed into it.
         <Fact>
         Public Sub DeletingTheLastLeagueHidesItsTeams()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             Dim east = m.League_New("East")
             m.Team_PutInLeague(m.Team_GetAll(0).Rows(0)("id"), east)
             Dim frm As New frmLeagues With {.Meet = m, .Daddy = New frmMain}
@@ -69,7 +63,7 @@ Namespace Reports
         ' A classification typed after another was deleted on the Classifications screen starts with no athletes.
         <Fact>
         Public Sub NewClassificationDoesNotTakeADeletedOnesAthletes()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             m.Classification_Save(New Classification("Ambulatory"))
             Dim frm As New frmClassifications With {.Meet = m, .Daddy = New frmMain}
             FormHelpers.ShowAndSettle(frm)
@@ -89,7 +83,7 @@ Namespace Reports
         ' Setting a division's Field Results Metric? to E on the Divisions screen puts its field events in English.
         <Fact>
         Public Sub DivisionSetToEnglishPutsItsFieldEventsInEnglish()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             Dim varsity = m.Division_GetByName("Varsity")
             varsity.IsMetric = True
             m.Division_Save(varsity)

@@ -6,6 +6,13 @@ Imports RaceTab
 ''' long jump (metric) and a girls 1600 m, places typed per heat, every round complete.
 ''' </summary>
 Public Module ReportsMeet
+    ''' <summary>The small meet in a fresh base folder of its own.</summary>
+    Public Function NewMeet() As Meet
+        Dim s As New RaceTabSettings()
+        s.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-reports-" & Guid.NewGuid.ToString("N"))
+        Return Create(s.MeetsFolder & "\Reports Test Meet.rtab")
+    End Function
+
     Public Function Create(ByVal file As String) As Meet
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim m As New Meet(file)

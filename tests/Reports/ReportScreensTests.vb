@@ -1,18 +1,13 @@
 Namespace Reports
-    Public Class XReportTests
-
-        Private Shared Function NewMeet() As Meet
-            Dim s As New RaceTabSettings()
-            s.BaseFolder = Path.Combine(Path.GetTempPath(), "racetab-xreport-" & Guid.NewGuid.ToString("N"))
-            Return ReportsMeet.Create(s.MeetsFolder & "\Reports Test Meet.rtab")
-        End Function
+    ''' <summary>The report viewer's quick options and the customizing screens, opened from the Publish tab.</summary>
+    Public Class ReportScreensTests
 
         ' Publish, Custom Reports: a girls-only results report saved from its customizing screen and opened again
         ' from the list shows the girls only (the gender tiles started unchecked, and the viewer's options cleared
         ' the gender to both).
         <Fact>
         Public Sub SavedGirlsResultsReopenGirlsOnly()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             Dim main = ShownMain(m)
             IO.Directory.CreateDirectory(main.Settings.ReportsFolder)
             IO.File.WriteAllText(main.Settings.ReportsFolder & "\Girls Results.txt", New RaceTab.Results(m) With {.Gender = "F"}.ToString())
@@ -29,7 +24,7 @@ Namespace Reports
         ' girls-only when a quick option is then changed (the options kept both genders ticked and wrote them back).
         <Fact>
         Public Sub QuickOptionAfterCustomizeKeepsItsGender()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             Dim main = ShownMain(m)
             Dim viewer As New frmReportViewer With {.Report = New RaceTab.Results(m), .Meet = m, .Daddy = main}
             main.LoadDialog(viewer)
@@ -54,7 +49,7 @@ Namespace Reports
         ' both genders (Female showed unticked, so a click ticked it, and no choice there gave both genders back).
         <Fact>
         Public Sub PerformanceListBackToBothGenders()
-            Dim m = NewMeet()
+            Dim m = ReportsMeet.NewMeet()
             Dim r As New PerformanceList(m) With {.Gender = "F"}
             Dim f As New frmReportPerfListCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
             ShowAndSettle(f)
