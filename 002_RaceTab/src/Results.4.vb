@@ -381,15 +381,16 @@ Partial Public Class Results
                             lastline = line
                             Dim PrintResult As Boolean = True
                             ' Filters run in order: non-starters, non-finishers, the place limit,
-                            ' then groups. With a place limit set, lines without a heat place are
-                            ' also hidden.
+                            ' then groups. The place limit tests the place printed (the overall
+                            ' place when heats are combined); lines without one are also hidden.
+                            Dim LimitPlace As Integer = IIf(MultipleHeatsDisplay = MultipleHeatsDisplayBehavior.Separated, line.HeatPlace, line.DisplayPlaceInt)
                             If Not ShowNonStarters And ev.IsNonStarter(line.DisplayPlace) Then
                                 PrintResult = False
                             Else
                                 If Not ShowNonFinishers And ev.IsNonFinisher(line.DisplayPlace) Then
                                     PrintResult = False
                                 Else
-                                    If NumberOfPlaces > 0 And (line.HeatPlace > NumberOfPlaces Or line.HeatPlace = 0) Then
+                                    If NumberOfPlaces > 0 And (LimitPlace > NumberOfPlaces Or LimitPlace = 0) Then
                                         PrintResult = False
                                     Else
                                         ' ResultsPulledOut is keyed by line Id and is not cleared

@@ -45,6 +45,18 @@ Namespace Reports
             Assert.DoesNotContain("Al Smith", text)
         End Sub
 
+        ' Show Top 2 with heats combined lists the first two places overall (it listed each heat's first two: Di Clark,
+        ' 4th overall, was 2nd in heat 2).
+        <Fact>
+        Public Sub ShowTopPlacesWithHeatsCombinedCountsOverallPlaces()
+            Dim m = ReportsMeet.NewMeet()
+            Dim dash = m.Event_GetIDByNumber(1)
+            Dim text = New RaceTab.Results(m) With {.EventID = dash, .NumberOfPlaces = 2, .TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.Hidden}.Print()
+
+            Assert.Contains("Bo Adams", text)
+            Assert.DoesNotContain("Di Clark", text)
+        End Sub
+
         ' Performance list customizing screen: a girls-only list opens with Female ticked, and unticking it gives
         ' both genders (Female showed unticked, so a click ticked it, and no choice there gave both genders back).
         <Fact>
