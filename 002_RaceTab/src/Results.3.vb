@@ -101,7 +101,7 @@ Partial Public Class Results
 		If Not Results Is Nothing AndAlso (Me.ShowEventResults And Results.Count > 0) AndAlso
 					PrintFormat = TextDocument_Format.Columned Then
 
-			Dim AthleteEventResults As New Hashtable
+			Dim AthleteEventResults As New System.Collections.Specialized.OrderedDictionary
 			Dim AthleteResultsCollections As New Hashtable
 
 			' Each child event of a combined event becomes one cell of the grid. Add would throw
@@ -132,7 +132,7 @@ Partial Public Class Results
 				' This hashtable keeps track of total points per discipline 
 				Dim DisciplineTotals As New Hashtable
 				' Cells are filled two per text line, left then right, with firstline toggling
-				' between them. Their order follows Hashtable enumeration, not the query order.
+				' between them. They follow the query order.
 				For Each a As MeetEvent In AthleteEventResults.Values
 					If firstline Then
 						' Only the first line shows place and name, only the fourth shows the
@@ -148,7 +148,8 @@ Partial Public Class Results
 					End If
 
 					Dim RowsForThisEvent As ResultsLineCollection = CType(AthleteResultsCollections(a.Id.ToString), ResultsLineCollection)
-					Dim theirline As ResultsLine = RowsForThisEvent.getOneByAthlete(l.AthleteId)
+					' A sub-event with no printable entries yet (none seeded) has no collection.
+					Dim theirline As ResultsLine = If(RowsForThisEvent Is Nothing, Nothing, RowsForThisEvent.getOneByAthlete(l.AthleteId))
 
 					Dim percentString As String = "--"
 

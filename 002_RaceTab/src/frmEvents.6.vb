@@ -335,6 +335,9 @@ Partial Public Class frmEvents
          If CurrentEvent.IsMulti Then
             Meet.Entry_UpdateMultiPoints(CurrentEvent)
          End If
+         Daddy.ProgressStarted(2, "Updating Points...")
+         Daddy.ProgressUpdated(1, "Updating Points...")
+         Meet.Event_UpdateMultiPointsForAll(CurrentEvent, Daddy.MultiPointsTable)
 
          ' reload the grid, otherwise we run the risk of missing updates
          ReloadResults()
@@ -385,9 +388,6 @@ Partial Public Class frmEvents
             End If
          Next
 
-         Daddy.ProgressStarted(2, "Updating Points...")
-         Daddy.ProgressUpdated(1, "Updating Points...")
-         Meet.Event_UpdateMultiPointsForAll(CurrentEvent, Daddy.MultiPointsTable)
          Daddy.ProgressDone()
 
          If CurrentEvent IsNot Nothing Then
