@@ -163,7 +163,7 @@ Public Class DaResultsFormatter
                             For Each leg As DataRow In legs.Rows
                                 c &= leg("fname") & vbTab
                                 c &= leg("lname") & vbTab
-                                c &= leg("id") & vbTab
+                                c &= leg("athlete_id") & vbTab
                                 c &= IfNull(leg("association_no"), "") & vbTab
                             Next
                         End If

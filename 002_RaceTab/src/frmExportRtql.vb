@@ -107,7 +107,7 @@ Public Class frmExportRtql
                 scriptor.Reset()
 
                 If chkAthletes.Checked Then
-                    scriptor.AddFilter("athlete_to_classification", New RtqlExport.Filter("id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
+                    scriptor.AddFilter("athlete_to_classification", New RtqlExport.Filter("athlete_id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
                     scriptor.OnlyTheseTables.Add("athlete_to_classification")
                 End If
 
@@ -127,6 +127,7 @@ Public Class frmExportRtql
 
                 If chkEntries.Checked Then
                     scriptor.OnlyTheseTables.Add("entries")
+                    scriptor.teamIds.Remove(0) ' individual entries carry team 0; this pass is for relays
                     scriptor.AddFilter("entries", New RtqlExport.Filter("team_id").InList(Util.ListOfIntegerToListOfString(scriptor.teamIds)))
                 End If
                 scriptor.Render()
@@ -170,7 +171,7 @@ Public Class frmExportRtql
                 scriptor.Reset()
 
                 scriptor.OnlyTheseTables.Add("athlete_to_classification")
-                scriptor.AddFilter("athlete_to_classification", New RtqlExport.Filter("id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
+                scriptor.AddFilter("athlete_to_classification", New RtqlExport.Filter("athlete_id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
                 scriptor.OnlyTheseTables.Add("entries")
                 scriptor.AddFilter("entries", New RtqlExport.Filter("athlete_id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
                 scriptor.OnlyTheseTables.Add("team_to_league")
@@ -179,6 +180,7 @@ Public Class frmExportRtql
                 scriptor.Reset()
 
                 scriptor.OnlyTheseTables.Add("entries")
+                scriptor.teamIds.Remove(0) ' individual entries carry team 0; this pass is for relays
                 scriptor.AddFilter("entries", New RtqlExport.Filter("team_id").InList(Util.ListOfIntegerToListOfString(scriptor.teamIds)))
                 scriptor.Render()
                 scriptor.Reset()
@@ -201,7 +203,7 @@ Public Class frmExportRtql
                 scriptor.Reset()
 
                 scriptor.OnlyTheseTables.Add("athlete_to_classification")
-                scriptor.AddFilter("athlete_to_classification", New RtqlExport.Filter("id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
+                scriptor.AddFilter("athlete_to_classification", New RtqlExport.Filter("athlete_id").InList(Util.ListOfIntegerToListOfString(scriptor.athleteIds)))
                 scriptor.Render()
             Else
                 ' Entire Meet: OnlyTheseTables stays empty, so every table is rendered.
