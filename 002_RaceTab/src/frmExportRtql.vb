@@ -102,7 +102,8 @@ Public Class frmExportRtql
                 End If
                 ' The first Render must run before the passes below, because their filters read
                 ' scriptor.athleteIds and scriptor.teamIds after it. Reset comes between passes so
-                ' each pass starts from a new table list.
+                ' each pass starts from a new table list; a pass with no table renders nothing, as
+                ' an empty list would render every table.
                 scriptor.Render()
                 scriptor.Reset()
 
@@ -122,7 +123,7 @@ Public Class frmExportRtql
                 End If
                 ' Entries are rendered here filtered by athlete_id, and again in the next pass
                 ' filtered by team_id.
-                scriptor.Render()
+                If scriptor.OnlyTheseTables.Count > 0 Then scriptor.Render()
                 scriptor.Reset()
 
                 If chkEntries.Checked Then
@@ -130,7 +131,7 @@ Public Class frmExportRtql
                     scriptor.teamIds.Remove(0) ' individual entries carry team 0; this pass is for relays
                     scriptor.AddFilter("entries", New RtqlExport.Filter("team_id").InList(Util.ListOfIntegerToListOfString(scriptor.teamIds)))
                 End If
-                scriptor.Render()
+                If scriptor.OnlyTheseTables.Count > 0 Then scriptor.Render()
                 scriptor.Reset()
 
                 ' Relay legs and split reads are filtered by scriptor.entryIds, so this pass must
@@ -142,7 +143,7 @@ Public Class frmExportRtql
                     scriptor.OnlyTheseTables.Add("split_reads")
                     scriptor.AddFilter("split_reads", New RtqlExport.Filter("entry_id").InList(Util.ListOfIntegerToListOfString(scriptor.entryIds)))
                 End If
-                scriptor.Render()
+                If scriptor.OnlyTheseTables.Count > 0 Then scriptor.Render()
             ElseIf rdoEntries.Checked Then
                 scriptor.OnlyTheseTables.Add("athletes")
                 scriptor.OnlyTheseTables.Add("teams")
@@ -268,6 +269,7 @@ Public Class frmExportRtql
         ' The table checkboxes are shown only for the Custom choice. The other choices ignore
         ' them, even when some are checked.
         pnlCustom.Visible = rdoCustom.Checked
+        pnlCustom.Enabled = rdoCustom.Checked
     End Sub
 
     Private Sub Header1_Back_Clicked(btn As liveBackButton) Handles Header1.Back_Clicked

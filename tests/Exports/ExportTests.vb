@@ -39,6 +39,29 @@ Namespace Exports
             Return back
         End Function
 
+        ' The Custom choice lets its tables be ticked, and exports only those (they stayed greyed out, and the passes
+        ' with no table chosen wrote the whole meet).
+        <Fact>
+        Sub RtqlCustomChoiceLetsItsTablesBeTicked()
+            Dim m = ReportsMeet.NewMeet()
+            Dim frm As New frmExportRtql With {.Meet = m, .Daddy = FormHelpers.ShownMain(m)}
+            frm.Daddy.LoadDialog(frm)
+            CType(FormHelpers.Find(frm, "rdoCustom"), LiveTileCheckbox).ToggleCheck()
+            Dim teams = CType(FormHelpers.Find(frm, "chkTeams"), CheckBox)
+            Dim enabled = teams.Enabled
+            teams.Checked = True
+            Dim file = IO.Path.Combine(IO.Path.GetDirectoryName(m.FileName), "teams.rtql")
+            FormHelpers.AnswerNextDialog(file)
+            FormHelpers.CallPrivate(frm, "Save")
+            frm.Daddy.Dispose()
+            Dim back As New Meet(IO.Path.Combine(IO.Path.GetDirectoryName(m.FileName), "back.rtab"))
+            Call New Rtql(back, file).Process()
+
+            Assert.True(enabled)
+            Assert.Equal(2, back.Database.GetAll("SELECT id FROM teams").Rows.Count)
+            Assert.Equal(0, back.Database.GetAll("SELECT id FROM athletes").Rows.Count)
+        End Sub
+
         ' An Entries export of one team brings back that team's entries only (the relay pass, by team id, also took
         ' every individual entry, since those carry team 0 and 0 was among the team ids).
         <Fact>
