@@ -146,7 +146,8 @@ Public Class frmExportAthletes
 
                 If chkPaid.Checked Then
                     ' Paid is written here rather than through GetField, so it applies its own
-                    ' quotes.
+                    ' quotes, and is remembered here too.
+                    If i = 0 Then RememberFields.Add("is_paid", "is_paid")
                     If chkQuotes.Checked Then Contents &= """"
                     Try
                         ' Only a value equal to 1 gives "Y". A missing column or a failed compare

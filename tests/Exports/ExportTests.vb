@@ -39,6 +39,24 @@ Namespace Exports
             Return back
         End Function
 
+        ' A ticked Paid? on the athletes export is ticked again the next time (it was left out of the fields remembered).
+        <Fact>
+        Sub AthletesExportRemembersPaid()
+            Dim m = ReportsMeet.NewMeet()
+            Dim main = FormHelpers.ShownMain(m)
+            Dim frm As New frmExportAthletes With {.Meet = m, .Daddy = main, .Settings = main.Settings}
+            main.LoadDialog(frm)
+            CType(FormHelpers.Find(frm, "chkPaid"), CheckBox).Checked = True
+            FormHelpers.AnswerNextDialog(IO.Path.Combine(IO.Path.GetDirectoryName(m.FileName), "athletes.csv"))
+            FormHelpers.CallPrivate(frm, "Save")
+            Dim again As New frmExportAthletes With {.Meet = m, .Daddy = main, .Settings = main.Settings}
+            main.LoadDialog(again)
+            Dim paid = CType(FormHelpers.Find(again, "chkPaid"), CheckBox).Checked
+            main.Dispose()
+
+            Assert.True(paid)
+        End Sub
+
         ' The Custom choice lets its tables be ticked, and exports only those (they stayed greyed out, and the passes
         ' with no table chosen wrote the whole meet).
         <Fact>
