@@ -32,12 +32,12 @@ Public Module FormHelpers
     End Sub
 
     ''' <summary>
-    ''' Types a key as the keyboard does, into the control that has the focus (Mono's SendKeys types only into an
+    ''' Types a key as the keyboard does (as SendKeys writes it, so "^v" is Ctrl+V), into the control that has the focus (Mono's SendKeys types only into an
     ''' active window, and no window manager makes one here).
     ''' </summary>
-    Public Sub TypeKey(ByVal frm As Form, ByVal key As Char)
+    Public Sub TypeKey(ByVal frm As Form, ByVal key As String)
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static
-        GetType(SendKeys).GetMethod("Parse", flags).Invoke(Nothing, {key.ToString()})
+        GetType(SendKeys).GetMethod("Parse", flags).Invoke(Nothing, {key})
         Dim keys = CType(GetType(SendKeys).GetField("keys", flags).GetValue(Nothing), Queue)
         GetType(SendKeys).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("SendInput", flags).Invoke(Nothing, {frm.Handle, keys})
         keys.Clear()

@@ -52,6 +52,14 @@ Public Class frmEditBibNumbers
         End If
     End Sub
 
+    Private Sub RichTextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyDown
+        ' A paste is taken as plain text, so each pasted bib stays on its own line.
+        If e.Control AndAlso e.KeyCode = Keys.V Then
+            RichTextBox1.SelectedText = Clipboard.GetText()
+            e.Handled = True
+        End If
+    End Sub
+
     Private Sub numPlaceStart_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles numPlaceStart.ValueChanged
         If Me.IsLoaded Then
             ' This is skipped until Load, because the value can change while the designer code

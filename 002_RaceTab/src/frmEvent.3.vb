@@ -481,6 +481,12 @@ Partial Public Class frmEvent
         Me.cbxDivision.DisplayMember = "name"
         If Selected IsNot Nothing Then Me.cbxDivision.SelectedValue = Selected
         PreviousDivision = Me.cbxDivision.Text
+        ' A saved event takes its stored unit again, since a division's metric change converts its field events.
+        If CurrentEvent IsNot Nothing AndAlso CurrentEvent.Id > 0 Then
+            CurrentEvent.IsMetric = Meet.Event_Get(CurrentEvent.Id, "id").IsMetric
+            tileMetric.Check(CurrentEvent.IsMetric, True, False)
+            tileEnglish.Check(Not CurrentEvent.IsMetric, True, False)
+        End If
     End Sub
 
     Private Sub cbxDivision_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxDivision.SelectedIndexChanged

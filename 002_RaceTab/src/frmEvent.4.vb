@@ -28,11 +28,9 @@ Partial Public Class frmEvent
             ' With Alternate ticked the new event takes the other gender of the one just saved.
             If chkAlt.Checked Then
                 If tileMale.Checked Then
-                    tileMale.Checked = False
-                    tileFemale.Checked = True
+                    tileFemale.Check(True)
                 ElseIf tileFemale.Checked Then
-                    tileFemale.Checked = False
-                    tileMale.Checked = True
+                    tileMale.Check(True)
                 End If
             End If
             AddAnother = False

@@ -329,7 +329,7 @@ Partial Public Class frmSeeding
             End If
         Next
         UpdateNumberOfEntries()
-        lblEventName.Text = "Event #" & ThisEvent.Id & " - " & ThisEvent.Name & ": Round " & ThisRound.Number
+        lblEventName.Text = "Event #" & ThisEvent.EventNumber & " - " & ThisEvent.Name & ": Round " & ThisRound.Number
 
         IsLoaded = True
     End Sub

@@ -15,5 +15,22 @@ Namespace Events
             frm.Close()
             Assert.Equal("103", box.Text)
         End Sub
+
+        ' A list pasted with Ctrl+V from another program keeps one bib a line (Mono's box read the plain text as RTF and put
+        ' it on one line).
+        <Fact>
+        Sub PastedListKeepsOneBibALine()
+            Dim t As New TrackMeet
+            Dim frm As New frmEditBibNumbers("") With {.Meet = t.Meet, .Daddy = New frmMain, .CurrentEvent = t.AddEvent("Varsity Boys 100 Meter Dash")}
+            FormHelpers.ShowAndSettle(frm)
+            Dim box = CType(FormHelpers.Find(frm, "RichTextBox1"), RichTextBox)
+            box.Focus()
+            box.Select(0, 0)
+            ' Another program holds the list on the clipboard, as a text editor would.
+            Process.Start(New ProcessStartInfo("sh", "-c ""printf '101\n177\n12105' | xclip -selection clipboard""") With {.UseShellExecute = False}).WaitForExit()
+            FormHelpers.TypeKey(frm, "^v")
+            frm.Close()
+            Assert.Equal({"101", "177", "12105"}, box.Lines.Take(3))
+        End Sub
     End Class
 End Namespace

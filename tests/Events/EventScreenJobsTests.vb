@@ -28,8 +28,9 @@ Namespace Events
             edit.Close()
             Assert.Equal(deca.Id, t.Meet.Event_Get(subId, "id").ParentEventId)
         End Sub
-        ' Save and add another, with Alternate ticked, opens the next event in the other gender (both tiles were set
-        ' back to the saved event's gender, so the next event was the same event again).
+        ' Save and add another, with Alternate ticked, opens the next event in the other gender and names it for that
+        ' gender (both tiles were set back to the saved event's gender, so the next event was the same event again; then
+        ' the tiles were set without raising CheckChanged, so the girls' event kept the boys' name).
         <Fact>
         Sub SaveAndAddAnotherAlternatesTheGender()
             Dim t As New TrackMeet
@@ -40,7 +41,32 @@ Namespace Events
             FormHelpers.CallPrivate(frm, "Save")
             frm.Close()
 
-            Assert.Equal("F", t.Meet.Event_Get(2, "id").Gender.ToUpper)
+            Dim girls = t.Meet.Event_Get(2, "id")
+            Assert.Equal("F", girls.Gender.ToUpper)
+            Assert.Equal("Varsity Girls Shot Put", girls.Name)
+        End Sub
+        ' A field event whose division is set to metric through the Divisions link stays metric on Save, so the marks that
+        ' the Divisions screen converted read as before (Save wrote back the English unit the screen had loaded).
+        <Fact>
+        Sub DivisionSetToMetricThroughItsLinkKeepsTheEventMetric()
+            Dim t As New TrackMeet
+            Dim lj = t.AddEvent("Varsity Boys Long Jump")
+            t.Enter(lj, "Dunn", mark:="21-00")
+            Dim main = FormHelpers.ShownMain(t.Meet)
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = main}
+            edit.OpenEvent(t.Meet.Event_Get(lj.Id, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            FormHelpers.CallPrivate(edit, "lnkDivisions_LinkClicked", Nothing, Nothing)
+            Dim divisions = CType(FormHelpers.Find(main, "frmDivisions"), Form)
+            Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(divisions, "List"), Control), "DataGridView"), DataGridView)
+            FormHelpers.ClickCell(grid, "metric_or_english", 0)
+            FormHelpers.TypeAndEnter(grid, "M")
+            divisions.Close()
+            FormHelpers.CallPrivate(edit, "Save")
+            edit.Close()
+            main.Dispose()
+
+            Assert.True(t.Meet.Event_Get(lj.Id, "id").IsMetric)
         End Sub
         ' An event number already taken puts the event's own number back in the box (it put the event's id there,
         ' which Save then stored as its number).

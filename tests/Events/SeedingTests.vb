@@ -8,6 +8,20 @@ Namespace Events
             Return frm
         End Function
 
+        ' The heading names the event by its number (it showed the event's id).
+        <Fact>
+        Sub HeadingShowsTheEventNumber()
+            Dim t As New TrackMeet
+            t.AddEvent("Varsity Girls 1600 Meter Run")
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            ev.EventNumber = 50
+            t.Meet.Event_Save(ev)
+            Dim frm = Open(t, ev)
+            Dim heading = CType(FormHelpers.Find(frm, "lblEventName"), Label).Text
+            frm.Close()
+            Assert.StartsWith("Event #50 - ", heading)
+        End Sub
+
         ' The event list shows the events' names (its 12pt text was not drawn in Mono's 22-pixel rows).
         <Fact>
         Sub EventListShowsTheEventNames()
