@@ -53,9 +53,9 @@ Public Class frmEditBibNumbers
     End Sub
 
     Private Sub RichTextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyDown
-        ' A paste is taken as plain text, so each pasted bib stays on its own line.
-        If e.Control AndAlso e.KeyCode = Keys.V Then
-            RichTextBox1.SelectedText = Clipboard.GetText()
+        ' A paste (Ctrl+V or Shift+Insert) is taken as plain text, so each pasted bib stays on its own line.
+        If (e.Control AndAlso e.KeyCode = Keys.V) OrElse (e.Shift AndAlso e.KeyCode = Keys.Insert) Then
+            If Clipboard.ContainsText() Then RichTextBox1.SelectedText = Clipboard.GetText()
             e.Handled = True
         End If
     End Sub

@@ -476,17 +476,23 @@ Partial Public Class frmEvent
         ' again (a new DataSource starts on the first one). PreviousDivision then takes the current
         ' text, so a later name rewrite replaces the right division.
         Dim Selected As Object = Me.cbxDivision.SelectedValue
+        Dim Metric As Boolean = tileMetric.Checked
         Me.cbxDivision.DataSource = Me.Meet.Division_GetAll()
         Me.cbxDivision.ValueMember = "id"
         Me.cbxDivision.DisplayMember = "name"
         If Selected IsNot Nothing Then Me.cbxDivision.SelectedValue = Selected
         PreviousDivision = Me.cbxDivision.Text
-        ' A saved event takes its stored unit again, since a division's metric change converts its field events.
+        ' The unit on the tiles is kept, as the rebinding above sets them back to CurrentEvent's. A saved
+        ' event takes its stored unit instead when a division's metric change converted it.
         If CurrentEvent IsNot Nothing AndAlso CurrentEvent.Id > 0 Then
-            CurrentEvent.IsMetric = Meet.Event_Get(CurrentEvent.Id, "id").IsMetric
-            tileMetric.Check(CurrentEvent.IsMetric, True, False)
-            tileEnglish.Check(Not CurrentEvent.IsMetric, True, False)
+            Dim StoredMetric As Boolean = Meet.Event_Get(CurrentEvent.Id, "id").IsMetric
+            If StoredMetric <> CurrentEvent.IsMetric Then
+                CurrentEvent.IsMetric = StoredMetric
+                Metric = StoredMetric
+            End If
         End If
+        tileMetric.Check(Metric, True, False)
+        tileEnglish.Check(Not Metric, True, False)
     End Sub
 
     Private Sub cbxDivision_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxDivision.SelectedIndexChanged

@@ -16,8 +16,9 @@ Namespace Events
             Assert.Equal("103", box.Text)
         End Sub
 
-        ' A list pasted with Ctrl+V from another program keeps one bib a line (Mono's box read the plain text as RTF and put
-        ' it on one line).
+        ' A list pasted with Ctrl+V or Shift+Insert from another program keeps one bib a line (Mono's box read the plain text
+        ' as RTF and put it on one line), and a paste with nothing on the clipboard leaves the box alone (it deleted the
+        ' selected text).
         <Fact>
         Sub PastedListKeepsOneBibALine()
             Dim t As New TrackMeet
@@ -27,10 +28,16 @@ Namespace Events
             box.Focus()
             box.Select(0, 0)
             ' Another program holds the list on the clipboard, as a text editor would.
-            Process.Start(New ProcessStartInfo("sh", "-c ""printf '101\n177\n12105' | xclip -selection clipboard""") With {.UseShellExecute = False}).WaitForExit()
+            Process.Start(New ProcessStartInfo("sh", "-c ""printf '101\n177\n' | xclip -selection clipboard""") With {.UseShellExecute = False}).WaitForExit()
+            FormHelpers.TypeKey(frm, "^v")
+            ' Mono's SendKeys types Insert as a minus, so Shift+Insert reaches the box as its key press does.
+            FormHelpers.CallPrivate(box, "OnKeyDown", New KeyEventArgs(Keys.Shift Or Keys.Insert))
+            Assert.Equal({"101", "177", "101", "177"}, box.Lines.Take(4))
+            Clipboard.Clear()
+            box.SelectAll()
             FormHelpers.TypeKey(frm, "^v")
             frm.Close()
-            Assert.Equal({"101", "177", "12105"}, box.Lines.Take(3))
+            Assert.StartsWith("101" & vbLf & "177", box.Text)
         End Sub
     End Class
 End Namespace

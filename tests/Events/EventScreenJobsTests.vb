@@ -68,6 +68,25 @@ Namespace Events
 
             Assert.True(t.Meet.Event_Get(lj.Id, "id").IsMetric)
         End Sub
+        ' Metric chosen on the screen stays after the Divisions screen is opened through its link and closed unchanged
+        ' (filling its cells put the stored English unit back on the tiles, and Save stored it).
+        <Fact>
+        Sub MetricChosenOnTheScreenStaysAfterDivisionsIsOpened()
+            Dim t As New TrackMeet
+            Dim lj = t.AddEvent("Varsity Boys Long Jump")
+            Dim main = FormHelpers.ShownMain(t.Meet)
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = main}
+            edit.OpenEvent(t.Meet.Event_Get(lj.Id, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            CType(FormHelpers.Find(edit, "tileMetric"), LiveTileCheckbox).Check(True)
+            FormHelpers.CallPrivate(edit, "lnkDivisions_LinkClicked", Nothing, Nothing)
+            CType(FormHelpers.Find(main, "frmDivisions"), Form).Close()
+            FormHelpers.CallPrivate(edit, "Save")
+            edit.Close()
+            main.Dispose()
+
+            Assert.True(t.Meet.Event_Get(lj.Id, "id").IsMetric)
+        End Sub
         ' An event number already taken puts the event's own number back in the box (it put the event's id there,
         ' which Save then stored as its number).
         <Fact>
