@@ -93,6 +93,7 @@ Public Class ChipList : Inherits RaceTab.TextDocument
         ' Line length must be fixed before any header is built, because the title is centred and
         ' the rules are drawn at this width.
         Me.LineLength = CalculateLineLength()
+        LastValue = ""
         Dim Count As Integer = 1
         Dim Output As String = ""
         Dim Athletes As DataTable = GetAthletes()
@@ -144,7 +145,7 @@ Public Class ChipList : Inherits RaceTab.TextDocument
 
     Public Function GetAthletes() As DataTable
 
-        Dim Sql As String = "SELECT c.*, a.fname, a.lname, a.mname, a.bib_no, a.gender, a.city, a.state,"
+        Dim Sql As String = "SELECT c.*, a.fname, a.lname, a.mname, a.bib_no, a.gender, a.city, a.state, a.team_id AS athlete_team_id,"
         Sql &= " t.name AS team_name, t.abbreviation AS team_abbreviation, t.city AS team_city, t.state AS team_state"
         Sql &= " FROM chips c"
         Sql &= " LEFT OUTER JOIN athletes a ON c.athlete_id=a.id"
@@ -204,7 +205,7 @@ Public Class ChipList : Inherits RaceTab.TextDocument
         Athletes.Columns.Add("roster_count", GetType(Double))
         Dim count As Integer
         For Each Athlete As DataRow In Athletes.Rows
-            count = Me.Meet.Athlete_CountByTeam(CInt(Athlete.Item("id")))
+            count = If(IsDBNull(Athlete.Item("athlete_team_id")), 0, Me.Meet.Athlete_CountByTeam(CInt(Athlete.Item("athlete_team_id"))))
             If count <> 0 Then
                 Athlete.Item("roster_count") = count
             Else
