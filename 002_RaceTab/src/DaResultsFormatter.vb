@@ -15,13 +15,13 @@ Public Class DaResultsFormatter
         Dim r As String = "<teams>"
         For Each team As DataRow In Meet.Team_GetAll(0).Rows
             r &= "<item>"
-            r &= "<name>" & IfNull(team("name"), "") & "</name>"
+            r &= "<name>" & System.Security.SecurityElement.Escape(IfNull(team("name"), "").ToString) & "</name>"
             ' A non-empty association number becomes the team code; otherwise the abbreviation is
             ' used, empty when null.
             If IfNull(team("association_no"), "").ToString.Length > 0 Then
-                r &= "<team_code>" & IfNull(team("association_no"), "") & "</team_code>"
+                r &= "<team_code>" & System.Security.SecurityElement.Escape(IfNull(team("association_no"), "").ToString) & "</team_code>"
             Else
-                r &= "<team_code>" & IfNull(team("abbreviation"), "") & "</team_code>"
+                r &= "<team_code>" & System.Security.SecurityElement.Escape(IfNull(team("abbreviation"), "").ToString) & "</team_code>"
             End If
             r &= "<roster>"
             r &= "</roster>"
