@@ -29,7 +29,7 @@ Public Class Dag
         Dim splitChar As String = Chr(9) ' "\t"
         Dim Lines As String()
         If Data.Contains(vbCrLf) Then
-            Lines = Data.Split(vbCr)
+            Lines = Data.Split(New String() {vbCrLf}, StringSplitOptions.None)
         ElseIf Data.Contains(vbCr) Then
             Lines = Data.Split(vbCr)
         ElseIf Data.Contains(vbLf) Then
