@@ -159,7 +159,7 @@ Public Class DelimitedFile
                 ' new text starts at index 0 with no leading blank line.
                 Dim TotalOffset As Integer = Lines.Length - 1
                 Dim LineCount As Integer = Lines.Length
-                ReDim Preserve Lines(LineCount + NewContentLines.Length - 1)
+                ReDim Preserve Lines(TotalOffset + NewContentLines.Length - 1)
 
                 'Add Lines
                 For Counter As Integer = 0 To NewContentLines.Length - 1
@@ -380,12 +380,12 @@ Public Class DelimitedFile
                                         Else
                                             tempRow(RowIndex) = Val
 
-                                            If ColOffset.ContainsKey(Output) = Output Then
+                                            If ColOffset.ContainsKey(Output) Then
                                                 'Has been previously set. Need to add empty values for those cells.
                                                 For SetToEmpty As Integer = 1 To ColOffset(Output) - 1
                                                     tempRow(RowIndex + SetToEmpty) = ""
                                                 Next
-                                                RowIndex += ColOffset(Output)
+                                                RowIndex += ColOffset(Output) - 1
                                             End If
                                         End If
                                     Catch Ex As Exception
@@ -513,7 +513,9 @@ Public Class DelimitedFile
         Dim FullIndex As String = ""
         For i As Integer = 0 To Lines.Length - 1
             Lines(i) = InsertDelimiterAt(Lines(i), CharPos, Delimiter)
-            FullIndex &= i & " "
+        Next
+        For Each Pos As Integer In CharPos
+            FullIndex &= Pos & " "
         Next
         _Actions &= "delimiterat;" & FullIndex.Trim & ";" & Delimiter & vbCrLf
     End Sub
@@ -680,10 +682,11 @@ Public Class DelimitedFile
     End Sub
 
     Private Sub SaveUndoStep()
-        Me.UndoLines = Me.Lines
+        Me.UndoLines = If(Me.Lines Is Nothing, Nothing, CType(Me.Lines.Clone(), String()))
     End Sub
 
     Public Sub Undo()
+        If Me.UndoLines Is Nothing Then Return
         Me.Lines = Me.UndoLines
         ParseLinesToTable()
     End Sub
@@ -726,7 +729,13 @@ Public Class DelimitedFile
     Public Sub DeleteLinesLike(ByVal RowIndex As Integer)
         ' The row's full text is deleted as an exact line match, so every identical line goes with
         ' it.
-        DeleteLinesIfMatch(Me.Lines(RowIndex), False)
+        Dim Match As String = Me.Lines(RowIndex)
+        Dim RowIndexesToDelete As New Hashtable
+        For i As Integer = 0 To Me.Lines.Length - 1
+            If Me.Lines(i) = Match Then RowIndexesToDelete.Add(i, i)
+        Next
+        If RecordActions Then _Actions &= "line;" & Match.Replace("\", "\\").Replace(";", "\d") & ";;" & vbCrLf
+        DeleteLines(RowIndexesToDelete)
     End Sub
 
     ''' <summary>
@@ -734,7 +743,7 @@ Public Class DelimitedFile
     ''' </summary>
     Public Sub DeleteLinesIfMatch(ByVal Match As String, Optional ByVal isRegex As Boolean = False)
         If isRegex Then
-            Me.FindAndReplace("^" & Match & "$", "", FindAndReplaceMethod.Regex, False)
+            Me.FindAndReplace("^" & Match & "$", "", FindAndReplaceMethod.DeleteLineRegex, False)
         Else
             'Replace entire line only
             Me.FindAndReplace(Match, "", FindAndReplaceMethod.LineMatch, False)
@@ -751,26 +760,26 @@ Public Class DelimitedFile
             Dim FunctionValues() As String = Line.Trim.Split(";")
             If FunctionValues.Length >= 3 Then
                 If FunctionValues(0) = "replace" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.Overall, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.Overall, True)
 
                 ElseIf FunctionValues(0) = "replace1" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.OnePerLine, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.OnePerLine, True)
                 ElseIf FunctionValues(0) = "startswith" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.StartsWith, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.StartsWith, True)
                 ElseIf FunctionValues(0) = "endswith" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.EndsWith, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.EndsWith, True)
                 ElseIf FunctionValues(0) = "trim" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.TrimBoth, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.TrimBoth, True)
                 ElseIf FunctionValues(0) = "trimleft" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.TrimLeft, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.TrimLeft, True)
                 ElseIf FunctionValues(0) = "trimright" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.TrimRight, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.TrimRight, True)
                 ElseIf FunctionValues(0) = "regex" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.Regex, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.Regex, True)
                 ElseIf FunctionValues(0) = "line" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.LineMatch, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.LineMatch, True)
                 ElseIf FunctionValues(0) = "lineregex" Then
-                    FindAndReplace(EscapeChars(FunctionValues(1)), EscapeChars(FunctionValues(2)), FindAndReplaceMethod.DeleteLineRegex, True)
+                    FindAndReplace(FunctionValues(1), FunctionValues(2), FindAndReplaceMethod.DeleteLineRegex, True)
                 ElseIf FunctionValues(0) = "delimiterat" Then
                     ' Positions are separated by spaces, and tokens that are not numeric are
                     ' skipped.
