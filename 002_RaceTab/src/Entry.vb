@@ -81,9 +81,11 @@ Public Class Entry
         Me.Round = Round
         Me.Heat = Heat
         Me.AthleteID = AthleteID
-        ' Unlike the relay constructor, this one is not guarded, so an empty or non-numeric Time
+        ' An empty Time leaves FinishTime at 0, but unlike the relay constructor a non-numeric Time
         ' throws. CInt also rounds half to even, so "12.5" gives 12 and "13.5" gives 14.
-        FinishTime = CInt(Time)
+        If Not String.IsNullOrEmpty(Time) Then
+            FinishTime = CInt(Time)
+        End If
         Me.Place = Place
     End Sub
 
