@@ -12,6 +12,7 @@ Public Class HeatSelector
     Private _CurHeat As Integer = 1
     Private _DisableHeatZero As Boolean = False
     Private isLoaded As Boolean = False
+    Private WithEvents labelClickTimer As New System.Windows.Forms.Timer()
 
     Property NumberOfHeats() As Integer
         Get
@@ -102,10 +103,19 @@ Public Class HeatSelector
     End Sub
 
     Private Sub Label_Click(sender As System.Object, e As System.EventArgs) Handles Label.Click
+        labelClickTimer.Stop()
+        labelClickTimer.Interval = System.Windows.Forms.SystemInformation.DoubleClickTime
+        labelClickTimer.Start()
+    End Sub
+
+    Private Sub labelClickTimer_Tick(sender As Object, e As System.EventArgs) Handles labelClickTimer.Tick
+        labelClickTimer.Stop()
+        If IsDisposed Then Return
         GoNext()
     End Sub
 
     Private Sub Label_DoubleClick(sender As System.Object, e As System.EventArgs) Handles Label.DoubleClick
+        labelClickTimer.Stop()
         GoPrev()
     End Sub
 End Class
