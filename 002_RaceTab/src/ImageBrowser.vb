@@ -106,8 +106,8 @@ Public Class ImageBrowser
 
     Public Sub ResetImageSize()
         If PictureBox1.Image IsNot Nothing Then
-            PictureBox1.Width = Me.Image.Width
-            PictureBox1.Height = Me.Image.Height
+            PictureBox1.Width = PictureBox1.Image.Width
+            PictureBox1.Height = PictureBox1.Image.Height
         Else
             PictureBox1.Width = 100
             PictureBox1.Height = 100
@@ -142,14 +142,18 @@ Public Class ImageBrowser
 
         ' Example: a 1000x600 original at zoom 50 becomes a 500x300 bitmap, and the box is then
         ' resized to match it.
-        Dim NewImage As New Bitmap(OriginalImage, Convert.ToInt32(OriginalImage.Width * Me.ZoomLevel) / 100, Convert.ToInt32((OriginalImage.Height * Me.ZoomLevel) / 100))
+        Dim NewImage As New Bitmap(CInt(Convert.ToInt32(OriginalImage.Width * Me.ZoomLevel) / 100), Convert.ToInt32((OriginalImage.Height * Me.ZoomLevel) / 100))
 
         Dim g As Graphics
         g = Graphics.FromImage(NewImage)
         g.InterpolationMode = InterpolationMode.HighQualityBicubic
+        g.DrawImage(OriginalImage, 0, 0, NewImage.Width, NewImage.Height)
+        g.Dispose()
 
+        Dim OldImage As Image = PictureBox1.Image
         PictureBox1.Image = Nothing
         PictureBox1.Image = NewImage
+        If OldImage IsNot Nothing AndAlso OldImage IsNot OriginalImage Then OldImage.Dispose()
 
         Me.ResetImage()
     End Sub
