@@ -22,11 +22,10 @@ Public Class ImageHelper
     ''' <returns>The image object</returns>
     Public Shared Function ImageFromBase64String(base64 As String)
         ' Invalid Base64 throws FormatException, and non-image data makes FromStream throw.
-        Using ms As New MemoryStream(Convert.FromBase64String(base64))
-            Dim Image As Image = Image.FromStream(ms)
-            ms.Close()
-            Return Image
-        End Using
+        ' The stream stays open for the lifetime of the image, as GDI+ requires.
+        Dim ms As New MemoryStream(Convert.FromBase64String(base64))
+        Dim Image As Image = Image.FromStream(ms)
+        Return Image
     End Function
 End Class
 End Namespace
