@@ -46,6 +46,10 @@ Public Class ImportHytekCsv
             DoImportRosters()
         ElseIf Importing = ImportWhat.Entries Then
             DoImportEntries()
+        ElseIf Importing = ImportWhat.MeetInfo Then
+            DoImportMeetHeader()
+        ElseIf Importing = ImportWhat.Results Then
+            DoImportResults()
         End If
     End Sub
 
