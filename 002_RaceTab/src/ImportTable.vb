@@ -77,8 +77,8 @@ Public Class ImportTable
         Else
             If r.Length > 1 Then r = r.Substring(0, 1)
             ' Only the first letter counts. For example, "Girls" gives "G" and then "F", "Women"
-            ' gives "F", and "Boys" gives "M". The letters are replaced before ToUpper.
-            r = r.Replace("G", "F").Replace("B", "M").Replace("W", "F").ToUpper.Substring(0, 1)
+            ' gives "F", and "Boys" gives "M". The letters are replaced after ToUpper.
+            r = r.ToUpper.Replace("G", "F").Replace("B", "M").Replace("W", "F").Substring(0, 1)
         End If
         Return r
     End Function
