@@ -31,7 +31,7 @@ Public Class IpicoImporter
         End If
     End Sub
 
-    Public Overloads Function ToString() As String
+    Public Overrides Function ToString() As String
         Return "Importer:Source:" & Me.SourceID
     End Function
 
@@ -86,7 +86,7 @@ Public Class IpicoImporter
                 End If
             End If
 
-            If Not bib = Nothing Then
+            If bib > 0 Then
                 newAthlete.BibNo = bib
             End If
 
@@ -134,7 +134,7 @@ Public Class IpicoImporter
     End Function
 
     Public Function Import(ByVal result As IpicoReader.IpicoResult, ByRef point As SplitPoint) As SplitPointRead
-        Dim thisAthlete As Athlete = getAthlete(result)
+        Dim thisAthlete As Athlete = Nothing
         Dim thisEntry As Entry = Nothing
         Dim read As SplitPointRead = Nothing
         Dim interval As Integer = 0
@@ -150,6 +150,8 @@ Public Class IpicoImporter
             getHeat(0)
         End If
 
+        thisAthlete = getAthlete(result)
+
         interval = getTimeInterval(result, point)
         result.TimeInterval = interval
 
@@ -157,12 +159,12 @@ Public Class IpicoImporter
             read = New SplitPointRead()
             read.EntryID = 0
             read.SourceID = Me.SourceID
-            read.PointID = point.Id
+            If Not point Is Nothing Then read.PointID = point.Id
             read.SplitTime = 0
             read.Timestamp = result.Timestamp
 
             'Save the read.
-            Return _Meet.SplitPointRead_Save(read, point.isFirstRead)
+            Return _Meet.SplitPointRead_Save(read, Not point Is Nothing AndAlso point.isFirstRead)
         End If
 
         'Get or create the entry object if necessary.
