@@ -75,7 +75,7 @@ Public Class IpicoReader
 
     Public Function ReadTextToArray(Contents As String) As IpicoResult()
 
-        Dim RetVal(0) As IpicoResult
+        Dim RetVal(-1) As IpicoResult
         Dim Lines() As String = Util.ExplodeTextToLines(Contents)
         Dim idx As Integer = 0
         For Each Line As String In Lines
@@ -178,8 +178,10 @@ Public Class IpicoReader
         Do
             Try
                 Dim Line As String = Reader.ReadLine()
-                ' Comparing to Nothing here treats an empty string as Nothing, so blank lines and
-                ' end of stream are both skipped.
+                ' End of stream ends the read loop.
+                If Line Is Nothing Then Exit Do
+                ' Comparing to Nothing here treats an empty string as Nothing, so blank lines are
+                ' skipped.
                 If Line <> Nothing Then
                     Dim Result As IpicoResult = ReadLine(Line)
                     If Not Result Is Nothing Then
