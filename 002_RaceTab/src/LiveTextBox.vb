@@ -17,6 +17,7 @@ Public Class LiveTextBox
         End Get
         Set(value As Image)
             If value Is Nothing Then
+                Me.picIcon.BackgroundImage = Nothing
                 Me.picIcon.Visible = False
                 Me.TextBox1.Left = 7
             Else
@@ -33,6 +34,7 @@ Public Class LiveTextBox
         End Get
         Set(value As Image)
             If value Is Nothing Then
+                Me.picButton.BackgroundImage = Nothing
                 Me.picButton.Visible = False
             Else
                 Me.picButton.BackgroundImage = value
