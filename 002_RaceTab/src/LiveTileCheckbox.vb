@@ -216,10 +216,9 @@ Public Class LiveTileCheckbox
 
                     Dim checkbox As LiveTileCheckbox = cntrl
                     If checkbox.GroupName = _GroupName AndAlso Behavior = CheckBehavior.CheckButton Then
-                        If checkbox.Checked Then
-                            If NumberThatCanBeChecked > checkedNumber Then
-                                checkedNumber += 1
-                            Else
+                        If NumberThatCanBeChecked > checkedNumber Then
+                            checkedNumber += 1
+                            If Not checkbox.Checked Then
                                 checkbox.Check(True, False)
                             End If
                         End If
