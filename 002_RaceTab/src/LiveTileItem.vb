@@ -66,13 +66,13 @@ Public Class LiveTileItem
 
     Private _IconWidth As Integer = 0
     ''' <summary>
-    ''' The getter returns the last value set, not PictureBox.Width, so it reads 0 until assigned.
+    ''' The getter returns PictureBox.Width, the width the icon currently has.
     ''' Docking overrides the size it fills: width under Top or Bottom, height under Left, Right or
     ''' Fill.
     ''' </summary>
     Public Property IconWidth() As Integer
         Get
-            Return _IconWidth
+            Return PictureBox.Width
         End Get
         Set(ByVal value As Integer)
             _IconWidth = value
@@ -83,7 +83,7 @@ Public Class LiveTileItem
     Private _IconHeight As Integer = 0
     Public Property IconHeight() As Integer
         Get
-            Return _IconHeight
+            Return PictureBox.Height
         End Get
         Set(ByVal value As Integer)
             _IconHeight = value
