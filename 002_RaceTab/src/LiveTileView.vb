@@ -11,7 +11,7 @@ Public Class LiveTileView
     ''' Removes the designer's sample tile, so a hosted view starts empty.
     ''' </summary>
     Private Sub LiveTileView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Controls.Clear()
+        Me.Controls.Remove(LiveTileItem1)
     End Sub
 
     ''' <summary>
