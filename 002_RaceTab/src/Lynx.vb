@@ -647,7 +647,7 @@ Public Class Lynx
     Public Function ReadFile(File As System.IO.FileInfo) As Boolean
         Dim ImportedFile As Boolean = False
 
-        Select Case File.Extension
+        Select Case File.Extension.ToLower
             Case ".lif"
                 ImportedFile = ImportLifFile(File.FullName)
             Case ".lff"
@@ -1082,11 +1082,11 @@ Public Class Lynx
         Try
             If Folder.Length = 0 Then Folder = Source.FilePath
             My.Computer.FileSystem.WriteAllText(Folder & "\racetab.lss", My.Resources.RaceTabLss, False, System.Text.Encoding.Default)
+            ' Raised only when the write succeeded, like the afl, evt and sch writers.
+            RaiseEvent LynxFilesExported("lss")
         Catch ex As Exception
 
         End Try
-        ' Raised even when the write failed, unlike the afl, evt and sch writers.
-        RaiseEvent LynxFilesExported("lss")
     End Sub
 
     Public Sub WriteLynxEvt(Optional Folder As String = "")
@@ -1269,7 +1269,7 @@ Public Class Lynx
             Try 'because character format
                 ' Field order bib, last, first, team, year, gender matches what
                 ' GetAthletesTableFromPpl reads.
-                If ar.Item("bib_no") > 0 Then
+                If Not ar.Item("bib_no") Is DBNull.Value AndAlso ar.Item("bib_no") > 0 Then
                     f = f & ar.Item("bib_no") & ","
                 Else
                     f = f & ","
@@ -1295,11 +1295,10 @@ Public Class Lynx
         lastPplHash = Util.MD5(f.Trim)
         Try
             My.Computer.FileSystem.WriteAllText(Folder & "\lynx.ppl", f.Trim, False, System.Text.Encoding.Default)
-
+            RaiseEvent LynxFilesExported("ppl")
         Catch ex As Exception
 
         End Try
-        RaiseEvent LynxFilesExported("ppl")
     End Sub
 
     Public Sub WriteLffFile(ByRef ev As MeetEvent, Optional Round As Integer = 1, Optional Heat As Integer = 1, Optional Folder As String = "")
@@ -1319,7 +1318,7 @@ Public Class Lynx
         ' the bar heights and end with "EH".
         If ev.IsVerticalJump Then
             f = f & ev.EventNumber & "," & Round & "," & Heat & "," & ev.Name & "," & IIf(ev.IsMetric, "Metric", "English")
-            For Each h As String In hd.BarHeights
+            For Each h As String In hd.BarHeights.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
                 f = f & "," & h
             Next
             f = f & ",EH"
@@ -1360,10 +1359,10 @@ Public Class Lynx
         If Folder.Length = 0 Then Folder = Source.FilePath
         Try
             My.Computer.FileSystem.WriteAllText(Folder & "\" & filename & ".lff", f.Trim, False, System.Text.Encoding.Default)
+            RaiseEvent LynxFilesExported("lff")
         Catch ex As Exception
 
         End Try
-        RaiseEvent LynxFilesExported("ppl")
     End Sub
 End Class
 End Namespace
