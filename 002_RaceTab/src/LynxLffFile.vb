@@ -118,15 +118,20 @@ Public Class LynxLffFile
 									windThisAttempt = lineSplit(i + 1)
 								End If
 								' Only a strictly better mark replaces the best, so an equal later
-								' mark keeps the earlier one. TieBreaker1 gets the previous best
-								' and TieBreaker2 the best before that. For 500, 520, 510 units
-								' the result is best 520 and TieBreaker1 500; 510 is not recorded.
+								' mark keeps the earlier one. TieBreaker1 holds the second best
+								' and TieBreaker2 the third best. For 500, 520, 510 units the
+								' result is best 520, TieBreaker1 510 and TieBreaker2 500.
 								If unitsThisAttempt > rl.BestMarkUnits Then
 									rl.TieBreaker2 = rl.TieBreaker1
 									rl.TieBreaker1 = rl.BestMarkUnits
 									rl.Mark = lineSplit(i)
 									rl.BestMarkUnits = unitsThisAttempt
 									rl.Wind = windThisAttempt
+								ElseIf unitsThisAttempt > rl.TieBreaker1 Then
+									rl.TieBreaker2 = rl.TieBreaker1
+									rl.TieBreaker1 = unitsThisAttempt
+								ElseIf unitsThisAttempt > rl.TieBreaker2 Then
+									rl.TieBreaker2 = unitsThisAttempt
 								End If
 
 								rl.Series.Add(lineSplit(i))
