@@ -30,6 +30,7 @@ Public Class LynxLive
         Dim FailMsg As String = ""
         Try
 
+            If TcpConnection IsNot Nothing Then TcpConnection.Close()
             TcpConnection = New TcpClient
             Try
                 TcpConnection.Connect(IpAddress, Port)
@@ -39,6 +40,7 @@ Public Class LynxLive
             End Try
 
             If Not Connected AndAlso FailMsg.Contains("Cannot access a disposed object.") Then
+                Connected = True
                 TcpConnection = New TcpClient
                 Try
                     TcpConnection.Connect(IpAddress, Port)
@@ -68,7 +70,7 @@ Public Class LynxLive
     Public Sub CloseLiveConnection()
 
         Try
-            If TcpConnection.Connected Then TcpConnection.Close()
+            TcpConnection.Close()
         Catch ex As Exception
         End Try
 
