@@ -7,6 +7,7 @@ Namespace RaceTab
 Public Class LynxTcpListener
     Private _lynx As Lynx = Nothing
     Private _thisEvent As MeetEvent = Nothing
+    Private ReadOnly _importLock As New Object
     Private _server As TcpListener
 
     Public Sub New(ByRef l As Lynx)
@@ -78,7 +79,8 @@ Public Class LynxTcpListener
         End Try
 
         Dim parsedLine As LssLine = ParseLssLine(System.Text.Encoding.ASCII.GetChars(b))
-        If parsedLine.EventNumber > 0 And parsedLine.RoundNumber > 0 And parsedLine.HeatNumber > 0 Then
+        If IsNumeric(parsedLine.EventNumber) AndAlso IsNumeric(parsedLine.RoundNumber) AndAlso IsNumeric(parsedLine.HeatNumber) AndAlso _
+            parsedLine.EventNumber > 0 AndAlso parsedLine.RoundNumber > 0 AndAlso parsedLine.HeatNumber > 0 Then
             ImportLssLine(parsedLine)
         End If
         c.Close()
@@ -119,12 +121,14 @@ Public Class LynxTcpListener
     End Function
 
     Private Sub ImportLssLine(ByVal Line As LssLine)
+        SyncLock _importLock
         If Not _thisEvent Is Nothing AndAlso _
             _thisEvent.EventNumber <> Line.EventNumber Then _thisEvent = Nothing
         If _thisEvent Is Nothing Then _thisEvent = _lynx.Meet.Event_Get(Line.EventNumber, "number")
         If Not _thisEvent Is Nothing AndAlso _
             (Line.Time.Length > 0) And _
             (Line.Lane.Length > 0 Or Line.Bib.Length > 0) Then importLssLineEntry(Line)
+        End SyncLock
     End Sub
 
     Private Sub importLssLineEntry(ByVal line As LssLine)
