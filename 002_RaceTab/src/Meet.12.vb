@@ -109,7 +109,6 @@ Partial Public Class Meet
 
             sql = sql & "seed_note=" & Me.Database.EscapeString(Util.IfNull(e.SeedNote, "")) & ","
 
-            sql = sql & "heat_sort_place=" & Me.Database.EscapeString(Util.IfNull(e.HeatSortPlace, 0)) & ","
             sql = sql & "finish_time=" & e.FinishTime
 
             ' is_dirty=1 marks the row as changed for later syncing. Every insert sets it too.
@@ -126,7 +125,7 @@ Partial Public Class Meet
                 sql = sql & " event_id, round, heat, heat_place, heat_sort_place, lane, alley, hip_number, athlete_id, note, wind_reading,"
                 sql = sql & " team_id, team_letter, seed_time, start_time, multi_points, tie_breaker_1, tie_breaker_2, tie_breaker_3, is_exhibition,"
                 sql = sql & " declaration, import_id, import_source, last_round_entry_id, reaction_time, seed_note,"
-                sql = sql & " heat_sort_place, wind_units, judge_decision, lap_count, finish_time"
+                sql = sql & " wind_units, judge_decision, lap_count, finish_time"
                 sql = sql & ", is_dirty"
                 sql = sql & ") VALUES ("
                 sql = sql & e.EventId & ","
@@ -160,7 +159,6 @@ Partial Public Class Meet
                 sql = sql & Me.Database.EscapeString(Util.IfNull(e.LastRoundEntryID, 0)) & ","
                 sql = sql & Me.Database.EscapeString(Util.IfNull(e.ReactionTime, 0)) & ","
                 sql = sql & Me.Database.EscapeString(Util.IfNull(e.SeedNote, "")) & ","
-                sql = sql & Me.Database.EscapeString(Util.IfNull(e.HeatSortPlace, 0)) & ","
                 sql = sql & Me.Database.EscapeString(Util.IfNull(e.WindUnits, "")) & ","
 
                 sql = sql & e.JudgeDecision & ","
@@ -174,7 +172,7 @@ Partial Public Class Meet
             Else
                 sql = sql & " INSERT INTO entries ("
                 sql = sql & " event_id, round, heat, heat_place, heat_sort_place, athlete_id, note,"
-                sql = sql & " start_time, is_exhibition, import_id, import_source, seed_note, heat_sort_place, finish_time"
+                sql = sql & " start_time, is_exhibition, import_id, import_source, seed_note, finish_time"
                 sql = sql & ", judge_decision, lap_count, is_dirty"
                 sql = sql & ") VALUES ("
                 sql = sql & e.EventId & ","
@@ -191,7 +189,6 @@ Partial Public Class Meet
                 sql = sql & Me.Database.EscapeString(Util.IfNull(e.ImportSource, "")) & ","
                 sql = sql & Me.Database.EscapeString(Util.IfNull(e.SeedNote, "")) & ","
 
-                sql = sql & Me.Database.EscapeString(Util.IfNull(e.HeatSortPlace, 0)) & ","
                 sql = sql & e.FinishTime
 
 
