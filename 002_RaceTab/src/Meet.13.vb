@@ -141,19 +141,20 @@ Partial Public Class Meet
 
         ' Load the image data
         Dim data As New MemoryStream
-        ' Extensions compare case-sensitively. ".JPG", ".tif" or any other extension leaves data
+        ' Extensions compare case-insensitively. ".tif" or any other extension leaves data
         ' empty, so an empty blob is stored while width and height still come from the image.
-        If FileInfo.Extension = ".jpeg" Or FileInfo.Extension = ".jpg" Then
+        Dim ext As String = FileInfo.Extension.ToLowerInvariant()
+        If ext = ".jpeg" Or ext = ".jpg" Then
             ' The image is re-encoded from the decoded bitmap, so the stored bytes are not the
             ' file's bytes.
             orig.Save(data, System.Drawing.Imaging.ImageFormat.Jpeg)
-        ElseIf FileInfo.Extension = ".png" Then
+        ElseIf ext = ".png" Then
             orig.Save(data, System.Drawing.Imaging.ImageFormat.Png)
-        ElseIf FileInfo.Extension = ".gif" Then
+        ElseIf ext = ".gif" Then
             orig.Save(data, System.Drawing.Imaging.ImageFormat.Gif)
-        ElseIf FileInfo.Extension = ".bmp" Then
+        ElseIf ext = ".bmp" Then
             orig.Save(data, System.Drawing.Imaging.ImageFormat.Bmp)
-        ElseIf FileInfo.Extension = ".tiff" Then
+        ElseIf ext = ".tiff" Then
             orig.Save(data, System.Drawing.Imaging.ImageFormat.Tiff)
         End If
 
@@ -179,6 +180,10 @@ Partial Public Class Meet
         ' The image bytes go in as parameters rather than into the SQL text like the other values.
         params(0) = New SQLiteParameter("@data", data.ToArray)
         params(1) = New SQLiteParameter("@thumb", tdata.ToArray)
+        orig.Dispose()
+        thumb.Dispose()
+        data.Dispose()
+        tdata.Dispose()
 
         ' Run it...
         Me.Database.Execute(sql, params)
@@ -360,6 +365,7 @@ Partial Public Class Meet
 
         ' Get the session's information
         Dim row As DataRow = Me.Database.GetRow("SELECT * FROM timing_sessions WHERE id=" & Id)
+        If row Is Nothing Then Return Nothing
 
         ' Send it back
         TimingSession_Get = New TimingSession(IfNull(row("type"), 0)) With {
@@ -405,10 +411,9 @@ Partial Public Class Meet
             ' comma inside a CRLF list stays in its line and that line fails the numeric check.
             Bibs = Bibs.Replace("<br />", vbCrLf).Replace("<br>", vbCrLf).Replace(",", vbCrLf)
         End If
-        ' Splitting on CR alone leaves the LF of each CRLF at the start of the next piece; the
-        ' Trim below removes it. Text broken only by bare LF is not split here and reaches the
-        ' checks below as one line.
-        Dim lines() As String = Bibs.Split(vbCr)
+        ' Splitting on CRLF, CR or LF gives one piece per line; the Trim below removes any
+        ' surrounding whitespace.
+        Dim lines() As String = Bibs.Split(New String() {vbCrLf, vbCr, vbLf}, StringSplitOptions.None)
 
         ' Get the current entries
         Dim ExistingEntries As DataTable = Me.Entry_GetHeat(ThisEvent, Round, Heat, Meet.Entry_SortOrder.ID, False)
@@ -519,7 +524,7 @@ Partial Public Class Meet
         If Not Times.Contains(vbCrLf) Then
             Times = Times.Replace("<br />", vbCrLf).Replace("<br>", vbCrLf).Replace(",", vbCrLf)
         End If
-        Dim lines() As String = Times.Split(vbCr)
+        Dim lines() As String = Times.Split(New String() {vbCrLf, vbCr, vbLf}, StringSplitOptions.None)
 
         ' Get the current entries by time, as the Events tab lists a heat's times to be edited; entries
         ' with no time yet come after, in the order they were entered
