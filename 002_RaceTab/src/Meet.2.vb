@@ -56,6 +56,9 @@ Partial Public Class Meet
 
     Public Function Classification_Get(ByVal Id As Integer) As Classification
         Dim row As DataRow = Classification_GetRow(Id)
+        If row Is Nothing Then
+            Return Nothing
+        End If
         ' Null columns default to an empty text, ages 0 to 99, precedence 0, parent 0 and not
         ' exclusive.
         Return New Classification(row("name")) With {
@@ -157,7 +160,7 @@ Partial Public Class Meet
                 ' Update
                 sql = "UPDATE field_series SET "
                 For Each kvp As KeyValuePair(Of String, String) In Values
-                    sql &= " " & kvp.Key & "=" & Database.Escape(kvp.Value) & ","
+                    sql &= " " & kvp.Key & "=" & kvp.Value & ","
                 Next
                 ' Values always holds entry_id and series_round, so there is always a trailing
                 ' comma to drop.
