@@ -113,7 +113,7 @@ Partial Class Meet
         Sql &= " ORDER BY timestamp DESC"
         ' In SQLite "LIMIT a, b" skips a rows and returns b. With the default 0 and 0 no LIMIT is
         ' added and every read is returned.
-        If limit > offset Then
+        If limit > 0 Then
             Sql &= " LIMIT " & offset & ", " & limit
         End If
         Return Database.GetAll(Sql)
@@ -128,7 +128,7 @@ Partial Class Meet
         Sql &= " LEFT OUTER JOIN teams t ON a.team_id=t.id"
         Sql &= " WHERE split_source_id=" & id
         Sql &= " ORDER BY timestamp DESC"
-        If limit > offset Then
+        If limit > 0 Then
             Sql &= " LIMIT " & offset & ", " & limit
         End If
         Return Database.GetAll(Sql)
@@ -241,6 +241,7 @@ Partial Class Meet
         ' Columns that are NULL fall back to Male, Female and Mixed names, and to an age range of
         ' 0 to 99.
         Dim dr As DataRow = Division_GetRow(Id)
+        If dr Is Nothing Then Return Nothing
         Dim name As String = dr("name")
         Dim male_name As String = Util.IfNull(dr("male_name"), "Male")
         Dim female_name As String = Util.IfNull(dr("female_name"), "Female")
@@ -251,6 +252,9 @@ Partial Class Meet
             .AgeMin = Util.IfNull(dr("age_min"), 0)
             .AgeMax = Util.IfNull(dr("age_max"), 99)
             .IsMetric = IIf(Util.IfNull(dr("is_metric"), 0) = 0, False, True)
+            .Level = Util.IfNull(dr("level"), 0)
+            .ImportSource = Util.IfNull(dr("import_source"), "")
+            .ImportID = Util.IfNull(dr("import_id"), "")
         End With
         Return returnVal
     End Function
