@@ -350,7 +350,7 @@ Partial Public Class Meet
         If EventID > 0 Then
             SQL &= " AND a.id IN (SELECT DISTINCT athlete_id FROM entries WHERE event_id=" & EventID & ")"
         ElseIf EventID < 0 Then
-            SQL &= " AND a.id NOT IN (SELECT DISTINCT athlete_id FROM entries WHERE event_id=" & EventID & ")"
+            SQL &= " AND a.id NOT IN (SELECT DISTINCT athlete_id FROM entries WHERE event_id=" & -EventID & ")"
         End If
         Return Database.GetAll(SQL)
     End Function
@@ -409,9 +409,9 @@ Partial Public Class Meet
         ' The sign selects the filter. A positive value keeps athletes with any entry, a negative
         ' value keeps athletes with none, and 0 skips the filter.
         If AthletesInEventOnly > 0 Then
-            SQL &= " AND id IN (SELECT DISTINCT athlete_id FROM entries)"
+            SQL &= " AND a.id IN (SELECT DISTINCT athlete_id FROM entries)"
         ElseIf AthletesInEventOnly < 0 Then
-            SQL &= " AND id NOT IN (SELECT DISTINCT athlete_id FROM entries)"
+            SQL &= " AND a.id NOT IN (SELECT DISTINCT athlete_id FROM entries)"
         End If
 
         ' The age range applies only when AgeMax > 0, and AgeMin alone is ignored. Both ends are
