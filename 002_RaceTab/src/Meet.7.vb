@@ -124,7 +124,7 @@ Partial Public Class Meet
             c.AssociationName = IIf(row("association_name") Is DBNull.Value, "", row("association_name"))
             c.TeamName = ""
             ' TeamName stays empty when there is no team or Team_Get finds none.
-            If row("team_id") > 0 Then
+            If c.TeamId > 0 Then
                 Dim team As Team = Team_Get(row("team_id"))
                 If Not team Is Nothing Then
                     c.TeamName = team.Name
@@ -170,11 +170,11 @@ Partial Public Class Meet
         Dim ID As Integer = 0
         Dim sql As String = ""
         ' Athletes with a bib step in bib order; those without one step by their "Last, First"
-        ' name string instead.
+        ' name string through the other athletes without a bib, then on to the first bib holder.
         If athlete.BibNo > 0 Then
             sql = "SELECT id FROM athletes WHERE bib_no > " & athlete.BibNo & " ORDER BY bib_no ASC, lname ASC, fname ASC, id ASC LIMIT 1"
         Else
-            sql = "SELECT id FROM athletes WHERE lname || ', ' || fname > " & Database.Escape(athlete.LastName & ", " & athlete.FirstName, Nothing, False) & " ORDER BY lname ASC, fname ASC, bib_no ASC, id ASC LIMIT 1"
+            sql = "SELECT id FROM athletes WHERE (IFNULL(CAST(bib_no AS INTEGER), 0) <= 0 AND lname || ', ' || fname > " & Database.Escape(athlete.LastName & ", " & athlete.FirstName, Nothing, False) & ") OR CAST(bib_no AS INTEGER) > 0 ORDER BY MAX(IFNULL(CAST(bib_no AS INTEGER), 0), 0) ASC, lname ASC, fname ASC, id ASC LIMIT 1"
         End If
         ID = Database.GetOne(sql, Nothing, Nothing)
         ' Zero means no later athlete was found.
