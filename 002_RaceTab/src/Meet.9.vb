@@ -213,6 +213,8 @@ Partial Public Class Meet
             Team.AssociationName = IfNull(row("association_name"), "")
             Team.AssociationNo = IfNull(row("association_no"), "")
             Team.PrimaryLeagueId = IfNull(row("primary_league_id"), 0)
+            Team.ImportSource = IfNull(row("import_source"), "")
+            Team.ImportID = IfNull(row("import_id"), "")
 
             Team.Leagues = ""
             Dim teamLeaguesTable As DataTable = Me.Database.GetAll("SELECT * FROM team_to_league WHERE team_id=" & id)
@@ -267,6 +269,7 @@ Partial Public Class Meet
     Public Sub Team_Delete(Id As Integer, Optional MakeAthletesUnattached As Boolean = True)
         Me.Database.Execute("DELETE FROM teams WHERE id=" & Id, Nothing)
         Me.Database.Execute("DELETE FROM team_to_league WHERE team_id=" & Id, Nothing)
+        Me.Database.Execute("DELETE FROM team_to_lane WHERE team_id=" & Id, Nothing)
         DeletedRows_Save("teams", CStr(Id))
 
         ' Delete team's entries
@@ -299,6 +302,7 @@ Partial Public Class Meet
     Public Sub Team_DeleteAll(Optional MakeAthletesUnattached As Boolean = True)
         Me.Database.Execute("DELETE FROM teams", Nothing)
         Me.Database.Execute("DELETE FROM team_to_league", Nothing)
+        Me.Database.Execute("DELETE FROM team_to_lane", Nothing)
         ' For a full wipe the deletion record holds "*" instead of a list of team ids.
         DeletedRows_Save("teams", "*")
 
@@ -317,11 +321,13 @@ Partial Public Class Meet
             Dim deleteAthleteIDs As List(Of String) = Me.Database.GetCol("SELECT id FROM athletes WHERE team_id > 0", "")
             If (deleteAthleteIDs.Count > 0) Then
                 Database.Execute("DELETE FROM athletes WHERE id IN (" & String.Join(",", deleteAthleteIDs) & ")", Nothing)
+                DeletedRows_Save("athletes", deleteAthleteIDs)
 
                 ' Delete team's athletes' entries
                 Dim deleteEntryIDs As List(Of String) = Me.Database.GetCol("SELECT id FROM entries WHERE athlete_id IN (" & String.Join(",", deleteAthleteIDs) & ")", "")
                 If (deleteEntryIDs.Count > 0) Then
                     Database.Execute("DELETE FROM entries WHERE id IN (" & String.Join(",", deleteEntryIDs) & ")", Nothing)
+                    DeletedRows_Save("entries", deleteEntryIDs)
                 End If
             End If
         End If
@@ -338,6 +344,7 @@ Partial Public Class Meet
         ' own leagues unchanged.
         Me.Database.Execute("DELETE FROM teams WHERE id=" & FromID, Nothing)
         Me.Database.Execute("DELETE FROM team_to_league WHERE team_id=" & FromID, Nothing)
+        Me.Database.Execute("DELETE FROM team_to_lane WHERE team_id=" & FromID, Nothing)
         DeletedRows_Save("teams", CStr(FromID))
     End Sub
 
