@@ -235,7 +235,7 @@ Public Class MeetEvent
                     End If
                 End If
                 If IsNumeric(Parts(2)) Then
-                    If CDbl(Parts(1)) < 60 Then
+                    If CDbl(Parts(2)) < 60 Then
                         Result += CDbl(Parts(2)) * 1000 ' seconds
                     End If
                 End If
@@ -494,7 +494,7 @@ Public Class MeetEvent
                     Case Is = 8
                         Output = Output.Substring(0, 2) & ":" & Output.Substring(2, 2) & ":" & Output.Substring(4, 2) & "." & Output.Substring(6, 2)
                     Case Else
-                        Output = Output.Substring(0, Output.Length - 8) & ":" & Output.Substring(Input.Length - 7, 2) & ":" & Output.Substring(Input.Length - 5, 2) & "." & Output.Substring(Output.Length - 3, 2)
+                        Output = Output.Substring(0, Output.Length - 6) & ":" & Output.Substring(Output.Length - 6, 2) & ":" & Output.Substring(Output.Length - 4, 2) & "." & Output.Substring(Output.Length - 2, 2)
 
                 End Select
             Else
@@ -571,7 +571,7 @@ Public Class MeetEvent
                                         If CDbl(Output.Substring(1, 2)) < 10 Then
                                             Output = Output.Substring(0, 1) & "-" & Output.Substring(2, 1)
                                         Else
-                                            Output = Output.Substring(0, 2) & "-" & Output.Substring(2, 1) & "." & Output.Substring(3, 1)
+                                            Output = Output.Substring(0, 1) & "-" & Output.Substring(1, 2) & "." & Output.Substring(3, 1)
                                         End If
                                     End If
 
@@ -1297,7 +1297,7 @@ Public Class MeetEvent
                         Return "Jmp"
                     End If
                 Case Else
-                    Return Genre
+                    Return Genre.ToString
             End Select
         End Get
     End Property
@@ -1677,7 +1677,7 @@ Public Class MeetEvent
 
                 Case EventGenre.Racewalk
 
-                    If Name2.Contains("mile") Then
+                    If Name2.ToLower().Contains("mile") Then
                         Return "1milerw"
                     ElseIf Name2.IndexOfAny("123456789") >= 0 Then
                         Return GetNumber(Name2, 10, 999999) & suffix & "rw"
@@ -1890,7 +1890,7 @@ Public Class MeetEvent
 
                 Case EventGenre.Racewalk
 
-                    If Name2.Contains("mile") Then
+                    If Name2.ToLower().Contains("mile") Then
                         Return "MileRW"
                     ElseIf Name2.IndexOfAny("123456789") >= 0 Then
                         Return GetNumber(Name2, 10, 999999) & "RW"
@@ -2574,7 +2574,7 @@ Public Class MeetEvent
     ''' </summary>
     Public Function ToJSON() As String
         Dim Google As New JavaScriptSerializer()
-        Google.RecursionLimit = 0
+        Google.RecursionLimit = 100
         Return Google.Serialize(Me)
     End Function
 
@@ -2596,7 +2596,7 @@ Public Class MeetEvent
                 splits.Add(extraLength)
             End If
             ' A race of a single lap or less gets no splits.
-            If lapsRan > 1 Then
+            If lapsRan > 1 Or splits.Count > 0 Then
                 For j As Integer = 1 To lapsRan
                     splits.Add((j * trackLength) + extraLength)
                 Next
