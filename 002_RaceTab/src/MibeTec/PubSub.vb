@@ -127,10 +127,18 @@ Public Class PubSub
   ''' <remarks>Note the Message will be sent to Subscribers as a PubSub.Message object</remarks>
   Public Shared Sub Publish(ByRef origin As Object, topicName As String, Optional message As String = "")
     Dim msg As New Message(topicName, message, origin)
+    If topicName = "*" Then
+      Dim names(_Topics.Count - 1) As String
+      _Topics.Keys.CopyTo(names, 0)
+      For Each name As String In names
+        PublishTopic(name, msg)
+      Next
+      Return
+    End If
     If _Topics.ContainsKey(topicName) Then
       PublishTopic(topicName, msg)
     End If
-    ' Wildcard subscribers receive every topic. Publishing "*" itself reaches them twice.
+    ' Wildcard subscribers receive every topic. Publishing "*" itself reaches every topic once.
     If _Topics.ContainsKey("*") Then
       PublishTopic("*", msg)
     End If
@@ -141,9 +149,9 @@ Public Class PubSub
     Dim param() As Object = {message}
 
     Try
-      ' If a subscriber changes this topic's list during the callback, the enumeration throws and
-      ' the remaining subscribers are skipped.
-      For Each item As String In topic
+      ' A copy of this topic's list is enumerated, so subscribers may change the list during the
+      ' callback.
+      For Each item As String In topic.ToArray()
         ' A failing subscriber does not stop delivery to the others.
         Try
           Dim s As Subscriber = getSubscriber(item)
