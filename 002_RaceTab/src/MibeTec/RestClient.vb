@@ -10,6 +10,7 @@ Public Class RestClient
   Private _UserAgent As String = "MibeTec Meet Manager"
   Private _Params As New Dictionary(Of String, String)
   Public LastResponse As JsonResponse = Nothing
+  Private _LastException As Exception = Nothing
 
   Public Property UserAgent() As String
     Get
@@ -71,6 +72,8 @@ Public Class RestClient
     Get
       If Me.LastResponse IsNot Nothing AndAlso Me.LastResponse.isError Then
         Return "Error"
+      ElseIf Me.LastResponse Is Nothing AndAlso _LastException IsNot Nothing Then
+        Return _LastException.Message
       Else
         Return ""
       End If
@@ -100,10 +103,13 @@ Public Class RestClient
       res.Close()
     Catch ex As Exception
       ex.ToString()
+      _LastException = ex
       ' On any failure LastResponse is cleared, so LastResponseOK reads False rather than
       ' reporting an older reply.
       LastResponse = Nothing
       Return Nothing
+    Finally
+      If res IsNot Nothing Then res.Close()
     End Try
     LastResponse = result
     Return result
@@ -121,11 +127,12 @@ Public Class RestClient
         rawJson = client.UploadString(url, "POST", jsonPayload)
       Else
         Dim response As Byte() = client.UploadValues(url, NameValues)
-        ' The reply is decoded as ASCII, so any non-ASCII byte becomes "?".
-        rawJson = System.Text.Encoding.ASCII.GetString(response)
+        ' The reply is decoded as UTF-8.
+        rawJson = System.Text.Encoding.UTF8.GetString(response)
       End If
     Catch ex As Exception
       ' A Nothing result skips parsing and also clears LastResponse.
+      _LastException = ex
       result = Nothing
     End Try
     If result IsNot Nothing Then
