@@ -317,7 +317,7 @@ Namespace RaceTab
             Try
                 If Me.txtFilter.Text.Length > 0 Then
                     Dim dv As DataView = New DataView(Me.Data)
-                    dv.RowFilter = "Name LIKE '%" & Me.txtFilter.Text.Replace("'", "''") & "%'"
+                    dv.RowFilter = "Name LIKE '%" & EscapeLikeValue(Me.txtFilter.Text) & "%'"
 
                     Me.chklTeams.DataSource = dv
                 Else
@@ -340,10 +340,25 @@ Namespace RaceTab
                         Me.chklTeams.SetItemChecked(i, False)
                     End If
                 Next
-            Catch
-
+            Catch ex As Exception
+                MessageBox.Show("The team list could not be filtered: " & ex.Message)
             End Try
         End Sub
+
+        Private Function EscapeLikeValue(value As String) As String
+            Dim sb As New System.Text.StringBuilder()
+            For Each c As Char In value
+                Select Case c
+                    Case "["c, "]"c, "*"c, "%"c
+                        sb.Append("[").Append(c).Append("]")
+                    Case "'"c
+                        sb.Append("''")
+                    Case Else
+                        sb.Append(c)
+                End Select
+            Next
+            Return sb.ToString()
+        End Function
 
         Private Sub txtFilter_ButtonClick(sender As LiveTextBox) Handles txtFilter.ButtonClick
             If Me.isLoaded Then
