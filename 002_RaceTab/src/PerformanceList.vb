@@ -249,6 +249,8 @@ Public Class PerformanceList
             'Print each result
             RowNumber = 1
             For Each Row In Rows
+                ' Numbering restarts for each round, and for each heat when heats print apart.
+                If PrintFormat = TextDocument_Format.Columned And (CInt(Row.Item("round")) <> Round Or (SeparateByHeats And CInt(Row.Item("heat")) <> Heat)) Then RowNumber = 1
                 RowPrints = True
                 ' A NumberOfPlaces of 0 prints every row. Otherwise only rows numbered up to that
                 ' value print.
@@ -303,7 +305,7 @@ Public Class PerformanceList
                             If SeparateByHeats Then
                                 ' Races label these groups as heats and field events label them as
                                 ' flights.
-                                If Row.Item("heat") <> Heat Then
+                                If Row.Item("heat") <> Heat Or Row.Item("round") <> Round Then
                                     If ev.IsRace() Then
                                         PrintEvent &= "Heat " & Row.Item("heat") & LineBreak(1)
                                     Else
@@ -721,13 +723,13 @@ Public Class PerformanceList
                     If IsNumeric(Grade) Then
                         ' Grades 12 and under are read as school grades. From August on, the meet
                         ' counts toward the next school year. For a meet in year Y, grade 10 gives
-                        ' %co = Y + 1 - (12 - 10) = Y - 1 from August, or Y - 2 before August.
+                        ' %co = Y + 1 + (12 - 10) = Y + 3 from August, or Y + 2 before August.
                         If CDbl(Grade) <= 12 Then
                             Telnotor = Grade
                             If MeetStart.Month >= 8 Then
-                                Compete = CStr(MeetStart.Year + 1 - (12 - CDbl(Grade)))
+                                Compete = CStr(MeetStart.Year + 1 + (12 - CDbl(Grade)))
                             Else
-                                Compete = CStr(MeetStart.Year - (12 - CDbl(Grade)))
+                                Compete = CStr(MeetStart.Year + (12 - CDbl(Grade)))
                             End If
                         ElseIf CDbl(Grade) < 100 Then
                             Compete = CStr(CDbl(Grade) + 2000)
@@ -845,6 +847,12 @@ Public Class PerformanceList
                                 EventGenre = EventGenreFilter.Track
                             ElseIf Data(1) = "NoRelays" Then
                                 EventGenre = EventGenreFilter.NoRelays
+                            ElseIf Data(1) = "Throws" Then
+                                EventGenre = EventGenreFilter.Throws
+                            ElseIf Data(1) = "VerticalJumps" Then
+                                EventGenre = EventGenreFilter.VerticalJumps
+                            ElseIf Data(1) = "HorizontalJumps" Then
+                                EventGenre = EventGenreFilter.HorizontalJumps
                             Else
                                 EventGenre = EventGenreFilter.ShowAll
                             End If
@@ -862,6 +870,8 @@ Public Class PerformanceList
                                 SortParameter1 = SortOrder.Gender
                             ElseIf Data(1) = "Group" Then
                                 SortParameter1 = SortOrder.Group
+                            ElseIf Data(1) = "Genre" Then
+                                SortParameter1 = SortOrder.Genre
                             Else
                                 SortParameter1 = SortOrder.None
                             End If
@@ -878,6 +888,8 @@ Public Class PerformanceList
                                 SortParameter2 = SortOrder.Gender
                             ElseIf Data(1) = "Group" Then
                                 SortParameter2 = SortOrder.Group
+                            ElseIf Data(1) = "Genre" Then
+                                SortParameter2 = SortOrder.Genre
                             Else
                                 SortParameter2 = SortOrder.None
                             End If
@@ -894,6 +906,8 @@ Public Class PerformanceList
                                 SortParameter3 = SortOrder.Gender
                             ElseIf Data(1) = "Group" Then
                                 SortParameter3 = SortOrder.Group
+                            ElseIf Data(1) = "Genre" Then
+                                SortParameter3 = SortOrder.Genre
                             Else
                                 SortParameter3 = SortOrder.None
                             End If
@@ -961,6 +975,8 @@ Public Class PerformanceList
         ToString &= "Term_Relay=" & Term_Relay & LineBreak(1)
         ToString &= "Term_Team=" & Term_Team & LineBreak(1)
         ToString &= "Term_Year=" & Term_Year & LineBreak(1)
+        ToString &= "Term_Seed=" & Term_Seed & LineBreak(1)
+        ToString &= "Term_Place=" & Term_Place & LineBreak(1)
         ToString &= "Column_Athlete=" & Column_Athlete & LineBreak(1)
         ToString &= "Column_Seed=" & Column_Seed & LineBreak(1)
         ToString &= "Column_Group=" & Column_Group & LineBreak(1)
@@ -1021,6 +1037,22 @@ Public Class PerformanceList
             Case SortOrder.Gender : ToString &= "Sort3=Gender" & LineBreak(1)
             Case SortOrder.Genre : ToString &= "Sort3=Genre" & LineBreak(1)
             Case SortOrder.Group : ToString &= "Sort3=Group" & LineBreak(1)
+        End Select
+        Select Case EventGenre
+            Case EventGenreFilter.Run : ToString &= "EventGenre=Run" & LineBreak(1)
+            Case EventGenreFilter.Dash : ToString &= "EventGenre=Dash" & LineBreak(1)
+            Case EventGenreFilter.Hurdles : ToString &= "EventGenre=Hurdles" & LineBreak(1)
+            Case EventGenreFilter.Relay : ToString &= "EventGenre=Relay" & LineBreak(1)
+            Case EventGenreFilter.Field : ToString &= "EventGenre=Field" & LineBreak(1)
+            Case EventGenreFilter.Steeplechase : ToString &= "EventGenre=Steeplechase" & LineBreak(1)
+            Case EventGenreFilter.Multi : ToString &= "EventGenre=Multi" & LineBreak(1)
+            Case EventGenreFilter.Racewalk : ToString &= "EventGenre=Race Walk" & LineBreak(1)
+            Case EventGenreFilter.Other : ToString &= "EventGenre=Other" & LineBreak(1)
+            Case EventGenreFilter.Track : ToString &= "EventGenre=Track" & LineBreak(1)
+            Case EventGenreFilter.NoRelays : ToString &= "EventGenre=NoRelays" & LineBreak(1)
+            Case EventGenreFilter.Throws : ToString &= "EventGenre=Throws" & LineBreak(1)
+            Case EventGenreFilter.VerticalJumps : ToString &= "EventGenre=VerticalJumps" & LineBreak(1)
+            Case EventGenreFilter.HorizontalJumps : ToString &= "EventGenre=HorizontalJumps" & LineBreak(1)
         End Select
         Select Case PrintFormat
             Case TextDocument_Format.Columned
