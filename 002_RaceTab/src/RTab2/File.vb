@@ -36,7 +36,7 @@ Public Class File
             _XmlDoc.LoadXml(Xml)
             ' A missing version attribute makes SelectSingleNode return Nothing. The InnerText
             ' call then throws, which surfaces as "Invalid XML File" along with any parse error.
-            _RtabVersion = Convert.ToDouble(_XmlDoc.SelectSingleNode("/rtab/@version").InnerText)
+            _RtabVersion = Convert.ToDouble(_XmlDoc.SelectSingleNode("/rtab/@version").InnerText, System.Globalization.CultureInfo.InvariantCulture)
         Catch e As Exception
             Throw New Exception("Invalid XML File: " & e.ToString)
         End Try
@@ -259,7 +259,7 @@ Public Class File
                 If Paid IsNot Nothing Then
                     ' Only a value of 1 gives "Y", and any other number gives "N". An athlete with
                     ' no paid element gets empty strings rather than "N".
-                    If Paid.SelectSingleNode("@value").Value = 1 Then
+                    If GetAttribute(Paid, "@value", "0", False) = 1 Then
                         NRow("paid") = "Y"
                         NRow("paid_note") = Paid.InnerText
                     Else
@@ -402,6 +402,8 @@ Public Class File
             NRow("id") = Node.SelectSingleNode("@id").InnerText
             NRow("event_name") = Node.SelectSingleNode("name").InnerText
             NRow("sex") = Node.SelectSingleNode("gender/@sex").InnerText.ToUpper
+            Dim DivNode As XmlNode = _XmlDoc.SelectSingleNode("/rtab/divisions/division[@id='" & DivisionId & "']")
+            NRow("division") = If(DivNode IsNot Nothing, DivNode.InnerText, "")
             NRow("round") = R.SelectSingleNode("@number").InnerText
             NRow("round_name") = "Round " & R.SelectSingleNode("@number").InnerText
             ' Event flags (@score, @relay, @completed) are compared numerically with 1, unlike
@@ -553,7 +555,7 @@ Public Class File
                         End If
                         Row("team_name") = TName
                         Row("team_abbreviation") = TAb
-                        Row("athlete_gender") = GetElement(Ath, "gender/@sex", "m")
+                        Row("athlete_gender") = GetAttribute(Ath, "gender/@sex", "m")
                         Row("athlete_grade") = GetElement(Ath, "year", "")
                         Row("athlete_age") = GetElement(Ath, "age", "", False)
                         Row("athlete_birthdate") = GetElement(Ath, "birth", "", False)
@@ -744,10 +746,9 @@ Public Class File
                                 NRow("team_name") = T.SelectSingleNode("name").InnerText
                                 NRow("team_abbreviation") = T.SelectSingleNode("abbreviation").InnerText
                                 Dim S As String = T.SelectSingleNode("@score").InnerText
-                                ' Here only the exact text "yes" marks a team as scored. GetTeam
-                                ' and GetTeamsTable treat anything but "no" as scored, and the
-                                ' relay branch below ignores case and defaults to "Yes".
-                                NRow("score_team") = IIf(S = "yes", True, False)
+                                ' Here "yes" in any case marks a team as scored, as in the relay branch
+                                ' below. GetTeam and GetTeamsTable treat anything but "no" as scored.
+                                NRow("score_team") = IIf(S.ToLower = "yes", True, False)
                                 Dim Leagues As XmlNodeList = T.SelectNodes("league/@id")
                                 NRow("leagues") = ""
                                 ' League ids are joined with commas, with no trailing comma. For
@@ -775,7 +776,7 @@ Public Class File
                             NRow("athlete_age") = ""
                             NRow("athlete_birth") = ""
                             NRow("athlete_hometown") = ""
-                            NRow("team_id") = ""
+                            NRow("team_id") = DBNull.Value
                             NRow("team_name") = ""
                             NRow("team_abbreviation") = ""
                             NRow("score_team") = False
@@ -822,9 +823,9 @@ Public Class File
                 NRow("seed") = GetElement(EntryNode, "seed", "")
                 NRow("place") = GetAttribute(EntryNode, "result/@place", "")
                 NRow("overall") = GetAttribute(EntryNode, "result/@overall", "")
-                NRow("note") = GetElement(EntryNode, "result/note", "")
-                NRow("time") = GetElement(EntryNode, "result/time", "")
-                NRow("heat") = GetElement(EntryNode, "@heat", "0")
+                NRow("note") = GetElement(EntryNode, "result/note", "", False)
+                NRow("time") = GetElement(EntryNode, "result/time", "", False)
+                NRow("heat") = GetAttribute(EntryNode, "@heat", "0")
                 IsValid = True
                 ' The league filter checks the entry's team. Entries whose team lacks that league
                 ' are left out and do not count toward "index".
@@ -1009,12 +1010,11 @@ Public Class File
 
     Private Sub SetElement(ByRef Parent As XmlElement, ByVal Xpath As String, ByVal Value As String)
         Dim Node As XmlNode = Parent.SelectSingleNode(Xpath)
-        ' An existing node is overwritten only when Value is non-empty. Otherwise a new element
-        ' named after the last path step is appended directly to Parent, even if a matching node
-        ' already exists.
+        ' An existing node is overwritten only when Value is non-empty. When no node matches, a new
+        ' element named after the last path step is appended directly to Parent.
         If Node IsNot Nothing And Value.Length > 0 Then
             Node.InnerText = Value
-        Else
+        ElseIf Node Is Nothing Then
             Dim Elem As XmlElement = _XmlDoc.CreateElement(Xpath.Substring(Xpath.LastIndexOf("/") + 1))
             If Value.Length > 0 Then Elem.InnerText = Value
             Parent.AppendChild(Elem)
