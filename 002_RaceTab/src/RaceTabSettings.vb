@@ -37,7 +37,7 @@ Public Class RaceTabSettings
         End Get
         Set(value As String)
             ' If there's at least 4 characters in the string (because 3rd can be drive, and 4th is \ = "C:\")
-            If value.Length > 3 Then
+            If value IsNot Nothing AndAlso value.Length > 3 Then
                 ' We can't end with a backslash or it'll mess up directory detection
                 If value.EndsWith("\") Then value = value.Substring(0, value.Length - 1)
                 ' Creates the directory if it doesn't exist, ensuring we have a valid directory
@@ -342,6 +342,7 @@ Public Class RaceTabSettings
     Public Sub Execute(ByVal Sql As String)
         Dim sqlCmd As SQLiteCommand
         sqlCmd = New SQLiteCommand(Database)
+        Using sqlCmd
         sqlCmd.CommandText = Sql
         Try
             sqlCmd.ExecuteNonQuery()
@@ -359,6 +360,7 @@ Public Class RaceTabSettings
                 End Try
             End Try
         End Try
+        End Using
     End Sub
     Public Function GetAll(ByVal Sql As String) As DataTable
         Dim ReturnTable As New DataTable
@@ -368,7 +370,12 @@ Public Class RaceTabSettings
         sqlCmd = New SQLiteCommand(Database)
         sqlCmd.CommandText = Sql
         sqlAdapter = New SQLiteDataAdapter(sqlCmd)
-        sqlAdapter.Fill(ReturnTable)
+        Try
+            sqlAdapter.Fill(ReturnTable)
+        Finally
+            sqlAdapter.Dispose()
+            sqlCmd.Dispose()
+        End Try
         Return ReturnTable
     End Function
     ''' <summary>
@@ -384,7 +391,12 @@ Public Class RaceTabSettings
         sqlCmd = New SQLiteCommand(Database)
         sqlCmd.CommandText = Sql
         sqlAdapter = New SQLiteDataAdapter(sqlCmd)
-        sqlAdapter.Fill(ReturnTable)
+        Try
+            sqlAdapter.Fill(ReturnTable)
+        Finally
+            sqlAdapter.Dispose()
+            sqlCmd.Dispose()
+        End Try
         If ReturnTable.Rows.Count > 0 Then
             If col = Nothing Then
                 Return CStr(ReturnTable.Rows(0)(0))
@@ -406,7 +418,12 @@ Public Class RaceTabSettings
         sqlCmd = New SQLiteCommand(Database)
         sqlCmd.CommandText = Sql
         sqlAdapter = New SQLiteDataAdapter(sqlCmd)
-        sqlAdapter.Fill(ReturnTable)
+        Try
+            sqlAdapter.Fill(ReturnTable)
+        Finally
+            sqlAdapter.Dispose()
+            sqlCmd.Dispose()
+        End Try
         Return ReturnTable.Rows.Count
     End Function
     ''' <summary>
@@ -420,7 +437,12 @@ Public Class RaceTabSettings
         sqlCmd = New SQLiteCommand(Database)
         sqlCmd.CommandText = Sql
         sqlAdapter = New SQLiteDataAdapter(sqlCmd)
-        sqlAdapter.Fill(ReturnTable)
+        Try
+            sqlAdapter.Fill(ReturnTable)
+        Finally
+            sqlAdapter.Dispose()
+            sqlCmd.Dispose()
+        End Try
         If ReturnTable.Rows.Count > 0 Then
             Return ReturnTable.Rows(0)
         Else
@@ -443,9 +465,9 @@ Public Class RaceTabSettings
                 Return
             End Try
         End If
-        ' When this setting is missing, the default of 2010 is stored and the table is not
-        ' rebuilt. Only a stored value below 2010 rebuilds it.
-        If CInt(GetSetting("Age Grading Version", 2010)) < 2010 Then
+        ' When this setting is missing, the default of 0 is stored and the table is built.
+        ' Any stored value below 2010 rebuilds it.
+        If CInt(GetSetting("Age Grading Version", 0)) < 2010 Then
             Try
                 CreateAgeGradingTable()
                 EditSetting("Age Grading Version", 2010)
