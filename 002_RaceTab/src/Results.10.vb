@@ -114,7 +114,7 @@ Partial Public Class Results
         If Meet.IsTrack Then
             Me.ShowTeamScoreExtra = True
             Me.ShowFieldSeries = True
-            Me.ShowSplits = CType(-1, SplitsBehavior)
+            Me.ShowSplits = SplitsBehavior.Below
         Else
             Me.ShowNonFinishers = False
             Me.ShowNonStarters = False
