@@ -27,6 +27,7 @@ Partial Public Class Results
                 End If
 
                 Dim rows() As DataRow = tc.getDataRows
+                Dim jsonRows As String = ""
 
                 ' A collection with no rows adds nothing at all, not even a heading.
                 If rows.Length > 0 Then
@@ -63,7 +64,7 @@ Partial Public Class Results
                         ret = ret & LineBreak(1)
                         ret = ret & Repeat("="c, LineLength) & LineBreak(1)
                     ElseIf PrintFormat = TextDocument_Format.Json Then
-                    Else
+                    ElseIf PrintFormat <> TextDocument_Format.Csv Then
 
                         ret = ret & tc.ThisEvent.Name.ToUpper & " TEAMS -- "
                     End If
@@ -166,19 +167,19 @@ Partial Public Class Results
                             ret = ret & CsvDelimter & row("place") & CsvDelimter & row("team_name") & CsvDelimter & row("points") & LineBreak(1)
                         ElseIf PrintFormat = TextDocument_Format.Json Then
                             ' The comma goes before every entry except the first.
-                            If ret.Length > 0 Then
-                                ret = ret & ","
+                            If jsonRows.Length > 0 Then
+                                jsonRows = jsonRows & ","
                             End If
                             ' Each team becomes "r<place>":[team_id,points], in the order declared
                             ' by the cols map below.
-                            ret = ret & """r" & row("place") & """:[" & row("team_id") & "," & row("points") & "]"
+                            jsonRows = jsonRows & """r" & row("place") & """:[" & row("team_id") & "," & row("points") & "]"
                         End If
                     Next
                     If PrintFormat = TextDocument_Format.Json Then
-                        If ret.Length > 0 Then
+                        If jsonRows.Length > 0 Then
                             ' The leading comma lets this property be appended after earlier
                             ' properties of an enclosing JSON object.
-                            ret = ",""scores" & ev.Id & """:{" & """cols"":{""team_id"":0,""points"":1},""rows"":{" & ret & "}}"
+                            ret = ret & ",""scores" & ev.Id & """:{" & """cols"":{""team_id"":0,""points"":1},""rows"":{" & jsonRows & "}}"
                         End If
                     End If
                 End If
@@ -243,7 +244,7 @@ Partial Public Class Results
                 ret = ret & LineBreak(1)
                 ret = ret & Repeat("="c, LineLength) & LineBreak(1)
             ElseIf PrintFormat = TextDocument_Format.Json Then
-            Else
+            ElseIf PrintFormat <> TextDocument_Format.Csv Then
                 ret = ret & tc.ThisEvent.Name.ToUpper & " TEAMS -- "
             End If
             ' Snowshoe places are positions in row order and ignore row("place"). Every row
