@@ -133,9 +133,9 @@ Partial Public Class Results
                     If Me.SplitPointID > 0 Then
                         ' Net time is the read minus the entry's start and its wave offset, e.g.
                         ' 1000 - 100 - 30 = 870. IFNULL makes athletes without a wave subtract 0.
-                        sql &= " sp.split_time - e.start_time - IFNULL(w.time_offset, 0) AS adjusted_time, sp.split_time,"
+                        sql &= " sp.split_time - e.start_time - " & If(ev.IsRunningRelay, "0", "IFNULL(w.time_offset, 0)") & " AS adjusted_time, sp.split_time,"
                     Else
-                        sql &= " e.finish_time - e.start_time - IFNULL(w.time_offset, 0) AS adjusted_time,"
+                        sql &= " e.finish_time - e.start_time - " & If(ev.IsRunningRelay, "0", "IFNULL(w.time_offset, 0)") & " AS adjusted_time,"
                     End If
                 End If
             End If
@@ -221,7 +221,7 @@ Partial Public Class Results
                     sql &= " AND e.round In (SELECT number FROM rounds WHERE event_id=" & ev.Id & " And session_id=" & Me.SessionID & ")"
                 End If
             End If
-            If Me.TeamID > 0 Then sql &= " AND a.team_id=" & Me.TeamID
+            If Me.TeamID > 0 Then sql &= If(ev.IsRunningRelay, " AND e.team_id=", " AND a.team_id=") & Me.TeamID
 
             ' Precedence: ExcludeOverall wins, e.g. 3 keeps places 4 and later. NumberOfPlaces is
             ' ignored while team scores are shown. The finishers-only filter applies only when
@@ -232,7 +232,7 @@ Partial Public Class Results
             ElseIf Me.NumberOfPlaces > 0 And Me.ShowTeamScores = False Then
                 sql &= " AND (CAST(e.heat_place AS INTEGER) BETWEEN 1 AND " & Me.NumberOfPlaces & ")"
             ElseIf Me.SplitPointID <= 0 And Me.ShowNonFinishers = False And Me.ShowNonStarters = False Then
-                sql &= " AND heat_place > 0 And e.finish_time > 0"
+                sql &= " AND e.heat_place > 0 And e.finish_time > 0"
             End If
 
             If ev.IsRunningRelay = False Then
@@ -418,7 +418,7 @@ Partial Public Class Results
         End If
 
         ' A heat column is only needed when the round has more than one heat.
-        If ev.NumberOfHeats(Round) > 1 And Column_Heat > 0 Then iLength += Column_Heat + 1
+        If ev.NumberOfHeats(Round) > 1 And Column_Heat > 0 And Me.MultipleHeatsDisplay = MultipleHeatsDisplayBehavior.Combined Then iLength += Column_Heat + 1
 
         ' Points show for scored finals and for every multi-event subevent.
         If ev.IsScored And ev.IsFinals(Round) And Column_Points > 0 Then
