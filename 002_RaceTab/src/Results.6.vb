@@ -97,7 +97,7 @@ Partial Public Class Results
                         Else
                             Format = Format.Replace("%by", d.Year.ToString.Substring(2))
                         End If
-                        Format = Format.Replace("%bd", d.ToString())
+                        Format = Format.Replace("%bd", d.ToShortDateString())
                     Catch ex As Exception
                         Format = Format.Replace("%by", "")
                         Format = Format.Replace("%bd", "")
