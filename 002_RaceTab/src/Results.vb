@@ -149,8 +149,9 @@ Partial Public Class Results
     Public Overrides Function Print() As String
         'Prepare our datasets
         resetResults()
-        ' This turns the option off on the object itself, so it stays off for later Print calls
-        ' even if record types are added.
+        ' This turns the option off on the object itself for this call only; it is restored before
+        ' Print returns.
+        Dim bShowRecords As Boolean = Me.ShowRecords
         If Me.ShowRecords AndAlso Me.Meet.RecordType_GetAll.Rows.Count = 0 Then
             Me.ShowRecords = False
         End If
@@ -186,6 +187,7 @@ Partial Public Class Results
             OnProgressCompleted("Done")
         End If
 
+        Me.ShowRecords = bShowRecords
         Return op
     End Function
 
@@ -240,6 +242,10 @@ Partial Public Class Results
                             _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         End If
                         If _Results.Trim.Length > 0 Then
+                            If PrintFormat = TextDocument_Format.Json Then
+                                _Results = """r" & ev.Id & """:" & _Results
+                                If Results.Length > 0 Then _Results = "," & _Results
+                            End If
                             If isHumanReadable Then
                                 If OneEventPerPage Then
                                     _Results &= "--page break--" & LineBreak(1)
@@ -280,6 +286,7 @@ Partial Public Class Results
 
         Dim Results As String = ""
         Dim dtTeams As DataTable = Me.Meet.Team_GetAll(0)
+        Dim _TeamScoreBehavior As TeamResultsCollection.ScoringRules.TeamScoreBehavior = TeamScoreBehavior
 
         Dim _Results As String = ""
         Dim ncTeams As Integer = 0
@@ -288,7 +295,7 @@ Partial Public Class Results
         For Each row As DataRow In dtTeams.Rows
             TeamID = CInt(row("id"))
             ' This overwrites the public setting, so ShowTeamScores stays False for every later
-            ' team and after Print returns. No team score table is printed in this mode.
+            ' team until it is restored after the loop. No team score table is printed in this mode.
             TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.Hidden
             If isHumanReadable Then
                 Results &= LineBreak(1) & row("name").ToString.ToUpper & LineBreak(2)
@@ -302,6 +309,10 @@ Partial Public Class Results
                     If bPrintThisEvent Then
                         _Results = PrintEvent(ev, False)
                         If _Results.Trim.Length > 0 Then
+                            If PrintFormat = TextDocument_Format.Json Then
+                                _Results = """r" & ev.Id & """:" & _Results
+                                If Results.Length > 0 Then _Results = "," & _Results
+                            End If
                             If isHumanReadable Then
                                 If OneEventPerPage Then
                                     _Results &= "--page break--" & LineBreak(1)
@@ -321,6 +332,7 @@ Partial Public Class Results
             OnProgressUpdated(ncTeams, ncTeams & " of " & Num & " Teams Processed")
             System.Windows.Forms.Application.DoEvents()
         Next
+        TeamScoreBehavior = _TeamScoreBehavior
 
         Return Results
     End Function
@@ -349,9 +361,10 @@ Partial Public Class Results
                     Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.None)
                     If EventID > 0 AndAlso ev.Id <> EventID Then bPrintThisEvent = False
                     If bPrintThisEvent Then
-                        If PrintFormat = TextDocument_Format.Json And Results.Length > 0 Then Results &= ","
                         _Results = PrintEvent(ev, False)
                         If _Results.Trim.Length > 0 Then
+                            If PrintFormat = TextDocument_Format.Json Then _Results = """r" & ev.Id & """:" & _Results
+                            If PrintFormat = TextDocument_Format.Json And Results.Length > 0 Then Results &= ","
                             If ShowTeamScores And Not Meet.IsTrack Then
                                 _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                             End If
@@ -415,7 +428,7 @@ Partial Public Class Results
                             _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         End If
                     ElseIf PrintFormat = TextDocument_Format.Json Then
-                        If (ncEvents > 0) Then
+                        If (Results.Length > 0) Then
                             _Results &= ","
                         End If
                         ' Event id 12 becomes the key "r12".
@@ -471,7 +484,12 @@ Partial Public Class Results
                     Dim bPrintThisEvent As Boolean = (PrintFormat <> TextDocument_Format.None)
                     If EventID > 0 AndAlso ev.Id <> EventID Then bPrintThisEvent = False
                     If bPrintThisEvent Then
-                        Results &= PrintEvent(ev, False)
+                        Dim _Results As String = PrintEvent(ev, False)
+                        If PrintFormat = TextDocument_Format.Json And _Results.Trim.Length > 0 Then
+                            _Results = """r" & ev.Id & """:" & _Results
+                            If Results.Length > 0 Then _Results = "," & _Results
+                        End If
+                        Results &= _Results
                         If _ShowTeamScores And Not Me.Meet.IsTrack Then Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         If isHumanReadable Then
                             If OneEventPerPage Then
