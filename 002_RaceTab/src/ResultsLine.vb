@@ -632,8 +632,8 @@ Public Class ResultsLine
         Else
             ' Text places such as "X" are kept for display, and MeetEvent.SortPlace maps them to a
             ' numeric sort position.
-            DisplayPlace = Row("heat_place") 'non numeric place "X" for DNS
-            SortPlace = MeetEvent.SortPlace(Row("heat_place"))
+            DisplayPlace = Util.IfNull(Row("heat_place"), "") 'non numeric place "X" for DNS
+            SortPlace = MeetEvent.SortPlace(Util.IfNull(Row("heat_place"), ""))
         End If
 
 
@@ -643,7 +643,7 @@ Public Class ResultsLine
 
             If meters > 399 Then
                 'Calculate pacing info
-                MilePace = ev.UnitsToText(CInt(Units / (meters / 1608)), 0, MeetEvent.UnitsOfMeasure.EventDefault, False)
+                MilePace = ev.UnitsToText(CInt(Units / (meters / 1609.344)), 0, MeetEvent.UnitsOfMeasure.EventDefault, False)
                 KilometerPace = ev.UnitsToText(CInt(Units / (meters / 1000)), 0, MeetEvent.UnitsOfMeasure.EventDefault, False)
             End If
         End If
