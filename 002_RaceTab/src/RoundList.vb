@@ -74,7 +74,7 @@ Public Class RoundList
 
 				If Column_Blank > 0 Then OutString &= Repeat("_"c, Column_Blank) & " "
 
-				If Column_When > 0 Then OutString &= "  " & Left(getDateString(row("start_time"), Column_When), Column_When, " ") & "   "
+				If Column_When > 0 Then OutString &= "  " & Left(getDateString(Util.IfNull(row("start_time"), ""), Column_When), Column_When, " ") & "   "
 				If Column_EventNum > 0 Then OutString &= Left(row("number"), Column_EventNum, " ") & " "
 				If Column_Name > 0 Then OutString &= Left(row("event_name"), Column_Name, " ") & " "
 				' A null round_number or number_of_rounds counts as 1.
