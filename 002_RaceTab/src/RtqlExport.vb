@@ -133,8 +133,9 @@ Public Class RtqlExport
                     For Each f As Filter In Filters(table.TableName)
                         ' A table's filters are joined with AND. A table without filters passes an
                         ' empty string.
-                        If filter.Length > 0 Then filter &= " AND "
-                        filter &= f.GetSql()
+                        Dim part As String = f.GetSql()
+                        If filter.Length > 0 AndAlso part.Length > 0 Then filter &= " AND "
+                        filter &= part
                     Next
                 End If
 
@@ -153,7 +154,7 @@ Public Class RtqlExport
                                 Else
                                     ' Text stays on one line and inside its quotes. For example,
                                     ' He said "hi" becomes "He said ``hi``".
-                                    _outputBuffer &= """" & r(col.Name).ToString.Replace(vbNewLine, ", ").Replace("""", "``") & """; "
+                                    _outputBuffer &= """" & r(col.Name).ToString.Replace(vbNewLine, ", ").Replace(vbCr, ", ").Replace(vbLf, ", ").Replace("""", "``") & """; "
                                 End If
                             End If
                         Next
