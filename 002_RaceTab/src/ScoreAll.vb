@@ -93,11 +93,11 @@ Public Class ScoreAll
                                 End If
 
                                 total_place += 1
-                            End If
 
-                            cur_round = er("round")
-                            cur_heat = er("heat")
-                            LastEntry = er
+                                cur_round = er("round")
+                                cur_heat = er("heat")
+                                LastEntry = er
+                            End If
                         End If
                     Catch ex As Exception
 
@@ -121,7 +121,11 @@ Public Class ScoreAll
                 If Meet.Settings.GetValue("Time Preference", "Actual") = "Actual" Then
                     sql &= " e.finish_time AS adjusted_time,"
                 Else
-                    sql &= " e.finish_time - e.start_time - IFNULL(w.time_offset, 0) AS adjusted_time,"
+                    If ev.IsRunningRelay Then
+                        sql &= " e.finish_time - e.start_time AS adjusted_time,"
+                    Else
+                        sql &= " e.finish_time - e.start_time - IFNULL(w.time_offset, 0) AS adjusted_time,"
+                    End If
                 End If
             End If
             sql &= " e.event_id, e.round, e.heat, e.heat_place"
