@@ -186,12 +186,13 @@ Public Class ScoreSheet
         Dim ThrowJumpRoundsLeft As Integer = IIf(ev.IsThrow, ThrowsTrialsAttempts, JumpsTrialsAttempts)
         Dim ThrowJumpRoundsRight As Integer = IIf(ev.IsThrow, ThrowsFinalsAttempts, JumpsFinalsAttempts)
 
-        For rd As Integer = 1 To ev.NumberOfRounds + 1
+        For rd As Integer = 1 To ev.NumberOfRounds
             Dim NumHeats As Integer = ev.NumberOfHeats(rd)
-            For ht As Integer = 1 To NumHeats + 1
-                ' The break is written only once PrintedFirstEvent is set, so the first sheet of
-                ' the report does not start with an empty page.
-                If Me.OneHeatPerPage And PrintedFirstEvent Then report &= "--page break--" & Me.LineBreak(1)
+            For ht As Integer = 1 To NumHeats
+                ' The break is written before every flight but the first of the event. The first
+                ' flight gets one only when events share pages and PrintedFirstEvent is set, so
+                ' the first sheet of the report does not start with an empty page.
+                If Me.OneHeatPerPage And (report.Length > 0 Or (PrintedFirstEvent And Not Me.OneEventPerPage)) Then report &= "--page break--" & Me.LineBreak(1)
                 'HEADING
                 If Me.ShowEventNumber Then
                     report &= Me.Center("Event #" & ev.EventNumber & " - " & ev.Name & " - " & ev.GetRoundName(rd), Me.LineLength, " ")
@@ -280,11 +281,10 @@ Public Class ScoreSheet
         Dim ThrowJumpRoundsRight As Integer = IIf(ev.IsThrow, ThrowsFinalsAttempts, JumpsFinalsAttempts)
 
         If dt.Rows.Count > 0 Then
-            ' Rows are always grouped by round. Heat joins the sort only when OneHeatPerPage is
-            ' set, so with it off, rows of different heats in a round keep database order and each
-            ' change of heat starts a new table.
+            ' Rows are always grouped by round and then heat, so each change of heat starts a new
+            ' table.
             Dim ord As String = "round ASC"
-            If Me.OneHeatPerPage Then ord &= ", heat ASC"
+            ord &= ", heat ASC"
             If SortEntriesBy = ScoreSheet.SortEntriesParam.Lane Then
                 ' lane_sort is the numeric lane, or 99999 when the lane is not numeric, so such
                 ' entries sort after all numbered lanes.
@@ -328,7 +328,6 @@ Public Class ScoreSheet
                     If r("round") <> LastRnd Or r("heat") <> LastHt Then
                         Flight = Flight + 1
                         pl = 1
-                        If Me.OneHeatPerPage And Flight > 1 Then report &= "--page break--" & Me.LineBreak(1)
 
                         If Me.ShowEventNumber Then
                             report &= Me.Center("Event #" & ev.EventNumber & " - " & ev.Name, Me.LineLength, " ")
@@ -757,17 +756,17 @@ Public Class ScoreSheet
                             ' grade is in expected range, use it to figure out school year
                             g = gr
                             If mdt.Month >= 8 Then
-                                c = (mdt.Year + 1) - (12 - CDbl(gr))
+                                c = (mdt.Year + 1) + (12 - CDbl(gr))
                             Else
-                                c = mdt.Year - (12 - CDbl(gr))
+                                c = mdt.Year + (12 - CDbl(gr))
                             End If
                         ElseIf CDbl(gr) < 100 Then
                             ' grade looks like two-digit school year (current) - convert it to graduation year
                             c = CDbl(gr) + 2000
                             If mdt.Month >= 8 Then
-                                g = (12 - mdt.Year) - (CDbl(gr) + 2000) + 1
+                                g = 12 - ((CDbl(gr) + 2000) - mdt.Year - 1)
                             Else
-                                g = (12 - mdt.Year) - (CDbl(gr) + 2000)
+                                g = 12 - ((CDbl(gr) + 2000) - mdt.Year)
                             End If
                         ElseIf CDbl(gr) > 2000 Then
                             ' grade looks like four-digit school year (current) - use it to derive current grade
