@@ -233,8 +233,8 @@ Public Class Seeder
                         If l > NumberOfPositionsPerHeat Then
                             ' With alleys, positions past one heat's lanes roll into the next
                             ' alley. Example: 8 lanes, position 9 gives lane 1 in alley B.
-                            j = Math.Floor(l / NumberOfPositionsPerHeat)
-                            f = l Mod NumberOfPositionsPerHeat
+                            j = Math.Floor((l - 1) / NumberOfPositionsPerHeat)
+                            f = ((l - 1) Mod NumberOfPositionsPerHeat) + 1
                         Else
                             j = 0
                         End If
@@ -257,8 +257,8 @@ Public Class Seeder
                     If NumberOfPositionsPerAlley > 1 Then
                         Dim f As Integer = l
                         If l > NumberOfPositionsPerHeat Then
-                            j = Math.Floor(l / NumberOfPositionsPerHeat)
-                            f = l Mod NumberOfPositionsPerHeat
+                            j = Math.Floor((l - 1) / NumberOfPositionsPerHeat)
+                            f = ((l - 1) Mod NumberOfPositionsPerHeat) + 1
                         Else
                             j = 0
                         End If
@@ -285,7 +285,7 @@ Public Class Seeder
                             ' Example: 8 lanes, drawn value 9 gives Ceiling(9 / 8) - 1 = 1, alley
                             ' B, lane 1.
                             j = Math.Ceiling(l / NumberOfPositionsPerHeat) - 1
-                            l = l Mod NumberOfPositionsPerHeat
+                            l = ((l - 1) Mod NumberOfPositionsPerHeat) + 1
                         Else
                             j = 0
                         End If
@@ -306,8 +306,8 @@ Public Class Seeder
 
                         Dim f As Integer = l
                         If l > NumberOfPositionsPerHeat Then
-                            j = Math.Floor(l / NumberOfPositionsPerHeat)
-                            f = l Mod NumberOfPositionsPerHeat
+                            j = Math.Floor((l - 1) / NumberOfPositionsPerHeat)
+                            f = ((l - 1) Mod NumberOfPositionsPerHeat) + 1
                         Else
                             j = 0
                         End If
@@ -432,11 +432,11 @@ Public Class Seeder
 
 
                 ' For BestLast, lowerBound of -1 makes the walk start at the last heat and head
-                ' toward heat 1. Starting with dirReversed True keeps the second row in the start
-                ' heat too. Math.Min keeps nextHeat at 1 when there is a single heat.
+                ' toward heat 1. Starting with dirReversed False sends the second row to the next
+                ' heat, as BestFirst does. Math.Min keeps nextHeat at 1 when there is a single heat.
                 If (Heats_Order = HeatOrderMethod.BestLast) Then
                     fastHeat = NumberOfHeats
-                    dirReversed = True
+                    dirReversed = False
                     fast = NumberOfHeats
                     fastHeat = 1
                     nextHeat = Math.Min(2, NumberOfHeats)
@@ -575,6 +575,7 @@ Public Class Seeder
                     dtNew.ImportRow(row)
                 Next
             ElseIf (Heats_Separation = HeatSeparationMethod.BestTogether) Then
+                t = 1
                 For index As Integer = 0 To dv.Count - 1
                     Dim row As DataRow = dv(index).Row
                     row.Item("heat") = t
@@ -838,7 +839,7 @@ Public Class Seeder
                         r.Item("qualify_char") = "q"
                         ' Places that are not numeric are skipped. An empty place becomes "0",
                         ' which is never above a non-negative AdvancersByPlace.
-                        If (IsNumeric(r.Item("heat_place")) AndAlso CInt(r.Item("heat_place")) > AdvancersByPlace) Then
+                        If (IsNumeric(r.Item("heat_place")) AndAlso CInt(r.Item("heat_place")) > Math.Max(AdvancersByPlace, 1)) Then
                             If (count >= max) Then
                                 Exit For
                             End If
