@@ -332,9 +332,9 @@ Public Class HeatSeeder
             If CurrentHeat Is Nothing Then Exit For
             CurrentHeat.AddToHeat(row)
 
-            ' Serpentine with heats 1,2,3 seeds 1,2,3,3,2,1,1,2 and so on. At heat 1 or heat
-            ' Heats.Count, the flag keeps the next entry in the same heat before the direction
-            ' flips. Full heats are skipped by NextHeat.
+            ' Serpentine with heats 1,2,3 seeds 1,2,3,3,2,1,1,2 and so on. At the first or last
+            ' position in HeatOrder, the flag keeps the next entry in the same heat, unless it is
+            ' full, before the direction flips. Full heats are skipped by NextHeat.
             If Rules.HeatAssignment = Rules.HeatAssignmentMethod.Serpentine Then
                 'serpentine
                 'Down and come back up for the next heat. Don't increase/decrease the heat we just did.
@@ -344,8 +344,13 @@ Public Class HeatSeeder
                     SerpentineRate *= -1
                     NextHeat(SerpentineRate)
                 Else
-                    If (CurrentHeat.HeatNumber = 1 And SerpentineRate < 0) Or (CurrentHeat.HeatNumber = Rules.Heats.Count And SerpentineRate > 0) Then
-                        SortUserAssignment = True
+                    If (HeatIndex = 0 And SerpentineRate < 0) Or (HeatIndex = HeatOrder.Length - 1 And SerpentineRate > 0) Then
+                        If CurrentHeat.isFull Then
+                            SerpentineRate *= -1
+                            NextHeat(SerpentineRate)
+                        Else
+                            SortUserAssignment = True
+                        End If
                     Else
                         NextHeat(SerpentineRate)
                     End If
