@@ -47,7 +47,14 @@ Friend Class LaneSeeder
         ' "Lane Preferences N", where N is the number of lanes.
         If Rules.LaneAssignment = LaneAssignmentMethod.LanePreferences And Rules.CurrentEvent.IsRace Then
             'teams lane preferences.
-            LanesOrder = Settings.GetSetting("Lane Preferences " & Heat.NumberOfLanes, "").Split(",")
+            Dim Preferences() As String = Settings.GetSetting("Lane Preferences " & Heat.NumberOfLanes, "").Split(",")
+            If Preferences.Length = Heat.NumberOfLanes AndAlso Array.IndexOf(Preferences, "") < 0 Then
+                LanesOrder = Preferences
+            Else
+                For i = 1 To Heat.NumberOfLanes
+                    LanesOrder(i - 1) = i
+                Next
+            End If
         ElseIf Rules.LaneAssignment = LaneAssignmentMethod.Random Then
             'randomized lanes
             LanesOrder = Rules.getRandomizationTable(1, Heat.NumberOfLanes)
@@ -110,15 +117,15 @@ Friend Class LaneSeeder
             Dim TeamLaneNumbers() As String = TeamLaneHashTable.Item(TeamLaneKey).ToString.Split(",")
             Dim CountAssigned As Integer = 0
 
-            ' Lanes 3 and 5 with 2 per lane give 3A, 5A, 3B, 5B at positions 1–4. Positions count
-            ' within the team's list, not across the heat.
+            ' Lanes 3 and 5 with 2 per lane give 3A, 5A, 3B, 5B. Positions count across the heat,
+            ' in alley then lane order.
             Dim TeamLanes(TeamLaneNumbers.Length * Heat.NumberPerLane - 1) As Lane
             For AlleyNumber = 1 To Heat.NumberPerLane
                 Dim AlleyLabel As String = getAlleyLabel(Heat, AlleyNumber)
 
                 'add lanes here!
                 For Each LaneNumber In TeamLaneNumbers
-                    TeamLanes(CountAssigned) = New Lane(LaneNumber, AlleyLabel, CountAssigned + 1)
+                    TeamLanes(CountAssigned) = New Lane(LaneNumber, AlleyLabel, (AlleyNumber - 1) * Heat.NumberOfLanes + CInt(LaneNumber))
                     CountAssigned += 1
                 Next
             Next
