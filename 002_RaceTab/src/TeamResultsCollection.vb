@@ -27,7 +27,8 @@ Public Class TeamResultsCollection
     End Function
 
     Public Function getIndividualRelayResultsLineByTeam(ByRef ev As MeetEvent, teamId As Integer) As RelayResultsLine
-        Dim list = From v In IndividualRelayResults Where v.TeamId = teamId And v.EventId = Me.EventId
+        Dim EventId As Integer = ev.Id
+        Dim list = From v In IndividualRelayResults Where v.TeamId = teamId And v.EventId = EventId
 
         If list.Count > 0 Then
             Return list(0)
@@ -326,7 +327,7 @@ Public Class TeamResultsCollection
         Public Function isTie(ByRef line As ResultsLine) As Boolean
             If Me._previousPlace > 0 And line.DisplayPlace = Me._previousPlace Then
                 If Me.Points IsNot Nothing Then
-                    Me.PointsOnTable += IIf(Me._index < Me.Points.Length, Me.Points(Me._index), 0)
+                    Me.PointsOnTable += If(Me._index < Me.Points.Length, CDbl(Me.Points(Me._index)), 0)
                 End If
 
                 ' The first tie also records the previous line, so the list holds the whole tied
@@ -361,7 +362,7 @@ Public Class TeamResultsCollection
             ' against 0.
             If line.Units = Me._previousRelayUnits Then
                 If Me.Points IsNot Nothing Then
-                    Me.PointsOnTable += IIf(Me._index < Me.Points.Length, Me.Points(Me._index), 0)
+                    Me.PointsOnTable += If(Me._index < Me.Points.Length, CDbl(Me.Points(Me._index)), 0)
                 End If
 
                 If Me._relayTies.Count = 0 Then
@@ -395,7 +396,7 @@ Public Class TeamResultsCollection
             If line.isFinals And line.Units > 0 Then
                 For Each l In _resultsTies
                     If l IsNot line Then
-                        Dim t = Me._teamResultsCollection.GetTeam(l.TeamKey)
+                        Dim t = Me._teamResultsCollection.GetTeam(CStr(l.TeamId))
                         If t IsNot Nothing Then
                             t.subtractPoints(l, l.TeamPointsValue - line.TeamPoints)
                         End If
@@ -407,7 +408,7 @@ Public Class TeamResultsCollection
         Public Sub adjustTiedPoints(line As RelayResultsLine)
             For Each l In _relayTies
                 If l IsNot line Then
-                    Me._teamResultsCollection.GetTeam(l.TeamKey).subtractPoints(l.ThisEvent, l.TeamPointsValue - line.TeamPointsValue)
+                    Me._teamResultsCollection.GetTeam(CStr(l.TeamId)).subtractPoints(l.ThisEvent, l.TeamPointsValue - line.TeamPointsValue)
                     ' TeamPoints is a string, so the stored value is converted, reduced and
                     ' written back. Later readers of the line then see the shared value.
                     l.TeamPoints -= l.TeamPointsValue - line.TeamPointsValue
