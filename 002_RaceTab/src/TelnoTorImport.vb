@@ -18,12 +18,12 @@ Public Class TelnoTorImport
 
     Public BehaviorOnDuplicate As OverlayBehaviors = OverlayBehaviors.UseImport
     ''' <summary>
-    ''' This is true for every behavior except UseImport. The import methods branch on this
+    ''' This is true only for UseImport. The import methods branch on this
     ''' property, not on BehaviorOnDuplicate.
     ''' </summary>
     Public ReadOnly Property overlayOnDuplicateData() As Boolean 'backwards compatibility
         Get
-            Return BehaviorOnDuplicate <> TelnoTorImport.OverlayBehaviors.UseImport
+            Return BehaviorOnDuplicate = TelnoTorImport.OverlayBehaviors.UseImport
         End Get
     End Property
 
