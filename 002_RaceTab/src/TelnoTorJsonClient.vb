@@ -210,7 +210,7 @@ Public Class TelnoTorJsonClient
             If LastResponseOK Then Return True
         End If
 
-        _UserToken = ""
+        _UserToken = Nothing
         Return False
     End Function
     Public Sub SetCredentials(ByVal u As String, ByVal t As String)
@@ -243,6 +243,7 @@ Public Class TelnoTorJsonClient
             RespStream.Close()
         Catch ex As Exception
             ex.ToString()
+            If RespStream IsNot Nothing Then RespStream.Close()
             LastResponse = Nothing
             Return Nothing
         End Try
@@ -277,6 +278,8 @@ Public Class TelnoTorJsonClient
             RespStream.Close()
         Catch ex As Exception
             ex.ToString()
+            If RespStream IsNot Nothing Then RespStream.Close()
+            LastResponse = Nothing
             Return Nothing
         End Try
 
@@ -292,7 +295,7 @@ Public Class TelnoTorJsonClient
         Dim QueryString As String = ""
         QueryString &= "k=" & _AppName & "&h=" & HttpUtility.UrlEncode(AppHash)
 
-        QueryString &= "&u=" & _UserName & "&t=" & HttpUtility.UrlEncode(_UserToken)
+        QueryString &= "&u=" & HttpUtility.UrlEncode(_UserName) & "&t=" & HttpUtility.UrlEncode(_UserToken)
 
         Dim v As String
 
