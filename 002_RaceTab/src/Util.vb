@@ -213,9 +213,9 @@ Public Class Util
         'e.g. "12:00" or "2:45"
         'for just time
         Str = Str.ToUpper.Replace(":PM", " PM").Replace(":AM", " AM").Replace(" P.M.", " PM").Replace(" A.M.", " AM").Replace("/", "-").Replace("\", "-")
-        ' The branches test length only. A date with a time needs at least 17 characters, e.g.
-        ' "3-22-2014 8:45 AM", and that is parsed with the current culture.
-        If Str.Length > 16 And Str.Contains("-") Then
+        ' A date with a time, e.g. "3-22-2014 8:45 AM" or "3-2-2014 14:45", is recognised by its "-"
+        ' together with a ":" or a length of at least 17 characters, and is parsed with the current culture.
+        If (Str.Length > 16 Or Str.Contains(":")) And Str.Contains("-") Then
             Try
                 Return DateTime.Parse(Str)
             Catch ex As Exception
@@ -316,7 +316,7 @@ Public Class Util
         Try
             val = CInt(value)
         Catch ex As Exception
-            val = 0
+            val = defaultval
         End Try
         Return val
     End Function
@@ -334,7 +334,7 @@ Public Class Util
             ' gives False.
             val = CBool(value)
         Catch ex As Exception
-            val = False
+            val = defaultval
         End Try
         Return val
     End Function
@@ -346,7 +346,7 @@ Public Class Util
     ''' <returns>Array of lines</returns>
     Public Shared Function ExplodeTextToLines(Text As String) As String()
         If Text.Contains(vbCrLf) Then
-            Return Text.Split(vbCrLf)
+            Return Text.Split(New String() {vbCrLf}, StringSplitOptions.None)
         ElseIf Text.Contains(vbCr) Then
             Return Text.Split(vbCr)
         ElseIf Text.Contains(vbLf) Then
@@ -452,7 +452,7 @@ Public Class Util
     ''' Parse a full name
     ''' </summary>
     ''' <param name="Full">The full name to parse, either "FIRSTNAME LASTNAME" or "LASTNAME, FIRSTNAME"</param>
-    ''' <returns>An array containing [0]=first name [1]=last name</returns>
+    ''' <returns>An array containing [0]=last name [1]=first name</returns>
     Public Function GetFirstLastFromFull(Full As String) As String()
         Dim FirstName As String = "", LastName As String = ""
         ' Text before the comma goes to element 0 and text after it, including any leading space,
@@ -558,10 +558,14 @@ Public Class Util
     End Function
 
 
+    Private Shared ReadOnly RandomGenerator As New System.Random()
+
     Public Shared Function GetRandom(Min As Integer, Max As Integer) As Integer
-        Dim Generator As System.Random = New System.Random()
+        Dim Generator As System.Random = RandomGenerator
         ' Max is exclusive. Min = Max returns Min, and Min > Max throws.
-        Return Generator.Next(Min, Max)
+        SyncLock Generator
+            Return Generator.Next(Min, Max)
+        End SyncLock
     End Function
 
 #End Region
@@ -679,7 +683,7 @@ Public Class Util
                 Try
                     ' DeleteOnClose removes the probe on Close. Any failure, such as access denied
                     ' or read-only media, counts as not writable.
-                    Dim fs As IO.FileStream = IO.File.Create(strPath + "\test.txt", 8, IO.FileOptions.DeleteOnClose)
+                    Dim fs As IO.FileStream = New IO.FileStream(strPath + "\" + IO.Path.GetRandomFileName(), IO.FileMode.CreateNew, IO.FileAccess.Write, IO.FileShare.None, 8, IO.FileOptions.DeleteOnClose)
                     fs.Close()
                 Catch ex As Exception
                     IsPathWritable = False
