@@ -24,7 +24,7 @@ Public Class HttpResponse
     Public Sub SendString(ByVal content As String)
         ' Wraps the text as the response field of a JSON object. Double quotes are escaped so the
         ' string value stays closed.
-        SendResponse("{""response"":""" & content.Replace("""", "\""") & """}", "200 OK", "application/json")
+        SendResponse("{""response"":""" & content.Replace("\", "\\").Replace("""", "\""") & """}", "200 OK", "application/json")
     End Sub
 
     ' Send a response
@@ -66,10 +66,11 @@ Public Class HttpResponse
 
             Request.Client.Send(bHeader)
             Request.Client.Send(bContent)
-            Request.Client.Close()
 
         Catch ex As Exception
             ' Seems the connection has gone.....
+        Finally
+            Request.Client.Close()
         End Try
 
     End Sub
@@ -77,13 +78,14 @@ Public Class HttpResponse
     ' Invalid request, or file not found. Send the NotFound response with an optional message.
     Public Sub NotFound(Optional ByVal msg As String = "")
 
-        Me.SendResponse("{""error"":""" & msg & """}", ResponseCode.OK, "application/json")
+        Me.SendResponse("{""error"":""" & msg & """}", ResponseCode.NotFound, "application/json")
 
     End Sub
 
     ' Read and send a file
     Public Sub SendFile(ByVal filePath As String)
         If My.Computer.FileSystem.FileExists(filePath) Then
+            Dim headerSent As Boolean = False
             Try
 
                 ' The whole file is read into memory before the header is built, because
@@ -98,14 +100,19 @@ Public Class HttpResponse
                     "Content-Type: " & Me.getContentType(filePath) & vbCrLf & vbCrLf
                 )
 
+                headerSent = True
                 Request.Client.Send(bHeader)
                 Request.Client.Send(bContent)
                 Request.Client.Close()
 
             Catch ex As Exception
-                ' Any failure reading, typing or sending the file ends in the NotFound reply. A
-                ' path with no dot in its name also lands here, from getContentType.
-                Me.NotFound("")
+                ' A failure reading or typing the file ends in the NotFound reply. Once the header
+                ' has gone out, a failed send just closes the socket.
+                If headerSent Then
+                    Request.Client.Close()
+                Else
+                    Me.NotFound("")
+                End If
             End Try
         Else
             Me.NotFound("")
@@ -115,7 +122,7 @@ Public Class HttpResponse
     Public Function getContentType(ByVal filePath As String) As String
         ' The extension is taken from the last dot and lowercased, so photo.JPG maps the same as
         ' photo.jpg.
-        Dim ext As String = filePath.Substring(filePath.LastIndexOf(".")).ToLower()
+        Dim ext As String = Path.GetExtension(filePath).ToLower()
         Dim mimeTypes As New Dictionary(Of String, String)
         mimeTypes.Add(".bmp", "image/bmp")
         mimeTypes.Add(".gif", "image/gif")
@@ -143,7 +150,7 @@ Public Class HttpResponse
         mimeTypes.Add(".mp3", "audio/mpeg")
         mimeTypes.Add(".wma", "audio/x-ms-wma")
         mimeTypes.Add(".wav", "audio/x-wav")
-        mimeTypes.Add(".wmv", "audio/x-ms-wmv")
+        mimeTypes.Add(".wmv", "video/x-ms-wmv")
         mimeTypes.Add(".swf", "application/x-shockwave-flash")
         mimeTypes.Add(".avi", "video/avi")
         mimeTypes.Add(".mp4", "video/mp4")
@@ -164,7 +171,7 @@ Public Class HttpResponse
     End Function
 
     Public Structure ResponseCode
-        Public Shared OK As String = "202 OK"
+        Public Shared OK As String = "200 OK"
         Public Shared NotFound As String = "404 Not Found"
     End Structure
 End Class
