@@ -51,6 +51,8 @@ Public Class HttpServer
 
         Catch ex As Exception
             ' Couldn't start the server
+            If Server IsNot Nothing Then Server.Close()
+            Server = Nothing
             Return False
         End Try
         ' Start our listener thread
@@ -107,9 +109,10 @@ Public Class HttpServer
                 End Try
             End If
 
+            Dim HttpSocket As Socket = Nothing
             Try
                 ' We have a connection, accept it.
-                Dim HttpSocket As Socket = listener.EndAccept(result)
+                HttpSocket = listener.EndAccept(result)
                 ' Format our request
                 Dim request As New HttpRequest(HttpSocket)
                 ' Because sometimes you just need something to work with
@@ -118,7 +121,8 @@ Public Class HttpServer
                 ' reply through response themselves.
                 RaiseEvent onRequest(request, response)
             Catch ex As Exception
-                ' Nothing here yet...
+                ' Release the client connection when the request could not be handled
+                If HttpSocket IsNot Nothing Then HttpSocket.Close()
             End Try
 
         Else
