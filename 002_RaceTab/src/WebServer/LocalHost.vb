@@ -53,7 +53,7 @@ Public Class HttpRequest
         Dim startIndex As Integer = methodEnd + 1
         ' This is the URL length between the method and " HTTP". For "GET /a?b=1 HTTP/1.1", the
         ' URL starts at 4 and the length is 11 - 4 - 1 = 6, giving "/a?b=1".
-        Dim length As Integer = (RawRequest.LastIndexOf("HTTP") - startIndex) - 1
+        Dim length As Integer = (RawRequest.Split(ControlChars.Lf)(0).LastIndexOf("HTTP") - startIndex) - 1
 
         ' A malformed request leaves Method and URL empty and QueryString Nothing.
         If RawRequest.Length > 0 AndAlso methodEnd > 0 AndAlso length >= 0 Then
@@ -63,7 +63,7 @@ Public Class HttpRequest
             File = HttpUtility.UrlDecode(URL.Split("?"c)(0))
 
             If URL.Contains("?") Then
-                QueryString = HttpUtility.ParseQueryString(URL.Split("?"c)(1))
+                QueryString = HttpUtility.ParseQueryString(URL.Substring(URL.IndexOf("?"c) + 1))
             Else
                 QueryString = New System.Collections.Specialized.NameValueCollection
             End If
