@@ -46,7 +46,7 @@ Namespace RaceTab.WebServer
                     response.NotFound("File not found")
                 End If
             Catch ex As Exception
-                response.NotFound("File not found")
+                response.SendResponse("Internal Server Error", "500 Internal Server Error", "text/plain")
             End Try
         End Sub
 
@@ -57,10 +57,17 @@ Namespace RaceTab.WebServer
             ElseIf target_file = "/webapps" Then
                 target_file = "/webapps/index.html"
             End If
+            Dim base_dir As String
             If Debugger.IsAttached Then
-                target_file = "C:\Users\devuser\Google Drive\Development" & target_file.Replace("/", "\")
+                base_dir = "C:\Users\devuser\Google Drive\Development"
+                target_file = base_dir & target_file.Replace("/", "\")
             Else
-                target_file = My.Application.Info.DirectoryPath & target_file
+                base_dir = My.Application.Info.DirectoryPath
+                target_file = base_dir & target_file
+            End If
+            If Not System.IO.Path.GetFullPath(target_file).StartsWith(System.IO.Path.GetFullPath(System.IO.Path.Combine(base_dir, "webapps")) & System.IO.Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+                response.NotFound("File not found")
+                Return
             End If
             response.SendFile(target_file)
         End Sub
@@ -80,6 +87,7 @@ Namespace RaceTab.WebServer
                     response.SendResponse(Meet.Database.DataRowToJson(athlete_row), "200 OK", "application/json")
                     Return
                 End If
+                response.SendResponse("Not Found", "404 Not Found", "application/json")
             Else
                 If IsNumeric(request.QueryString("team_id")) Then
                     response.SendResponse(Meet.Database.DataTableToJSON(Meet.Athlete_GetByTeam(CInt(request.QueryString("team_id")), "")), "200 OK", "application/json")
@@ -124,6 +132,7 @@ Namespace RaceTab.WebServer
                     response.SendResponse(Meet.Database.DataRowToJson(point), "200 OK", "application/json")
                     Return
                 End If
+                response.SendResponse("Not Found", "404 Not Found", "application/json")
             Else
                 If IsNumeric(request.QueryString("event_id")) Then
                     response.SendResponse(Meet.Database.DataTableToJSON(Meet.SplitPoint_GetAllByEvent(CInt(request.QueryString("event_id")), 0, 0)), "200 OK", "application/json")
@@ -146,6 +155,7 @@ Namespace RaceTab.WebServer
                     response.SendResponse(Meet.Database.DataRowToJson(source), "200 OK", "application/json")
                     Return
                 End If
+                response.SendResponse("Not Found", "404 Not Found", "application/json")
             Else
                 response.SendResponse(Meet.Database.DataTableToJSON(Meet.SplitSource_GetAll()), "200 OK", "application/json")
             End If
@@ -159,6 +169,7 @@ Namespace RaceTab.WebServer
                     response.SendResponse(Meet.Database.DataTableToJSON(Meet.FieldSeries_GetByEntry(entry_ids)), "200 OK", "application/json")
                     Return
                 End If
+                response.SendResponse("Not Found", "404 Not Found", "application/json")
             ElseIf request.Path.Length > 2 Then
                 If IsNumeric(request.Path(2)) Then
                     Dim entry_row As System.Data.DataRow = Meet.Entry_GetRow(CInt(request.Path(2)))
@@ -169,6 +180,7 @@ Namespace RaceTab.WebServer
                     response.SendResponse(Meet.Database.DataRowToJson(entry_row), "200 OK", "application/json")
                     Return
                 End If
+                response.SendResponse("Not Found", "404 Not Found", "application/json")
             Else
                 If IsNumeric(request.QueryString("athlete_id")) Then
                     response.SendResponse(Meet.Database.DataTableToJSON(Meet.Entry_GetByAthlete(CInt(request.QueryString("athlete_id")), False, True)), "200 OK", "application/json")
@@ -297,6 +309,7 @@ Namespace RaceTab.WebServer
                         Return
                     End If
                 End If
+                response.SendResponse("Not Found", "404 Not Found", "application/json")
             Else
                 If IsNumeric(request.QueryString("session_id")) Then
                     response.SendResponse(Meet.Database.DataTableToJSON(Meet.Event_GetAllBySession(CInt(request.QueryString("session_id")))), "200 OK", "application/json")
@@ -398,6 +411,7 @@ Namespace RaceTab.WebServer
                     response.SendResponse(Meet.Database.DataRowToJson(team_row), "200 OK", "application/json")
                     Return
                 End If
+                response.SendResponse("Not Found", "404 Not Found", "application/json")
             Else
                 response.SendResponse(Meet.Database.DataTableToJSON(Meet.Team_GetList(False)), "200 OK", "application/json")
             End If
@@ -462,6 +476,8 @@ Namespace RaceTab.WebServer
         Public Sub get_bibs(ByVal request As HttpRequest, ByVal response As HttpResponse)
             If request.Path.Length > 2 AndAlso request.Path(2) = "next" Then
                 response.SendString(Meet.HighestBib + 1)
+            Else
+                response.NotFound("Not Found")
             End If
         End Sub
 
@@ -592,6 +608,7 @@ Namespace RaceTab.WebServer
             Else
                 event_ = New MeetEvent
                 response.NotFound("Not yet supported")
+                Return
             End If
 
             If request.Path.Length > 3 Then
@@ -604,8 +621,10 @@ Namespace RaceTab.WebServer
                                     If request.PostData.Item("num_heats") IsNot Nothing Then event_round.NumberOfHeats = CInt(request.PostData.Item("num_heats"))
                                     Meet.Event_Save(event_)
                                     PubSub.Publish(Me, "Events.Saved", event_.Id)
+                                    response.SendResponse(Meet.Database.DataRowToJson(Meet.Event_GetRow(event_.Id, "id")), "200 OK", "application/json")
                                 End If
                             Catch ex As Exception
+                                response.SendResponse("Error", "500 Internal Server Error", "application/json")
                             End Try
                         Else
                             response.NotFound("Not yet supported")
@@ -641,7 +660,7 @@ Namespace RaceTab.WebServer
             If request.PostData.Item("fname") IsNot Nothing Then current_athlete.FirstName = request.PostData.Item("fname")
             If request.PostData.Item("lname") IsNot Nothing Then current_athlete.LastName = request.PostData.Item("lname")
             If request.PostData.Item("gender") IsNot Nothing Then current_athlete.Gender = request.PostData.Item("gender")
-            If request.PostData.Item("city") IsNot Nothing Then current_athlete.Address = request.PostData.Item("city")
+            If request.PostData.Item("address") IsNot Nothing Then current_athlete.Address = request.PostData.Item("address")
             If request.PostData.Item("age") IsNot Nothing Then current_athlete.Age = Util.ParseInt(request.PostData.Item("age"), 0)
             If request.PostData.Item("association_name") IsNot Nothing Then current_athlete.AssociationName = request.PostData.Item("association_name")
             If request.PostData.Item("association_no") IsNot Nothing Then current_athlete.AssociationNo = request.PostData.Item("association_no")
@@ -682,6 +701,11 @@ Namespace RaceTab.WebServer
                     response.SendResponse(json, "200 OK", "application/json")
                     Return
                 Else
+                    If Not System.Text.RegularExpressions.Regex.IsMatch(callback, "^[A-Za-z_$][A-Za-z0-9_$]*(\.[A-Za-z_$][A-Za-z0-9_$]*)*\z") Then
+                        response.SendResponse(json, "200 OK", "application/json")
+                        Return
+                    End If
+                    json = json.Replace("</", "<\/")
                     result &= "<html><script>window.parent." & callback & "(" & json & ");</script>"
                     result &= "<script>"
                     result &= "var message = { 'callback':'" & callback & "', 'response':" & json & " };"
