@@ -166,7 +166,7 @@ Public Class SocketServer
 
     Public Sub Publish(ByVal Topic As String, ByVal Message As String)
         ' A failing client is skipped so the remaining clients still get the message.
-        For Each cClient As String In Connections.Keys
+        For Each cClient As String In DirectCast(Connections.Clone(), System.Collections.Hashtable).Keys
             Try
                 Dim client As ClientConnection = Connections(cClient)
                 client.Publish(Topic, Message)
