@@ -205,6 +205,7 @@ Public Class frmClassifications
                 ' Deletes CurrentID, the classification last passed to SelectClassification, not
                 ' an id read from CurrentRow.
                 Me.Meet.Classification_Delete(CurrentID)
+                SelectClassification(0)
                 LoadClassifications()
 
             End If
