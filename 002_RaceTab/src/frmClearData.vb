@@ -28,6 +28,7 @@ Public Class frmClearData
         ' Set only after DataSource, DisplayMember and ValueMember are assigned, so the
         ' SelectedIndexChanged events raised while binding do not reach LoadEvent before
         ' SelectedValue holds an id.
+        Dim eventGiven As Boolean = Not CurrentEvent Is Nothing
         isLoaded = True
         ' LoadEvent resets the round and sets the heat back to 1, so the caller's CurrentRound and
         ' CurrentHeat are restored only after it.
@@ -53,7 +54,7 @@ Public Class frmClearData
             rdoThisHeatOnly.Visible = False
         End If
         ' With no event given, only the meet-wide actions are offered.
-        If CurrentEvent Is Nothing Then
+        If Not eventGiven Then
             pnlEvent.Visible = False
         End If
     End Sub
@@ -69,7 +70,7 @@ Public Class frmClearData
                 RoundSelector1.Value = 1
             End If
             If Me.Meet.IsTrack Then
-                HeatSelector1.NumberOfHeats = CurrentEvent.NumberOfHeats(CurrentRound)
+                HeatSelector1.NumberOfHeats = CurrentEvent.NumberOfHeats(RoundSelector1.Value)
                 pnlHeat.Visible = True
             Else
                 HeatSelector1.NumberOfHeats = 1
