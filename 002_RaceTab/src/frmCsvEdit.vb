@@ -14,7 +14,7 @@ Public Class frmCsvEdit
                 Dim LineStart As Integer = 0
                 ' LineStart moves past the CR LF before the selection, so indenting begins at the
                 ' start of the first selected line; a selection on the first line keeps 0.
-                If Start > txtSource.Text.IndexOf(vbNewLine) Then LineStart = txtSource.Text.Substring(0, Start).LastIndexOf(vbNewLine) + 2
+                If txtSource.Text.IndexOf(vbNewLine) >= 0 AndAlso Start > txtSource.Text.IndexOf(vbNewLine) Then LineStart = txtSource.Text.Substring(0, Start).LastIndexOf(vbNewLine) + 2
                 ' Splitting on CR alone leaves each later piece starting with its LF, which the
                 ' loop strips and restores as vbNewLine.
                 Dim Lines() As String = txtSource.Text.Substring(LineStart, Length - LineStart).Split(Chr(13))
@@ -41,8 +41,8 @@ Public Class frmCsvEdit
             Else
                 Dim OldPos As Integer = txtSource.SelectionStart
                 txtSource.Text = txtSource.Text.Insert(txtSource.SelectionStart, "  ")
-                ' The caret goes back before the two inserted spaces.
-                txtSource.SelectionStart = OldPos
+                ' The caret goes after the two inserted spaces.
+                txtSource.SelectionStart = OldPos + 2
             End If
             ' Marking it handled stops the TextBox, which accepts tabs, from also inserting a tab.
             e.Handled = True
@@ -84,13 +84,25 @@ Public Class frmCsvEdit
     End Sub
 
     Private Function EscapeChars(ByVal Input As String) As String
-        Input = Input.Replace("\t", vbTab)
-        Input = Input.Replace("\s", " ")
-        Input = Input.Replace("\n", vbNewLine)
-        Input = Input.Replace("\d", ";")
         ' Escapes: \t tab, \s space, \n CR LF, \d semicolon, \\ backslash.
-        Input = Input.Replace("\\", "\")
-        Return Input
+        Dim Output As New System.Text.StringBuilder
+        Dim i As Integer = 0
+        Do While i < Input.Length
+            If Input(i) = "\"c AndAlso i + 1 < Input.Length AndAlso "tsnd\".IndexOf(Input(i + 1)) >= 0 Then
+                Select Case Input(i + 1)
+                    Case "t"c : Output.Append(vbTab)
+                    Case "s"c : Output.Append(" ")
+                    Case "n"c : Output.Append(vbNewLine)
+                    Case "d"c : Output.Append(";")
+                    Case Else : Output.Append("\")
+                End Select
+                i += 2
+            Else
+                Output.Append(Input(i))
+                i += 1
+            End If
+        Loop
+        Return Output.ToString
     End Function
 
     Private Sub mnuSaveMacro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveMacro.Click
@@ -118,9 +130,9 @@ Public Class frmCsvEdit
                 If Words.Length >= 3 Then
                     If Words(0) = "replace" Then
                         ' Replayed steps are appended to Actions again.
-                        FindAndReplace(EscapeChars(Words(1)), EscapeChars(Words(2)), False)
+                        FindAndReplace(Words(1), Words(2), False)
                     ElseIf Words(0) = "replace1" Then
-                        FindAndReplace(EscapeChars(Words(1)), EscapeChars(Words(2)), True)
+                        FindAndReplace(Words(1), Words(2), True)
                     End If
                 End If
             Next
