@@ -76,7 +76,7 @@ Public Class frmDaSelectMeet
     End Sub
 
     Private Sub loginFailure(ByVal Client As TfrrsJsonClient)
-        RaiseEvent meetNotSelected(Me.Client)
+        RaiseEvent meetNotSelected(Client)
         Close()
     End Sub
 
