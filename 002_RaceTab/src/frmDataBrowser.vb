@@ -25,10 +25,13 @@ Public Class frmDataBrowser
         Dim dt As List(Of String) = Meet.Database.GetTableNames
         dt.Sort()
 
+        Dim wasLoaded As Boolean = isLoaded
+        isLoaded = False
         lbxTables.DataSource = dt
         If lbxTables.Items.Count > 0 Then lbxTables.SelectedIndex = 0
+        isLoaded = wasLoaded
 
-        If txtQuery.Text.Trim.Length > 0 Then
+        If If(isLoaded, isQuery, txtQuery.Text.Trim.Length > 0) Then
             LoadQuery()
         Else
             LoadTable()
@@ -123,8 +126,8 @@ Public Class frmDataBrowser
                         ' nulls are written as empty.
                         r &= Meet.Database.IfNull(cell.Value, "").ToString.Replace(vbTab, " ") & vbTab
                     Next
+                    r = r.Substring(0, r.Length - 1) & vbNewLine
                 End If
-                r = r.Substring(0, r.Length - 1) & vbNewLine
             Next
         End If
 
