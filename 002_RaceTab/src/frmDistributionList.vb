@@ -51,6 +51,7 @@ Public Class frmDistributionList
         ' Held false while saving so that writing the new id into the row does not re-enter
         ' RowEdited.
         isLoaded = False
+        Try
 
         Dim name As String
         Dim email_address As String
@@ -72,7 +73,9 @@ Public Class frmDistributionList
                 Row.Cells("id").Value = NewId
             End If
         End If
-        isLoaded = True
+        Finally
+            isLoaded = True
+        End Try
 
     End Sub
 
@@ -122,6 +125,7 @@ Public Class frmDistributionList
         If saveFileDialog.ShowDialog() = DialogResult.OK Then
             Dim Rtql As New Rtql(Meet, saveFileDialog.FileName)
             Rtql.Process()
+            LoadContacts()
         End If
     End Sub
 
