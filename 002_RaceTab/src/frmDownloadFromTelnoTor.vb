@@ -12,6 +12,8 @@ Public Class frmDownloadFromTelnoTor
     Dim isLoaded As Boolean = False
 
     Private Sub frmSearchMeets_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        cboCountry.Text = Settings.GetSetting("Country", cboCountry.Text)
+        cbxState.Enabled = (cboCountry.Text = "USA" Or cboCountry.Text = "CAN")
         cbxState.Text = Settings.GetSetting("State", "")
         dtpDate.Value = Today
     End Sub
