@@ -131,7 +131,7 @@ Public Class frmEmail
         Mailer.Subject = txtSubject.Text.Trim
         Mailer.Text = txtBody.Text
         ' Wrapping the body in pre keeps the column alignment of the plain-text report.
-        Mailer.Html = "<pre>" & txtBody.Text & vbCrLf & vbCrLf & "-----" & vbCrLf & "Sent via RaceTab</pre>"
+        Mailer.Html = "<pre>" & System.Net.WebUtility.HtmlEncode(txtBody.Text) & vbCrLf & vbCrLf & "-----" & vbCrLf & "Sent via RaceTab</pre>"
 
         ' The form closes only after a successful send, so on error the text stays for another
         ' try.
