@@ -66,7 +66,7 @@ Partial Class frmErrorReport
         Me.txtReport.Multiline = True
         Me.txtReport.Name = "txtReport"
         Me.txtReport.ReadOnly = True
-        Me.txtReport.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+        Me.txtReport.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtReport.Size = New System.Drawing.Size(1122, 603)
         Me.txtReport.TabIndex = 0
         '
