@@ -372,8 +372,8 @@ Partial Public Class frmEvent
                     rdoBehaviorRelay.Visible = False
                     cboParent.Enabled = True
                     tileMulti.Visible = False
-                    tileWalk.Visible = True
-                    tileSteeple.Visible = True
+                    tileWalk.Visible = Not (Meet.IsTrack And Not Meet.IsSpecialOympics And Meet.IsParalympics)
+                    tileSteeple.Visible = Not (Meet.IsTrack And (Meet.IsSpecialOympics Or Meet.IsParalympics))
                     tileOther.Visible = True
                     tileRelay.Visible = True
                     rdoBehaviorStandard.Check(True, True, False)
