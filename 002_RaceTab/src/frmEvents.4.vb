@@ -238,7 +238,12 @@ Partial Public Class frmEvents
                 Cell.Value = ""
                 Results.Rows(e.RowIndex).Cells("judge_decision").Value = 0
             Else
-                Results.Rows(e.RowIndex).Cells("judge_decision").Value = CInt(Cell.Value)
+                Try
+                    Results.Rows(e.RowIndex).Cells("judge_decision").Value = CInt(Cell.Value)
+                Catch
+                    Cell.Value = ""
+                    Results.Rows(e.RowIndex).Cells("judge_decision").Value = 0
+                End Try
             End If
         ElseIf FieldName = "hip_number" Then
             If Cell.Value Is DBNull.Value Then
@@ -284,7 +289,13 @@ Partial Public Class frmEvents
                 Cell.Value = ""
             End If
             If IsNumeric(Cell.Value) Then
-                Results.Rows(e.RowIndex).Cells("lane").Value = CInt(Cell.Value)
+                Try
+                    Results.Rows(e.RowIndex).Cells("lane").Value = CInt(Cell.Value)
+                Catch
+                    Cell.Value = ""
+                    Results.Rows(e.RowIndex).Cells("lane").Value = 0
+                    Results.Rows(e.RowIndex).Cells("alley").Value = ""
+                End Try
             ElseIf Cell.Value.ToString.Length > 0 Then
                 ' The text is split after its last digit: "3B" gives lane 3 and alley "B". "A3"
                 ' gives Substring "A3", CInt fails, and the catch clears the cell.
