@@ -166,6 +166,7 @@ Partial Public Class frmEvents
         End If
 
         If IsMergedResults() Then
+            PauseUpdates = False
             Exit Sub
         End If
 
@@ -406,6 +407,7 @@ Partial Public Class frmEvents
                             ' neither shades nor resets the run.
                             If placecounter = 0 Then
                                 colorcounter += 1
+                                If colorcounter > 11 Then colorcounter = 1
                             End If
                             r.Cells("time").Style.BackColor = Colors(colorcounter)
                             prev.Cells("time").Style.BackColor = Colors(colorcounter)
