@@ -128,6 +128,7 @@ Partial Public Class frmEvents
             SelectedId = Grid.Rows(Grid.Rows.Count - 1).Cells("id").Value
          End If
       Else
+         If Grid.Rows.Count = 0 Then Return
          SelectedId = Grid.Rows(0).Cells("id").Value
       End If
       SelectEvent(SelectedId, False)
@@ -144,6 +145,7 @@ Partial Public Class frmEvents
             SelectedId = Grid.Rows(0).Cells("id").Value
          End If
       Else
+         If Grid.Rows.Count = 0 Then Return
          SelectedId = Grid.Rows(0).Cells("id").Value
       End If
       SelectEvent(SelectedId, False)
@@ -454,7 +456,7 @@ Partial Public Class frmEvents
          For Each r As DataGridViewRow In Results.DataGridView.Rows
             If Not r.IsNewRow Then
 
-               Daddy.ProgressUpdated(place, place & " of ${max} places unassigned")
+               Daddy.ProgressUpdated(place, place & " of " & Results.DataGridView.Rows.Count & " places unassigned")
 
                ' Every place is cleared, including "SCR" and other text marks, not only the
                ' numbers that ScoreHeat assigned.
@@ -626,6 +628,7 @@ Partial Public Class frmEvents
          Dim frm As New frmPhotos With {.Meet = Meet, .Daddy = Daddy, .CurrentEvent = CurrentEvent, .CurrentRound = CurrentRound, .CurrentHeat = CurrentHeat}
          ' The photo dialog is modal, so this screen waits until it closes.
          frm.ShowDialog()
+         frm.Dispose()
          Meet.Photo_Count()
       Else
          MessageBox.Show("There are no photos attached to this meet yet.  You can drag and drop the files into the event and they will be associated with that event.  Or you can save FinishLynx images to your default FinishLynx folder and they will automatically import.")
