@@ -202,7 +202,10 @@ Partial Public Class frmEvents
             'Load Dialog
 
             'Load random names off the wall and appends them to the end of the active table.
-            NumberOfAthletes = InputBox("Number of random names", "Randomize", "8")
+            Dim Answer As String = InputBox("Number of random names", "Randomize", "8")
+            ' Cancel gives an empty answer and adds nothing, without a message.
+            If Answer.Length = 0 Then Exit Sub
+            NumberOfAthletes = Answer
 
             ' Settings "1", "2" and "3" pick the themed lists. Any other value, including the
             ' default "0", uses the list chosen by the event's gender.
@@ -259,7 +262,7 @@ Partial Public Class frmEvents
 
             Next
         Catch ex As Exception
-            'do nothing
+            MessageBox.Show("Could not add random names: " & ex.Message)
         End Try
 
     End Sub
