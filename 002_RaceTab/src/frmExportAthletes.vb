@@ -179,10 +179,14 @@ Public Class frmExportAthletes
 
             ' Encoding.Default writes in the system's ANSI code page, and False overwrites any
             ' existing file.
-            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, Contents, False, Encoding.Default)
-            ' Preferences are stored only after the file is written. A cancelled dialog or a
-            ' failed write leaves them unchanged.
-            SavePreferences()
+            Try
+                My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, Contents, False, Encoding.Default)
+                ' Preferences are stored only after the file is written. A cancelled dialog or a
+                ' failed write leaves them unchanged.
+                SavePreferences()
+            Catch ex As Exception
+                MessageBox.Show("The file could not be saved: " & ex.Message, "Export Athletes", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
         End If
     End Sub
 
@@ -195,7 +199,7 @@ Public Class frmExportAthletes
             Result = ""
         End Try
 
-        If chkQuotes.Checked Then Result = """" & Result & """"
+        If chkQuotes.Checked Then Result = """" & Result.Replace("""", """""") & """"
 
         ' Each column is recorded only on the first row, so each name is added once, because
         ' Hashtable.Add throws on a duplicate key. If the export has no rows, nothing is recorded.
