@@ -147,7 +147,6 @@ Public Class frmExportRtql
             ElseIf rdoEntries.Checked Then
                 scriptor.OnlyTheseTables.Add("athletes")
                 scriptor.OnlyTheseTables.Add("teams")
-                scriptor.OnlyTheseTables.Add("team_to_league")
                 scriptor.OnlyTheseTables.Add("divisions")
                 scriptor.OnlyTheseTables.Add("events")
                 scriptor.OnlyTheseTables.Add("event_to_classification")
