@@ -102,7 +102,7 @@ Public Class frmFieldSeries
         Dim firstmark As Double = 0
         Dim secondmark As Double = 0
         Dim thirdmark As Double = 0
-        Dim highmark As Integer = 0
+        Dim highmark As Double = 0
 
         Entry.ClearSeries()
 
@@ -124,11 +124,13 @@ Public Class frmFieldSeries
                         ' secondmark keeps the running total of misses across all rows.
                         firstmark = misses
                         'This is to set the high clear which is the tie breaker. 
-                        Dim height As String = CurrentEvent.CleanupTimeInput(TableHeights.Rows(x)("mark"))
-                        Dim units As Double = CurrentEvent.UnitsFromText(height)
-                        If units > highmark Then
-                            Entry.FinishTime = units
-                            highmark = units
+                        If x < TableHeights.Rows.Count Then
+                            Dim height As String = CurrentEvent.CleanupTimeInput(TableHeights.Rows(x)("mark"))
+                            Dim units As Double = CurrentEvent.UnitsFromText(height)
+                            If units > highmark Then
+                                Entry.FinishTime = units
+                                highmark = units
+                            End If
                         End If
 
                     End If
