@@ -184,7 +184,7 @@ Public Class frmFieldSeriesHorizontalWind
     Private Sub GridWithEvents_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles GridWithEvents.KeyUp
         'The DataGridView seems to consume the Tab key so navigating forwards along a row doesn't work great
         If e.KeyCode = Keys.Tab AndAlso GridWithEvents.Columns(GridWithEvents.CurrentCell.ColumnIndex).DataPropertyName = "lane_alley" Then
-            GridWithEvents.CurrentCell = GridWithEvents.CurrentRow.Cells("attempt1")
+            GridWithEvents.CurrentCell = GridWithEvents.CurrentRow.Cells("attempt1_wind")
         End If
     End Sub
 
