@@ -157,6 +157,9 @@ Public Class frmFieldSeriesVertical
             Dim sMark As String = Util.IfNull(Row.Cells("height" & i).Value, "").ToString()
             Dim nNumMiss As Integer = Util.CountCharacter(sMark, "X"c)
 
+            ' Resets each cell's colour first, so a yellow from an earlier best does not linger.
+            Row.Cells("height" & i).Style.BackColor = Row.DefaultCellStyle.BackColor
+
             If (sMark.Length > 0) Then
                 If (sMark.Contains("O")) Then
                     nBestPos = i
@@ -166,9 +169,6 @@ Public Class frmFieldSeriesVertical
                 ' Misses count on every attempted height, including ones never cleared.
                 nBestCumMiss += nNumMiss
 
-                ' Resets each attempted cell's colour first, so a yellow from an earlier best does
-                ' not linger.
-                Row.Cells("height" & i).Style.BackColor = Row.DefaultCellStyle.BackColor
                 nNumJumps += 1
             End If
         Next
@@ -179,7 +179,7 @@ Public Class frmFieldSeriesVertical
         End If
 
         'Update entry with best height, tiebreaker1(missed on best height) and tiebreaker2(total misses on all heights)
-        If (entryId > 0 And nNumJumps > 0) Then
+        If (entryId > 0) Then
             Dim entry As Entry = Meet.Entry_Get(entryId)
 
             If (nBestPos >= 0) Then
