@@ -43,9 +43,9 @@ Public Class frmImportChips
                 Parts = Line.Split(" ")
             End If
 
-            ' ColumnCount stays -1 and Split returns at least one part, so every line, blank ones
-            ' included, becomes a row.
-            If Parts.Length > ColumnCount Then
+            ' ColumnCount stays -1 and Split returns at least one part, so every line that is not
+            ' blank becomes a row.
+            If Line.Trim.Length > 0 AndAlso Parts.Length > ColumnCount Then
                 Daddy.ProgressUpdated(LineNum, "Reading line " & LineNum & " of ${max}")
                 ' Columns grow to the widest line so far, so that Row(j) exists. Shorter rows
                 ' leave later cells empty.
