@@ -53,6 +53,10 @@ Public Class frmImportDag
                 Dim SplitIt() As String = mtxtHour.Text.Split(":")
                 ' PM hours map onto 12 to 23: "12" stays 12 and "03:15:00" becomes 15:15:00.
                 Dag.ClockStart = (SplitIt(0) Mod 12 + 12) & ":" & SplitIt(1) & ":" & SplitIt(2)
+            ElseIf cboTime.Text = "AM" Then
+                Dim SplitIt() As String = mtxtHour.Text.Split(":")
+                ' AM hours map onto 00 to 11: "12" becomes 00 and "03:15:00" stays 03:15:00.
+                Dag.ClockStart = (CInt(SplitIt(0)) Mod 12).ToString("00") & ":" & SplitIt(1) & ":" & SplitIt(2)
             Else
                 Dag.ClockStart = mtxtHour.Text
             End If
