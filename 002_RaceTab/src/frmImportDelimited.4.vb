@@ -22,11 +22,12 @@ Partial Public Class frmImportDelimited
             ' A preset wins over both a manual layout and the saved defaults.
             If PresetCols.Length > 0 Then
 
-                ' Each alias is replaced only when it sits between two separators. The leading Sep
-                ' lets the first field match, and Substring(1) strips it again. Tag and Bib become
+                ' Each alias is replaced only when it sits between two separators. The leading and
+                ' trailing Sep let the first and last fields match, and both are stripped again. Tag and Bib become
                 ' Bib#, Num becomes Chip#, Code becomes Abbreviation. For example,
                 ' "Year,FName,LName,Age" becomes "Grade,First Name,Last Name,Age".
-                PresetCols = (Sep & PresetCols).Replace(Sep & "Year" & Sep, Sep & "Grade" & Sep).Replace(Sep & "Code" & Sep, Sep & "Abbreviation" & Sep).Replace(Sep & "FirstName" & Sep, Sep & "First Name" & Sep).Replace(Sep & "FName" & Sep, Sep & "First Name" & Sep).Replace(Sep & "First" & Sep, Sep & "First Name" & Sep).Replace(Sep & "LastName" & Sep, Sep & "Last Name" & Sep).Replace(Sep & "LName" & Sep, Sep & "Last Name" & Sep).Replace(Sep & "Last" & Sep, Sep & "Last Name" & Sep).Replace(Sep & "Num" & Sep, Sep & "Chip#" & Sep).Replace(Sep & "Tag" & Sep, Sep & "Bib#" & Sep).Replace(Sep & "Bib" & Sep, Sep & "Bib#" & Sep).Substring(1) 'remove first separator
+                PresetCols = (Sep & PresetCols & Sep).Replace(Sep & "Year" & Sep, Sep & "Grade" & Sep).Replace(Sep & "Code" & Sep, Sep & "Abbreviation" & Sep).Replace(Sep & "FirstName" & Sep, Sep & "First Name" & Sep).Replace(Sep & "FName" & Sep, Sep & "First Name" & Sep).Replace(Sep & "First" & Sep, Sep & "First Name" & Sep).Replace(Sep & "LastName" & Sep, Sep & "Last Name" & Sep).Replace(Sep & "LName" & Sep, Sep & "Last Name" & Sep).Replace(Sep & "Last" & Sep, Sep & "Last Name" & Sep).Replace(Sep & "Num" & Sep, Sep & "Chip#" & Sep).Replace(Sep & "Tag" & Sep, Sep & "Bib#" & Sep).Replace(Sep & "Bib" & Sep, Sep & "Bib#" & Sep).Substring(1) 'remove first separator
+                PresetCols = PresetCols.Substring(0, PresetCols.Length - Sep.Length) 'remove last separator
                 Headers = PresetCols.Split(Sep)
 
                 For ColIndex = 0 To Me.Grid.Columns.Count - 1
@@ -741,8 +742,8 @@ Partial Public Class frmImportDelimited
 
             ' With nothing selected, the choice is dropped and nothing is recorded.
             If ColIndex >= 0 Then
-                Me.Columns_ManuallyChanged()
                 Me.SetColumnHeader(Me.cbxColumn.Text, ColIndex)
+                Me.Columns_ManuallyChanged()
             End If
 
         End If
