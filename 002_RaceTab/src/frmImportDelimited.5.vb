@@ -774,6 +774,7 @@ Partial Public Class frmImportDelimited
         ' ParseTableToLines at the end instead of a commit per cell.
         Me.IsLoaded = False
 
+        Try
         FindString = Me.DelimitedFile.EscapeChars(Me.txtFind.Text)
         ReplaceString = Me.DelimitedFile.EscapeChars(Me.txtReplace.Text)
 
@@ -800,9 +801,11 @@ Partial Public Class frmImportDelimited
             End If
         Next
 
-        Me.DelimitedFile.ParseTableToLines()
+        Finally
+            Me.DelimitedFile.ParseTableToLines()
 
-        Me.IsLoaded = True
+            Me.IsLoaded = True
+        End Try
     End Sub
 
 #End Region
