@@ -280,7 +280,7 @@ Public Class frmImportFile
             Daddy.TrackAnalytics("Feature", "Import: Drag Drop Text", 0)
             ImportDelimitedText(e.Data.GetData(DataFormats.Text))
         End If
-        pnlFileTarget.BackColor = Color.Black
+        pnlFileTarget.BackColor = Color.WhiteSmoke
     End Sub
 
     Private Sub Results_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pnlFileTarget.DragEnter
