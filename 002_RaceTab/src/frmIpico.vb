@@ -119,6 +119,7 @@ Public Class frmIpico
             For Each IpicoData As IpicoReader.IpicoResult In Results
                 Importer.Import(IpicoData, SplitPoint)
             Next
+            Import = True
         End If
 
     End Function
