@@ -33,6 +33,7 @@ Public Class frmLeagues
 
         If (List.DataSource.Rows.Count > 0) Then
             SelectLeague(List.Rows(0).Cells("id").Value)
+            btnDoubleDuals.Visible = False
 
         Else
             ' The Double Duals button is only ever made visible here, when there are no leagues.
@@ -115,10 +116,9 @@ Public Class frmLeagues
     Private Function NumberOfCombinations(ByVal n As Integer) As Integer
         Dim d As Integer
         Try
-            ' This is n choose 2, the number of pairs. For 5 teams it is 120 / (6 * 2) = 10. If
-            ' any step throws, for example with 1 team where n - 2 does not fit a Byte, the count
-            ' shown is 1.
-            d = CInt(Factorial(n)) / (CInt(Factorial(n - 2)) * Factorial(2))
+            ' This is n choose 2, the number of pairs. For 5 teams it is 5 * 4 / 2 = 10. If
+            ' any step throws, the count shown is 1.
+            d = n * (n - 1) \ 2
         Catch
             d = 1
         End Try
@@ -227,6 +227,10 @@ Public Class frmLeagues
                     ' save a second team. Quotes are doubled for the DataTable.Select filter.
                     Dim r() As DataRow = AutoCompleteTeamTable.Select(strwhere)
                     If (r.Length > 0) Then
+                        If hadId AndAlso CInt(r(0)("id")) <> t.Id Then
+                            Meet.Team_RemoveFromLeague(t.Id, CurrentId)
+                            Meet.Team_PutInLeague(CInt(r(0)("id")), CurrentId)
+                        End If
                         t = Meet.Team_Get(r(0)("id"))
                     Else
                         ' A new team's abbreviation defaults to the first 5 characters of what was
