@@ -69,8 +69,8 @@ Public Class frmNewMeet2
             Case "College"
                 tileCollege.Checked = True
             Case "High School"
-                ' Here Sport is matched against CC, Cross Country and XC, but Finish keeps only
-                ' "CC" and saves the other two as Outdoor.
+                ' Here Sport is matched against CC, Cross Country and XC, and Finish stores all
+                ' three as "CC".
                 If Sport = "CC" Or Sport = "Cross Country" Or Sport = "XC" Then
                     tileVarsity.Checked = True
                     tileJuniorVarsity.Checked = True
@@ -145,7 +145,7 @@ Public Class frmNewMeet2
         If My.Computer.FileSystem.FileExists(path & ".rtab") Then
             ' Only Yes deletes the file and continues. No and Cancel both keep the existing file
             ' and return.
-            If MessageBox.Show("Overwrite?", "Meet by that name already exists.  Do you want to overwrite it?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) _
+            If MessageBox.Show("Meet by that name already exists.  Do you want to overwrite it?", "Overwrite?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) _
                 = Windows.Forms.DialogResult.Yes Then
                 My.Computer.FileSystem.DeleteFile(path & ".rtab")
             Else
@@ -159,6 +159,7 @@ Public Class frmNewMeet2
             ' If creation throws, the method returns before any field is written.
             Me.Meet = New Meet(path & ".rtab")
         Catch ex As Exception
+            Daddy.ProgressDone()
             MessageBox.Show("Could not create meet database. It may be a file access problem or maybe you don't have permission to do this on your computer or network." & vbCrLf & vbCrLf & ex.ToString)
             Exit Sub
         End Try
@@ -172,10 +173,10 @@ Public Class frmNewMeet2
         Me.Meet.StartDate = dtpStart.Value.Date
         Me.Meet.EndDate = dtpEnd.Value.Date
         Me.Meet.IsTestMode = chkTest.Checked
-        ' Only "CC", "Indoor" and "Snowshoe" are kept. Every other Sport is stored as Outdoor with
-        ' StandardTrack scoring, and the Add*Division methods branch on this stored value, not on
-        ' the Sport field.
-        If Sport = "CC" Then
+        ' Only "CC" (also given as "Cross Country" or "XC"), "Indoor" and "Snowshoe" are kept.
+        ' Every other Sport is stored as Outdoor with StandardTrack scoring, and the Add*Division
+        ' methods branch on this stored value, not on the Sport field.
+        If Sport = "CC" Or Sport = "Cross Country" Or Sport = "XC" Then
             Me.Meet.Sport = "CC"
             Me.Meet.ScoringStyle = Meet.EnumScoringStyle.StandardCC
         ElseIf Sport = "Indoor" Then
