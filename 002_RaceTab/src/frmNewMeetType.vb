@@ -77,7 +77,7 @@ Public Class frmNewMeetType
             file = Meet.CleanOutIllegalCharactersFromFileName(file)
             ' OrElse asks only when the file exists; No and Cancel both abort.
             If My.Computer.FileSystem.FileExists(file & ".rtab") = False OrElse _
-               MessageBox.Show("Overwrite?", "Meet by that name already exists.  Do you want to overwrite it?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
+               MessageBox.Show("Meet by that name already exists.  Do you want to overwrite it?", "Overwrite?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                 Dim NewMeet As New Meet(file & ".rtab")
                 ' The meet keeps the name as typed; only the file name is cleaned.
                 NewMeet.MeetName = meetname
