@@ -133,9 +133,9 @@ Public Class frmPhotos
         If answer = DialogResult.Yes Then
             Meet.Photo_Delete(CurrentId)
             LoadPhotos()
-            ' The setter clamps, so stepping past the end after a delete lands on the new last
-            ' photo. With no photos left it does nothing.
-            CurrentIndex = CurrentIndex + 1
+            ' The setter clamps, so re-setting the index after a delete shows the photo that moved
+            ' into its place, or the new last photo. With no photos left it does nothing.
+            CurrentIndex = CurrentIndex
         End If
     End Sub
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
@@ -237,7 +237,7 @@ Public Class frmPhotos
         Dim n As Integer = 1
         For Each row As DataRow In Photos.Rows
             If row("is_uploaded") = 1 Then
-                Daddy.ProgressStarted(Photos.Rows.Count, "Skipping photo " & n & " of " & Photos.Rows.Count & " because it was already uploaded.")
+                Daddy.ProgressUpdated(n, "Skipping photo " & n & " of " & Photos.Rows.Count & " because it was already uploaded.")
                 n = n + 1
                 Continue For
             End If
@@ -249,6 +249,7 @@ Public Class frmPhotos
 
             UploadProgress(n, "Resizing photo " & n & " of " & Photos.Rows.Count & "...")
             Dim path As String = ResizePhoto(img)
+            img.Dispose()
 
             Dim client As New TelnoTorJsonClient
             client.SetCredentials(user, token)
@@ -288,6 +289,7 @@ Public Class frmPhotos
         If r <> 1 Then
             Dim out As New Bitmap(img, img.Width * r, img.Height * r)
             out.Save(Path, Imaging.ImageFormat.Jpeg)
+            out.Dispose()
         Else
             img.Save(Path, Imaging.ImageFormat.Jpeg)
         End If
