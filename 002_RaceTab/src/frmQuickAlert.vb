@@ -11,7 +11,12 @@ Public Class frmQuickAlert
     End Sub
 
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
+        Timer.Stop()
         Close()
+    End Sub
+
+    Private Sub frmQuickAlert_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        Timer.Dispose()
     End Sub
 End Class
 End Namespace
