@@ -93,6 +93,8 @@ Public Class frmRecord
     End Function
 
     Private Sub RefreshGrid()
+        Dim wasPaused As Boolean = PauseUpdates
+        PauseUpdates = True
         RecordsGrid.DataSource = Nothing
         RecordsGrid.DataSource = Meet.Record_GetByRecordType(RecordType.ID)
         RecordsGrid.HideAllColumns()
@@ -103,7 +105,7 @@ Public Class frmRecord
 
         ' Mark is an unbound column added after binding and filled from units, so it only shows
         ' what was stored.
-        RecordsGrid.DataGridView.Columns.Add("mark", "Mark")
+        If Not RecordsGrid.DataGridView.Columns.Contains("mark") Then RecordsGrid.DataGridView.Columns.Add("mark", "Mark")
         ' Shown like the others, right after Date, so Tab goes from Date to Mark (not on to a hidden
         ' column, from which Mono's grid jumps back to Event Code).
         RecordsGrid.ShowColumn("mark", "Mark", 4, 2, 60, False)
@@ -119,6 +121,7 @@ Public Class frmRecord
             Catch
             End Try
         Next
+        PauseUpdates = wasPaused
     End Sub
 
     Private Sub Save()
@@ -211,7 +214,7 @@ Public Class frmRecord
 
             If nam = "mark" Then
                 Dim strA As String = ""
-                If Not cell.Value Is DBNull.Value And cell.Value <> Nothing Then strA = cell.Value
+                If Not cell.Value Is DBNull.Value AndAlso cell.Value <> Nothing Then strA = cell.Value
 
                 Dim startStr As String = strA
                 ' Input made only of letters is cleared, so units are parsed from an empty string.
