@@ -99,7 +99,7 @@ Public Class frmRecords
 
         Dim response As TelnoTorJsonClient.JsonResponse = j.GetJson("rankings/standards/1")
 
-        If response.Data.Count > 0 Then
+        If Not response.Data Is Nothing AndAlso response.Data.Count > 0 Then
             Dim rec As New RecordType()
             Dim dt As DataTable = response.ToDataTable
             rec.Name = "TelnoTor National Elite"
@@ -116,7 +116,7 @@ Public Class frmRecords
                 mark.RecordTypeId = rec.ID
                 mark.EventCode = dr("EventCode")
                 mark.Gender = dr("Gender")
-                mark.Units = evt.UnitsFromText(dr("Mark").ToString.Trim())
+                mark.Units = evt.UnitsFromText(dr("Cutoff").ToString.Trim())
                 Me.Meet.Record_Save(mark)
             Next
             Me.LoadRecords()
