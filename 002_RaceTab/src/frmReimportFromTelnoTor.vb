@@ -32,7 +32,7 @@ Public Class frmReimportFromTelnoTor
             lblDate.Text = Client.LastResponse.Item("dateStart") & " - " & Client.LastResponse.Item("dateEnd")
             lblLocation.Text = Client.LastResponse.Item("venueName") & ", " & Client.LastResponse.Item("venueCity") & ", " & Client.LastResponse.Item("venueState") & ", " & Client.LastResponse.Item("venueCountry")
         Else
-            MessageBox.Show("Error getting meet " & Me.Meet.TelnoTorID)
+            MessageBox.Show("Error getting meet " & Me.meetId)
         End If
     End Sub
 
