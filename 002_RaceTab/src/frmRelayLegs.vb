@@ -78,7 +78,7 @@ Public Class frmRelayLegs
                 ' shows in the roster.
                 Try
                     ' Bib numbers are only offered when numeric and above zero.
-                    If IsNumeric(row.Item("bib_no")) AndAlso row.Item("bib_no") > 0 Then
+                    If IsNumeric(row.Item("bib_no")) AndAlso row.Item("bib_no") > 0 AndAlso Not AutoCompleteSourceHash.ContainsKey(row.Item("bib_no").ToString) Then
                         AutoCompleteSourceHash.Add(row.Item("bib_no").ToString, row.Item("id"))
                         AutoCompleteSource.Add(row.Item("bib_no").ToString)
                     End If
