@@ -804,7 +804,7 @@ Partial Class frmReportAthletesCustom
         Me.rdoSeparateByNone.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rdoSeparateByNone.Checked = False
         Me.rdoSeparateByNone.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rdoSeparateByNone.GroupName = "Delimeter"
+        Me.rdoSeparateByNone.GroupName = "SeparateBy"
         Me.rdoSeparateByNone.Location = New System.Drawing.Point(29, 360)
         Me.rdoSeparateByNone.Name = "rdoSeparateByNone"
         Me.rdoSeparateByNone.NumberThatCanBeChecked = 1
@@ -853,7 +853,7 @@ Partial Class frmReportAthletesCustom
         Me.rdoSeparateByGroup.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rdoSeparateByGroup.Checked = False
         Me.rdoSeparateByGroup.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rdoSeparateByGroup.GroupName = "Delimeter"
+        Me.rdoSeparateByGroup.GroupName = "SeparateBy"
         Me.rdoSeparateByGroup.Location = New System.Drawing.Point(29, 430)
         Me.rdoSeparateByGroup.Name = "rdoSeparateByGroup"
         Me.rdoSeparateByGroup.NumberThatCanBeChecked = 1
@@ -902,7 +902,7 @@ Partial Class frmReportAthletesCustom
         Me.rdoSeparateByWave.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rdoSeparateByWave.Checked = False
         Me.rdoSeparateByWave.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rdoSeparateByWave.GroupName = "Delimeter"
+        Me.rdoSeparateByWave.GroupName = "SeparateBy"
         Me.rdoSeparateByWave.Location = New System.Drawing.Point(135, 430)
         Me.rdoSeparateByWave.Name = "rdoSeparateByWave"
         Me.rdoSeparateByWave.NumberThatCanBeChecked = 1
@@ -940,7 +940,7 @@ Partial Class frmReportAthletesCustom
         Me.rdoSeparateByLeague.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rdoSeparateByLeague.Checked = False
         Me.rdoSeparateByLeague.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rdoSeparateByLeague.GroupName = "Delimeter"
+        Me.rdoSeparateByLeague.GroupName = "SeparateBy"
         Me.rdoSeparateByLeague.Location = New System.Drawing.Point(114, 395)
         Me.rdoSeparateByLeague.Name = "rdoSeparateByLeague"
         Me.rdoSeparateByLeague.NumberThatCanBeChecked = 1
@@ -997,7 +997,7 @@ Partial Class frmReportAthletesCustom
         Me.rdoSeparateByTeam.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rdoSeparateByTeam.Checked = False
         Me.rdoSeparateByTeam.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rdoSeparateByTeam.GroupName = "Delimeter"
+        Me.rdoSeparateByTeam.GroupName = "SeparateBy"
         Me.rdoSeparateByTeam.Location = New System.Drawing.Point(29, 395)
         Me.rdoSeparateByTeam.Name = "rdoSeparateByTeam"
         Me.rdoSeparateByTeam.NumberThatCanBeChecked = 1
@@ -1378,7 +1378,7 @@ Partial Class frmReportAthletesCustom
         Me.chkLandscape.CaptionFont = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkLandscape.Checked = False
         Me.chkLandscape.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkLandscape.GroupName = "Gender"
+        Me.chkLandscape.GroupName = "Landscape"
         Me.chkLandscape.Location = New System.Drawing.Point(292, 469)
         Me.chkLandscape.Name = "chkLandscape"
         Me.chkLandscape.NumberThatCanBeChecked = 1
