@@ -39,6 +39,10 @@ Public Class frmReportAthletesCustom
         cboFilterTeam.DisplayMember = "name"
         cboFilterTeam.ValueMember = "id"
 
+        cboWave.DataSource = Meet.Waves.GetAll
+        cboWave.DisplayMember = "name"
+        cboWave.ValueMember = "id"
+
         txtAthleteFormat.Text = Report.Format_Athlete
         txtTeamFormat.Text = Report.Format_TeamName
         txtGradeFormat.Text = Report.Format_Year
@@ -129,6 +133,11 @@ Public Class frmReportAthletesCustom
             chkFilterByTeam.Checked = True
         End If
 
+        If Report.Wave > 0 Then
+            cboWave.SelectedValue = Report.Wave
+            chkWave.Checked = True
+        End If
+
         numMarginLeft.Value = Report.MarginLeft
         numMarginTop.Value = Report.MarginTop
         chkLandscape.Checked = Report.IsLandscape
@@ -215,6 +224,10 @@ Public Class frmReportAthletesCustom
         If txtGroup.Text.Length > 0 Then Report.Term_Group = txtGroup.Text
         If txtGender.Text.Length > 0 Then Report.Term_Gender = txtGender.Text
         If txtBib.Text.Length > 0 Then Report.Term_BibNo = txtBib.Text
+        If txtContact.Text.Length > 0 Then Report.Term_Contact = txtContact.Text
+        If txtNote.Text.Length > 0 Then Report.Term_Note = txtNote.Text
+        If txtPaid.Text.Length > 0 Then Report.Term_Paid = txtPaid.Text
+        If txtTShirt.Text.Length > 0 Then Report.Term_Shirt = txtTShirt.Text
 
         ' Athlete and team formats keep their old value when blank. The remaining formats below
         ' are overwritten even with an empty string.
