@@ -619,7 +619,7 @@ Public Class frmReportPerfListCustom
 
 
     Private Sub chkTeam_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTeam.CheckedChanged
-        cboTeam.Enabled = chkTeam.Enabled
+        cboTeam.Enabled = chkTeam.Checked
     End Sub
 
     ''' <summary>
