@@ -517,9 +517,9 @@ Partial Public Class frmReportResultsCustom
     ''' clears the other so they are never both on.
     ''' </summary>
     Private Sub chkFinalsOnly_CheckChanged(Checkbox As LiveTileCheckbox, isChecked As Boolean) Handles chkFinalsOnly.CheckChanged, chkCurrentRoundOnly.CheckChanged
+        If Checkbox Is chkCurrentRoundOnly AndAlso chkCurrentRoundOnly.Checked Then chkFinalsOnly.Checked = False
+        If Checkbox Is chkFinalsOnly AndAlso chkFinalsOnly.Checked Then chkCurrentRoundOnly.Checked = False
         numRound.Enabled = Not (chkCurrentRoundOnly.Checked Or chkFinalsOnly.Checked)
-        If chkCurrentRoundOnly.Checked Then chkFinalsOnly.Checked = False
-        If chkFinalsOnly.Checked Then chkCurrentRoundOnly.Checked = False
     End Sub
 
     ''' <summary>
