@@ -13,7 +13,7 @@ Public Class frmReportTeamListLight
             cboLeague.DataSource = dt
             cboLeague.DisplayMember = "name"
             cboLeague.ValueMember = "id"
-            cboLeague.Enabled = True
+            cboLeague.Enabled = (Report.LeagueID > 0)
             If Report.LeagueID > 0 Then
                 chkLeague.Checked = True
                 cboLeague.SelectedValue = Report.LeagueID
