@@ -27,6 +27,9 @@ Partial Public Class frmSeeding
                         Dim EntryRow As DataRow = EntriesTable.Select("id=" & SourceNode.Tag)(0)
                         ' A blank lane text marks an empty slot.
                         If DestinationNode.Text.Trim.Length = 0 Then
+                            ' Only the row data is reset here. The node is placed below, so no
+                            ' unassigned node is added.
+                            UnassignRow(EntryRow, False)
                             If Not ThisRound.IsFirstRound Then
                                 EntryRow("seed_note") = IIf(IsHeat(DestinationNode.Parent.Index), "q", "")
                             End If
@@ -34,9 +37,6 @@ Partial Public Class frmSeeding
                             DestinationNode.Tag = SourceNode.Tag
                             NewNode = DestinationNode
                             PlacedNode = True
-                            ' Only the row data is reset here. The node is already placed, so no
-                            ' unassigned node is added.
-                            UnassignRow(EntryRow, False)
                         Else
                             'Lane is not empty, check if it is the scratched row
                             If DestinationNode.Parent Is ScratchedNode Then
@@ -202,7 +202,7 @@ Partial Public Class frmSeeding
                     Dim AnswerToRemoveHeats As DialogResult = If(AutoPilotOn, DialogResult.Yes, MessageBox.Show("Currently there are " & NumberOfHeats & " heats, but based on the number of entries only " & IIf(FewerHeats = 1, "one is", FewerHeats & " are") & " needed.  Do you want to remove these extra heats?", "Too Many Heats", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question))
                     If AnswerToRemoveHeats = Windows.Forms.DialogResult.Yes Then
                         'Remove all the heats needed
-                        For Heat As Integer = 0 To AdditionalHeats + 1 Step -1
+                        For Heat As Integer = 1 To NumberOfHeats - FewerHeats
                             LastHeatNode.Remove()
                         Next
                     ElseIf AnswerToRemoveHeats = Windows.Forms.DialogResult.Cancel Then
