@@ -222,6 +222,7 @@ Partial Public Class frmSeeding
             Dim tvTargetNode As TreeNode = targetTree.GetNodeAt(selPoint)
             If targetTree.SelectedNode IsNot tvTargetNode Then
                 targetTree.SelectedNode = tvTargetNode
+            End If
 
                 Dim dragNode As TreeNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
                 ' Walks up from the drop target. If it reaches the dragged node, the target is
@@ -234,7 +235,6 @@ Partial Public Class frmSeeding
                     End If
                     tvTargetNode = tvTargetNode.Parent
                 Loop
-            End If
             e.Effect = DragDropEffects.Move
         End If
     End Sub
@@ -331,7 +331,7 @@ Partial Public Class frmSeeding
     Private Sub PauseAutoPilot()
         ' A tick that is still queued sees this flag in AutoPilotAdvance and does nothing.
         AutoPilotInterupt = True
-        If AutoPilotCountdownTimer IsNot Nothing Then
+        If AutoPilotTimer IsNot Nothing Then
             AutoPilotTimer.Stop()
         End If
         pnlFilters.Enabled = True
@@ -397,6 +397,9 @@ Partial Public Class frmSeeding
     Private Sub StartAutoPilotCountdown()
 
         ' Each event starts a fresh countdown timer that counts down from AutoPilotDelay.
+        If AutoPilotCountdownTimer IsNot Nothing Then
+            AutoPilotCountdownTimer.Stop()
+        End If
         AutoPilotCountdownTimer = New Timer
         AutoPilotCountdownTimer.Interval = 1000
         tileAutoPilot.Caption = AutoPilotDelay
