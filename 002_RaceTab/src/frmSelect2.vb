@@ -72,5 +72,9 @@ Public Class frmSelect2
     Private Sub frmSelect2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
     End Sub
+
+    Private Sub frmSelect2_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Me.Visible Then OK = False
+    End Sub
 End Class
 End Namespace
