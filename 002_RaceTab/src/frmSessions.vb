@@ -90,6 +90,7 @@ Public Class frmSessions
                     ' A new row with an empty name is not saved, and it also clears the selected
                     ' session.
                     Session = Nothing
+                    RefreshRoundList()
                 End If
             End If
 
@@ -170,7 +171,9 @@ Public Class frmSessions
 
     Private Sub btnDelete_ClickTile(Tile As RaceTab.LiveTileItem) Handles btnDelete.ClickTile
         If List.CurrentRow IsNot Nothing AndAlso Not List.CurrentRow.IsNewRow() Then
+            Dim wasSelected As Boolean = Session IsNot Nothing AndAlso Session.Id = List.CurrentRow.Cells("id").Value
             Meet.Session_Delete(List.CurrentRow.Cells("id").Value)
+            If wasSelected Then SelectSession(0)
             RefreshSessionList()
             RaiseEvent SavedChanges()
         End If
