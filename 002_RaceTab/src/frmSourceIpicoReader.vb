@@ -62,7 +62,7 @@ Public Class frmSourceIpicoReader
 
     Private Sub LoadPoints()
         Dim pts = Meet.SplitPoint_GetAllBySource(SplitSource.Id)
-        Dim pa = pts.Columns("behavior").DataType.ToString
+        Dim pa = If(pts IsNot Nothing, pts.Columns("behavior").DataType.ToString, Nothing)
         If pts IsNot Nothing Then
             grdPoints.DataSource = pts
 
