@@ -114,7 +114,7 @@ Public Class frmSplitPoint
         If Meet.IsTrack And SplitPoint.EventID > 0 Then
             numRound.Value = SplitPoint.Round
             numHeat.Value = SplitPoint.Heat
-            Me.pnlRoundHeat.Visible = False
+            Me.pnlRoundHeat.Visible = True
         Else
             numRound.Value = 1
             numHeat.Value = 1
