@@ -142,7 +142,7 @@ Public Class frmStopwatch
             btnManual.Text = "Manual"
             ' Manual edits can add or remove lines, so the count is rebuilt from the text when
             ' locking again.
-            SplitCount = txtSplits.Text.Split(vbNewLine).Length
+            SplitCount = txtSplits.Text.Split(vbCrLf.ToCharArray, StringSplitOptions.RemoveEmptyEntries).Length
         End If
     End Sub
 
@@ -205,8 +205,8 @@ Public Class frmStopwatch
     End Sub
 
     Private Sub txtBibNo_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtBibNo.KeyPress
-        ' Only digit characters can be typed into the bib box.
-        If Not Char.IsNumber(e.KeyChar) Then
+        ' Only digit characters can be typed into the bib box; editing keys such as backspace still work.
+        If Not Char.IsNumber(e.KeyChar) AndAlso Not Char.IsControl(e.KeyChar) Then
             e.Handled = True
         End If
     End Sub
@@ -256,9 +256,9 @@ Public Class frmStopwatch
     End Sub
 
     ''' <summary>
-    ''' Each split line ends with a newline, so the last piece of the array is empty and the piece
-    ''' at Length-3 is the line before the one being removed. The text is cut just after that line.
-    ''' For example, "1.00" newline "2.00" newline gives 3 pieces and keeps "1.00" plus a newline.
+    ''' Each split line ends with a newline, so the text is cut at the line break before the last
+    ''' line, even when an earlier line has the same text. For example, "1.00" newline "2.00"
+    ''' newline keeps "1.00" plus a newline.
     ''' With one split or none, the box is cleared.
     ''' </summary>
     Private Sub DeleteLast()
@@ -266,7 +266,7 @@ Public Class frmStopwatch
         Dim fullTxt = txtSplits.Text
 
         If arrTxt.Length > 2 Then
-            txtSplits.Text = fullTxt.Substring(0, fullTxt.IndexOf(arrTxt(arrTxt.Length - 3)) + arrTxt(arrTxt.Length - 3).Length) + vbNewLine
+            txtSplits.Text = fullTxt.Substring(0, fullTxt.LastIndexOf(vbNewLine, fullTxt.Length - vbNewLine.Length - 1, StringComparison.Ordinal)) + vbNewLine
         Else
             txtSplits.Text = ""
         End If
@@ -290,9 +290,9 @@ Public Class frmStopwatch
             btnReset.Enabled = False
             btnStartStop.Caption = "Stop"
 
-            ' Backdates the recorded start by the preset offset. For example, a 90 s preset
-            ' started at 10:00:00 records 09:58:30.
-            StartTime = Now().AddSeconds(InitialOffsetTime * -1)
+            ' Backdates the recorded start by the time already on the clock (preset plus earlier
+            ' runs). For example, a 90 s preset started at 10:00:00 records 09:58:30.
+            StartTime = Now().AddSeconds(PreviousTime * -1)
 
             PubSub.Publish(Me, "Stopwatch.Start", lblTime.Text)
             Daddy.PlayAudioFeedback(My.Resources.beep_26)
