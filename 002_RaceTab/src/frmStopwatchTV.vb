@@ -41,6 +41,13 @@ Public Class frmStopwatchTV
         AddHandler Clock.SplitRecorded, AddressOf UpdateSplit
     End Sub
 
+    Private Sub frmStopwatchTV_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Clock Is Nothing Then Return
+
+        RemoveHandler Clock.ClockUpdate, AddressOf UpdateClock
+        RemoveHandler Clock.SplitRecorded, AddressOf UpdateSplit
+    End Sub
+
     Private Sub UpdateClock(ByVal str As String)
         lblTime.Text = str
     End Sub
