@@ -309,10 +309,10 @@ Partial Class frmTimingSession
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ClientSize = New System.Drawing.Size(1458, 774)
-        Me.Controls.Add(Me.Panel5)
-        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.lblDateCreated)
         Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel4)
         Me.ForeColor = System.Drawing.Color.Black
         Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
