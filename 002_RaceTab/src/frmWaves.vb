@@ -74,6 +74,8 @@ Public Class frmWaves
         If List.DataSource.Rows.Count > 0 Then
             ' select first one
             SelectWave(List.Rows(0).Cells("id").Value)
+        Else
+            SelectWave(0)
         End If
 
         isLoaded = True
@@ -107,7 +109,7 @@ Public Class frmWaves
 
         If FieldName = "time" Then
             Dim MyValue As String = ""
-            If MyCel.Value IsNot DBNull.Value And MyCel.Value <> Nothing Then
+            If MyCel.Value IsNot DBNull.Value AndAlso MyCel.Value <> Nothing Then
                 MyValue = MyCel.Value
             End If
 
