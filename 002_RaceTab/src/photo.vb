@@ -43,7 +43,10 @@ Public Class Photo
         Dim byts() As Byte = CType(blob, Byte())
         ms.Write(byts, 0, Convert.ToInt32(byts.Length))
         ' False turns off embedded colour correction, so the pixels load as stored.
-        Me.Data = New Drawing.Bitmap(ms, False)
+        ' The decoded bitmap keeps reading its stream, so copy it into one that stands alone.
+        Dim loaded As New Drawing.Bitmap(ms, False)
+        Me.Data = New Drawing.Bitmap(loaded)
+        loaded.Dispose()
         ms.Dispose()
     End Sub
 
