@@ -130,7 +130,7 @@ Public Class frmTemplates
 
             If My.Computer.FileSystem.FileExists(FileName & ".rtab") Then
                 ' Only Yes goes on. No and Cancel both leave without creating anything.
-                If MessageBox.Show("Overwrite?", "Meet by that name already exists.  Do you want to overwrite it?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
+                If MessageBox.Show("Meet by that name already exists.  Do you want to overwrite it?", "Overwrite?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                 Else
                     Exit Sub
                 End If
