@@ -26,5 +26,15 @@ Namespace Timing
             frm.Dispose()
         End Sub
 
+        ' A 600 on a 400 track gets its 200 split and its finish at 600.
+        <Fact>
+        Sub DefaultSplitPointsOfA600EndAtTheFinish()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 600 Meter Run")
+            t.Meet.Event_CreateDefaultSplitPoints(ev)
+            Dim points = t.Meet.SplitPoint_GetAllByEvent(ev.Id)
+            Assert.Equal({200, 600}, points.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("distance"))).ToArray())
+        End Sub
+
     End Class
 End Namespace
