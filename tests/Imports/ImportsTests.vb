@@ -534,6 +534,7 @@ Namespace ImportsAndExports
         <InlineData("60 Meter Dash", "8.05", 8050)>
         <InlineData("8000 Meter Run", "25:10.4", 1510400)>
         <InlineData("8000 Meter Run", "1:02:03.5", 3723500)>
+        <InlineData("Pole Vault", "3105", 46500)>
         Sub TimeTextGivesUnits(eventName As String, text As String, units As Integer)
             Dim ev As New MeetEvent(1, eventName)
             Assert.Equal(units, ev.UnitsFromText(ev.CleanupTimeInput(text)))
