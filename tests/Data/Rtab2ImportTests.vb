@@ -38,4 +38,20 @@ Public Class Rtab2ImportTests
         Assert.Equal("F", ann.Gender)
     End Sub
 
+    ' An entry whose athlete has no gender element still comes through with the event's entries.
+    <Fact>
+    Sub EntryOfAnAthleteWithoutGenderIsRead()
+        Dim f As New DataFolder
+        Dim old As String = f.Settings.BaseFolder & "\Fall.rtab"
+        File.WriteAllText(old,
+            "<rtab version=""2.0""><setup><name>Fall Meet</name><sport>Outdoor</sport></setup>" &
+            "<athletes><athlete id=""11""><name><first>Ann</first><last>Lee</last></name><team id=""0""/><year>10</year></athlete></athletes>" &
+            "<events><event id=""5"" relay=""0""><name>100 Meter Dash</name><rounds><round number=""1"">" &
+            "<entry heat=""1"" lane=""3""><athlete id=""11""/></entry></round></rounds></event></events></rtab>")
+
+        Dim entries As DataTable = New RTab2.File(old).GetEntriesTableByEvent(5, 1)
+        Assert.Equal(1, entries.Rows.Count)
+        Assert.Equal("Lee, Ann", entries.Rows(0)("athlete_name"))
+    End Sub
+
 End Class
