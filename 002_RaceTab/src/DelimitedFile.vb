@@ -183,13 +183,8 @@ Public Class DelimitedFile
     ''' \d stands for ";" because the semicolon separates macro fields.
     ''' </summary>
     Public Function EscapeChars(ByVal Input As String) As String
-        Input = Input.Replace("\t", vbTab)
-        Input = Input.Replace("\s", Space(1))
-        Input = Input.Replace("\n", vbCrLf)
-        Input = Input.Replace("\d", ";")
-        Input = Input.Replace("\\", "\")
-
-        Return Input
+        ' One pass, so "\\t" gives a backslash and t rather than a backslash and a tab.
+        Return System.Text.RegularExpressions.Regex.Replace(Input, "\\[tsnd\\]", Function(m) If(m.Value = "\t", vbTab, If(m.Value = "\s", Space(1), If(m.Value = "\n", vbCrLf, If(m.Value = "\d", ";", "\")))))
     End Function
 
     Public Sub CommitLineEdit(ByVal RowIndex As Integer, ByVal CellIndex As Integer)
