@@ -297,7 +297,7 @@ Public Class frmImport
             Daddy.TrackAnalytics("Feature", "Import: Drag Drop Text", 0)
             ImportDelimitedText(CStr(e.Data.GetData(DataFormats.Text)))
         End If
-        pnlFileTarget.BackColor = Color.Black
+        pnlFileTarget.BackColor = Color.WhiteSmoke
     End Sub
 
     Private Sub Results_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pnlFileTarget.DragEnter
