@@ -462,6 +462,7 @@ Namespace ImportsAndExports
         <InlineData("Women", "F")>
         <InlineData("Boys", "M")>
         <InlineData("m", "M")>
+        <InlineData("girls", "F")>
         Sub GenderColumnIsRead(cell As String, gender As String)
             Dim m = NewMeet()
             Import(m, Parse("First Name,Last Name,Gender" & vbCrLf & "Ann,Lee," & cell, ","), ImportTable.TypeOfImport.Roster)
