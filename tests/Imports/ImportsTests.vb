@@ -495,6 +495,21 @@ Namespace ImportsAndExports
             Assert.Equal(CInt(m.Database.GetOne("SELECT id FROM classifications WHERE name='T11'")), CInt(m.Database.GetOne("SELECT classification_id FROM athlete_to_classification")))
         End Sub
 
+        ' A header row whose last column is an alias (Bib) names that column as well (it was left -Ignore-, and the bib
+        ' was not imported).
+        <Fact>
+        Sub HeaderAliasInTheLastColumnIsRead()
+            Dim m = NewMeet("Outdoor")
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImportDelimited(m) With {.Daddy = main, .PreloadText = "First Name,Last Name,Gender,Team,Bib" & vbCrLf & "Rae,Holm,F,Harbor Club,301"}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "chkComma"), CheckBox).Checked = True
+            CType(FormHelpers.Find(frm, "numStartRow"), NumericUpDown).Value = 2
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            main.Dispose()
+            Assert.Equal("301", CStr(m.Database.GetOne("SELECT bib_no FROM athletes")))
+        End Sub
+
         ' An Event# column puts each row on the event of that number, not on the default event.
         <Fact>
         Sub EventNumberColumnPicksTheEvent()
