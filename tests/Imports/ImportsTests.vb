@@ -529,6 +529,16 @@ Namespace ImportsAndExports
             Assert.Equal("M", t.Rows(1)(1))
         End Sub
 
+        ' Undo after a regex replace brings the text back (the undo step held the same lines the replace changed).
+        <Fact>
+        Sub RegexReplaceIsUndone()
+            Dim f As New DelimitedFile("Berg,Anna" & vbCrLf & "Lee,Max")
+            f.Delimiters = ","
+            f.FindAndReplace("Berg", "Borg", DelimitedFile.FindAndReplaceMethod.Regex)
+            f.Undo()
+            Assert.Equal("Berg", f.Table.Rows(0)(0))
+        End Sub
+
         ' Event codes of the meet-manager format, read and written.
         <Theory>
         <InlineData("60", False, "60 Meter Dash")>
