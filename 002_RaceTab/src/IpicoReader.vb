@@ -203,6 +203,7 @@ Public Class IpicoReader
         Dim ErrorMsg As String = ""
 
         Try
+            If TcpConnection IsNot Nothing Then TcpConnection.Close()
             TcpConnection = New TcpClient
             Try
                 TcpConnection.Connect(IpAddress, Port)
@@ -214,6 +215,7 @@ Public Class IpicoReader
             If RetVal = False AndAlso ErrorMsg.Contains("Cannot access a disposed object.") Then
                 ' For some reason it sometimes fails lik e this and shows an eror.
                 ' But on the next attempt it works.
+                RetVal = True
                 TcpConnection = New TcpClient
                 Try
                     TcpConnection.Connect(IpAddress, Port)
@@ -248,10 +250,9 @@ Public Class IpicoReader
 
     Public Sub CloseLiveConnection()
         Try
-            If TcpConnection.Connected Then
-                ' Closing the client first ends the read loop, because Connected turns False.
-                TcpConnection.Close()
-            End If
+            ' Closing the client first ends the read loop, because Connected turns False. It is
+            ' closed even when the reader has already dropped the connection.
+            TcpConnection.Close()
         Catch ex As Exception
         End Try
         Try
