@@ -436,7 +436,7 @@ Public Class AthleteList
 		Athletes.Columns.Add("roster_count", GetType(Double))
         For Each row As DataRow In Athletes.Rows
             ' One Meet call per row, so the cost grows with the list length.
-            Dim Count = Meet.Athlete_CountByTeam(row.Item("id"))
+            Dim Count = If(IsDBNull(row.Item("team_id")), 0, Meet.Athlete_CountByTeam(row.Item("team_id")))
             If Count <> 0 Then
 				row.Item("roster_count") = Count
 			Else
