@@ -1202,7 +1202,7 @@ Partial Class frmPreferences
         Me.numSock.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.numSock.Location = New System.Drawing.Point(142, 8)
         Me.numSock.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.numSock.Maximum = New Decimal(New Integer() {99999, 0, 0, 0})
+        Me.numSock.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.numSock.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.numSock.Name = "numSock"
         Me.numSock.Size = New System.Drawing.Size(116, 37)
@@ -1257,7 +1257,7 @@ Partial Class frmPreferences
         Me.numPort.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.numPort.Location = New System.Drawing.Point(142, 8)
         Me.numPort.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.numPort.Maximum = New Decimal(New Integer() {99999, 0, 0, 0})
+        Me.numPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.numPort.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.numPort.Name = "numPort"
         Me.numPort.Size = New System.Drawing.Size(116, 37)
