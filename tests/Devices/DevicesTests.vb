@@ -189,6 +189,23 @@ Public Class DevicesJobTests
         Assert.Equal({"1001", "1002"}, r.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("fname"))).ToArray())
     End Sub
 
+    ' Job 3: the first read of an unknown chip at a girls' race's finish makes a girl (the runner was
+    ' made before the point's event was looked up, so as a boy).
+    <Fact>
+    Sub FirstReadOfAnUnknownChipInAGirlsRaceMakesAGirl()
+        Dim m As Meet = DevicesMeet.Create()
+        Dim ev As MeetEvent = DevicesMeet.AddEvent(m, "Varsity Girls 3200 Meter Run", 2)
+        ev.Gender = "F"
+        m.Event_Save(ev)
+        Dim gun As Date = DevicesMeet.StartHeat(m, ev, Today.AddHours(10))
+        Dim point As SplitPoint = m.SplitPoint_Save(New SplitPoint With {.Name = "Finish", .EventID = ev.Id, .Behavior = SplitPoint.SplitBehavior.Finish})
+        Dim source As SplitSource = m.SplitSource_Save(New SplitSource With {.Name = "Reader", .Vendor = SplitSource.Vendors.Ipico})
+        Dim read = New IpicoReader().ReadLine(DevicesMeet.ReaderLine("000000002001", gun.AddMilliseconds(712340)))
+        Call New IpicoImporter(m, source, 0, 1, 1).Import(read, point)
+
+        Assert.Equal("F", CStr(m.Database.GetOne("SELECT gender FROM athletes WHERE lname='Dummy'", Nothing, Nothing)).ToUpper)
+    End Sub
+
     ' Issue 15, job 1: a camera source's icon writes the camera's files into the source's folder,
     ' and the camera lays out the result lines it sends with the results script it finds there.
     <Fact>
