@@ -50,6 +50,14 @@ Public Class DevicesRulesTests
         Assert.True(triple.isMetric)
         Assert.Equal({"13.80", "+0.5"}, {line.Mark, line.Wind})
         Assert.Equal({"13.45", "13.80", "X"}, line.Series.ToArray())
+
+        ' Tie breakers are the second and third best marks, whichever attempts they came in.
+        Dim bestFirst As New LynxLffFile(TempFile("006-1-02.lff",
+            "6,1,2,Varsity Boys Triple Jump,Metric",
+            "1,202,,1,Leaper,Ed,Springfield High,13.80,+0.5,13.45,+1.1,13.60,+0.2"))
+        Dim second As Lynx.ResultLine = bestFirst.Results.Single()
+        Assert.Equal(line.TieBreaker1, second.TieBreaker2)
+        Assert.True(second.TieBreaker1 > second.TieBreaker2)
     End Sub
 
     ' A metric field file read into an event kept in feet and inches stores metric marks (the event
