@@ -74,5 +74,25 @@ Namespace Timing
             Assert.Equal(started.Millisecond, t.Meet.HeatData_Get(ev.Id, 1, 1).StartTime.Millisecond)
             sw.Daddy.Dispose()
         End Sub
+
+        ' A preset cleared with Reset before the start leaves the heat's gun time at the start (it was
+        ' backdated by the cleared preset).
+        <Fact>
+        Sub GunTimeAfterAResetPresetIsTheStart()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            t.Enter(ev, "First", t.AddTeam("Eagles"))
+            Dim sw = OpenStopwatch(t, ev)
+            CType(Find(sw, "numSeconds"), NumericUpDown).Value = 30
+            CallPrivate(sw, "btnSet_Click", Nothing, Nothing)
+            CallPrivate(sw, "btnReset_ClickTile", New Object() {Nothing})
+            Dim before = Now.AddSeconds(-1)
+            CallPrivate(sw, "btnStartStop_ClickTile", New Object() {Nothing})
+            CallPrivate(sw, "btnSplit_ClickTile", New Object() {Nothing})
+            CallPrivate(sw, "btnStartStop_ClickTile", New Object() {Nothing})
+            CallPrivate(sw, "btnApply_ClickTile", New Object() {Nothing})
+            Assert.True(t.Meet.HeatData_Get(ev.Id, 1, 1).StartTime > before)
+            sw.Daddy.Dispose()
+        End Sub
     End Class
 End Namespace
