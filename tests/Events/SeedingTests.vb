@@ -88,5 +88,33 @@ Namespace Events
             Dim heat = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.Lane, False).Rows.Cast(Of DataRow)
             Assert.Equal({"1", "2", "3"}, heat.Select(Function(r) CStr(r("lane"))).OrderBy(Function(l) l))
         End Sub
+
+        ' Serpentine into 3 heats of 2 lanes, balanced. Worst to best (6 runners) visits heats 3,2,1,1,2,3: heat 3 stayed
+        ' for two runners and the turn wrapped to heat 1. Best to worst (5 runners, heat 3 holds one) turns at the full
+        ' heat 3: its second runner overfilled it.
+        <Theory>
+        <InlineData(True, 6, "Runner3 Runner4|Runner2 Runner5|Runner1 Runner6")>
+        <InlineData(False, 5, "Runner1 Runner5|Runner2 Runner4|Runner3")>
+        Sub SerpentineTurnsAtTheEndHeats(worstToBest As Boolean, runners As Integer, heats As String)
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            ev.getRound(1).NumberOfHeats = 3
+            t.Meet.Event_Save(ev)
+            For i = 1 To runners
+                t.Enter(ev, "Runner" & i, 0, "4:3" & i & ".00")
+            Next
+            Dim frm = Open(t, ev)
+            CType(FormHelpers.Find(frm, "numLanes"), NumericUpDown).Value = 2
+            FormHelpers.CallPrivate(frm, "set_HeatAssignment", Seeding.Rules.HeatAssignmentMethod.Serpentine)
+            FormHelpers.CallPrivate(frm, "set_HeatOrder", If(worstToBest, Seeding.Rules.HeatOrderMethod.WorstToBest, Seeding.Rules.HeatOrderMethod.BestToWorst))
+            FormHelpers.CallPrivate(frm, "set_HeatFill", Seeding.Rules.HeatFillMethod.Balanced)
+            FormHelpers.CallPrivate(frm, "btnSeed_ClickTile", New Object() {Nothing})
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+            End Using
+            frm.Close()
+
+            Assert.Equal(heats, String.Join("|", {1, 2, 3}.Select(Function(h) String.Join(" ", t.Meet.Entry_GetHeat(ev, 1, h, Meet.Entry_SortOrder.Name, False).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("lname")))))))
+        End Sub
     End Class
 End Namespace
