@@ -33,5 +33,21 @@ Namespace Events
             Assert.EndsWith("SR", lines.First(Function(l) l.Contains("Ed Eagle")).TrimEnd())
             Assert.DoesNotContain("SR", lines.First(Function(l) l.Contains("Will West")))
         End Sub
+
+        ' The elite standards download stores each standard's cutoff as a record of the new category (it read a Mark column
+        ' the request does not ask for, and threw on the first standard, leaving the category with no records).
+        <Fact>
+        Sub EliteStandardsDownloadStoresTheCutoffs()
+            ServiceStandIns.EnsureStarted()
+            Dim t As New TrackMeet
+            Dim frm As New frmRecords With {.Meet = t.Meet, .Daddy = New frmMain With {.Meet = t.Meet}}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "btnTelnoTorElite_ClickTile", New Object() {Nothing})
+            frm.Close()
+
+            Dim elite = t.Meet.RecordType_GetAll().Rows.Cast(Of DataRow).Single(Function(r) CStr(r("name")) = "TelnoTor National Elite")
+            Dim rec = t.Meet.Record_GetByRecordType(CInt(elite("id"))).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("event_code")) = "60" AndAlso CStr(r("gender")) = "M")
+            Assert.Equal(New MeetEvent("60").UnitsFromText("6.85"), CDbl(rec("units")))
+        End Sub
     End Class
 End Namespace
