@@ -290,10 +290,16 @@ Namespace ImportsAndExports
             Assert.Equal(7, Count(m, "entries"))
             Assert.Equal(2, Count(m, "relay_legs"))
 
+            Dim lhs = m.Team_Get(m.Team_GetIDByImportID("TelnoTor", "101"))
+            lhs.Name = "Lincoln Local"
+            m.Team_Save(lhs)
+
             Dim again As New TelnoTorImport(m)
             again.ImportMeetData()
             Assert.Equal(7, Count(m, "entries"))
             Assert.Equal(5, Count(m, "athletes"))
+            ' The default behaviour takes the downloaded data over the local copy (the local name was kept).
+            Assert.Equal("Lincoln High School", m.Team_Get(lhs.Id).Name)
         End Sub
 
         ' Job 5: the re-import screen brings the open meet's entries from the account service, a relay's team with them.
