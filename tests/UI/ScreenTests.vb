@@ -154,5 +154,24 @@ Namespace UI
             RaceTab.PubSub.Publish(Me, "UiTest.Saved", "43")
             Assert.Equal(1, l.Received.Count)
         End Sub
+
+        Public Class LeavingListener
+            Public Subscription As RaceTab.PubSub.Subscriber
+            Public Sub OnMessage(ByVal message As RaceTab.PubSub.Message)
+                RaceTab.PubSub.Unsubscribe(Subscription)
+            End Sub
+        End Class
+
+        ' A subscriber that leaves while a message is delivered no longer keeps that message from the subscribers after it.
+        <Fact>
+        Public Sub PubSub_ASubscriberLeavingDuringDeliveryLeavesTheOthersTheirMessage()
+            Dim leaving As New LeavingListener
+            leaving.Subscription = RaceTab.PubSub.Subscribe(leaving, "UiTest.Leave", "OnMessage")
+            Dim l As New Listener
+            RaceTab.PubSub.Subscribe(l, "UiTest.Leave", "OnMessage")
+            RaceTab.PubSub.Publish(Me, "UiTest.Leave", "1")
+            RaceTab.PubSub.UnsubscribeByCaller(l)
+            Assert.Equal(1, l.Received.Count)
+        End Sub
     End Class
 End Namespace
