@@ -36,6 +36,40 @@ Namespace UI
             Assert.Equal("{""response"":""Navy""}", ApiAnswer(m, "/settings/Background%20Color"))
         End Sub
 
+        ' The API server answers a meet setting that holds a Windows path as valid JSON (its backslashes were not escaped).
+        <Fact>
+        Sub ApiAnswersASettingHoldingAWindowsPath()
+            Dim m = DevicesMeet.Create()
+            m.Settings.SetValue("Logo", "C:\Logos\meet.png")
+
+            Assert.Equal("{""response"":""C:\\Logos\\meet.png""}", ApiAnswer(m, "/settings/Logo"))
+        End Sub
+
+        ' An athlete's city posted to the API server leaves the athlete's street address alone (the city overwrote it).
+        <Fact>
+        Sub ApiPostOfACityKeepsTheStreetAddress()
+            Dim m = DevicesMeet.Create()
+            Dim a = m.Athlete_Save(New Athlete With {.FirstName = "Ann", .LastName = "Runner", .Gender = "F", .Address = "12 Elm Street"})
+            Dim api As New WebServer.Server()
+            Dim port As Integer = DevicesMeet.FreePort()
+            api.setMeet(m)
+            api.Start(IPAddress.Loopback, port)
+            Try
+                Using client As New Sockets.TcpClient("127.0.0.1", port)
+                    Dim body As String = "city=Springfield"
+                    Dim bytes = System.Text.Encoding.ASCII.GetBytes("POST /athletes/" & a.Id & " HTTP/1.1" & vbCrLf & "Host: x" & vbCrLf & "Content-Length: " & body.Length & vbCrLf & vbCrLf & body)
+                    client.GetStream().Write(bytes, 0, bytes.Length)
+                    client.GetStream().ReadTimeout = 5000
+                    Call New IO.StreamReader(client.GetStream()).ReadToEnd()
+                End Using
+            Finally
+                api.Die()
+            End Try
+
+            Assert.Equal("12 Elm Street", m.Athlete_Get(a.Id).Address)
+            Assert.Equal("Springfield", m.Athlete_Get(a.Id).Hometown)
+        End Sub
+
         ' Rounds given to a session on the Sessions screen mark their event for the next live results upload (the
         ' round ids were taken as session ids).
         <Fact>
