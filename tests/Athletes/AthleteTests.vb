@@ -308,5 +308,23 @@ Namespace Athletes
             Assert.Equal(0, entered)
             Assert.Equal(0, m.Entry_GetByAthlete(ann.Id, True, True).Rows.Count)
         End Sub
+
+        ' Save and Next from an athlete without a bib goes through the others without one by name, then to the bib
+        ' holders: a bib holder whose name sorted between them took the step into bib order and skipped the rest.
+        <Fact>
+        Sub NextAthleteVisitsEveryAthleteWithoutABib()
+            Dim m = New MeetFile().Open()
+            Dim adams = MeetFile.AddAthlete(m, "Ann", "Adams", "F")
+            MeetFile.AddAthlete(m, "Bea", "Baker", "F")
+            MeetFile.AddAthlete(m, "Cal", "Bell", "M", 0, "5")
+            MeetFile.AddAthlete(m, "Dot", "Carter", "F")
+            Dim cur = m.Athlete_Get(adams.Id)
+            Dim visited As New List(Of String)
+            For i = 1 To 4
+                cur = m.Athlete_Get(m.Athlete_GetNextID(cur))
+                visited.Add(cur.LastName)
+            Next
+            Assert.Equal({"Baker", "Carter", "Bell", "Adams"}, visited)
+        End Sub
     End Class
 End Namespace
