@@ -108,6 +108,22 @@ Namespace Events
             Assert.Equal("SCR", t.Meet.Entry_Get(none.Id).Place)
         End Sub
 
+        ' Job 3: places typed as status codes list in their order, DQ before DNF before SCR: the stored sort place was
+        ' written over the one worked out from the place.
+        <Fact>
+        Sub StatusPlacesListInTheirOrder()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 400 Meter Dash")
+            For Each p In {"SCR", "DNF", "DQ"}
+                Dim e = t.Meet.Entry_Get(t.Enter(ev, "Runner" & p).Id)
+                e.Place = p
+                t.Meet.Entry_Save(e, ev)
+            Next
+
+            Dim heat = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False)
+            Assert.Equal({"DQ", "DNF", "SCR"}, heat.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("heat_place"))))
+        End Sub
+
         ' Job 3 (field): a typed series gives the entry its best mark, the next best as tie breaker and the best jump's wind.
         <Fact>
         Sub FieldSeriesGivesTheEntryItsBestMarkAndWind()
