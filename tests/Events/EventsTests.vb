@@ -169,6 +169,24 @@ Namespace Events
             Assert.Equal(0, t.Meet.Entry_Get(jumper.Id).FinishTime)
         End Sub
 
+        ' Job 3 (field): an attempt saved over keeps the text as typed: the update escaped it twice and stored the quotes.
+        <Fact>
+        Sub FieldSeriesSavedOverKeepsTheAttemptAsTyped()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys Long Jump")
+            Dim jumper = t.Enter(ev, "Jumper")
+            Dim fs = t.Meet.FieldSeries_Save(New FieldSeries With {.EntryId = jumper.Id, .SeriesRound = 1, .Attempt = "X", .WindReading = "+1.1"})
+
+            fs = t.Meet.FieldSeries_Get(fs.Id)
+            fs.Attempt = "21-06"
+            fs.WindReading = "+0.8"
+            t.Meet.FieldSeries_Save(fs)
+
+            Dim got = t.Meet.FieldSeries_Get(fs.Id)
+            Assert.Equal("21-06", got.Attempt)
+            Assert.Equal("+0.8", got.WindReading)
+        End Sub
+
         ' Job 2 (Time): a time corrected in the Events tab's times list lands on the runner whose row it was, and the
         ' other runners keep theirs (the list is in the grid's order, by time, and was put back in the order of entry).
         <Fact>
