@@ -215,6 +215,18 @@ Namespace Timing
             frm.Dispose()
         End Sub
 
+        ' Job 7: a camera's upper-case ".JPG" photo is stored and opens again: no extension matched and nothing was stored.
+        <Fact>
+        Sub UpperCaseJpgPhotoOpensAgain()
+            Dim t As New TrackMeet
+            Dim file = Path.Combine(Path.GetTempPath(), "racetab-timing-" & Guid.NewGuid.ToString("N") & ".JPG")
+            Using b As New Bitmap(40, 30)
+                b.Save(file, Imaging.ImageFormat.Jpeg)
+            End Using
+
+            Assert.Equal(40, t.Meet.Photo_GetData(t.Meet.Photo_Import(file)).Width)
+        End Sub
+
         ' Job 8: the data browser lists the meet's tables and shows the rows of a query.
         <Fact>
         Sub DataBrowserShowsTheMeetsTables()
