@@ -795,8 +795,7 @@ Public Class ScoreSheet
                         ' blanks both tokens instead of failing the field.
                         Dim dt As Date = Row("birthdate")
                         Format = Format.Replace("%by", dt.Year)
-                        ' Date.ToString uses the current culture's default date and time format.
-                        Format = Format.Replace("%bd", dt.ToString)
+                        Format = Format.Replace("%bd", dt.ToShortDateString())
                     Catch ex As Exception
                         Format = Format.Replace("%by", "")
                         Format = Format.Replace("%bd", "")
