@@ -584,8 +584,7 @@ Public Class AthleteList
 				Else
 					Format = Format.Replace("%by", Birthdate.Year.ToString.Substring(2))
 				End If
-				' Date.ToString uses the current culture's date format.
-				Format = Format.Replace("%bd", Birthdate.ToString)
+				Format = Format.Replace("%bd", Birthdate.ToShortDateString())
 			Catch ex As Exception
 				Format = Format.Replace("%by", "") 'Birthdate Year
 				Format = Format.Replace("%bd", "") 'Birthdate Date
