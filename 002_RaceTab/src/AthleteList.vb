@@ -544,9 +544,9 @@ Public Class AthleteList
 				If GraduationYear <= 12 Then
 					Grade = GraduationYear
                     If MeetYear.Month >= 8 Then
-                        ClassOf = "" & (((MeetYear.Year + 1) - (12 - GraduationYear)))
+                        ClassOf = "" & (((MeetYear.Year + 1) + (12 - GraduationYear)))
                     Else
-                        ClassOf = "" & ((MeetYear.Year) - (12 - GraduationYear))
+                        ClassOf = "" & ((MeetYear.Year) + (12 - GraduationYear))
                     End If
 				ElseIf GraduationYear < 100 Then
 					ClassOf = "" & GraduationYear + 2000
