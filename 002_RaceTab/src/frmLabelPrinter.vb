@@ -362,9 +362,9 @@ Public Class frmLabelPrinter
                         If grade <= 12 Then 'If school grade is entered
                             school_grade = grade
                             If season.Month >= 8 Then
-                                sanctioning_grade = (season.Year + 1) - (12 - grade)
+                                sanctioning_grade = (season.Year + 1) + (12 - grade)
                             Else
-                                sanctioning_grade = season.Year - (12 - grade)
+                                sanctioning_grade = season.Year + (12 - grade)
                             End If
                         ElseIf grade < 100 Then 'If a two-digit year is entered
                             sanctioning_grade = grade + 2000
