@@ -369,9 +369,9 @@ Public Class frmLabelPrinter
                         ElseIf grade < 100 Then 'If a two-digit year is entered
                             sanctioning_grade = grade + 2000
                             If season.Month >= 8 Then
-                                school_grade = 12 - season.Year - (grade + 2000) + 1
+                                school_grade = 12 - ((grade + 2000) - season.Year - 1)
                             Else
-                                school_grade = 12 - season.Year - (grade + 2000)
+                                school_grade = 12 - ((grade + 2000) - season.Year)
                             End If
                         ElseIf grade > 2000 Then 'If sanctioning year is entered
                             sanctioning_grade = grade
