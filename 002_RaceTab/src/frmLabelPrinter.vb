@@ -395,10 +395,10 @@ Public Class frmLabelPrinter
                 If str.Contains("%by") Or str.Contains("%bd") Then
                     Try
                         ' A null or non-date birthdate fails this conversion and both placeholders
-                        ' are blanked. ToString uses the current culture's date and time format.
+                        ' are blanked.
                         Dim BirthDate As Date = Row("birthdate")
                         str = str.Replace("%by", BirthDate.Year)
-                        str = str.Replace("%bd", BirthDate.ToString)
+                        str = str.Replace("%bd", BirthDate.ToShortDateString())
                     Catch ex As Exception
                         str = str.Replace("%by", "")
                         str = str.Replace("%bd", "")
