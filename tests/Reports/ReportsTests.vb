@@ -217,6 +217,17 @@ Namespace Reports
             Assert.Equal(expected.Split("|"c), lines)
         End Sub
 
+        ' An event with a second round still prints its first round's finishers.
+        <Fact>
+        Public Sub EventWithTwoRoundsPrintsItsResults()
+            Dim m = ReportsMeet.NewMeet()
+            Dim dash = m.Event_Get(1, "id")
+            dash.getRound(2)
+            m.Event_Save(dash)
+            Dim r As New RaceTab.Results(m) With {.EventID = dash.Id, .ShowNonFinishers = False}
+            Assert.Contains("Al Smith", r.Print())
+        End Sub
+
         ' Team scoring: tied places share their points (2nd and 3rd: (8 + 6) / 2 = 7 each), and the team
         ' totals add every scored event.
         <Fact>
