@@ -62,6 +62,25 @@ Namespace Timing
             Assert.Equal("SCR", t.PlaceOf(none))
         End Sub
 
+        ' Job 5: places start again at 1 in each heat, also in a heat whose first entry is a scratch.
+        <Fact>
+        Sub ScoreAllRestartsPlacesInAHeatThatBeginsWithAScratch()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim eagles = t.AddTeam("Eagles")
+            t.Enter(ev, "First", eagles, "11.00")
+            Dim scratch = t.Enter(ev, "Scratch", eagles)
+            Dim runner = t.Enter(ev, "Runner", eagles, "12.00")
+            For Each e In {scratch, runner}
+                e.Heat = 2
+                t.Meet.Entry_Save(e)
+            Next
+
+            Call New ScoreAll(t.Meet).Go()
+
+            Assert.Equal("1", t.PlaceOf(runner))
+        End Sub
+
         ' Job 5: after scoring, team scores add up the places' points (10, 8, 6, ...) per team and event.
         <Fact>
         Sub TeamScoresFollowThePlaces()
