@@ -44,6 +44,20 @@ Namespace Reports
             Assert.DoesNotMatch("(?s)EAST.*West Varsity Boys Team Scores.*WEST", text)
         End Sub
 
+        ' Results separated by league can be written as JSON: each event under its "r<id>" key.
+        <Fact>
+        Public Sub ResultsByLeagueAsJsonParse()
+            Dim m = ReportsMeet.NewMeet()
+            Dim east = m.League_New("East")
+            For Each t As DataRow In m.Team_GetAll(0).Rows
+                m.Team_PutInLeague(t("id"), east)
+            Next
+
+            Dim json = New RaceTab.Results(m) With {.PrintFormat = TextDocument.TextDocument_Format.Json, .SeparateResults = RaceTab.Results.SeparateResultsSetting.League}.Print()
+            Dim parsed = New System.Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(json)
+            Assert.Equal(5, parsed("r" & m.Event_Get(1, "id").Id)("rows").Length)
+        End Sub
+
         ' Deleting the last league on the Leagues screen hides its teams, so no team can be typed into it.
         <Fact>
         Public Sub DeletingTheLastLeagueHidesItsTeams()
