@@ -111,6 +111,31 @@ Namespace Timing
             Assert.Equal(8 + 10, points("Hawks"))
         End Sub
 
+        ' Job 5: two relays with a relay letter tied for first share 10 + 8 points, 9 each.
+        <Fact>
+        Sub TiedRelaysWithALetterShareTheirPoints()
+            Dim t As New TrackMeet
+            Dim relay = t.AddEvent("Varsity Boys 4x100 Meter Relay")
+            For Each team In {t.AddTeam("Eagles"), t.AddTeam("Hawks")}
+                t.Meet.Entry_Save(New Entry(relay.Id, 1, 1, team.Id, "A") With {.FinishTime = relay.UnitsFromText("45.00")}, relay)
+            Next
+            Call New ScoreAll(t.Meet).Go()
+
+            Dim r As New Results(t.Meet) With {.PrintFormat = TextDocument.TextDocument_Format.None,
+                .TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.ShowDefault}
+            r.Print()
+            Dim points As New Dictionary(Of String, Double)
+            For Each rc In r.getTeamScores().Values
+                rc.Score()
+                For Each team As TeamResults In rc.Items
+                    points(team.Name) = team.Points
+                Next
+            Next
+
+            Assert.Equal(9, points("Eagles"))
+            Assert.Equal(9, points("Hawks"))
+        End Sub
+
         ' Job 6: a record kept in the meet is printed with the event, and its symbol marks only the marks that meet it
         ' (a time at or under it in a race, a mark at or over it in a field event).
         <Theory>
