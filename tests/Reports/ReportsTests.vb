@@ -94,6 +94,8 @@ Namespace Reports
                 saved.SortParameter3 = RaceTab.Results.SortOrder.EventName
                 saved.EventGenre = RaceTab.Results.EventGenreFilter.Field
                 saved.ShowCombinedEventBonusInfo = RaceTab.Results.CombinedEventsBonusInfo.Hide
+            ElseIf kind = "performance" Then
+                saved.EventGenre = PerformanceList.EventGenreFilter.Field
             End If
             Dim text As String = saved.ToString()
             Dim loaded As Object = PublishReport(m, kind)
@@ -103,6 +105,8 @@ Namespace Reports
             Assert.Equal(trimmed(text), trimmed(loaded.ToString()))
             If kind = "results" Then
                 Assert.Equal({saved.TeamScoreBehavior, saved.SortParameter3, saved.EventGenre, saved.ShowCombinedEventBonusInfo}, {loaded.TeamScoreBehavior, loaded.SortParameter3, loaded.EventGenre, loaded.ShowCombinedEventBonusInfo})
+            ElseIf kind = "performance" Then
+                Assert.Equal(saved.EventGenre, loaded.EventGenre)
             End If
             Assert.Contains("Smith, Al", loaded.Print())
         End Sub
@@ -251,6 +255,25 @@ Namespace Reports
             Assert.Matches("  2 Bo Adams .* 7\r?\n", text)
             Assert.Matches("  4 Di Clark .* 5\r?\n", text)
             Assert.DoesNotContain("Al Smith", text)
+        End Sub
+
+        ' Performance list with heats apart and the top place only: each heat lists its first entry (once
+        ' heat 1 filled the count, no later heat printed).
+        <Fact>
+        Public Sub PerformanceListTopPlacesInEachHeat()
+            Dim m = ReportsMeet.NewMeet()
+            Dim text = New PerformanceList(m) With {.EventID = m.Event_GetIDByNumber(1), .SeparateByHeats = True, .NumberOfPlaces = 1}.Print()
+            Assert.Contains("Heat 2", text)
+        End Sub
+
+        ' Performance list year column as a class year (%co): a grade 11 athlete at a spring 2026 meet is
+        ' the class of 2027 (it printed 2025).
+        <Fact>
+        Public Sub PerformanceListClassYearFromGrade()
+            Dim m = ReportsMeet.NewMeet()
+            m.StartDate = "2026-04-11"
+            Dim text = New PerformanceList(m) With {.Format_Year = "%co", .Column_Year = 4}.Print()
+            Assert.Matches("Al Smith +2027 ", text)
         End Sub
 
         ' Custom reports: a report saved after it was shown keeps its settings, and reopened from the
