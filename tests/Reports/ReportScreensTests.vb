@@ -72,5 +72,20 @@ Namespace Reports
             Assert.Contains("Al Smith", text)
             f.Dispose()
         End Sub
+
+        ' Athlete list customizing screen: a list filtered to one wave keeps that wave when saved untouched (the
+        ' wave box came up unticked and Save cleared the filter).
+        <Fact>
+        Public Sub AthleteListScreenKeepsItsWave()
+            Dim m = ReportsMeet.NewMeet()
+            m.Waves.Insert("name, time_offset", "'Wave A', 0")
+            Dim wave As Integer = m.Waves.Insert("name, time_offset", "'Wave B', 0")
+            Dim r As New AthleteList(m) With {.Wave = wave}
+            Dim f As New frmReportAthletesCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            CallPrivate(f, "Save")
+            f.Dispose()
+            Assert.Equal(wave, r.Wave)
+        End Sub
     End Class
 End Namespace
