@@ -50,6 +50,10 @@ Public Class frmReportPerfListCustom
         cboTeam.DisplayMember = "name"
         cboTeam.ValueMember = "id"
 
+        cboWave.DataSource = Meet.Waves.GetAll()
+        cboWave.DisplayMember = "name"
+        cboWave.ValueMember = "id"
+
         ' A TeamID of 0 or less means no team filter. Save writes 0 when the box is unchecked, so
         ' the two stay symmetric.
         If Report.TeamID > 0 Then
@@ -119,6 +123,11 @@ Public Class frmReportPerfListCustom
         If Report.ClassificationID > 0 Then
             cboClassification.SelectedValue = Report.ClassificationID
             chkClassification.Checked = True
+        End If
+
+        If Report.Wave > 0 Then
+            cboWave.SelectedValue = Report.Wave
+            chkWave.Checked = True
         End If
 
         ' Heat and round are restored only together with an event. Checking chkOnlyThisEvent fires
