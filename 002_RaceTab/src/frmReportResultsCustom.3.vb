@@ -213,6 +213,9 @@ Partial Public Class frmReportResultsCustom
             Me.chkClassification.Checked = True
         End If
 
+        ' Ticking the box binds the wave list and reselects the stored wave.
+        If Me.Report.Wave > 0 Then Me.chkWave.Checked = True
+
         If Me.Report.EventID > 0 Then
             Me.chkOnlyThisEvent.Checked = True
             Me.cboEvent.SelectedValue = Me.Report.EventID
