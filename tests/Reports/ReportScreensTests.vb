@@ -73,15 +73,25 @@ Namespace Reports
             f.Dispose()
         End Sub
 
-        ' Athlete list customizing screen: a list filtered to one wave keeps that wave when saved untouched (the
-        ' wave box came up unticked and Save cleared the filter).
-        <Fact>
-        Public Sub AthleteListScreenKeepsItsWave()
+        ' Customizing screens: a report filtered to one wave keeps that wave when saved untouched (the wave box came
+        ' up unticked and Save cleared the filter).
+        <Theory>
+        <InlineData("athletes"), InlineData("performance"), InlineData("results")>
+        Public Sub CustomizingScreenKeepsItsWave(kind As String)
             Dim m = ReportsMeet.NewMeet()
             m.Waves.Insert("name, time_offset", "'Wave A', 0")
             Dim wave As Integer = m.Waves.Insert("name, time_offset", "'Wave B', 0")
-            Dim r As New AthleteList(m) With {.Wave = wave}
-            Dim f As New frmReportAthletesCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            Dim r As Object, f As Form
+            If kind = "athletes" Then
+                r = New AthleteList(m) With {.Wave = wave}
+                f = New frmReportAthletesCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            ElseIf kind = "performance" Then
+                r = New PerformanceList(m) With {.Wave = wave}
+                f = New frmReportPerfListCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            Else
+                r = New RaceTab.Results(m) With {.Wave = wave}
+                f = New frmReportResultsCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            End If
             ShowAndSettle(f)
             CallPrivate(f, "Save")
             f.Dispose()
