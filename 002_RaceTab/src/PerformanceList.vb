@@ -767,7 +767,7 @@ Public Class PerformanceList
                         Else
                             Format = Format.Replace("%by", BDate.Year.ToString.Substring(2))
                         End If
-                        Format = Format.Replace("%bd", BDate.ToString)
+                        Format = Format.Replace("%bd", BDate.ToShortDateString())
                     Catch ex As Exception
                         ' A missing or unparseable birthdate blanks both tokens.
                         Format = Format.Replace("%by", "")
