@@ -436,7 +436,7 @@ Public Class AthleteList
 		Athletes.Columns.Add("roster_count", GetType(Double))
         For Each row As DataRow In Athletes.Rows
             ' One Meet call per row, so the cost grows with the list length.
-            Dim Count = Meet.Athlete_CountByTeam(row.Item("id"))
+            Dim Count = If(IsDBNull(row.Item("team_id")), 0, Meet.Athlete_CountByTeam(row.Item("team_id")))
             If Count <> 0 Then
 				row.Item("roster_count") = Count
 			Else
@@ -544,9 +544,9 @@ Public Class AthleteList
 				If GraduationYear <= 12 Then
 					Grade = GraduationYear
                     If MeetYear.Month >= 8 Then
-                        ClassOf = "" & (((MeetYear.Year + 1) - (12 - GraduationYear)))
+                        ClassOf = "" & (((MeetYear.Year + 1) + (12 - GraduationYear)))
                     Else
-                        ClassOf = "" & ((MeetYear.Year) - (12 - GraduationYear))
+                        ClassOf = "" & ((MeetYear.Year) + (12 - GraduationYear))
                     End If
 				ElseIf GraduationYear < 100 Then
 					ClassOf = "" & GraduationYear + 2000
@@ -584,8 +584,7 @@ Public Class AthleteList
 				Else
 					Format = Format.Replace("%by", Birthdate.Year.ToString.Substring(2))
 				End If
-				' Date.ToString uses the current culture's date format.
-				Format = Format.Replace("%bd", Birthdate.ToString)
+				Format = Format.Replace("%bd", Birthdate.ToShortDateString())
 			Catch ex As Exception
 				Format = Format.Replace("%by", "") 'Birthdate Year
 				Format = Format.Replace("%bd", "") 'Birthdate Date

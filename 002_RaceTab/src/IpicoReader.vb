@@ -75,7 +75,7 @@ Public Class IpicoReader
 
     Public Function ReadTextToArray(Contents As String) As IpicoResult()
 
-        Dim RetVal(0) As IpicoResult
+        Dim RetVal(-1) As IpicoResult
         Dim Lines() As String = Util.ExplodeTextToLines(Contents)
         Dim idx As Integer = 0
         For Each Line As String In Lines
@@ -178,8 +178,10 @@ Public Class IpicoReader
         Do
             Try
                 Dim Line As String = Reader.ReadLine()
-                ' Comparing to Nothing here treats an empty string as Nothing, so blank lines and
-                ' end of stream are both skipped.
+                ' End of stream ends the read loop.
+                If Line Is Nothing Then Exit Do
+                ' Comparing to Nothing here treats an empty string as Nothing, so blank lines are
+                ' skipped.
                 If Line <> Nothing Then
                     Dim Result As IpicoResult = ReadLine(Line)
                     If Not Result Is Nothing Then
@@ -201,6 +203,7 @@ Public Class IpicoReader
         Dim ErrorMsg As String = ""
 
         Try
+            If TcpConnection IsNot Nothing Then TcpConnection.Close()
             TcpConnection = New TcpClient
             Try
                 TcpConnection.Connect(IpAddress, Port)
@@ -212,6 +215,7 @@ Public Class IpicoReader
             If RetVal = False AndAlso ErrorMsg.Contains("Cannot access a disposed object.") Then
                 ' For some reason it sometimes fails lik e this and shows an eror.
                 ' But on the next attempt it works.
+                RetVal = True
                 TcpConnection = New TcpClient
                 Try
                     TcpConnection.Connect(IpAddress, Port)
@@ -246,10 +250,9 @@ Public Class IpicoReader
 
     Public Sub CloseLiveConnection()
         Try
-            If TcpConnection.Connected Then
-                ' Closing the client first ends the read loop, because Connected turns False.
-                TcpConnection.Close()
-            End If
+            ' Closing the client first ends the read loop, because Connected turns False. It is
+            ' closed even when the reader has already dropped the connection.
+            TcpConnection.Close()
         Catch ex As Exception
         End Try
         Try

@@ -362,16 +362,16 @@ Public Class frmLabelPrinter
                         If grade <= 12 Then 'If school grade is entered
                             school_grade = grade
                             If season.Month >= 8 Then
-                                sanctioning_grade = (season.Year + 1) - (12 - grade)
+                                sanctioning_grade = (season.Year + 1) + (12 - grade)
                             Else
-                                sanctioning_grade = season.Year - (12 - grade)
+                                sanctioning_grade = season.Year + (12 - grade)
                             End If
                         ElseIf grade < 100 Then 'If a two-digit year is entered
                             sanctioning_grade = grade + 2000
                             If season.Month >= 8 Then
-                                school_grade = 12 - season.Year - (grade + 2000) + 1
+                                school_grade = 12 - ((grade + 2000) - season.Year - 1)
                             Else
-                                school_grade = 12 - season.Year - (grade + 2000)
+                                school_grade = 12 - ((grade + 2000) - season.Year)
                             End If
                         ElseIf grade > 2000 Then 'If sanctioning year is entered
                             sanctioning_grade = grade
@@ -395,10 +395,10 @@ Public Class frmLabelPrinter
                 If str.Contains("%by") Or str.Contains("%bd") Then
                     Try
                         ' A null or non-date birthdate fails this conversion and both placeholders
-                        ' are blanked. ToString uses the current culture's date and time format.
+                        ' are blanked.
                         Dim BirthDate As Date = Row("birthdate")
                         str = str.Replace("%by", BirthDate.Year)
-                        str = str.Replace("%bd", BirthDate.ToString)
+                        str = str.Replace("%bd", BirthDate.ToShortDateString())
                     Catch ex As Exception
                         str = str.Replace("%by", "")
                         str = str.Replace("%bd", "")

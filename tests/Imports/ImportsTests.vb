@@ -290,10 +290,16 @@ Namespace ImportsAndExports
             Assert.Equal(7, Count(m, "entries"))
             Assert.Equal(2, Count(m, "relay_legs"))
 
+            Dim lhs = m.Team_Get(m.Team_GetIDByImportID("TelnoTor", "101"))
+            lhs.Name = "Lincoln Local"
+            m.Team_Save(lhs)
+
             Dim again As New TelnoTorImport(m)
             again.ImportMeetData()
             Assert.Equal(7, Count(m, "entries"))
             Assert.Equal(5, Count(m, "athletes"))
+            ' The default behaviour takes the downloaded data over the local copy (the local name was kept).
+            Assert.Equal("Lincoln High School", m.Team_Get(lhs.Id).Name)
         End Sub
 
         ' Job 5: the re-import screen brings the open meet's entries from the account service, a relay's team with them.
@@ -462,6 +468,7 @@ Namespace ImportsAndExports
         <InlineData("Women", "F")>
         <InlineData("Boys", "M")>
         <InlineData("m", "M")>
+        <InlineData("girls", "F")>
         Sub GenderColumnIsRead(cell As String, gender As String)
             Dim m = NewMeet()
             Import(m, Parse("First Name,Last Name,Gender" & vbCrLf & "Ann,Lee," & cell, ","), ImportTable.TypeOfImport.Roster)
@@ -494,6 +501,21 @@ Namespace ImportsAndExports
             Assert.Equal(CInt(m.Database.GetOne("SELECT id FROM classifications WHERE name='T11'")), CInt(m.Database.GetOne("SELECT classification_id FROM athlete_to_classification")))
         End Sub
 
+        ' A header row whose last column is an alias (Bib) names that column as well (it was left -Ignore-, and the bib
+        ' was not imported).
+        <Fact>
+        Sub HeaderAliasInTheLastColumnIsRead()
+            Dim m = NewMeet("Outdoor")
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImportDelimited(m) With {.Daddy = main, .PreloadText = "First Name,Last Name,Gender,Team,Bib" & vbCrLf & "Rae,Holm,F,Harbor Club,301"}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "chkComma"), CheckBox).Checked = True
+            CType(FormHelpers.Find(frm, "numStartRow"), NumericUpDown).Value = 2
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            main.Dispose()
+            Assert.Equal("301", CStr(m.Database.GetOne("SELECT bib_no FROM athletes")))
+        End Sub
+
         ' An Event# column puts each row on the event of that number, not on the default event.
         <Fact>
         Sub EventNumberColumnPicksTheEvent()
@@ -511,6 +533,16 @@ Namespace ImportsAndExports
             Dim t = Parse("""Berg, Anna""" & vbTab & "F" & vbCrLf & "Lee  M", vbTab)
             Assert.Equal("Berg, Anna", t.Rows(0)(0))
             Assert.Equal("M", t.Rows(1)(1))
+        End Sub
+
+        ' Undo after a regex replace brings the text back (the undo step held the same lines the replace changed).
+        <Fact>
+        Sub RegexReplaceIsUndone()
+            Dim f As New DelimitedFile("Berg,Anna" & vbCrLf & "Lee,Max")
+            f.Delimiters = ","
+            f.FindAndReplace("Berg", "Borg", DelimitedFile.FindAndReplaceMethod.Regex)
+            f.Undo()
+            Assert.Equal("Berg", f.Table.Rows(0)(0))
         End Sub
 
         ' Event codes of the meet-manager format, read and written.
@@ -534,6 +566,7 @@ Namespace ImportsAndExports
         <InlineData("60 Meter Dash", "8.05", 8050)>
         <InlineData("8000 Meter Run", "25:10.4", 1510400)>
         <InlineData("8000 Meter Run", "1:02:03.5", 3723500)>
+        <InlineData("Pole Vault", "3105", 46500)>
         Sub TimeTextGivesUnits(eventName As String, text As String, units As Integer)
             Dim ev As New MeetEvent(1, eventName)
             Assert.Equal(units, ev.UnitsFromText(ev.CleanupTimeInput(text)))

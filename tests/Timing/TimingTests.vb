@@ -62,6 +62,25 @@ Namespace Timing
             Assert.Equal("SCR", t.PlaceOf(none))
         End Sub
 
+        ' Job 5: places start again at 1 in each heat, also in a heat whose first entry is a scratch.
+        <Fact>
+        Sub ScoreAllRestartsPlacesInAHeatThatBeginsWithAScratch()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim eagles = t.AddTeam("Eagles")
+            t.Enter(ev, "First", eagles, "11.00")
+            Dim scratch = t.Enter(ev, "Scratch", eagles)
+            Dim runner = t.Enter(ev, "Runner", eagles, "12.00")
+            For Each e In {scratch, runner}
+                e.Heat = 2
+                t.Meet.Entry_Save(e)
+            Next
+
+            Call New ScoreAll(t.Meet).Go()
+
+            Assert.Equal("1", t.PlaceOf(runner))
+        End Sub
+
         ' Job 5: after scoring, team scores add up the places' points (10, 8, 6, ...) per team and event.
         <Fact>
         Sub TeamScoresFollowThePlaces()
@@ -90,6 +109,31 @@ Namespace Timing
 
             Assert.Equal(10 + 6 + 8, points("Eagles"))
             Assert.Equal(8 + 10, points("Hawks"))
+        End Sub
+
+        ' Job 5: two relays with a relay letter tied for first share 10 + 8 points, 9 each.
+        <Fact>
+        Sub TiedRelaysWithALetterShareTheirPoints()
+            Dim t As New TrackMeet
+            Dim relay = t.AddEvent("Varsity Boys 4x100 Meter Relay")
+            For Each team In {t.AddTeam("Eagles"), t.AddTeam("Hawks")}
+                t.Meet.Entry_Save(New Entry(relay.Id, 1, 1, team.Id, "A") With {.FinishTime = relay.UnitsFromText("45.00")}, relay)
+            Next
+            Call New ScoreAll(t.Meet).Go()
+
+            Dim r As New Results(t.Meet) With {.PrintFormat = TextDocument.TextDocument_Format.None,
+                .TeamScoreBehavior = TeamResultsCollection.ScoringRules.TeamScoreBehavior.ShowDefault}
+            r.Print()
+            Dim points As New Dictionary(Of String, Double)
+            For Each rc In r.getTeamScores().Values
+                rc.Score()
+                For Each team As TeamResults In rc.Items
+                    points(team.Name) = team.Points
+                Next
+            Next
+
+            Assert.Equal(9, points("Eagles"))
+            Assert.Equal(9, points("Hawks"))
         End Sub
 
         ' Job 6: a record kept in the meet is printed with the event, and its symbol marks only the marks that meet it
@@ -213,6 +257,18 @@ Namespace Timing
             Assert.Equal(1, frm.CurrentIndex)
             Assert.StartsWith("Event #", FormHelpers.Find(frm, "lblEvent").Text)
             frm.Dispose()
+        End Sub
+
+        ' Job 7: a camera's upper-case ".JPG" photo is stored and opens again: no extension matched and nothing was stored.
+        <Fact>
+        Sub UpperCaseJpgPhotoOpensAgain()
+            Dim t As New TrackMeet
+            Dim file = Path.Combine(Path.GetTempPath(), "racetab-timing-" & Guid.NewGuid.ToString("N") & ".JPG")
+            Using b As New Bitmap(40, 30)
+                b.Save(file, Imaging.ImageFormat.Jpeg)
+            End Using
+
+            Assert.Equal(40, t.Meet.Photo_GetData(t.Meet.Photo_Import(file)).Width)
         End Sub
 
         ' Job 8: the data browser lists the meet's tables and shows the rows of a query.
