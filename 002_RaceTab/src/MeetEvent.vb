@@ -2573,9 +2573,9 @@ Public Class MeetEvent
     ''' serialization.
     ''' </summary>
     Public Function ToJSON() As String
-        Dim Google As New JavaScriptSerializer()
-        Google.RecursionLimit = 100
-        Return Google.Serialize(Me)
+        Dim Serializer As New JavaScriptSerializer()
+        Serializer.RecursionLimit = 100
+        Return Serializer.Serialize(Me)
     End Function
 
     ''' <summary>

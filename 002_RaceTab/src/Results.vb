@@ -286,7 +286,7 @@ Partial Public Class Results
 
         Dim Results As String = ""
         Dim dtTeams As DataTable = Me.Meet.Team_GetAll(0)
-        Dim _TeamScoreBehavior As TeamResultsCollection.ScoringRules.TeamScoreBehavior = TeamScoreBehavior
+        Dim SavedTeamScoreBehavior As TeamResultsCollection.ScoringRules.TeamScoreBehavior = TeamScoreBehavior
 
         Dim _Results As String = ""
         Dim ncTeams As Integer = 0
@@ -332,7 +332,7 @@ Partial Public Class Results
             OnProgressUpdated(ncTeams, ncTeams & " of " & Num & " Teams Processed")
             System.Windows.Forms.Application.DoEvents()
         Next
-        TeamScoreBehavior = _TeamScoreBehavior
+        TeamScoreBehavior = SavedTeamScoreBehavior
 
         Return Results
     End Function
