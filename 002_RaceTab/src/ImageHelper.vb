@@ -24,8 +24,7 @@ Public Class ImageHelper
         ' Invalid Base64 throws FormatException, and non-image data makes FromStream throw.
         ' The stream stays open for the lifetime of the image, as GDI+ requires.
         Dim ms As New MemoryStream(Convert.FromBase64String(base64))
-        Dim Image As Image = Image.FromStream(ms)
-        Return Image
+        Return Image.FromStream(ms)
     End Function
 End Class
 End Namespace

@@ -561,10 +561,9 @@ Public Class Util
     Private Shared ReadOnly RandomGenerator As New System.Random()
 
     Public Shared Function GetRandom(Min As Integer, Max As Integer) As Integer
-        Dim Generator As System.Random = RandomGenerator
         ' Max is exclusive. Min = Max returns Min, and Min > Max throws.
-        SyncLock Generator
-            Return Generator.Next(Min, Max)
+        SyncLock RandomGenerator
+            Return RandomGenerator.Next(Min, Max)
         End SyncLock
     End Function
 

@@ -62,7 +62,6 @@ Public Class frmSourceIpicoReader
 
     Private Sub LoadPoints()
         Dim pts = Meet.SplitPoint_GetAllBySource(SplitSource.Id)
-        Dim pa = If(pts IsNot Nothing, pts.Columns("behavior").DataType.ToString, Nothing)
         If pts IsNot Nothing Then
             grdPoints.DataSource = pts
 
