@@ -8,7 +8,7 @@ Namespace Athletes
             Me.Fixture = fixture
         End Sub
 
-        ' Issue 25, item 1: the group that the Groups dialog, opened from Ann's form, gives her is the one her form shows
+        ' The group that the Groups dialog, opened from Ann's form, gives her is the one her form shows
         ' and saves (the reloaded list sat on the first group by name, and Save stored her there).
         <Fact>
         Sub GroupGivenInTheGroupsDialogIsKeptOnSave()
@@ -32,7 +32,7 @@ Namespace Athletes
             Assert.Equal("Sprinters", m.Group_Get(m.Athlete_Get(ann.Id).GroupId)?.Name)
         End Sub
 
-        ' Issue 28, item 4: an athlete saved unpaid opens with Paid unticked, and Save keeps her unpaid (is_paid 0 was read as paid).
+        ' An athlete saved unpaid opens with Paid unticked, and Save keeps her unpaid (is_paid 0 was read as paid).
         <Fact>
         Sub UnpaidAthleteStaysUnpaidOnHerForm()
             Dim m = New MeetFile(Fixture.Settings).Open()
@@ -47,7 +47,7 @@ Namespace Athletes
             Assert.False(m.Athlete_Get(ann.Id).Paid)
         End Sub
 
-        ' Issue 28, item 3: the Classifications dialog, opened from Ann's form in a meet that has classifications, shows
+        ' The Classifications dialog, opened from Ann's form in a meet that has classifications, shows
         ' the first one's athletes under Bib, Name, Team and Gender at once (every column of the query was squeezed in
         ' until another classification was picked).
         <Fact>

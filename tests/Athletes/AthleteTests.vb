@@ -31,7 +31,7 @@ Namespace Athletes
 
     Public Class AthleteTests
 
-        ' Job 1: an athlete added, edited and deleted on the Athletes tab stays so in the meet file.
+        ' An athlete added, edited and deleted on the Athletes tab stays so in the meet file.
         <Fact>
         Sub AthleteAddEditDeleteIsKeptInTheMeetFile()
             Dim f As New MeetFile
@@ -57,7 +57,7 @@ Namespace Athletes
             Assert.Null(f.Open().Athlete_Get(a.Id))
         End Sub
 
-        ' Job 2: entering an athlete in an event from the athlete list, and deleting the entry.
+        ' Entering an athlete in an event from the athlete list, and deleting the entry.
         <Fact>
         Sub AthleteIsEnteredInAnEventAndTheEntryDeleted()
             Dim m = New MeetFile().Open()
@@ -74,7 +74,7 @@ Namespace Athletes
             Assert.Equal(0, m.Entry_GetByAthlete(a.Id, True, True).Rows.Count)
         End Sub
 
-        ' Job 3: the bib screen gives the athletes without a bib the next numbers, by last name, and
+        ' The bib screen gives the athletes without a bib the next numbers, by last name, and
         ' gives each the chip that carries its new bib.
         <Fact>
         Sub BibScreenNumbersAthletesWithoutABibAndHandsOutTheirChips()
@@ -99,7 +99,7 @@ Namespace Athletes
             Assert.Equal(201, m.LastBibAssigned)
         End Sub
 
-        ' Job 3: chips per athlete set on the Setup tab lets the Chips screen tie a chip to the athlete with its bib.
+        ' Chips per athlete set on the Setup tab lets the Chips screen tie a chip to the athlete with its bib.
         <Fact>
         Sub ChipsPerAthleteFromSetupLetsChipsBeAssignedByBib()
             Dim m = New MeetFile().Open()
@@ -118,7 +118,7 @@ Namespace Athletes
             Assert.Equal(anna.Id, m.Athlete_GetIDByChipRfid("E101"))
         End Sub
 
-        ' Job 4: clearing athletes (with their entries) leaves the teams and events.
+        ' Clearing athletes (with their entries) leaves the teams and events.
         <Fact>
         Sub ClearingAthletesTakesTheirEntriesAndLeavesTeams()
             Dim m = New MeetFile().Open()

@@ -1,7 +1,7 @@
 Namespace Athletes
     Public Class ChipReturnTests
 
-        ' Issue 22, job 3: a chip typed on the athlete form is listed on the Chips screen as not returned.
+        ' A chip typed on the athlete form is listed on the Chips screen as not returned.
         <Fact>
         Sub ChipTiedOnTheAthleteFormIsListedAsNotReturned()
             Dim m = New MeetFile().Open()

@@ -8,7 +8,7 @@ Namespace Athletes
             Me.Fixture = fixture
         End Sub
 
-        ' Job 7: the roster download screen lists the state's teams, and importing the ticked ones adds
+        ' The roster download screen lists the state's teams, and importing the ticked ones adds
         ' each team and its track athletes to the meet.
         <Fact>
         Sub TickedTeamsAreImportedWithTheirRosters()

@@ -1,6 +1,6 @@
 Namespace Athletes
     Public Class TeamLeaguesLinkTests
-        ' Issue 34, item 3: a league the team is put in on the Leagues screen opened from Edit Team stays the
+        ' A league the team is put in on the Leagues screen opened from Edit Team stays the
         ' team's league (rows and primary league) once Edit Team is saved.
         <Fact>
         Sub LeagueAddedThroughTheLeaguesLinkIsKeptOnSave()

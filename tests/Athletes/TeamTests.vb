@@ -1,7 +1,7 @@
 Namespace Athletes
     Public Class TeamTests
 
-        ' Job 5: merging one team into another moves its athletes and relay entries and removes it.
+        ' Merging one team into another moves its athletes and relay entries and removes it.
         <Fact>
         Sub MergedTeamHandsOverAthletesAndRelays()
             Dim m = New MeetFile().Open()
@@ -17,7 +17,7 @@ Namespace Athletes
             Assert.Equal(relay.Id, CInt(m.Entry_GetRelaysByTeam(keep.Id, True).Rows(0)("id")))
         End Sub
 
-        ' Job 5 and the rule beneath the delete dialog: the team's athletes become unattached, or go
+        ' The rule beneath the delete dialog: the team's athletes become unattached, or go
         ' with the team together with their entries.
         <Theory>
         <InlineData(True), InlineData(False)>
@@ -43,7 +43,7 @@ Namespace Athletes
             Assert.Equal(other.Id, m.Athlete_Get(b.Id).TeamId)
         End Sub
 
-        ' Job 5: relay legs as the relay-legs screen commits them: removed legs go, the rest are
+        ' Relay legs as the relay-legs screen commits them: removed legs go, the rest are
         ' numbered in list order.
         <Fact>
         Sub RelayLegsAreKeptInTheirOrder()
@@ -66,7 +66,7 @@ Namespace Athletes
             Assert.Equal(order.Select(Function(a) a.Id), legs.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("athlete_id"))))
         End Sub
 
-        ' Job 6: divisions and leagues, and a team's leagues and lanes, are kept in the meet file;
+        ' Divisions and leagues, and a team's leagues and lanes, are kept in the meet file;
         ' deleting a league takes it off its teams.
         <Fact>
         Sub DivisionsLeaguesAndTeamLeaguesAreKept()

@@ -8,7 +8,7 @@ Namespace Athletes
             Me.Fixture = fixture
         End Sub
 
-        ' Job 5: deleting the selected team (its athletes made unattached) reloads the list without it.
+        ' Deleting the selected team (its athletes made unattached) reloads the list without it.
         <Fact>
         Sub DeletingTheSelectedTeamReloadsTheList()
             Dim m = New MeetFile(Fixture.Settings).Open()
@@ -31,7 +31,7 @@ Namespace Athletes
         End Sub
 
         ' The Teams filter finds a team whose row was only gone to (clicked), and the roster and relays beside it follow
-        ' to the team it highlights (issue 31, job 3: they kept the clicked team's under Mono).
+        ' to the team it highlights (they kept the clicked team's under Mono).
         <Fact>
         Sub FilterFindsATeamThatWasClickedAndShowsItsRosterAndRelays()
             Dim m = New MeetFile(Fixture.Settings).Open()
@@ -88,7 +88,7 @@ Namespace Athletes
             main.Dispose()
         End Sub
 
-        ' Issue 28, job 2: after a team is clicked (its grid goes into edit), one click on the roster's new-row line
+        ' After a team is clicked (its grid goes into edit), one click on the roster's new-row line
         ' and the name typed there add the athlete to the team.
         <Fact>
         Sub NameTypedAfterOneClickOnTheRosterLineIsSaved()
@@ -110,7 +110,7 @@ Namespace Athletes
             main.Dispose()
         End Sub
 
-        ' Issue 28, job 1: teams typed one after another, with Tab through the League cell, each get a row of their own
+        ' Teams typed one after another, with Tab through the League cell, each get a row of their own
         ' (under Mono, Tab from League stayed on the row, and the next name typed replaced the team before it).
         <Fact>
         Sub TeamsTypedWithTabThroughTheLeagueGetRowsOfTheirOwn()

@@ -1,7 +1,7 @@
 <Collection("Data")>
 Public Class MeetFileTests
 
-    ' Job 2: a new meet of each kind (as frmNewMeet2.Finish fills it) makes a meet file in the meets folder.
+    ' A new meet of each kind (as frmNewMeet2.Finish fills it) makes a meet file in the meets folder.
     <Theory>
     <InlineData("CC"), InlineData("Indoor"), InlineData("Outdoor"), InlineData("Road"), InlineData("Snowshoe")>
     Sub NewMeetMakesAMeetFile(sport As String)
@@ -20,7 +20,7 @@ Public Class MeetFileTests
         Assert.Equal(2024, opened.SeasonYear)
     End Sub
 
-    ' Job 6: the Setup tab's details are kept in the meet file (meta table).
+    ' The Setup tab's details are kept in the meet file (meta table).
     <Fact>
     Sub MeetDetailsAreKeptInTheFile()
         Dim f As New DataFolder
@@ -44,7 +44,7 @@ Public Class MeetFileTests
         Assert.Equal(Meet.EnumScoringStyle.StandardTrack, opened.ScoringStyle)
     End Sub
 
-    ' Job 4: a template or backup is a copy of the meet file; a template loses the meet's online identity.
+    ' A template or backup is a copy of the meet file; a template loses the meet's online identity.
     <Fact>
     Sub TemplateCopyClearsIdentity()
         Dim f As New DataFolder

@@ -2,7 +2,7 @@
 <Collection("Data")>
 Public Class NewMeetNameTests
 
-    ' Issue 34, item 4: a new meet named "Lakes Open, Day 1" is in the recent list under the file Meet.New writes
+    ' A new meet named "Lakes Open, Day 1" is in the recent list under the file Meet.New writes
     ' (the list kept "<year> Lakes Open, Day 1.rtab", a file that is never written, so opening it said File Not Found).
     <Fact>
     Sub NewMeetWithACommaIsInTheRecentListUnderItsFile()

@@ -1,7 +1,7 @@
 <Collection("Data")>
 Public Class Rtab2ImportTests
 
-    ' Job 5: a version 2.0 file is read and its meet, teams and athletes go into a new meet (as Startup.OpenRtabFile does).
+    ' A version 2.0 file is read and its meet, teams and athletes go into a new meet (as Startup.OpenRtabFile does).
     <Fact>
     Sub ImportsAVersion2File()
         Dim f As New DataFolder

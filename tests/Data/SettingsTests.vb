@@ -1,7 +1,7 @@
 <Collection("Data")>
 Public Class SettingsTests
 
-    ' Job 1: the settings database and the working folders are made in the base folder.
+    ' The settings database and the working folders are made in the base folder.
     <Fact>
     Sub SettingsDatabaseIsMadeInTheBaseFolder()
         Dim f As New DataFolder
@@ -25,7 +25,7 @@ Public Class SettingsTests
         Assert.Equal("1", again.GetSetting("Use Middle Name", "0"))
     End Sub
 
-    ' Job 3: the recent list holds each opened meet once and can be cleared.
+    ' The recent list holds each opened meet once and can be cleared.
     <Fact>
     Sub RecentListHoldsEachMeetOnceAndClears()
         Dim f As New DataFolder

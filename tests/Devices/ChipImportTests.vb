@@ -3,7 +3,7 @@ Imports RaceTab
 <Collection("Devices")>
 Public Class ChipImportTests
 
-    ' Issue 22, job 2: a reads file imported for a heat with no gun time stored is timed from the gun time set
+    ' A reads file imported for a heat with no gun time stored is timed from the gun time set
     ' on the chip-import screen (the screen's gun time was read nowhere, and the reads got no times).
     <Fact>
     Sub ReadsFileIsTimedFromTheGunTimeSetOnTheImportScreen()

@@ -88,7 +88,7 @@ End Module
 <Collection("Devices")>
 Public Class DevicesJobTests
 
-    ' Job 1: a camera source's icon on the main window keeps its result listener on the source's
+    ' A camera source's icon on the main window keeps its result listener on the source's
     ' port; saving the source with port 0 closes it.
     <Fact>
     Sub CameraSourceIconListensOnTheSourcePort()
@@ -104,7 +104,7 @@ Public Class DevicesJobTests
         icon.Dispose()
     End Sub
 
-    ' Job 2: a result file the camera writes into the watched folder lands as the heat's results.
+    ' A result file the camera writes into the watched folder lands as the heat's results.
     <Fact>
     Sub LifFileInTheWatchedFolderLandsAsResults()
         Dim m As Meet = DevicesMeet.Create()
@@ -125,7 +125,7 @@ Public Class DevicesJobTests
         Assert.Equal(4L, CLng(r.Rows(0)("lane")))
     End Sub
 
-    ' Job 2: a result line the camera sends to the listener lands as a result; a line that is not
+    ' A result line the camera sends to the listener lands as a result; a line that is not
     ' one ($...* with 14 fields) is dropped.
     <Fact>
     Sub ResultLineSentToTheListenerLandsAsAResult()
@@ -148,7 +148,7 @@ Public Class DevicesJobTests
         Assert.Equal("104", CStr(r.Rows(0)("bib_no")))
     End Sub
 
-    ' Job 3: chip reads streamed by the reader land at a finish point as each runner's finish time,
+    ' Chip reads streamed by the reader land at a finish point as each runner's finish time,
     ' counted from the heat's start; each unknown chip gets its own runner.
     <Fact>
     Sub ChipReadsStreamedByTheReaderLandAsFinishes()
@@ -189,7 +189,7 @@ Public Class DevicesJobTests
         Assert.Equal({"1001", "1002"}, r.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("fname"))).ToArray())
     End Sub
 
-    ' Job 3: the first read of an unknown chip at a girls' race's finish makes a girl (the runner was
+    ' The first read of an unknown chip at a girls' race's finish makes a girl (the runner was
     ' made before the point's event was looked up, so as a boy).
     <Fact>
     Sub FirstReadOfAnUnknownChipInAGirlsRaceMakesAGirl()
@@ -206,7 +206,7 @@ Public Class DevicesJobTests
         Assert.Equal("F", CStr(m.Database.GetOne("SELECT gender FROM athletes WHERE lname='Dummy'", Nothing, Nothing)).ToUpper)
     End Sub
 
-    ' Issue 15, job 1: a camera source's icon writes the camera's files into the source's folder,
+    ' A camera source's icon writes the camera's files into the source's folder,
     ' and the camera lays out the result lines it sends with the results script it finds there.
     <Fact>
     Sub CameraSendsResultsLaidOutByTheScriptInTheSourceFolder()
@@ -227,7 +227,7 @@ Public Class DevicesJobTests
         icon.Dispose()
     End Sub
 
-    ' Issue 15, job 2: a reads file written by the chip reader, chosen on the Import screen, opens
+    ' A reads file written by the chip reader, chosen on the Import screen, opens
     ' the chip-import screen, and its reads become finish times counted from the heat's gun time.
     <Fact>
     Sub ReaderReadsFileOpensTheChipImportAndLandsAsFinishes()
@@ -256,7 +256,7 @@ Public Class DevicesJobTests
         main.Dispose()
     End Sub
 
-    ' Issue 15, job 3: the live results file's results of a road race (no lanes) read as JSON.
+    ' The live results file's results of a road race (no lanes) read as JSON.
     <Fact>
     Sub RoadRaceResultsJsonParses()
         Dim m As Meet = DevicesMeet.Create()
@@ -270,7 +270,7 @@ Public Class DevicesJobTests
         Assert.Equal("17:45.30", parsed("r" & ev.Id)("rows")(0)(6))
     End Sub
 
-    ' Job 4: the live results post carries the meet's results as the results service is sent them.
+    ' The live results post carries the meet's results as the results service is sent them.
     <Fact>
     Sub LiveResultsPayloadCarriesTheMeetsResults()
         Dim m As Meet = DevicesMeet.Create()
@@ -288,7 +288,7 @@ Public Class DevicesJobTests
         Assert.Equal("Devices Test", CType(posted("meet"), Dictionary(Of String, Object))("name"))
     End Sub
 
-    ' Job 5: the local API server answers questions about the open meet, and the WebSocket server
+    ' The local API server answers questions about the open meet, and the WebSocket server
     ' greets a client, answers ping and passes on the program's messages.
     <Fact>
     Sub ApiAndWebSocketServersAnswerForTheOpenMeet()

@@ -22,7 +22,7 @@ Namespace Events
             End Using
         End Function
 
-        ' Job 1: the screen shows the event's round and split point in their grids (their 12pt text was not drawn in
+        ' The screen shows the event's round and split point in their grids (their 12pt text was not drawn in
         ' Mono's 22-pixel rows, so the cells stayed blank).
         <Fact>
         Sub GridsShowTheRoundAndTheSplitPoint()
@@ -36,7 +36,7 @@ Namespace Events
             edit.Close()
         End Sub
 
-        ' Job 2: a name typed over a split point's name in the Split Points grid is stored.
+        ' A name typed over a split point's name in the Split Points grid is stored.
         <Fact>
         Sub NameTypedInTheSplitPointsGridIsStored()
             Dim t As New TrackMeet

@@ -12,7 +12,7 @@ Namespace Events
             Return CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "Results"), Control), "DataGridView"), DataGridView)
         End Function
 
-        ' Job 1: bibs imported from the Bibs screen into an empty event make entries for those athletes.
+        ' Bibs imported from the Bibs screen into an empty event make entries for those athletes.
         <Fact>
         Sub ImportedBibsMakeEntriesForTheirAthletes()
             Dim t As New TrackMeet
@@ -29,7 +29,7 @@ Namespace Events
             Assert.Equal({a.Id, b.Id, c.Id}, athletes)
         End Sub
 
-        ' Job 2: a time committed in an empty row of the results grid makes no blank entry (athlete 0).
+        ' A time committed in an empty row of the results grid makes no blank entry (athlete 0).
         <Fact>
         Sub TimeInAnEmptyRowMakesNoBlankEntry()
             Dim t As New TrackMeet
@@ -44,7 +44,7 @@ Namespace Events
             Assert.Equal(1, t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Count)
         End Sub
 
-        ' Job 2: bibs typed one after the other into the new-row line make entries for their athletes, and a DNF typed
+        ' Bibs typed one after the other into the new-row line make entries for their athletes, and a DNF typed
         ' in the first athlete's Time cell, clicked from the empty line that Enter went on to, lands on that entry.
         <Fact>
         Sub BibsTypedInTheNewRowLineThenADnfOnTheFirstAthlete()
@@ -66,7 +66,7 @@ Namespace Events
             Assert.Equal("DNF", entries.First(Function(r) CInt(r("athlete_id")) = a.Id)("heat_place"))
         End Sub
 
-        ' Job 2: deleting one blank entry leaves the other blank entries of the event alone.
+        ' Deleting one blank entry leaves the other blank entries of the event alone.
         <Fact>
         Sub DeletingABlankEntryDeletesOnlyIt()
             Dim t As New TrackMeet
@@ -79,7 +79,7 @@ Namespace Events
             Assert.NotNull(t.Meet.Entry_Get(second.Id))
         End Sub
 
-        ' Job 2: Delete Entry on a runner takes the runner off the grid, and a time typed on that row then is stored
+        ' Delete Entry on a runner takes the runner off the grid, and a time typed on that row then is stored
         ' on the next runner's entry, which the row shows.
         <Fact>
         Sub DeleteEntryThenATimeOnTheNextRunner()
@@ -99,7 +99,7 @@ Namespace Events
             Assert.Equal(ev.UnitsFromText("12.50"), t.Meet.Entry_Get(cole.Id).FinishTime)
         End Sub
 
-        ' Job 3: with the last row selected, after scoring, a cell of the winner's row committed again (as Mono does when it is left) keeps its declaration.
+        ' With the last row selected, after scoring, a cell of the winner's row committed again (as Mono does when it is left) keeps its declaration.
         <Fact>
         Sub ScoringKeepsTheDeclarations()
             Dim t As New TrackMeet
@@ -116,7 +116,7 @@ Namespace Events
             Assert.Equal(Entry.Status.NotDeclared, CType(t.Meet.Entry_Get(winner.Id).Declaration, Entry.Status))
         End Sub
 
-        ' Job 2: an athlete's bib typed again in the heat's new-row line and answered No leaves no entry for it, and the
+        ' An athlete's bib typed again in the heat's new-row line and answered No leaves no entry for it, and the
         ' grid shows each entered runner once, on its own row.
         <Fact>
         Sub DuplicateBibAnsweredNoLeavesTheGrid()
@@ -139,7 +139,7 @@ Namespace Events
             frm.Close()
         End Sub
 
-        ' Job 5: each attempt saved in the Field Series reloads the results grid behind it; the reload begins no edit there
+        ' Each attempt saved in the Field Series reloads the results grid behind it; the reload begins no edit there
         ' (Mono's edit box, made over the covered grid, could wait forever to be drawn), and a click on a cell still does.
         <Fact>
         Sub ReloadingTheResultsBeginsNoEdit()
@@ -158,7 +158,7 @@ Namespace Events
             Assert.Equal(1, edits)
         End Sub
 
-        ' Issue 31, job 1: after Tab from the empty Place cell of an entry just added, the next bib typed on the keyboard
+        ' After Tab from the empty Place cell of an entry just added, the next bib typed on the keyboard
         ' goes into the new-row line and makes an entry.
         <Fact>
         Sub BibTypedAfterTabFromAnAddedEntrysPlaceIsStored()

@@ -32,7 +32,7 @@ Namespace Events
 
     Public Class EventsJobTests
 
-        ' Job 1: the event screen adds an event, then edits its rounds and scoring.
+        ' The event screen adds an event, then edits its rounds and scoring.
         <Fact>
         Sub EventScreenAddsThenEditsAnEvent()
             Dim t As New TrackMeet
@@ -59,7 +59,7 @@ Namespace Events
             Assert.Equal(2, edited.NumberOfRounds)
         End Sub
 
-        ' Job 2: the seeding rules put the entries into heats and lanes, and the saved heats and lanes come back.
+        ' The seeding rules put the entries into heats and lanes, and the saved heats and lanes come back.
         <Fact>
         Sub SeedingFillsBalancedHeatsAndTheLanesAreKept()
             Dim t As New TrackMeet
@@ -86,7 +86,7 @@ Namespace Events
             Assert.Equal("Runner3", heat2.Select("lane=5")(0)("lname"))
         End Sub
 
-        ' Job 3: scoring a heat on the Events tab places the entries by time; equal times share a place, no time is a scratch.
+        ' Scoring a heat on the Events tab places the entries by time; equal times share a place, no time is a scratch.
         <Fact>
         Sub ScoringAHeatPlacesByTimeWithTies()
             Dim t As New TrackMeet
@@ -108,7 +108,7 @@ Namespace Events
             Assert.Equal("SCR", t.Meet.Entry_Get(none.Id).Place)
         End Sub
 
-        ' Job 3: places typed as status codes list in their order, DQ before DNF before SCR: the stored sort place was
+        ' Places typed as status codes list in their order, DQ before DNF before SCR: the stored sort place was
         ' written over the one worked out from the place.
         <Fact>
         Sub StatusPlacesListInTheirOrder()
@@ -124,7 +124,7 @@ Namespace Events
             Assert.Equal({"DQ", "DNF", "SCR"}, heat.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("heat_place"))))
         End Sub
 
-        ' Job 3 (field): a typed series gives the entry its best mark, the next best as tie breaker and the best jump's wind.
+        ' A typed series gives the entry its best mark, the next best as tie breaker and the best jump's wind.
         <Fact>
         Sub FieldSeriesGivesTheEntryItsBestMarkAndWind()
             Dim t As New TrackMeet
@@ -150,7 +150,7 @@ Namespace Events
             Assert.Equal("+2.4", e.WindReading)
         End Sub
 
-        ' Job 3 (field): a mark typed over with a foul leaves the entry no mark, when no other attempt has one.
+        ' A mark typed over with a foul leaves the entry no mark, when no other attempt has one.
         <Fact>
         Sub FieldSeriesOfFoulsLeavesNoMark()
             Dim t As New TrackMeet
@@ -169,7 +169,7 @@ Namespace Events
             Assert.Equal(0, t.Meet.Entry_Get(jumper.Id).FinishTime)
         End Sub
 
-        ' Job 3 (field): an attempt saved over keeps the text as typed: the update escaped it twice and stored the quotes.
+        ' An attempt saved over keeps the text as typed: the update escaped it twice and stored the quotes.
         <Fact>
         Sub FieldSeriesSavedOverKeepsTheAttemptAsTyped()
             Dim t As New TrackMeet
@@ -187,7 +187,7 @@ Namespace Events
             Assert.Equal("+0.8", got.WindReading)
         End Sub
 
-        ' Job 2 (Time): a time corrected in the Events tab's times list lands on the runner whose row it was, and the
+        ' A time corrected in the Events tab's times list lands on the runner whose row it was, and the
         ' other runners keep theirs (the list is in the grid's order, by time, and was put back in the order of entry).
         <Fact>
         Sub CorrectedTimeLandsOnItsRunner()
@@ -208,7 +208,7 @@ Namespace Events
             Assert.Equal(ev.UnitsFromText("55.00"), t.Meet.Entry_Get(slow.Id).FinishTime)
         End Sub
 
-        ' Issue 31: deleting the event in the list's first row, then Score All (overwrite) reloads the list and closes.
+        ' Deleting the event in the list's first row, then Score All (overwrite) reloads the list and closes.
         <Fact>
         Sub DeleteTheFirstEventThenScoreAllOverwrite()
             Dim t As New TrackMeet

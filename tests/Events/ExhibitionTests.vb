@@ -2,7 +2,7 @@ Namespace Events
     ''' <summary>The Exh box of the Events tab's results grid.</summary>
     Public Class ExhibitionTests
 
-        ' Issue 34, job 1: a runner stored as exhibition shows ticked in the Exh column when the event is opened, and one
+        ' A runner stored as exhibition shows ticked in the Exh column when the event is opened, and one
         ' click on the box unticks it and stores 0.
         <Fact>
         Sub StoredExhibitionShowsTickedAndOneClickClearsIt()

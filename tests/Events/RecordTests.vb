@@ -1,6 +1,6 @@
 Namespace Events
     Public Class RecordTests
-        ' Job 4: Tab from a record's Date goes on to its Mark, and a mark typed there is stored by Save without leaving the cell.
+        ' Tab from a record's Date goes on to its Mark, and a mark typed there is stored by Save without leaving the cell.
         <Fact>
         Sub MarkTypedAfterTheDateIsStoredOnSave()
             Dim t As New TrackMeet
@@ -21,7 +21,7 @@ Namespace Events
             Assert.Equal(New MeetEvent("100m").UnitsFromText("11.10"), CInt(stored("units")))
         End Sub
 
-        ' Job 4: a record typed in the new-row line and entered (Enter goes on to a fresh line) is stored once by Save, with no blank record.
+        ' A record typed in the new-row line and entered (Enter goes on to a fresh line) is stored once by Save, with no blank record.
         <Fact>
         Sub RecordTypedInTheNewRowLineIsStoredOnce()
             Dim t As New TrackMeet

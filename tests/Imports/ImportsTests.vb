@@ -59,7 +59,7 @@ Namespace ImportsAndExports
 
     Public Class ImportJobTests
 
-        ' Job 1: a comma-delimited file mapped by its header row puts teams, athletes and entries in
+        ' A comma-delimited file mapped by its header row puts teams, athletes and entries in
         ' the meet; a bad time row shows in the report.
         <Fact>
         Sub DelimitedFileImportsEntriesAndReportsABadRow()
@@ -81,7 +81,7 @@ Namespace ImportsAndExports
             Assert.Contains("xx:yy", times.ReportEntries.Exceptions(0))
         End Sub
 
-        ' Job 1: results with no Heat column, imported before any event is picked on the Events tab, go to the round
+        ' Results with no Heat column, imported before any event is picked on the Events tab, go to the round
         ' and heat the import screen shows.
         <Fact>
         Sub DelimitedResultsGoToTheHeatTheScreenShows()
@@ -98,7 +98,7 @@ Namespace ImportsAndExports
             Assert.Equal("1|1", CStr(m.Database.GetOne("SELECT round || '|' || heat FROM entries")))
         End Sub
 
-        ' Job 1: switching the import screen to Entries repaints the column headers it renames (under Mono the grid kept
+        ' Switching the import screen to Entries repaints the column headers it renames (under Mono the grid kept
         ' showing the old names while the import used the new ones).
         <Fact>
         Sub ImportKindChangeRepaintsTheColumnHeaders()
@@ -116,7 +116,7 @@ Namespace ImportsAndExports
             Assert.True(repainted)
         End Sub
 
-        ' Job 2: a workbook's sheet is read through the Excel screen into the same mapping.
+        ' A workbook's sheet is read through the Excel screen into the same mapping.
         <Fact>
         Sub ExcelSheetIsImportedThroughTheSameMapping()
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N") & ".xlsx")
@@ -155,7 +155,7 @@ Namespace ImportsAndExports
             Assert.Equal(144500, CInt(m.Database.GetOne("SELECT seed_time FROM entries")))
         End Sub
 
-        ' Job 2: a time cell of a workbook (a seed of 2:31) comes through the Excel screen into the entry, with no event
+        ' A time cell of a workbook (a seed of 2:31) comes through the Excel screen into the entry, with no event
         ' picked on the Events tab (it came in as the cell's date text and gave a seed of 2:00).
         <Fact>
         Sub ExcelTimeCellIsReadWithNoCurrentEvent()
@@ -208,7 +208,7 @@ Namespace ImportsAndExports
             Assert.Equal(151000, CInt(m.Database.GetOne("SELECT seed_time FROM entries")))
         End Sub
 
-        ' Job 3: a meet-manager semicolon export brings in athletes, entries and a relay.
+        ' A meet-manager semicolon export brings in athletes, entries and a relay.
         <Fact>
         Sub MeetManagerCsvImportsRostersAndEntries()
             Dim m = NewMeet()
@@ -224,7 +224,7 @@ Namespace ImportsAndExports
             Assert.Equal("A", CStr(m.Database.GetOne("SELECT e.team_letter FROM entries e JOIN events ev ON ev.id=e.event_id WHERE ev.name='4x400 Meter Relay'")))
         End Sub
 
-        ' Job 3: the meet-manager import screen puts the lines of one event and gender in one event (each line made
+        ' The meet-manager import screen puts the lines of one event and gender in one event (each line made
         ' an event of its own, with no gender).
         <Fact>
         Sub MeetManagerEntriesOfOneEventShareIt()
@@ -240,7 +240,7 @@ Namespace ImportsAndExports
             Assert.Equal("F 2|M 1", CStr(m.Database.GetOne("SELECT group_concat(n, '|') FROM (SELECT ev.gender || ' ' || COUNT(*) AS n FROM entries e JOIN events ev ON ev.id=e.event_id GROUP BY ev.id ORDER BY ev.gender)")))
         End Sub
 
-        ' Job 3: the import screen reads an RTQL file whose text values hold a semicolon or an equals sign (the line
+        ' The import screen reads an RTQL file whose text values hold a semicolon or an equals sign (the line
         ' was split inside the quotes and the import stopped on an exception).
         <Fact>
         Sub RtqlFileWithSemicolonsInTextReadsIn()
@@ -257,7 +257,7 @@ Namespace ImportsAndExports
             Assert.Equal("Gates open 8am; parking in lot B", m.Settings.GetValue("Notes"))
         End Sub
 
-        ' Job 4: Dag reads, ChampionChip reads and a chip list with a bad bib.
+        ' Dag reads, ChampionChip reads and a chip list with a bad bib.
         <Fact>
         Sub DagChampionChipAndChipListsAreRead()
             Dim dag As New Dag With {.Mode = Dag.DagModes.Chrono, .FileName = TempFile("race.dag", "1" & vbTab & "7" & vbTab & "00042" & vbTab & "0" & vbTab & "00:05:30" & vbCrLf)}
@@ -277,7 +277,7 @@ Namespace ImportsAndExports
             Assert.Equal("CHIP9001", CStr(m.Database.GetOne("SELECT chip_rfid FROM chips")))
         End Sub
 
-        ' Job 5: a meet downloaded from the account service, then downloaded again without doubling.
+        ' A meet downloaded from the account service, then downloaded again without doubling.
         <Fact>
         Sub AccountServiceMeetDownloadsAndReimports()
             StartServices()
@@ -302,7 +302,7 @@ Namespace ImportsAndExports
             Assert.Equal("Lincoln High School", m.Team_Get(lhs.Id).Name)
         End Sub
 
-        ' Job 5: the re-import screen brings the open meet's entries from the account service, a relay's team with them.
+        ' The re-import screen brings the open meet's entries from the account service, a relay's team with them.
         <Fact>
         Sub ReimportScreenBringsTheMeetsEntries()
             StartServices()
@@ -317,7 +317,7 @@ Namespace ImportsAndExports
             Assert.Equal(5, Count(m, "athletes"))
         End Sub
 
-        ' Job 5: the collegiate results service: log in, choose a meet, import its teams and athletes.
+        ' The collegiate results service: log in, choose a meet, import its teams and athletes.
         <Fact>
         Sub CollegiateServiceMeetDownloads()
             StartServices()
@@ -348,7 +348,7 @@ Namespace ImportsAndExports
             F = fixture
         End Sub
 
-        ' Job 5: "RTQL File" opens the imported meet when its name holds a character a meet file name can't (the file
+        ' "RTQL File" opens the imported meet when its name holds a character a meet file name can't (the file
         ' was renamed to the name as it was, and the meet opened under the cleaned name was a new blank one).
         <Fact>
         Sub RtqlMeetWithACommaInItsNameOpensWithItsData()
@@ -378,7 +378,7 @@ Namespace ImportsAndExports
             Return m
         End Function
 
-        ' Job 6: the meet-manager export's file reads back in through the meet-manager import.
+        ' The meet-manager export's file reads back in through the meet-manager import.
         <Fact>
         Sub MeetManagerExportReadsBack()
             Dim m = MeetWithEntries()
@@ -392,7 +392,7 @@ Namespace ImportsAndExports
             Assert.Equal("Lakeside", CStr(back.Database.GetOne("SELECT t.name FROM athletes a JOIN teams t ON t.id=a.team_id WHERE a.fname='Leo'")))
         End Sub
 
-        ' Job 6: the CSV export of athletes reads back with its header row.
+        ' The CSV export of athletes reads back with its header row.
         <Fact>
         Sub CsvExportReadsBack()
             Dim m = MeetWithEntries()
@@ -405,7 +405,7 @@ Namespace ImportsAndExports
             Assert.Equal("Olsen", t.Rows(1)(1))
         End Sub
 
-        ' Job 6: an RTQL file of the whole meet reads back into a new meet.
+        ' An RTQL file of the whole meet reads back into a new meet.
         <Fact>
         Sub RtqlExportReadsBack()
             Dim m = MeetWithEntries()
@@ -419,7 +419,7 @@ Namespace ImportsAndExports
             Assert.Equal(2, Count(back, "events"))
         End Sub
 
-        ' Job 6: an athlete's bib goes out in the meet-manager entries file from the export screen and comes back in
+        ' An athlete's bib goes out in the meet-manager entries file from the export screen and comes back in
         ' through the import screen (the export wrote it one field later than the import reads it).
         <Fact>
         Sub MeetManagerEntriesExportKeepsTheBib()
@@ -441,7 +441,7 @@ Namespace ImportsAndExports
             Assert.Equal("301", CStr(back.Database.GetOne("SELECT bib_no FROM athletes WHERE fname='Maya'")))
         End Sub
 
-        ' Job 6: the collegiate results file holds each college race with its finishers.
+        ' The collegiate results file holds each college race with its finishers.
         <Fact>
         Sub CollegiateResultsFileHoldsTheRaces()
             Dim m = NewMeet("CC")

@@ -67,7 +67,7 @@ Namespace Reports
             Return pages
         End Function
 
-        ' Job 1: each built-in report opens in the viewer and shows the meet's data.
+        ' Each built-in report opens in the viewer and shows the meet's data.
         <Theory>
         <InlineData("results", "Al Smith"), InlineData("ap", "VARSITY BOYS LONG JUMP -- 1. B Adams (HIL) 6.48m"),
          InlineData("teamscores", "Valley High"), InlineData("performance", "Heat 2"), InlineData("athletes", "101 Smith, Al"),
@@ -80,7 +80,7 @@ Namespace Reports
             f.Close()
         End Sub
 
-        ' Job 2: a custom report saved from its settings loads back the same settings (the Publish tab
+        ' A custom report saved from its settings loads back the same settings (the Publish tab
         ' reads the kind from the first line and hands the whole text to LoadSettings).
         <Theory>
         <InlineData("results"), InlineData("performance"), InlineData("athletes"), InlineData("scoresheet")>
@@ -111,7 +111,7 @@ Namespace Reports
             Assert.Contains("Smith, Al", loaded.Print())
         End Sub
 
-        ' Job 2: each report's customizing screen opens on the report, and Done hands back the report
+        ' Each report's customizing screen opens on the report, and Done hands back the report
         ' with the format typed on the screen.
         <Theory>
         <InlineData("results", "txtAthleteFormat"), InlineData("performance", "txtFormatAthlete"), InlineData("athletes", "txtAthleteFormat"), InlineData("scoresheet", "txtAthleteFormat")>
@@ -139,7 +139,7 @@ Namespace Reports
             f.Dispose()
         End Sub
 
-        ' Job 2: the customized report prints with its new formats and team score setting.
+        ' The customized report prints with its new formats and team score setting.
         <Fact>
         Public Sub LoadedCustomReportPrintsItsFormats()
             Dim m = ReportsMeet.NewMeet()
@@ -152,7 +152,7 @@ Namespace Reports
             Assert.Contains("Team Scores", text)
         End Sub
 
-        ' Job 3: printing lays the report out on pages and starts a new page at each page break.
+        ' Printing lays the report out on pages and starts a new page at each page break.
         <Fact>
         Public Sub PrintBreaksPagesAtPageBreaks()
             Dim m = ReportsMeet.NewMeet()
@@ -163,7 +163,7 @@ Namespace Reports
             f.Close()
         End Sub
 
-        ' Job 4: the label sheet is laid out from the label sizes, each label with its barcode.
+        ' The label sheet is laid out from the label sizes, each label with its barcode.
         <Fact>
         Public Sub LabelsLaidOutFromLabelSizes()
             Dim m = ReportsMeet.NewMeet()
@@ -182,7 +182,7 @@ Namespace Reports
             f.Dispose()
         End Sub
 
-        ' Job 5: a report e-mailed to the distribution list reaches the mail relay with every list
+        ' A report e-mailed to the distribution list reaches the mail relay with every list
         ' address among its recipients.
         <Fact>
         Public Sub EmailReachesDistributionList()

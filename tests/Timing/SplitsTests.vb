@@ -1,7 +1,7 @@
 Namespace Timing
     Public Class SplitsTests
 
-        ' Issue 22, job 4: a split typed over one already saved replaces it; the next column keeps its own split.
+        ' A split typed over one already saved replaces it; the next column keeps its own split.
         <Fact>
         Sub CorrectedSplitReplacesTheOldOne()
             Dim t As New TrackMeet

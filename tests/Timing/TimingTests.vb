@@ -39,7 +39,7 @@ Namespace Timing
 
     Public Class TimingTests
 
-        ' Job 5: Score All places every event by time (no time is a scratch); "skip" keeps places already given.
+        ' Score All places every event by time (no time is a scratch); "skip" keeps places already given.
         <Theory>
         <InlineData(False, "3"), InlineData(True, "1")>
         Sub ScoreAllPlacesByTimeAndSkipsPlacedEntries(skipPlaced As Boolean, slowestPlace As String)
@@ -62,7 +62,7 @@ Namespace Timing
             Assert.Equal("SCR", t.PlaceOf(none))
         End Sub
 
-        ' Job 5: places start again at 1 in each heat, also in a heat whose first entry is a scratch.
+        ' Places start again at 1 in each heat, also in a heat whose first entry is a scratch.
         <Fact>
         Sub ScoreAllRestartsPlacesInAHeatThatBeginsWithAScratch()
             Dim t As New TrackMeet
@@ -81,7 +81,7 @@ Namespace Timing
             Assert.Equal("1", t.PlaceOf(runner))
         End Sub
 
-        ' Job 5: after scoring, team scores add up the places' points (10, 8, 6, ...) per team and event.
+        ' After scoring, team scores add up the places' points (10, 8, 6, ...) per team and event.
         <Fact>
         Sub TeamScoresFollowThePlaces()
             Dim t As New TrackMeet
@@ -111,7 +111,7 @@ Namespace Timing
             Assert.Equal(8 + 10, points("Hawks"))
         End Sub
 
-        ' Job 5: two relays with a relay letter tied for first share 10 + 8 points, 9 each.
+        ' Two relays with a relay letter tied for first share 10 + 8 points, 9 each.
         <Fact>
         Sub TiedRelaysWithALetterShareTheirPoints()
             Dim t As New TrackMeet
@@ -136,7 +136,7 @@ Namespace Timing
             Assert.Equal(9, points("Hawks"))
         End Sub
 
-        ' Job 6: a record kept in the meet is printed with the event, and its symbol marks only the marks that meet it
+        ' A record kept in the meet is printed with the event, and its symbol marks only the marks that meet it
         ' (a time at or under it in a race, a mark at or over it in a field event).
         <Theory>
         <InlineData("Varsity Boys 100 Meter Dash", "11.00", "10.90", "11.10")>
@@ -159,7 +159,7 @@ Namespace Timing
             Assert.DoesNotContain("MR", lines.First(Function(l) l.Contains("Worse")))
         End Sub
 
-        ' Job 9: a stopwatch capture saved as a timing session is attached to a heat: times go to the entries in
+        ' A stopwatch capture saved as a timing session is attached to a heat: times go to the entries in
         ' order and its start/end lines to the heat.
         <Fact>
         Sub TimingSessionIsAttachedToAHeat()
@@ -181,7 +181,7 @@ Namespace Timing
             Assert.Equal(1, t.Meet.TimingSession_GetAll().Rows.Count)
         End Sub
 
-        ' Job 9: times typed into a capture (one per line, as the text box joins them) are saved and re-imported
+        ' Times typed into a capture (one per line, as the text box joins them) are saved and re-imported
         ' into the heat it was opened for.
         <Fact>
         Sub EditedCaptureTimesReachTheHeat()
@@ -221,7 +221,7 @@ Namespace Timing
             Assert.Equal(0, t.Meet.Entry_Get(entries.Rows(0)("id")).FinishTime)
         End Sub
 
-        ' Job 4: a time typed in the event's finish split point column is kept as a read and becomes the finish time.
+        ' A time typed in the event's finish split point column is kept as a read and becomes the finish time.
         <Fact>
         Sub FinishSplitBecomesTheFinishTime()
             Dim t As New TrackMeet
@@ -239,7 +239,7 @@ Namespace Timing
             Assert.Equal(1, t.Meet.SplitPointRead_GetAllByEvent(ev.Id, 1, 1).Rows.Count)
         End Sub
 
-        ' Job 7: the photo browser opens on the photo that belongs to the event, round and heat it is opened for.
+        ' The photo browser opens on the photo that belongs to the event, round and heat it is opened for.
         <Fact>
         Sub PhotosOpenOnTheEventsPhoto()
             Dim t As New TrackMeet
@@ -259,7 +259,7 @@ Namespace Timing
             frm.Dispose()
         End Sub
 
-        ' Job 7: a camera's upper-case ".JPG" photo is stored and opens again: no extension matched and nothing was stored.
+        ' A camera's upper-case ".JPG" photo is stored and opens again: no extension matched and nothing was stored.
         <Fact>
         Sub UpperCaseJpgPhotoOpensAgain()
             Dim t As New TrackMeet
@@ -271,7 +271,7 @@ Namespace Timing
             Assert.Equal(40, t.Meet.Photo_GetData(t.Meet.Photo_Import(file)).Width)
         End Sub
 
-        ' Job 8: the data browser lists the meet's tables and shows the rows of a query.
+        ' The data browser lists the meet's tables and shows the rows of a query.
         <Fact>
         Sub DataBrowserShowsTheMeetsTables()
             Dim t As New TrackMeet

@@ -17,7 +17,7 @@ Namespace UI
             Return main
         End Function
 
-        ' Issue 22, job 1: after Close Meet only the open meet's camera acts: saving it leaves the closed meet's port shut.
+        ' After Close Meet only the open meet's camera acts: saving it leaves the closed meet's port shut.
         <Fact>
         Public Sub CloseMeet_ThenSavingTheNextMeetsCameraLeavesTheClosedOnesPortShut()
             Dim closedPort As Integer = DevicesMeet.FreePort()
@@ -52,7 +52,7 @@ Namespace UI
             Assert.True(running)
         End Sub
 
-        ' Issue 28, job 1: after Close Meet with the Teams tab shown, a team typed in the next meet's Teams grid no longer
+        ' After Close Meet with the Teams tab shown, a team typed in the next meet's Teams grid no longer
         ' reloads the closed meet's Teams tab (it saved the closed meet's relay entries, failing and retrying, 2 s a cell).
         <Fact>
         Public Sub CloseMeet_ATeamTypedInTheNextMeetLeavesTheClosedTeamsTabAlone()

@@ -8,7 +8,7 @@ Namespace UI
             Me.Fixture = fixture
         End Sub
 
-        ' Job 1: Delete on the Athletes tab does nothing on the blank line left after a typed athlete, and on a chosen
+        ' Delete on the Athletes tab does nothing on the blank line left after a typed athlete, and on a chosen
         ' athlete leaves the other athletes on screen, each on its own row.
         <Fact>
         Sub AthletesDeleteLeavesTheOtherAthletes()
@@ -32,7 +32,7 @@ Namespace UI
             frm.Close()
         End Sub
 
-        ' Job 2: Delete on the Teams tab, with the blank line left after a typed team, does nothing.
+        ' Delete on the Teams tab, with the blank line left after a typed team, does nothing.
         <Fact>
         Sub TeamsDeleteOnTheBlankLineDoesNothing()
             Dim m = New Athletes.MeetFile(Fixture.Settings).Open()
@@ -53,7 +53,7 @@ Namespace UI
             Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("id").Value)
         End Function
 
-        ' Job 3: Delete on a split point's reads (Setup, Split Points, Edit) deletes the chosen read and leaves the other
+        ' Delete on a split point's reads (Setup, Split Points, Edit) deletes the chosen read and leaves the other
         ' reads on screen, each on its own row.
         <Fact>
         Sub SplitPointReadsDeleteLeavesTheOtherReads()
@@ -74,7 +74,7 @@ Namespace UI
             frm.Close()
         End Sub
 
-        ' Job 4: Delete on an event's split points (the event's edit screen) and on a chip reader's split points (Sources)
+        ' Delete on an event's split points (the event's edit screen) and on a chip reader's split points (Sources)
         ' leaves the other points on screen, each on its own row.
         <Fact>
         Sub SplitPointsDeleteLeavesTheOtherPoints()

@@ -23,7 +23,7 @@ Namespace UI
             Return t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(column))).OrderBy(Function(n) n).ToList()
         End Function
 
-        ' Job 1: the Teams tab made again on a second visit; the one left no longer reloads when a team is saved
+        ' The Teams tab made again on a second visit; the one left no longer reloads when a team is saved
         ' (with Mono's commit of the clicked cells it reloaded the other one back and forth until the stack ran out).
         <Fact>
         Sub TeamsTabLeftBehindStopsListening()
@@ -49,7 +49,7 @@ Namespace UI
             main.Dispose()
         End Sub
 
-        ' Job 2: a team typed in the Teams grid's new-row line and an athlete typed in the Athletes grid's are saved,
+        ' A team typed in the Teams grid's new-row line and an athlete typed in the Athletes grid's are saved,
         ' and nothing for the blank lines left after them.
         <Fact>
         Sub TeamAndAthleteTypedInTheNewRowLinesAreSaved()
@@ -76,7 +76,7 @@ Namespace UI
             athletes.Close()
         End Sub
 
-        ' Job 3: divisions typed one after the other in the Divisions grid's new-row line are each saved with the names
+        ' Divisions typed one after the other in the Divisions grid's new-row line are each saved with the names
         ' the grid fills in, and the division there before keeps its names.
         <Fact>
         Sub DivisionsTypedInTheNewRowLineAreSaved()
@@ -95,7 +95,7 @@ Namespace UI
             Assert.Equal({"Boys", "Men", "Men"}, Names(divisions, "male_name"))
         End Sub
 
-        ' Issue 21, job 3: a division typed in the new-row line and then given another Male Name keeps it, a division
+        ' A division typed in the new-row line and then given another Male Name keeps it, a division
         ' typed after it is saved too, and each is stored with the names and metric the grid shows.
         <Fact>
         Sub DivisionEditedAfterItWasTypedIsStoredAsShown()
@@ -113,7 +113,7 @@ Namespace UI
             Assert.Equal({"Freshman/Soph Boys/Women/Mixed/1", "Senior/Men/Women/Mixed/1"}, stored)
         End Sub
 
-        ' Job 4: the second league or classification typed in a sitting is saved as well as the first.
+        ' The second league or classification typed in a sitting is saved as well as the first.
         <Theory>
         <InlineData("Leagues"), InlineData("Classifications")>
         Sub SecondRowTypedInASittingIsSaved(ByVal screen As String)
@@ -128,7 +128,7 @@ Namespace UI
             Assert.Equal({"North", "South"}, Names(If(screen = "Leagues", m.Leagues.GetAll(), m.Classification_GetAll()), "name"))
         End Sub
 
-        ' Job 5: on a cross-country meet with no sessions yet, clicking the Sessions grid's new-row line and typing
+        ' On a cross-country meet with no sessions yet, clicking the Sessions grid's new-row line and typing
         ' a session saves it.
         <Fact>
         Sub SessionTypedInAnEmptySessionsGridIsSaved()
@@ -143,7 +143,7 @@ Namespace UI
             Assert.Equal({"Morning"}, Names(m.Session_GetAll(), "name"))
         End Sub
 
-        ' Job 6: the Athletes filter finds an athlete whose row was only gone to (clicked).
+        ' The Athletes filter finds an athlete whose row was only gone to (clicked).
         <Fact>
         Sub AthletesFilterFindsARowThatWasClicked()
             Dim m = NewMeet()
@@ -159,7 +159,7 @@ Namespace UI
             Assert.Equal({"Who, Cindy"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("full_name").Value)))
         End Sub
 
-        ' Issue 21, job 5: a team or an athlete typed in this visit of its tab is found by the tab's filter, which keeps
+        ' A team or an athlete typed in this visit of its tab is found by the tab's filter, which keeps
         ' the focus while the grid rebinds.
         <Theory>
         <InlineData("Teams", "name", "Horton High", "Horton High"), InlineData("Athletes", "full_name", "Jim Horton", "Horton, Jim")>
@@ -183,7 +183,7 @@ Namespace UI
             Assert.True(focused)
         End Sub
 
-        ' Job 7: a cell edited in the delimited import's preview grid, then left for another cell, goes into the
+        ' A cell edited in the delimited import's preview grid, then left for another cell, goes into the
         ' file's line.
         <Fact>
         Sub ImportPreviewCellEditGoesIntoTheLine()

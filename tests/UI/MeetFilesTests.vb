@@ -8,7 +8,7 @@ Namespace UI
             F = fixture
         End Sub
 
-        ' Issue 17, job 1: "Skip this Step" and "Create Blank Meet Instead" write "<year> <name>.rtab" in the meets folder,
+        ' "Skip this Step" and "Create Blank Meet Instead" write "<year> <name>.rtab" in the meets folder,
         ' and what is then typed into the meet stays in it.
         <Theory>
         <InlineData(GetType(RaceTab.frmNewMeetType))>
@@ -45,7 +45,7 @@ Namespace UI
             Assert.Equal(1, copy.Team_GetAll(0).Rows.Count)
         End Sub
 
-        ' Issue 17, job 2: an RTQL file of a whole meet imports back ("RTQL File") as that meet, in "<year> <name>.rtab".
+        ' An RTQL file of a whole meet imports back ("RTQL File") as that meet, in "<year> <name>.rtab".
         <Fact>
         Public Sub RtqlFile_ImportsBackWithItsNameAndFileName()
             Dim name As String = "Rtql " & Guid.NewGuid.ToString("N").Substring(0, 6)
@@ -68,7 +68,7 @@ Namespace UI
             startup.Dispose()
         End Sub
 
-        ' Issue 17, job 3: on the collegiate service's sign-in, a refused (blank) password and then the right one signs in.
+        ' On the collegiate service's sign-in, a refused (blank) password and then the right one signs in.
         <Fact>
         Public Sub CollegiateSignIn_RightPasswordAfterAWrongOneSignsIn()
             Dim frm As New RaceTab.frmDaLogin

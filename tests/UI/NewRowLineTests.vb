@@ -15,7 +15,7 @@ Namespace UI
             Return CType(FormHelpers.Find(CType(FormHelpers.Find(frm, grid), Control), "DataGridView"), DataGridView)
         End Function
 
-        ' Issue 21, job 1: after a team is typed in the Teams grid's new-row line and Enter, the Edit tile does
+        ' After a team is typed in the Teams grid's new-row line and Enter, the Edit tile does
         ' nothing on the blank line Enter went on to (no blank team row is left selected, and nothing throws).
         <Fact>
         Sub EditAfterATypedTeamDoesNothingOnTheBlankLine()
@@ -35,7 +35,7 @@ Namespace UI
             main.Dispose()
         End Sub
 
-        ' Issue 21, job 4: a division typed in the new-row line of the Divisions grid, sorted by a click on its Name
+        ' A division typed in the new-row line of the Divisions grid, sorted by a click on its Name
         ' header, is saved as typed, and each row shows the division it stands for.
         <Fact>
         Sub DivisionTypedInASortedGridIsSavedAsTyped()

@@ -8,7 +8,7 @@ Namespace UI
             Me.Fixture = fixture
         End Sub
 
-        ' Issue 21, job 6: an event and a behaviour chosen in the reader's Split Points grid are stored, and the
+        ' An event and a behaviour chosen in the reader's Split Points grid are stored, and the
         ' cells show their names (Mono's combo cells showed the ids and refused the chosen names).
         <Fact>
         Sub EventAndBehaviorChosenInTheReadersSplitPointsAreStored()
