@@ -384,19 +384,7 @@ Public Class RaceTabSettings
     ''' chosen cell makes CStr throw.
     ''' </summary>
     Public Function GetOne(ByVal Sql As String, Optional ByVal col As String = Nothing) As String
-        Dim ReturnTable As New DataTable
-        'run the query 
-        Dim sqlCmd As SQLiteCommand
-        Dim sqlAdapter As SQLiteDataAdapter
-        sqlCmd = New SQLiteCommand(Database)
-        sqlCmd.CommandText = Sql
-        sqlAdapter = New SQLiteDataAdapter(sqlCmd)
-        Try
-            sqlAdapter.Fill(ReturnTable)
-        Finally
-            sqlAdapter.Dispose()
-            sqlCmd.Dispose()
-        End Try
+        Dim ReturnTable As DataTable = GetAll(Sql)
         If ReturnTable.Rows.Count > 0 Then
             If col = Nothing Then
                 Return CStr(ReturnTable.Rows(0)(0))
@@ -411,38 +399,14 @@ Public Class RaceTabSettings
     ''' The count comes from loading every matching row.
     ''' </summary>
     Public Function CountRows(ByVal Sql As String) As Integer
-        Dim ReturnTable As New DataTable
-        'run the query 
-        Dim sqlCmd As SQLiteCommand
-        Dim sqlAdapter As SQLiteDataAdapter
-        sqlCmd = New SQLiteCommand(Database)
-        sqlCmd.CommandText = Sql
-        sqlAdapter = New SQLiteDataAdapter(sqlCmd)
-        Try
-            sqlAdapter.Fill(ReturnTable)
-        Finally
-            sqlAdapter.Dispose()
-            sqlCmd.Dispose()
-        End Try
+        Dim ReturnTable As DataTable = GetAll(Sql)
         Return ReturnTable.Rows.Count
     End Function
     ''' <summary>
     ''' This returns Nothing when the query matches no rows.
     ''' </summary>
     Public Function GetRow(ByVal Sql As String) As DataRow
-        Dim ReturnTable As New DataTable
-        'run the query 
-        Dim sqlCmd As SQLiteCommand
-        Dim sqlAdapter As SQLiteDataAdapter
-        sqlCmd = New SQLiteCommand(Database)
-        sqlCmd.CommandText = Sql
-        sqlAdapter = New SQLiteDataAdapter(sqlCmd)
-        Try
-            sqlAdapter.Fill(ReturnTable)
-        Finally
-            sqlAdapter.Dispose()
-            sqlCmd.Dispose()
-        End Try
+        Dim ReturnTable As DataTable = GetAll(Sql)
         If ReturnTable.Rows.Count > 0 Then
             Return ReturnTable.Rows(0)
         Else
