@@ -182,7 +182,7 @@ Public Class DelimitedFile
     ''' <summary>
     ''' \d stands for ";" because the semicolon separates macro fields.
     ''' </summary>
-    Public Function EscapeChars(ByVal Input As String) As String
+    Public Shared Function EscapeChars(ByVal Input As String) As String
         ' One pass, so "\\t" gives a backslash and t rather than a backslash and a tab.
         Return System.Text.RegularExpressions.Regex.Replace(Input, "\\[tsnd\\]", Function(m) If(m.Value = "\t", vbTab, If(m.Value = "\s", Space(1), If(m.Value = "\n", vbCrLf, If(m.Value = "\d", ";", "\")))))
     End Function

@@ -85,24 +85,7 @@ Public Class frmCsvEdit
 
     Private Function EscapeChars(ByVal Input As String) As String
         ' Escapes: \t tab, \s space, \n CR LF, \d semicolon, \\ backslash.
-        Dim Output As New System.Text.StringBuilder
-        Dim i As Integer = 0
-        Do While i < Input.Length
-            If Input(i) = "\"c AndAlso i + 1 < Input.Length AndAlso "tsnd\".IndexOf(Input(i + 1)) >= 0 Then
-                Select Case Input(i + 1)
-                    Case "t"c : Output.Append(vbTab)
-                    Case "s"c : Output.Append(" ")
-                    Case "n"c : Output.Append(vbNewLine)
-                    Case "d"c : Output.Append(";")
-                    Case Else : Output.Append("\")
-                End Select
-                i += 2
-            Else
-                Output.Append(Input(i))
-                i += 1
-            End If
-        Loop
-        Return Output.ToString
+        Return DelimitedFile.EscapeChars(Input)
     End Function
 
     Private Sub mnuSaveMacro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveMacro.Click
