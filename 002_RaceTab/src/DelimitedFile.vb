@@ -724,13 +724,8 @@ Public Class DelimitedFile
     Public Sub DeleteLinesLike(ByVal RowIndex As Integer)
         ' The row's full text is deleted as an exact line match, so every identical line goes with
         ' it.
-        Dim Match As String = Me.Lines(RowIndex)
-        Dim RowIndexesToDelete As New Hashtable
-        For i As Integer = 0 To Me.Lines.Length - 1
-            If Me.Lines(i) = Match Then RowIndexesToDelete.Add(i, i)
-        Next
-        If RecordActions Then _Actions &= "line;" & Match.Replace("\", "\\").Replace(";", "\d") & ";;" & vbCrLf
-        DeleteLines(RowIndexesToDelete)
+        ' Backslashes are doubled, so the escapes that the match goes through give back the line as it is.
+        DeleteLinesIfMatch(Me.Lines(RowIndex).Replace("\", "\\"), False)
     End Sub
 
     ''' <summary>
