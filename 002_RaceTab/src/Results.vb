@@ -242,10 +242,7 @@ Partial Public Class Results
                             _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         End If
                         If _Results.Trim.Length > 0 Then
-                            If PrintFormat = TextDocument_Format.Json Then
-                                _Results = """r" & ev.Id & """:" & _Results
-                                If Results.Length > 0 Then _Results = "," & _Results
-                            End If
+                            If PrintFormat = TextDocument_Format.Json Then _Results = JsonEventEntry(ev, _Results, Results)
                             If isHumanReadable Then
                                 If OneEventPerPage Then
                                     _Results &= "--page break--" & LineBreak(1)
@@ -309,10 +306,7 @@ Partial Public Class Results
                     If bPrintThisEvent Then
                         _Results = PrintEvent(ev, False)
                         If _Results.Trim.Length > 0 Then
-                            If PrintFormat = TextDocument_Format.Json Then
-                                _Results = """r" & ev.Id & """:" & _Results
-                                If Results.Length > 0 Then _Results = "," & _Results
-                            End If
+                            If PrintFormat = TextDocument_Format.Json Then _Results = JsonEventEntry(ev, _Results, Results)
                             If isHumanReadable Then
                                 If OneEventPerPage Then
                                     _Results &= "--page break--" & LineBreak(1)
@@ -363,8 +357,7 @@ Partial Public Class Results
                     If bPrintThisEvent Then
                         _Results = PrintEvent(ev, False)
                         If _Results.Trim.Length > 0 Then
-                            If PrintFormat = TextDocument_Format.Json Then _Results = """r" & ev.Id & """:" & _Results
-                            If PrintFormat = TextDocument_Format.Json And Results.Length > 0 Then Results &= ","
+                            If PrintFormat = TextDocument_Format.Json Then _Results = JsonEventEntry(ev, _Results, Results)
                             If ShowTeamScores And Not Meet.IsTrack Then
                                 _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                             End If
@@ -400,6 +393,14 @@ Partial Public Class Results
         Return Results
     End Function
 
+    ''' <summary>
+    ''' One event's results as a member of the results object: event id 12 becomes the key "r12",
+    ''' with a comma before it when earlier members are already in Results.
+    ''' </summary>
+    Private Function JsonEventEntry(ByVal ev As MeetEvent, ByVal EventResults As String, ByVal Results As String) As String
+        Return If(Results.Length > 0, ",", "") & """r" & ev.Id & """:" & EventResults
+    End Function
+
     Private Function PrintSeparatedByNone(ByVal EventsTable As DataTable) As String
         Dim Results As String = ""
         Dim _Results As String = ""
@@ -428,11 +429,7 @@ Partial Public Class Results
                             _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         End If
                     ElseIf PrintFormat = TextDocument_Format.Json Then
-                        If (Results.Length > 0) Then
-                            _Results &= ","
-                        End If
-                        ' Event id 12 becomes the key "r12".
-                        _Results &= """r" & ev.Id & """:" & PrintEvent(ev, False)
+                        _Results &= JsonEventEntry(ev, PrintEvent(ev, False), Results)
                         If ShowTeamScores And Not Meet.IsTrack Then
                             _Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         End If
@@ -485,10 +482,7 @@ Partial Public Class Results
                     If EventID > 0 AndAlso ev.Id <> EventID Then bPrintThisEvent = False
                     If bPrintThisEvent Then
                         Dim _Results As String = PrintEvent(ev, False)
-                        If PrintFormat = TextDocument_Format.Json And _Results.Trim.Length > 0 Then
-                            _Results = """r" & ev.Id & """:" & _Results
-                            If Results.Length > 0 Then _Results = "," & _Results
-                        End If
+                        If PrintFormat = TextDocument_Format.Json And _Results.Trim.Length > 0 Then _Results = JsonEventEntry(ev, _Results, Results)
                         Results &= _Results
                         If _ShowTeamScores And Not Me.Meet.IsTrack Then Results &= PrintEventTeamScores(CStr(ev.Id), ev)
                         If isHumanReadable Then
