@@ -180,6 +180,7 @@ Public Class frmImportFile
                         Dim frmIpico As New frmIpico()
                         frmIpico.Meet = Meet
                         frmIpico.Content = Content
+                        frmIpico.Daddy = Daddy
                         Daddy.LoadDialog(frmIpico)
                         found = True
                         Exit For
