@@ -197,7 +197,8 @@ Public Class frmImportSerial
 
                 ' Data Received
             Case IO.Ports.SerialData.Chars
-                ReadBytes()
+                ' The split box is changed on the window's thread only.
+                BeginInvoke(New Action(AddressOf ReadBytes))
 
             Case Else
 
