@@ -476,9 +476,8 @@ Public Class Grid
 
     Private Sub DataGridView_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellContentDoubleClick
         If Disabled Then Exit Sub
-        ' A double-click on cell content raises DoubleClickCell here and again from
-        ' CellDoubleClick, so handlers may run twice for one double-click.
-        RaiseEvent DoubleClickCell(sender, e)
+        ' A double-click on cell content also raises CellDoubleClick (Mono raises only that one),
+        ' which raises DoubleClickCell once for it, so nothing is raised here.
     End Sub
 
     Private Sub DataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellDoubleClick

@@ -52,5 +52,22 @@ Namespace UI
             Assert.False(grid.IsCurrentCellInEditMode AndAlso Not grid.CurrentCell.Visible)
             main.Dispose()
         End Sub
+
+        ' One double-click on a cell's content raises DoubleClickCell once. Windows raises the inner grid's
+        ' CellContentDoubleClick and CellDoubleClick for it, and the Teams tab opened the team twice.
+        <Fact>
+        Sub DoubleClickOnCellContentIsRaisedOnce()
+            Dim g As New Grid
+            Dim raised = 0
+            AddHandler g.DoubleClickCell, Sub(s, e) raised += 1
+            Dim inner = CType(FormHelpers.Find(g, "DataGridView"), DataGridView)
+            inner.Columns.Add("name", "Name")
+            inner.Rows.Add("Central")
+            FormHelpers.CallPrivate(inner, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 0))
+            FormHelpers.CallPrivate(inner, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+
+            Assert.Equal(1, raised)
+            g.Dispose()
+        End Sub
     End Class
 End Namespace
