@@ -382,7 +382,7 @@ Public Class HytekImport
             ElseIf evDistance.Contains("S") Then
                 'Steeplechase
                 EvName &= evDistance.Substring(0, evDistance.IndexOf("S")) & " Meter Steeplechase"
-            ElseIf "O".Contains("MILE") Then
+            ElseIf evDistance.Contains("MILE") Then
                 Dim d As Integer = CInt(evDistance.Substring(0, evDistance.IndexOf("M")))
                 If ev.Genre = MeetEvent.EventGenre.Relay Then
                     EvName &= r.Item("relay_size") & "x" & Math.Round(d / r.Item("relay_size")) & " Mile Relay"
