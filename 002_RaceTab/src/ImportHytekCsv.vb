@@ -289,7 +289,7 @@ Public Class ImportHytekCsv
         Dim [Event] As New MeetEvent(Code.EventGenre)
         [Event].IsMetric = IsMetric
         If ID = 0 Then
-            [Event] = New MeetEvent(1, Code.EventName)
+            [Event] = New MeetEvent(IIf(DivID > 0, DivID, 1), Code.EventName)
             [Event].Genre = Code.EventGenre
             [Event].Gender = Gender
             [Event].IsMetric = IsMetric

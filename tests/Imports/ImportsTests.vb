@@ -240,6 +240,20 @@ Namespace ImportsAndExports
             Assert.Equal("F 2|M 1", CStr(m.Database.GetOne("SELECT group_concat(n, '|') FROM (SELECT ev.gender || ' ' || COUNT(*) AS n FROM entries e JOIN events ev ON ev.id=e.event_id GROUP BY ev.id ORDER BY ev.gender)")))
         End Sub
 
+        ' Meet-manager entry lines of a second division go in one event of that division (each line made another
+        ' event in division 1).
+        <Fact>
+        Sub MeetManagerEntriesOfADivisionShareItsEvent()
+            Dim m = NewMeet("Outdoor")
+            m.Division_Save(New Division("Varsity", "Boys", "Girls", "Mixed"))
+            Dim jv As Integer = CType(m.Division_Save(New Division("JV", "Boys", "Girls", "Mixed")), Division).Id
+            Dim imp As New ImportHytekCsv(m)
+            imp.Content = "D;Quist;Nora;;F;;VAL;Valley High;;11;100;12.85;E;" & jv & vbCrLf &
+                          "D;Mora;Tess;;F;;RDG;Ridge Academy;;10;100;13.10;E;" & jv
+            imp.Import(ImportHytekCsv.ImportWhat.Entries)
+            Assert.Equal(jv & " 2", CStr(m.Database.GetOne("SELECT group_concat(n, '|') FROM (SELECT ev.division_id || ' ' || COUNT(*) AS n FROM entries e JOIN events ev ON ev.id=e.event_id GROUP BY ev.id)")))
+        End Sub
+
         ' The import screen reads an RTQL file whose text values hold a semicolon or an equals sign (the line
         ' was split inside the quotes and the import stopped on an exception).
         <Fact>
