@@ -66,7 +66,7 @@ Public Class SendEmail
         login.Password = Pass
         smtp.Credentials = login
         smtp.UseDefaultCredentials = False
-        smtp.EnableSsl = False
+        smtp.EnableSsl = True
         smtp.DeliveryMethod = Net.Mail.SmtpDeliveryMethod.Network
         smtp.Send(msg)
     End Sub
