@@ -44,7 +44,7 @@ Public Class DaRestClient
             End If
         Else
             RaiseEvent GetClientKeyFailed()
-            Return True
+            Return False
         End If
     End Function
     Public ReadOnly Property LastXmlResponse() As System.Xml.XmlDocument

@@ -337,6 +337,13 @@ Namespace ImportsAndExports
             Assert.Equal(5, Count(m, "athletes"))
             Assert.Equal("Pioneers Park", m.Venue)
         End Sub
+
+        ' The older XML client: when the service gives no client key, Initalize reports the failure.
+        <Fact>
+        Sub CollegiateXmlClientWithoutClientKeyFailsToStart()
+            StartServices()
+            Assert.False(New DaRestClient().Initalize())
+        End Sub
     End Class
 
     ''' <summary>The start screen's "Import Meets" tiles.</summary>
