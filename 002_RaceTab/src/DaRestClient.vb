@@ -175,6 +175,8 @@ Public Class DaRestClient
             XmlDoc = Nothing
         Catch ex As Exception
             ex.ToString()
+            Me.LastResponse = ""
+            XmlDoc = Nothing
         Finally
         End Try
     End Sub

@@ -343,6 +343,8 @@ Namespace ImportsAndExports
         Sub CollegiateXmlClientWithoutClientKeyFailsToStart()
             StartServices()
             Assert.False(New DaRestClient().Initalize())
+            ' A failed request after an earlier answer is not read as that answer.
+            Assert.False(New DaRestClient With {.LastResponse = "<client_key>k1</client_key><challenge_phrase>p1</challenge_phrase>"}.GetClientKey())
         End Sub
     End Class
 
