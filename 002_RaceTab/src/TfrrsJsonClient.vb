@@ -40,7 +40,7 @@ Public Class TfrrsJsonClient
 
     ''' <summary>
     ''' Deserialize stores "error" as it arrives or, when it is an object, replaces it with its
-    ''' inner "value". The fixed text is only a fallback for when no "error" key was ever seen.
+    ''' inner "value". The fixed text is only a fallback for when no "error" key is held.
     ''' </summary>
     Public ReadOnly Property LastError As String
         Get
@@ -93,8 +93,8 @@ Public Class TfrrsJsonClient
     End Function
 
     ''' <summary>
-    ''' Success depends only on the request not throwing and on this response having no "err" key;
-    ''' an earlier response's "err" is dropped before it is merged in.
+    ''' Success depends only on the request not throwing and on this response having no "err" or
+    ''' "error" key; an earlier response's "err" and "error" are dropped before it is merged in.
     ''' </summary>
     Function CallMethod(ByVal FunctionName As String, Optional ByVal PostData As Hashtable = Nothing) As Boolean
         Dim sURL As String = Url & "/" & FunctionName
@@ -134,10 +134,11 @@ Public Class TfrrsJsonClient
         End Try
 
         HashTable.Remove("err")
+        HashTable.Remove("error")
         ' A response that is not a JSON object throws here, outside the Try, so the exception
         ' reaches the caller.
         Deserialize(LastResponse)
-        If HashTable.ContainsKey("err") Then
+        If HashTable.ContainsKey("err") OrElse HashTable.ContainsKey("error") Then
             Return False
         Else
             Return True

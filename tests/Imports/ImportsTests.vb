@@ -338,6 +338,24 @@ Namespace ImportsAndExports
             Assert.Equal("Pioneers Park", m.Venue)
         End Sub
 
+        ' The collegiate service's answer that holds only its "error" is a failure, and its message is kept.
+        <Fact>
+        Sub CollegiateServiceErrorAnswerIsAFailure()
+            Dim l As New Net.HttpListener
+            l.Prefixes.Add("http://127.0.0.1:8719/")
+            l.Start()
+            Dim answer = Threading.Tasks.Task.Run(Sub()
+                                                      Dim c = l.GetContext()
+                                                      Dim b = Text.Encoding.ASCII.GetBytes("{""error"":{""value"":""Not logged in.""}}")
+                                                      c.Response.OutputStream.Write(b, 0, b.Length)
+                                                      c.Response.Close()
+                                                  End Sub)
+            Dim client As New TfrrsJsonClient With {.Url = "http://127.0.0.1:8719"}
+            Assert.False(client.CallMethod("get_rosters"))
+            Assert.Equal("Not logged in.", client.LastError)
+            l.Stop()
+        End Sub
+
         ' The older XML client: when the service gives no client key, Initalize reports the failure.
         <Fact>
         Sub CollegiateXmlClientWithoutClientKeyFailsToStart()
