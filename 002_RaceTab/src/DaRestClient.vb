@@ -44,7 +44,7 @@ Public Class DaRestClient
             End If
         Else
             RaiseEvent GetClientKeyFailed()
-            Return True
+            Return False
         End If
     End Function
     Public ReadOnly Property LastXmlResponse() As System.Xml.XmlDocument
@@ -175,6 +175,8 @@ Public Class DaRestClient
             XmlDoc = Nothing
         Catch ex As Exception
             ex.ToString()
+            Me.LastResponse = ""
+            XmlDoc = Nothing
         Finally
         End Try
     End Sub
