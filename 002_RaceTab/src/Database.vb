@@ -513,9 +513,14 @@ Public Class Database
                             If GetColumnNames(Tables(tableName)).Count > Tables(tableName).Columns.Count Then
                                 'drop columns by renaming old table and creating a new one, 
                                 'copy data from old table to new table, then delete old table
+                                'if the copy fails, the new table is dropped and the old one gets its name back
                                 RenameTable(Tables(tableName), tableName & "_temporary")
-                                CloneTable(Tables(tableName), tableName)
-                                DropTable(tableName & "_temporary")
+                                If CloneTable(Tables(tableName), tableName) IsNot Nothing Then
+                                    DropTable(tableName & "_temporary")
+                                Else
+                                    DropTable(tableName)
+                                    RenameTable(Tables(tableName), tableName)
+                                End If
                             End If
 
                         Else

@@ -31,6 +31,21 @@ Public Class DatabaseTests
         Assert.Equal("Ann", db.GetOne("SELECT fname FROM athletes"))
     End Sub
 
+    ' A column left over from an older schema is dropped by copying the table; if the copy fails, the old table and its rows stay.
+    <Fact>
+    Sub SchemaUpdateKeepsTheTableWhenTheCopyFails()
+        Dim f As New DataFolder
+        Dim file As String = f.MeetFile("Old")
+        Using cn As New SQLiteConnection("Data Source=" & file.Replace("\", Path.DirectorySeparatorChar))
+            cn.Open()
+            Call New SQLiteCommand("CREATE TABLE athletes (id INTEGER, fname TEXT, old_col TEXT); INSERT INTO athletes (id, fname) VALUES (1, 'Ann'), (1, 'Bob')", cn).ExecuteNonQuery()
+        End Using
+
+        Dim db As New Database(file)
+        Assert.Equal("athletes", db.Tables("athletes").TableName)
+        Assert.Equal("2", db.GetOne("SELECT COUNT(*) FROM athletes"))
+    End Sub
+
     ' Lists feed combo boxes whose SelectedValue is an Integer id (matched with Equals).
     <Fact>
     Sub GetAllGivesIdsAsInteger()
