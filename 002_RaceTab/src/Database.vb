@@ -327,7 +327,7 @@ Public Class Database
             If Col.IsPrimary Then sql += " PRIMARY KEY"
             If Not Col.AllowNull Then
                 sql += " NOT NULL"
-                If Col.DefaultValue <> Nothing Then sql += " DEFAULT '" & Col.DefaultValue & "'"
+                If Col.DefaultValue IsNot Nothing Then sql += " DEFAULT '" & Col.DefaultValue & "'"
             End If
             If Col.Collate.Length > 0 Then sql += " COLLATE " & Col.Collate
             If Col.CheckContraint.Length > 0 Then sql += " CHECK(" & Col.CheckContraint & ")"
@@ -360,7 +360,7 @@ Public Class Database
             If Col.IsPrimary Then Sql += " PRIMARY KEY"
             If Not Col.AllowNull Then
                 Sql += " NOT NULL"
-                If Col.DefaultValue <> Nothing Then Sql += " DEFAULT '" & Col.DefaultValue & "'"
+                If Col.DefaultValue IsNot Nothing Then Sql += " DEFAULT '" & Col.DefaultValue & "'"
             End If
             If Col.Collate.Length > 0 Then Sql += " COLLATE " & Col.Collate
             If Col.CheckContraint.Length > 0 Then Sql += " CHECK(" & Col.CheckContraint & ")"
@@ -385,7 +385,7 @@ Public Class Database
         ' UpdateSchema picks a default for Not NULL columns.
         If Not Col.AllowNull Then
             sql += " NOT NULL"
-            If Col.DefaultValue <> Nothing Then sql += " DEFAULT '" & Col.DefaultValue & "'"
+            If Col.DefaultValue IsNot Nothing Then sql += " DEFAULT '" & Col.DefaultValue & "'"
             If Col.Collate.Length > 0 Then sql += " COLLATE " & Col.Collate
             If Col.CheckContraint.Length > 0 Then sql += " CHECK(" & Col.CheckContraint & ")"
         End If
@@ -501,7 +501,7 @@ Public Class Database
                                 If Not Tables(tableName).ColumnExists(Col.Name) Then
                                     AddColumn(Tables(tableName), Col)
                                 End If
-                                If Not Col.AllowNull And Col.DefaultValue <> Nothing Then
+                                If Not Col.AllowNull And Col.DefaultValue IsNot Nothing Then
                                     'Make sure no null values exist
                                     Dim sql As String = "UPDATE " & tableName & " Set " & Col.Name & "=" & Escape(Col.DefaultValue)
                                     sql &= " WHERE " & Col.Name & " Is NULL"

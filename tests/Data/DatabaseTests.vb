@@ -46,6 +46,16 @@ Public Class DatabaseTests
         Assert.Equal("2", db.GetOne("SELECT COUNT(*) FROM athletes"))
     End Sub
 
+    ' A Not NULL text column with no default in Database.txt gets the default the schema update picks for it, "".
+    <Fact>
+    Sub NotNullTextColumnIsAddedWithAnEmptyDefault()
+        Dim f As New DataFolder
+        Dim db As New Database(f.MeetFile("Meet"))
+        db.Execute("INSERT INTO athletes (fname) VALUES ('Ann')")
+        FormHelpers.CallPrivate(db, "AddColumn", db.Tables("athletes"), New DatabaseColumn("nickname", "TEXT") With {.AllowNull = False, .DefaultValue = ""})
+        Assert.Equal("1", db.GetOne("SELECT COUNT(*) FROM athletes WHERE nickname = ''"))
+    End Sub
+
     ' Lists feed combo boxes whose SelectedValue is an Integer id (matched with Equals).
     <Fact>
     Sub GetAllGivesIdsAsInteger()
