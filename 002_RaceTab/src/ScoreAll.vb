@@ -52,6 +52,8 @@ Public Class ScoreAll
                                 Meet.Entry_Save(SetScratch, Nothing)
                             Else
                                 If SkipIfAlreadyHasPlace And heat_place > 0 Then skip_ent = True
+                                'a skipped entry that starts a heat still starts its places again at 1
+                                If skip_ent And ((er("round") <> cur_round) Or (er("heat") <> cur_heat)) Then total_place = 1
 
                                 If Not skip_ent Then
                                     Dim Save As Entry = Meet.Entry_Get(er("id"))

@@ -81,6 +81,27 @@ Namespace Timing
             Assert.Equal("1", t.PlaceOf(runner))
         End Sub
 
+        ' Skipping placed entries, places still start again at 1 in a heat whose first entry already has its place.
+        <Fact>
+        Sub ScoreAllSkippingPlacedEntriesRestartsPlacesInEachHeat()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim eagles = t.AddTeam("Eagles")
+            t.Enter(ev, "First", eagles, "11.00")
+            t.Enter(ev, "Second", eagles, "11.50")
+            Dim placed = t.Enter(ev, "Placed", eagles, "11.20")
+            Dim runner = t.Enter(ev, "Runner", eagles, "11.40")
+            placed.Place = "1"
+            For Each e In {placed, runner}
+                e.Heat = 2
+                t.Meet.Entry_Save(e)
+            Next
+
+            Call New ScoreAll(t.Meet) With {.SkipIfAlreadyHasPlace = True}.Go()
+
+            Assert.Equal("2", t.PlaceOf(runner))
+        End Sub
+
         ' After scoring, team scores add up the places' points (10, 8, 6, ...) per team and event.
         <Fact>
         Sub TeamScoresFollowThePlaces()
