@@ -374,11 +374,10 @@ Public Class frmAthlete
 
     Private Sub SaveAndClose()
         If IsFormComplete() Then
-            Save()
-            Me.Close()
+            If Save() Then Me.Close()
         End If
     End Sub
-    Private Sub Save()
+    Private Function Save() As Boolean
         CommitChanges()
 
 
@@ -386,7 +385,7 @@ Public Class frmAthlete
             If (Settings.GetSetting("Warn About Duplicate Athletes", "") = True) AndAlso Meet.Athlete_GetIDByNameAndTeam(Athlete.TeamId, Athlete.FirstName, Athlete.LastName, "", "", 0) <> 0 Then
                 Dim dr As DialogResult = MessageBox.Show("An athlete with that name, on that team already exists.  Do you want to add this new athlete anyway?", "Duplicate Name", MessageBoxButtons.YesNoCancel)
                 If dr <> Windows.Forms.DialogResult.Yes Then
-                    Exit Sub
+                    Return False
                 End If
             End If
 
@@ -398,7 +397,8 @@ Public Class frmAthlete
         PubSub.Publish(Me, "Athletes.Saved", Athlete.Id)
 
         SaveToAutoCompleteSource()
-    End Sub
+        Return True
+    End Function
     
     Private Function IsFormComplete() As Boolean
         If txtLastName.Text.Trim.Length = 0 Then

@@ -326,5 +326,30 @@ Namespace Athletes
             Next
             Assert.Equal({"Baker", "Carter", "Bell", "Adams"}, visited)
         End Sub
+
+        ' Save and Done on a new athlete whose name is taken, with the duplicate question not answered Yes, keeps the
+        ' form open with what was typed (it closed, and nothing was saved).
+        <Fact>
+        Sub DuplicateNameNotAnsweredYesKeepsTheAthleteFormOpen()
+            Dim s As New RaceTabSettings With {.BaseFolder = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-athletes-" & Guid.NewGuid.ToString("N"))}
+            s.UpdateSchema()
+            Dim m = New MeetFile(s).Open()
+            MeetFile.AddAthlete(m, "Ann", "Berg", "F")
+            Dim frm As New frmAthlete With {.Meet = m, .Daddy = New frmMain With {.Meet = m, .Settings = s}, .Settings = s}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "txtFirstName"), Control).Text = "Ann"
+            CType(FormHelpers.Find(frm, "txtLastName"), Control).Text = "Berg"
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                                   If dlg IsNot Nothing Then t.Dispose() : dlg.Close()
+                               End Sub
+            t.Start()
+            FormHelpers.CallPrivate(frm, "SaveAndClose")
+            Dim closed = frm.IsDisposed
+            frm.Dispose()
+
+            Assert.False(closed)
+        End Sub
     End Class
 End Namespace
