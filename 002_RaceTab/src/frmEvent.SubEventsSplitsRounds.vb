@@ -461,8 +461,10 @@ Partial Public Class frmEvent
             r = grdPoints.CurrentRow
             If Not r.IsNewRow Then
                 If IsNumeric(r.Cells("id").Value) Then
-                    If MessageBox.Show("Delete this split point and all of its associated split data?") <> DialogResult.None Then
+                    If MessageBox.Show("Delete this split point and all of its associated split data?", "Delete Split Point", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                         Meet.SplitPoint_Delete(r.Cells("id").Value)
+                    Else
+                        Exit Sub
                     End If
                 End If
                 ' The grid row is removed even when it has no numeric id, as happens for a row

@@ -51,6 +51,25 @@ Namespace Events
             Assert.Equal("Bell Lap", t.Meet.SplitPoint_Get(point.Id).Name)
         End Sub
 
+        ' A split point whose delete question is closed without a Yes stays (it was deleted whatever the answer).
+        <Fact>
+        Sub SplitPointStaysWhenItsDeleteQuestionIsClosed()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            Dim point = t.Meet.SplitPoint_Save(New SplitPoint With {.Name = "Mile", .ShortName = "M", .Distance = 1600, .EventID = ev.Id})
+            Dim edit = Open(t, ev)
+            Dim close As New Timer With {.Interval = 100}
+            AddHandler close.Tick, Sub()
+                                       Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                                       If dlg IsNot Nothing Then close.Dispose() : dlg.Close()
+                                   End Sub
+            close.Start()
+            FormHelpers.CallPrivate(edit, "btnDeleteRound_ClickTile", FormHelpers.Find(edit, "btnDeletePoint"))
+            edit.Close()
+
+            Assert.NotNull(t.Meet.SplitPoint_Get(point.Id))
+        End Sub
+
         ' The event's division stays chosen when the Divisions dialog, opened from this screen, adds a division
         ' (the reloaded list started on the first division by name, and Save moved the event there).
         <Fact>
