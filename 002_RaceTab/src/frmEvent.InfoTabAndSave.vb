@@ -617,7 +617,7 @@ Partial Public Class frmEvent
         If IsLoaded And blnIdChanged Then
             ' A result of 0 is treated as "number not in use". The current event's own id is
             ' allowed, so re-entering its number passes.
-            Dim intId As Integer = Me.Meet.Event_GetIDByNumber(CInt(txtNum.Text))
+            Dim intId As Integer = Me.Meet.Event_GetIDByNumber(CInt(Val(txtNum.Text)))
             If intId <> 0 AndAlso intId <> CurrentEvent.Id Then
                 MessageBox.Show("That event number is already taken.", "Changing Event #", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' IsLoaded is cleared while the box is reset so txtNum_TextChanged does not set

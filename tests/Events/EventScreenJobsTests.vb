@@ -108,6 +108,22 @@ Namespace Events
 
             Assert.Equal("7", num.Text)
         End Sub
+        ' An event number box emptied and left is taken as no number (its empty text was read as a number, which threw
+        ' and took the program down).
+        <Fact>
+        Sub EmptiedEventNumberBoxCanBeLeft()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(t.Meet.Event_Get(ev.Id, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            Dim num = CType(FormHelpers.Find(edit, "txtNum"), MaskedTextBox)
+            num.Text = ""
+            FormHelpers.CallPrivate(edit, "txtNum_Leave", Nothing, EventArgs.Empty)
+            edit.Close()
+
+            Assert.Equal("", num.Text)
+        End Sub
         ' Four rounds set on the screen are named as the event names them once saved: the quarterfinals come before
         ' the semifinals (the screen showed Semis as round 2 and Quarters as round 3).
         <Fact>
