@@ -82,6 +82,17 @@ Public Module FormHelpers
         Return t
     End Function
 
+    ''' <summary>Closes the next modal box the program opens without answering it, as Escape or its close box does.</summary>
+    Public Function CloseNextDialog() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                               If dlg IsNot Nothing Then t.Dispose() : dlg.Close()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
     Private Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function

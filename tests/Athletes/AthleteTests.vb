@@ -339,13 +339,9 @@ Namespace Athletes
             FormHelpers.ShowAndSettle(frm)
             CType(FormHelpers.Find(frm, "txtFirstName"), Control).Text = "Ann"
             CType(FormHelpers.Find(frm, "txtLastName"), Control).Text = "Berg"
-            Dim t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                   If dlg IsNot Nothing Then t.Dispose() : dlg.Close()
-                               End Sub
-            t.Start()
-            FormHelpers.CallPrivate(frm, "SaveAndClose")
+            Using FormHelpers.CloseNextDialog()
+                FormHelpers.CallPrivate(frm, "SaveAndClose")
+            End Using
             Dim closed = frm.IsDisposed
             frm.Dispose()
 

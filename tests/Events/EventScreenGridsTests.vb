@@ -58,13 +58,9 @@ Namespace Events
             Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
             Dim point = t.Meet.SplitPoint_Save(New SplitPoint With {.Name = "Mile", .ShortName = "M", .Distance = 1600, .EventID = ev.Id})
             Dim edit = Open(t, ev)
-            Dim close As New Timer With {.Interval = 100}
-            AddHandler close.Tick, Sub()
-                                       Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                       If dlg IsNot Nothing Then close.Dispose() : dlg.Close()
-                                   End Sub
-            close.Start()
-            FormHelpers.CallPrivate(edit, "btnDeleteRound_ClickTile", FormHelpers.Find(edit, "btnDeletePoint"))
+            Using FormHelpers.CloseNextDialog()
+                FormHelpers.CallPrivate(edit, "btnDeleteRound_ClickTile", FormHelpers.Find(edit, "btnDeletePoint"))
+            End Using
             edit.Close()
 
             Assert.NotNull(t.Meet.SplitPoint_Get(point.Id))
