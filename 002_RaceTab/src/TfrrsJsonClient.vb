@@ -647,7 +647,7 @@ Public Class TfrrsJsonClient
                 res1.Add("athlete_score", line.TeamPoints)
                 ' When no team scores come back for the line, team_place and team_score are left
                 ' out of that result.
-                If tr IsNot Nothing Then
+                If tr IsNot Nothing AndAlso tr.GetTeam(line.TeamKey) IsNot Nothing Then
                     res1.Add("team_place", tr.GetTeam(line.TeamKey).Place)
                     res1.Add("team_score", tr.GetTeam(line.TeamKey).Points)
                 End If

@@ -498,6 +498,26 @@ Namespace ImportsAndExports
             Assert.Equal("Ito", race("results")(0)("last_name"))
             Assert.Equal(1510.4, CDbl(race("results")(0)("time")))
         End Sub
+
+        ' Separated by league, a finisher of a league team that gets no team score goes out under the league
+        ' without a team place (reading that team's place threw, and no results were built).
+        <Fact>
+        Sub CollegiateResultsByLeagueKeepAnUnscoredTeamsFinisher()
+            Dim m = NewMeet("CC")
+            m.Division_Save(New Division("College", "Men", "Women") With {.Level = Division.LevelName.College})
+            Import(m, Parse("First Name,Last Name,Gender,Team,Event,Time/Mark,Place" & vbCrLf &
+                            "Henry,Ito,M,Plains State,8000 Meter Run,25:10.4,1" & vbCrLf &
+                            "Omar,Quinn,M,Blue Valley,8000 Meter Run,25:44.9,2", ","), ImportTable.TypeOfImport.Results)
+            Dim league = m.League_New("Great Plains")
+            Dim bvc = m.Team_Get(m.Team_GetIDByName("Blue Valley"))
+            bvc.IsScored = False
+            m.Team_Save(bvc)
+            m.Team_PutInLeague(bvc.Id, league)
+            Dim json = New TfrrsJsonClient().getResultsJson(m, True)
+            Dim quinn = New JavaScriptSerializer().Deserialize(Of Dictionary(Of String, Object))(json)("meet")("races")(0)("results")(1)
+            Assert.Equal(league, CInt(quinn("division")))
+            Assert.False(quinn.ContainsKey("team_place"))
+        End Sub
     End Class
 
     Public Class ImportRuleTests
