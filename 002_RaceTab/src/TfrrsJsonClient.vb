@@ -705,7 +705,7 @@ Public Class TfrrsJsonClient
             Me.Item("error", "TFRRS API is currently only available to cross country meets.")
             Return 0
         End If
-        If Not Meet.AssociationName = "TFRRS" And Meet.AssociationNo.Length = 0 Then
+        If Not Meet.AssociationName = "TFRRS" Or Meet.AssociationNo.Length = 0 Then
             Me.Item("error", "This meet does not have a TFRRS ID, so we can not submit results via the API.")
             Return 0
         End If

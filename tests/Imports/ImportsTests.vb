@@ -518,6 +518,24 @@ Namespace ImportsAndExports
             Assert.Equal(league, CInt(quinn("division")))
             Assert.False(quinn.ContainsKey("team_place"))
         End Sub
+
+        ' Results go to the collegiate service only for a meet of that service (a meet of another association with an
+        ' ID was submitted under that ID).
+        <Fact>
+        Sub CollegiateResultsAreSubmittedOnlyForTheServicesMeet()
+            StartServices()
+            Dim m = NewMeet("CC")
+            m.Division_Save(New Division("College", "Men", "Women") With {.Level = Division.LevelName.College})
+            Import(m, Parse("First Name,Last Name,Gender,Team,Event,Time/Mark,Place" & vbCrLf &
+                            "Henry,Ito,M,Plains State,8000 Meter Run,25:10.4,1", ","), ImportTable.TypeOfImport.Results)
+            m.AssociationName = "USATF"
+            m.AssociationNo = "9101"
+            Dim client As New TfrrsJsonClient
+            Assert.True(client.GetClientKey() AndAlso client.ValidateClientKey() AndAlso client.Login("coach1", "secret"))
+            Assert.Equal(0, client.SubmitXcResults(m, False))
+            m.AssociationName = "TFRRS"
+            Assert.Equal(9101, client.SubmitXcResults(m, False))
+        End Sub
     End Class
 
     Public Class ImportRuleTests
