@@ -378,7 +378,7 @@ Public Class DaRestClient
                     If Me.EventCode < 600 Then Return RaceTab.MeetEvent.EventGenre.Dash
                     Return RaceTab.MeetEvent.EventGenre.Run
                 End If
-                If Me.EventCode.Contains("h") Then
+                If Me.EventCode.EndsWith("h") Then
                     Return RaceTab.MeetEvent.EventGenre.Hurdles
                 ElseIf Me.EventCode.Contains("y") Then
                     If Me.EventCode.Substring(0, EventCode.IndexOf("y")) < 660 Then Return RaceTab.MeetEvent.EventGenre.Dash

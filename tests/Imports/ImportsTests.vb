@@ -639,6 +639,14 @@ Namespace ImportsAndExports
             Assert.Equal(code, ev.HytekEventCode)
         End Sub
 
+        ' Event codes of the older collegiate XML service, named when its entries answer gives no event name.
+        <Theory>
+        <InlineData("hj", "Men High Jump")>
+        Sub CollegiateXmlEventCodeGivesEventName(code As String, name As String)
+            Dim client As New DaRestClient With {.LastResponse = "<meet><events><item><code>" & code & "</code><gender>m</gender></item></events></meet>"}
+            Assert.Equal(name, client.Get_EventsFromEntries()(0).Name)
+        End Sub
+
         ' Time formats: what a seed or mark cell turns into.
         <Theory>
         <InlineData("1600 Meter Run", "4:38.20", 278200)>
