@@ -383,7 +383,7 @@ Public Class DaRestClient
                 ElseIf Me.EventCode.Contains("y") Then
                     If Me.EventCode.Substring(0, EventCode.IndexOf("y")) < 660 Then Return RaceTab.MeetEvent.EventGenre.Dash
                     Return RaceTab.MeetEvent.EventGenre.Run
-                ElseIf Me.EventCode.Contains("mile") Then
+                ElseIf Me.EventCode.EndsWith("mile") Then
                     Return RaceTab.MeetEvent.EventGenre.Run
                 ElseIf Me.EventCode.Contains("rw") Then
                     Return RaceTab.MeetEvent.EventGenre.Racewalk

@@ -642,6 +642,7 @@ Namespace ImportsAndExports
         ' Event codes of the older collegiate XML service, named when its entries answer gives no event name.
         <Theory>
         <InlineData("hj", "Men High Jump")>
+        <InlineData("milerw", "Men One Mile Race Walk")>
         Sub CollegiateXmlEventCodeGivesEventName(code As String, name As String)
             Dim client As New DaRestClient With {.LastResponse = "<meet><events><item><code>" & code & "</code><gender>m</gender></item></events></meet>"}
             Assert.Equal(name, client.Get_EventsFromEntries()(0).Name)
