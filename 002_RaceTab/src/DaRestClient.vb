@@ -378,12 +378,12 @@ Public Class DaRestClient
                     If Me.EventCode < 600 Then Return RaceTab.MeetEvent.EventGenre.Dash
                     Return RaceTab.MeetEvent.EventGenre.Run
                 End If
-                If Me.EventCode.Contains("h") Then
+                If Me.EventCode.EndsWith("h") Then
                     Return RaceTab.MeetEvent.EventGenre.Hurdles
                 ElseIf Me.EventCode.Contains("y") Then
                     If Me.EventCode.Substring(0, EventCode.IndexOf("y")) < 660 Then Return RaceTab.MeetEvent.EventGenre.Dash
                     Return RaceTab.MeetEvent.EventGenre.Run
-                ElseIf Me.EventCode.Contains("mile") Then
+                ElseIf Me.EventCode.EndsWith("mile") Then
                     Return RaceTab.MeetEvent.EventGenre.Run
                 ElseIf Me.EventCode.Contains("rw") Then
                     Return RaceTab.MeetEvent.EventGenre.Racewalk

@@ -647,7 +647,7 @@ Public Class TfrrsJsonClient
                 res1.Add("athlete_score", line.TeamPoints)
                 ' When no team scores come back for the line, team_place and team_score are left
                 ' out of that result.
-                If tr IsNot Nothing Then
+                If tr IsNot Nothing AndAlso tr.GetTeam(line.TeamKey) IsNot Nothing Then
                     res1.Add("team_place", tr.GetTeam(line.TeamKey).Place)
                     res1.Add("team_score", tr.GetTeam(line.TeamKey).Points)
                 End If
@@ -705,7 +705,7 @@ Public Class TfrrsJsonClient
             Me.Item("error", "TFRRS API is currently only available to cross country meets.")
             Return 0
         End If
-        If Not Meet.AssociationName = "TFRRS" And Meet.AssociationNo.Length = 0 Then
+        If Not Meet.AssociationName = "TFRRS" Or Meet.AssociationNo.Length = 0 Then
             Me.Item("error", "This meet does not have a TFRRS ID, so we can not submit results via the API.")
             Return 0
         End If

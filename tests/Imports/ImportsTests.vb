@@ -498,6 +498,44 @@ Namespace ImportsAndExports
             Assert.Equal("Ito", race("results")(0)("last_name"))
             Assert.Equal(1510.4, CDbl(race("results")(0)("time")))
         End Sub
+
+        ' Separated by league, a finisher of a league team that gets no team score goes out under the league
+        ' without a team place (reading that team's place threw, and no results were built).
+        <Fact>
+        Sub CollegiateResultsByLeagueKeepAnUnscoredTeamsFinisher()
+            Dim m = NewMeet("CC")
+            m.Division_Save(New Division("College", "Men", "Women") With {.Level = Division.LevelName.College})
+            Import(m, Parse("First Name,Last Name,Gender,Team,Event,Time/Mark,Place" & vbCrLf &
+                            "Henry,Ito,M,Plains State,8000 Meter Run,25:10.4,1" & vbCrLf &
+                            "Omar,Quinn,M,Blue Valley,8000 Meter Run,25:44.9,2", ","), ImportTable.TypeOfImport.Results)
+            Dim league = m.League_New("Great Plains")
+            Dim bvc = m.Team_Get(m.Team_GetIDByName("Blue Valley"))
+            bvc.IsScored = False
+            m.Team_Save(bvc)
+            m.Team_PutInLeague(bvc.Id, league)
+            Dim json = New TfrrsJsonClient().getResultsJson(m, True)
+            Dim quinn = New JavaScriptSerializer().Deserialize(Of Dictionary(Of String, Object))(json)("meet")("races")(0)("results")(1)
+            Assert.Equal(league, CInt(quinn("division")))
+            Assert.False(quinn.ContainsKey("team_place"))
+        End Sub
+
+        ' Results go to the collegiate service only for a meet of that service (a meet of another association with an
+        ' ID was submitted under that ID).
+        <Fact>
+        Sub CollegiateResultsAreSubmittedOnlyForTheServicesMeet()
+            StartServices()
+            Dim m = NewMeet("CC")
+            m.Division_Save(New Division("College", "Men", "Women") With {.Level = Division.LevelName.College})
+            Import(m, Parse("First Name,Last Name,Gender,Team,Event,Time/Mark,Place" & vbCrLf &
+                            "Henry,Ito,M,Plains State,8000 Meter Run,25:10.4,1", ","), ImportTable.TypeOfImport.Results)
+            m.AssociationName = "USATF"
+            m.AssociationNo = "9101"
+            Dim client As New TfrrsJsonClient
+            Assert.True(client.GetClientKey() AndAlso client.ValidateClientKey() AndAlso client.Login("coach1", "secret"))
+            Assert.Equal(0, client.SubmitXcResults(m, False))
+            m.AssociationName = "TFRRS"
+            Assert.Equal(9101, client.SubmitXcResults(m, False))
+        End Sub
     End Class
 
     Public Class ImportRuleTests
@@ -599,6 +637,15 @@ Namespace ImportsAndExports
             Assert.Equal(name, New HytekEventCode(code, relay).EventName())
             Dim ev As New MeetEvent(1, name) With {.Genre = New HytekEventCode(code, relay).EventGenre}
             Assert.Equal(code, ev.HytekEventCode)
+        End Sub
+
+        ' Event codes of the older collegiate XML service, named when its entries answer gives no event name.
+        <Theory>
+        <InlineData("hj", "Men High Jump")>
+        <InlineData("milerw", "Men One Mile Race Walk")>
+        Sub CollegiateXmlEventCodeGivesEventName(code As String, name As String)
+            Dim client As New DaRestClient With {.LastResponse = "<meet><events><item><code>" & code & "</code><gender>m</gender></item></events></meet>"}
+            Assert.Equal(name, client.Get_EventsFromEntries()(0).Name)
         End Sub
 
         ' Time formats: what a seed or mark cell turns into.
