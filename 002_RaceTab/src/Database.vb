@@ -304,7 +304,7 @@ Public Class Database
     Function IfNull(Value, Optional ByVal DefaultVal = "")
         If Value Is DBNull.Value Then
             Return DefaultVal
-        ElseIf Value = Nothing Then
+        ElseIf Value Is Nothing OrElse Value.Equals("") Then
             Return DefaultVal
         End If
         Return Value

@@ -56,6 +56,16 @@ Public Class DatabaseTests
         Assert.Equal("1", db.GetOne("SELECT COUNT(*) FROM athletes WHERE nickname = ''"))
     End Sub
 
+    ' A zero read back is the number 0, not a missing value: a count of none and a row's zero field, as the meet statistics and the API server show them.
+    <Fact>
+    Sub ZeroIsReadAsZeroNotAsNull()
+        Dim f As New DataFolder
+        Dim db As New Database(f.MeetFile("Zero"))
+        Assert.Equal("0", db.GetOne("SELECT COUNT(*) FROM athletes", Nothing, Nothing))
+        db.Execute("INSERT INTO athletes (fname, age) VALUES ('Ann', 0)")
+        Assert.Contains("""age"":0,", db.DataRowToJson(db.GetRow("SELECT * FROM athletes")))
+    End Sub
+
     ' Lists feed combo boxes whose SelectedValue is an Integer id (matched with Equals).
     <Fact>
     Sub GetAllGivesIdsAsInteger()
