@@ -619,8 +619,8 @@ Public Class frmMain
 
     Private Sub EventChanged(ev As MeetEvent, Round As Integer, Heat As Integer)
         CurrentEvent = ev
-        CurrentHeat = Heat
         CurrentRound = Round
+        CurrentHeat = Heat
     End Sub
 
     Public Function SaveAs() As String

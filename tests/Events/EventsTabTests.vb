@@ -181,6 +181,21 @@ Namespace Events
             Assert.Contains(b.Id, t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.PlaceTime, False).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("athlete_id"))))
         End Sub
 
+        ' An event, round and heat chosen together are told to the listeners under the chosen round (the heat's
+        ' event:round:heat was made with the round left from before).
+        <Fact>
+        Sub ChosenRoundAndHeatArePublishedWithTheNewRound()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim main As New frmMain With {.Meet = t.Meet, .CurrentEvent = ev, .CurrentRound = 1, .CurrentHeat = 1}
+            Dim l As New Global.Tests.UI.ScreenTests.Listener
+            PubSub.Subscribe(l, "Events.CurrentHeat", "OnMessage")
+            FormHelpers.CallPrivate(main, "EventChanged", ev, 2, 1)
+            PubSub.UnsubscribeByCaller(l)
+
+            Assert.Equal({ev.Id & ":2:1"}, l.Received.Select(Function(m) m.cc))
+        End Sub
+
         ''' <summary>Answers the next Yes/No box with No.</summary>
         Private Shared Function AnswerNo() As Timer
             Dim t As New Timer With {.Interval = 100}
