@@ -596,6 +596,7 @@ Public Class Startup
                         ' The progress window is hidden before the meet window takes over.
                         ProgressDone()
                         'initialize Form
+                        Me.ApiServer.setMeet(m)
                         Dim main As New frmMain()
                         AddHandler main.MeetClosed, AddressOf Me.ShowAgain
                         AddHandler main.CloseApplication, Sub() CloseMe()

@@ -38,6 +38,24 @@ Public Class Rtab2ImportTests
         Assert.Equal("F", ann.Gender)
     End Sub
 
+    ' A version 2.0 file opened from the start screen and imported opens the new meet with the API server serving it, as every other way of opening a meet does.
+    <Fact>
+    Sub ImportedMeetIsServedByTheApiServer()
+        Dim f As New DataFolder
+        Dim old As String = f.Settings.BaseFolder & "\Spring.rtab"
+        File.WriteAllText(old, "<rtab version=""2.0""><setup><name>Spring Meet</name><sport>Outdoor</sport><date><start>04-12-2011</start><end>04-12-2011</end></date>" &
+            "<location><venue>Park</venue><city>Troy</city><state>NY</state><country>USA</country></location></setup></rtab>")
+        f.Settings.UpdateSchema()
+        Dim start As New Startup With {.Settings = f.Settings}
+
+        FormHelpers.AnswerNextDialog("")
+        start.OpenRtabFile(old)
+        Dim served As Meet = GetType(WebServer.Server).GetField("Meet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(start.ApiServer)
+        Application.OpenForms.OfType(Of frmMain)().ToList().ForEach(Sub(main) main.Dispose())
+
+        Assert.Equal("Spring Meet", served?.MeetName)
+    End Sub
+
     ' An entry whose athlete has no gender element still comes through with the event's entries.
     <Fact>
     Sub EntryOfAnAthleteWithoutGenderIsRead()
