@@ -485,7 +485,11 @@ Public Class frmImport
         client.Params.Add("fields", "EventCode,Gender,Cutoff")
         Dim msRes As TelnoTorJsonClient.JsonResponse = client.GetJson("rankings/standards/1")
 
-        If msRes.Data.Count > 0 Then
+        If msRes Is Nothing OrElse msRes.Data Is Nothing Then
+            MessageBox.Show("Error getting data")
+            Return
+
+        ElseIf msRes.Data.Count > 0 Then
             Dim recType As New RecordType
             Dim recordTypeSchema As DataTable = msRes.ToDataTable
 
@@ -508,7 +512,8 @@ Public Class frmImport
 
                 Meet.Record_Save(newRecord)
             Next
-            ' The form closes only after every record is saved. An empty result leaves it open.
+            ' The form closes only after every record is saved. A failed request or an empty
+            ' result leaves it open.
             Close()
 
         Else

@@ -352,6 +352,28 @@ Namespace ImportsAndExports
             Assert.Equal("Pioneers Park", m.Venue)
         End Sub
 
+        ' The import screen's elite standards download, when the service can't be reached, says so and stays open (it
+        ' threw on the missing answer).
+        <Fact>
+        Sub RecordsDownloadThatFailsSaysSo()
+            Dim settings = CType(GetType(Meet).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+            Dim url As String = CStr(settings("TelnoTorApiUrl"))
+            settings("TelnoTorApiUrl") = "http://127.0.0.1:9/"
+            Dim m = NewMeet()
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmImport With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(frm)
+            Try
+                Using FormHelpers.CloseNextDialog()
+                    FormHelpers.CallPrivate(frm, "btnEliteStandards_ClickTile", New Object() {Nothing})
+                End Using
+                Assert.False(frm.IsDisposed)
+            Finally
+                settings("TelnoTorApiUrl") = url
+                main.Dispose()
+            End Try
+        End Sub
+
         ' The collegiate service's answer that holds only its "error" is a failure, and its message is kept.
         <Fact>
         Sub CollegiateServiceErrorAnswerIsAFailure()
