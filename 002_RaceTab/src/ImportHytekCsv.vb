@@ -80,8 +80,7 @@ Public Class ImportHytekCsv
         Dim num As Integer = 1
         Dim Split() As String
 
-        ' Every line of the file runs in one transaction. An exception from CInt or CDate on a bad
-        ' field exits before the commit is reached.
+        ' Every line of the file runs in one transaction.
         Meet.Database.BeginTransaction()
 
         For Each line As String In Lines
@@ -134,8 +133,9 @@ Public Class ImportHytekCsv
         End If
 
         Athlete.Year = Values(9)
-        If Values(8).Length > 0 Then Athlete.Age = CInt(Values(8))
-        If Values(5).Length > 0 Then Athlete.Birthdate = CDate(Values(5))
+        ' An age or birthdate that can't be read is left unset, as an empty one is.
+        If IsNumeric(Values(8)) Then Athlete.Age = CInt(Values(8))
+        If IsDate(Values(5)) Then Athlete.Birthdate = CDate(Values(5))
 
         Athlete.MiddleName = Values(3)
 
@@ -188,7 +188,7 @@ Public Class ImportHytekCsv
         ' D lines with 10 or fewer fields keep only the name and gender. Team, age, year and bib
         ' stay unset.
         If Values.Length > 9 Then
-            If Values(5).ToString.Length > 0 Then
+            If IsDate(Values(5)) Then
                 Athlete.Birthdate = CDate(Values(5))
             End If
 
@@ -206,8 +206,8 @@ Public Class ImportHytekCsv
                 Athlete.TeamId = Team.Id
             End If
 
-            ' An empty age field leaves Age unset. A non-numeric one makes CInt throw.
-            If Values(8).Length > 0 Then Athlete.Age = CInt(Values(8))
+            ' An empty or non-numeric age field leaves Age unset.
+            If IsNumeric(Values(8)) Then Athlete.Age = CInt(Values(8))
 
             Athlete.Year = Values(9)
 
@@ -239,7 +239,7 @@ Public Class ImportHytekCsv
         ' E lines with 10 or fewer fields skip the lookup and save, and the athlete is returned
         ' with its default Id.
         If Values.Length > 9 Then
-            If Values(5).ToString.Length > 0 Then
+            If IsDate(Values(5)) Then
                 Athlete.Birthdate = CDate(Values(5))
             End If
 

@@ -254,6 +254,19 @@ Namespace ImportsAndExports
             Assert.Equal(jv & " 2", CStr(m.Database.GetOne("SELECT group_concat(n, '|') FROM (SELECT ev.division_id || ' ' || COUNT(*) AS n FROM entries e JOIN events ev ON ev.id=e.event_id GROUP BY ev.id)")))
         End Sub
 
+        ' A meet-manager roster line whose age or birthdate can't be read comes in without it, and the lines after it
+        ' come in too (the import threw, and the lines already read were left in a transaction that was never ended).
+        <Fact>
+        Sub MeetManagerRosterWithAnUnreadableAgeOrBirthdateImportsTheRest()
+            Dim m = NewMeet()
+            Dim imp As New ImportHytekCsv(m)
+            imp.Content = "I;Stone;Kira;J;F;03/14/2010;OAK;Oakridge High;sixteen;10;12 Elm St;;Oakridge;NE;68001;USA;;555-0111;;;M;A123;301" & vbCrLf &
+                          "D;Frost;Mateo;;M;not known;OAK;Oakridge High;17;11" & vbCrLf &
+                          "D;Lane;Ava;;F;;OAK;Oakridge High;16;10"
+            imp.Import(ImportHytekCsv.ImportWhat.Rosters)
+            Assert.Equal("Frost 17|Lane 16|Stone 0", CStr(m.Database.GetOne("SELECT group_concat(n, '|') FROM (SELECT lname || ' ' || IFNULL(age, 0) AS n FROM athletes ORDER BY lname)")))
+        End Sub
+
         ' The import screen reads an RTQL file whose text values hold a semicolon or an equals sign (the line
         ' was split inside the quotes and the import stopped on an exception).
         <Fact>
