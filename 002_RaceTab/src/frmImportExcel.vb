@@ -111,10 +111,12 @@ Public Class frmImportExcel
 
                     End Try
 
-                    If IsNumeric(cellValue) Then
+                    ' Only a number under 2 can be a time (a date serial of under two days); a
+                    ' larger one, such as a mark of 31.52 or a phone number, is kept as it is.
+                    If IsNumeric(cellValue) AndAlso CDbl(cellValue) < 2 Then
                         Dim intdatevalue As Integer = CInt(cellValue)
-                        ' CInt rounds, so only text with a fractional part changes length; "12"
-                        ' stays as it is, while "4.25" gives "4" and is read as a date serial.
+                        ' CInt rounds, so only text with a fractional part changes length; "1"
+                        ' stays as it is, while "1.25" gives "1" and is read as a date serial.
                         If intdatevalue.ToString.Length <> cellValue.Length Then
                             ' Serial 0 falls on 30 Dec 1899, so day 30 means under one day and day
                             ' 31 means one to two days; serial 1.25 becomes 31 Dec 06:00, written

@@ -208,6 +208,41 @@ Namespace ImportsAndExports
             Assert.Equal(151000, CInt(m.Database.GetOne("SELECT seed_time FROM entries")))
         End Sub
 
+        ' A mark and a phone number of a workbook come through the Excel screen as they are (a mark of 31.52 was
+        ' rewritten as the time 28:48.00, and a ten-digit number cut the row short and ran it into the next).
+        <Fact>
+        Sub ExcelNumbersThatAreNotTimesAreKept()
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "racetab-imports-" & Guid.NewGuid.ToString("N") & ".xlsx")
+            IO.File.WriteAllBytes(file, Convert.FromBase64String(
+            "UEsDBBQAAAAIABtekV0cdPw42AAAAPYBAAATAAAAW0NvbnRlbnRfVHlwZXNdLnhtbK2RvU4DMQzHX+WUtWpcGDqgXhfKCgy8gJvz" &
+            "9aLLl2K3XN++uVAYUIGFyUr+Hz9L3rydE3EzeRe4VYNIegBgM5BH1jFRKEofs0cpz3yAhGbEA8H9arUGE4NQkKXMHWq72VGPRyfN" &
+            "01S+2cbQqkyOVfP4YZxZrcKUnDUoRYdT6L5RlleCLsnq4cEmXhSDgpuEWfkZcM29nChn21Hzilme0RcXTA7eYx73MY7695IbW8a+" &
+            "t4a6aI6+RDSnTNjxQCTe6Tq1RxsWf/OrmaGOu39e5Kv/cw+o595eAFBLAwQUAAAACAAbXpFdfxEoFogAAADuAAAACwAAAF9yZWxz" &
+            "Ly5yZWxzjc89DgIhEAXgq2w4wM5qYWGAysbWeAHE4Sf8DAGM6+2lXI2F5eS9fC/DLxhV95Sb86VNa4q5CeZ6L0eAph0m1WYqmEdi" &
+            "qCbVx1ktFKWDsgj7ZTlA3RpM8q05ne+C1R2brq+C/8hkjNd4Iv1ImPuPga/GkFW12AVbIzyphhtRmAfKQHL4eE++AVBLAwQUAAAA" &
+            "CAAbXpFd5rSEIJAAAADjAAAADwAAAHhsL3dvcmtib29rLnhtbI2PQQ6CQAxFrzLpASy4cEGAlS48xgjFmcBMJ22NHl8CsnfV/v/T" &
+            "99P2zTI/mGf3SUvWDoJZaRB1CJS8nrhQXpOJJXlbpTxRi5AfNRBZWvBcVRdMPmbYCY38w+BpigNdeXglyrZDhBZvkbOGWBT6dmvQ" &
+            "33TZJ+rglk0iKbjNvI8d1OCkiesiNWDf4nGFx2P9F1BLAwQUAAAACAAbXpFdSklxVYwAAADvAAAAGgAAAHhsL19yZWxzL3dvcmti" &
+            "b29rLnhtbC5yZWxzjc87DsIwDAbgq0Q5QN0yMKA0Ewsr4gJRcB5q81BsBNyeiAEViYHJ8m/p+2V1xtVwLJlCrCQeac00y8BcDwBk" &
+            "AyZDQ6mY+8WVlgz3tXmoxi7GI+zGcQ9ta0ittqY4XWfZJikuz4r/yMW5aPFY7C1h5h8FcC9toYDIHTXNI8/yExG8xzR0VYJW8PWf" &
+            "fgFQSwMEFAAAAAgAG16RXTPFTs3cAAAA+gEAABgAAAB4bC93b3Jrc2hlZXRzL3NoZWV0MS54bWx1kdFOxCAQRX+F8AE7hbU+GEqi" &
+            "1jdjTNYfIN1RiAUaGLvGr5fummZjyhtz71xmTkadYvrMFpHYtx9D7rglmu4A8mDRm7yLE4bivMfkDZUyfUCeEprjOeRHkE1zC964" &
+            "wLU6a70ho1WKJ5Y6Loo6LI97wRl13IXRBTxQKrrLWpF+NpnYi/GogLSCRYThL/RQCz3NGGgj8FgLHBCPG/19rf/VxvBvIyhIK5dc" &
+            "uWTlh96Zny2ken8evjJ7s2XCFtkycdZ7sWulgvma4eK0bdsIIeT+ZrUvG8PVVWA9t/4FUEsBAhQDFAAAAAgAG16RXRx0/DjYAAAA" &
+            "9gEAABMAAAAAAAAAAAAAAIABAAAAAFtDb250ZW50X1R5cGVzXS54bWxQSwECFAMUAAAACAAbXpFdfxEoFogAAADuAAAACwAAAAAA" &
+            "AAAAAAAAgAEJAQAAX3JlbHMvLnJlbHNQSwECFAMUAAAACAAbXpFd5rSEIJAAAADjAAAADwAAAAAAAAAAAAAAgAG6AQAAeGwvd29y" &
+            "a2Jvb2sueG1sUEsBAhQDFAAAAAgAG16RXUpJcVWMAAAA7wAAABoAAAAAAAAAAAAAAIABdwIAAHhsL19yZWxzL3dvcmtib29rLnht" &
+            "bC5yZWxzUEsBAhQDFAAAAAgAG16RXTPFTs3cAAAA+gEAABgAAAAAAAAAAAAAAIABOwMAAHhsL3dvcmtzaGVldHMvc2hlZXQxLnht" &
+            "bFBLBQYAAAAABQAFAEUBAABNBAAAAAA="))
+            Dim frm As New frmImportExcel(file, True)
+            Dim content As String = Nothing
+            AddHandler frm.dataImported, Sub(c) content = c
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "CheckedListBox1"), CheckedListBox).SetItemChecked(0, True)
+            FormHelpers.CallPrivate(frm, "btnNext_ClickTile", FormHelpers.Find(frm, "btnNext"))
+            Assert.Equal("Diaz" & vbTab & "Discus Throw" & vbTab & "31.52" & vbTab & "5550111234", content.Split({vbCrLf}, StringSplitOptions.None)(1))
+        End Sub
+
         ' A meet-manager semicolon export brings in athletes, entries and a relay.
         <Fact>
         Sub MeetManagerCsvImportsRostersAndEntries()
