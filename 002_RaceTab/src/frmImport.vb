@@ -441,7 +441,7 @@ Public Class frmImport
         ' "rankings/leaders/2019/<sport>/hs/".
         Dim msRes As TelnoTorJsonClient.JsonResponse = client.GetJson("rankings/leaders/" & CStr(Meet.SeasonYear) & "/" & Meet.Sport & "/hs/")
 
-        If msRes.Data Is Nothing Then
+        If msRes Is Nothing OrElse msRes.Data Is Nothing Then
             MessageBox.Show("Error getting data")
             Return
 

@@ -400,8 +400,8 @@ Namespace ImportsAndExports
             Assert.Equal("Pioneers Park", m.Venue)
         End Sub
 
-        ' The import screen's elite standards download, when the service can't be reached, says so and stays open (it
-        ' threw on the missing answer).
+        ' The import screen's elite standards and leaders downloads, when the service can't be reached, say so and the
+        ' screen stays open (each threw on the missing answer).
         <Fact>
         Sub RecordsDownloadThatFailsSaysSo()
             Dim settings = CType(GetType(Meet).Assembly.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
@@ -414,6 +414,9 @@ Namespace ImportsAndExports
             Try
                 Using FormHelpers.CloseNextDialog()
                     FormHelpers.CallPrivate(frm, "btnEliteStandards_ClickTile", New Object() {Nothing})
+                End Using
+                Using FormHelpers.CloseNextDialog()
+                    FormHelpers.CallPrivate(frm, "btnHSLeaderboard_ClickTile", New Object() {Nothing})
                 End Using
                 Assert.False(frm.IsDisposed)
             Finally
