@@ -425,7 +425,9 @@ Public Class frmAthletes
         EditAthlete()
     End Sub
 
-    Private Sub Grid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick, Grid.CellContentDoubleClick
+    ' A double-click on cell content also raises CellDoubleClick (Mono raises only that one), so only that one
+    ' opens the athlete.
+    Private Sub Grid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         If Grid.CurrentCell IsNot Nothing Then
             Dim SelectedRow As DataGridViewRow = Grid.CurrentRow
             Dim Id As Integer = CInt(SelectedRow.Cells("id").Value)

@@ -197,6 +197,27 @@ Namespace Athletes
             Assert.Equal("M", m.Athlete_Get(cara.Id).Gender)
         End Sub
 
+        ' A double-click on an athlete's name opens her form once (Windows raises CellContentDoubleClick and
+        ' CellDoubleClick for it, and each opened the form).
+        <Fact>
+        Sub DoubleClickOnAnAthletesNameOpensHerFormOnce()
+            Dim m = New MeetFile().Open()
+            MeetFile.AddAthlete(m, "Ann", "Berg", "F")
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            grid.CurrentCell = grid.Rows(0).Cells("full_name")
+            Dim cell As New DataGridViewCellEventArgs(grid.Columns("full_name").Index, 0)
+            FormHelpers.CallPrivate(grid, "OnCellContentDoubleClick", cell)
+            FormHelpers.CallPrivate(grid, "OnCellDoubleClick", cell)
+            Dim opened = main.Controls.OfType(Of Panel)().Count(Function(p) "dialog".Equals(p.Tag))
+            frm.Close()
+            main.Dispose()
+
+            Assert.Equal(1, opened)
+        End Sub
+
         ' After the list is bound again (a filter), the Events Entered panel follows the athlete it highlights (under
         ' Mono it kept the athlete clicked before, and an event double-clicked went to the highlighted one).
         <Fact>
