@@ -39,5 +39,20 @@ Namespace Events
             frm.Close()
             Assert.StartsWith("101" & vbLf & "177", box.Text)
         End Sub
+
+        ' A bib is marked a duplicate only when it is on another line whole: 7 was marked red for the 17 and the 7.5
+        ' above it.
+        <Fact>
+        Sub BibInsideALongerNumberIsNoDuplicate()
+            Dim t As New TrackMeet
+            t.Meet.Athlete_Save(New Athlete With {.FirstName = "A", .LastName = "Seven", .Gender = "M", .TeamId = t.Team.Id, .BibNo = "7"})
+            Dim frm As New frmEditBibNumbers("17" & vbNewLine & "7.5" & vbNewLine & "7" & vbNewLine) With {.Meet = t.Meet, .Daddy = New frmMain, .CurrentEvent = t.AddEvent("Varsity Boys 100 Meter Dash")}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "VerifyBibNo", 2, True)
+            Dim flagged = CType(GetType(frmEditBibNumbers).GetField("LinesWithErrors", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Collections.Hashtable)
+            frm.Close()
+
+            Assert.False(flagged.ContainsKey("2"))
+        End Sub
     End Class
 End Namespace
