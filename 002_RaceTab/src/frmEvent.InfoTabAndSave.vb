@@ -674,8 +674,9 @@ Partial Public Class frmEvent
     Private Sub CommitChanges()
 
         CurrentEvent.Name = cbxName.Text
-        ' An empty number box saves as event number 0.
-        CurrentEvent.EventNumber = IIf(txtNum.Text.Length > 0, txtNum.Text, 0)
+        ' The number is read as txtNum_Leave looks it up: an empty box saves as event number 0, and
+        ' a space typed between the digits ("9 9" saves as 99) is skipped.
+        CurrentEvent.EventNumber = CInt(Val(txtNum.Text))
         CurrentEvent.Note = txtNote.Text
         CurrentEvent.IsRelay = rdoBehaviorRelay.Checked
 

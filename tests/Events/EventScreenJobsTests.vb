@@ -124,6 +124,21 @@ Namespace Events
 
             Assert.Equal("", num.Text)
         End Sub
+        ' An event number typed with a space between its digits is saved as the number the box's check read (Save
+        ' read "9 9" as a whole and threw, and the program went down).
+        <Fact>
+        Sub EventNumberWithASpaceIsSavedAsItsDigits()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(t.Meet.Event_Get(ev.Id, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            CType(FormHelpers.Find(edit, "txtNum"), MaskedTextBox).Text = "9 9"
+            FormHelpers.CallPrivate(edit, "Save")
+            edit.Close()
+
+            Assert.Equal(99, t.Meet.Event_Get(ev.Id, "id").EventNumber)
+        End Sub
         ' Four rounds set on the screen are named as the event names them once saved: the quarterfinals come before
         ' the semifinals (the screen showed Semis as round 2 and Quarters as round 3).
         <Fact>
