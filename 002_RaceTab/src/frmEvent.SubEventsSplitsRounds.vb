@@ -16,7 +16,7 @@ Partial Public Class frmEvent
     Public Delegate Sub EventSavedEventHandler(ev As MeetEvent)
 
     Private Sub CloseWithoutSaving()
-        If MessageBox.Show("Go back without saving?") = DialogResult.OK Then Close()
+        If MessageBox.Show("Go back without saving?", "Go Back", MessageBoxButtons.YesNo) = DialogResult.Yes Then Close()
     End Sub
 
     Private Sub SaveAndNew()

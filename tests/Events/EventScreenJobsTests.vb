@@ -139,6 +139,32 @@ Namespace Events
 
             Assert.Equal(99, t.Meet.Event_Get(ev.Id, "id").EventNumber)
         End Sub
+        ' Go back without saving, answered No, keeps the event screen open (the question had only OK, and the screen
+        ' closed with the changes lost whatever was wanted).
+        <Fact>
+        Sub GoBackWithoutSavingAnsweredNoKeepsTheScreen()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(t.Meet.Event_Get(ev.Id, "id"))
+            FormHelpers.ShowAndSettle(edit)
+            ' The question is answered No, or with the only button it has.
+            Dim answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                                        If dlg Is Nothing Then Return
+                                        answer.Dispose()
+                                        Dim buttons = dlg.Controls.OfType(Of Button)()
+                                        Dim no = If(buttons.FirstOrDefault(Function(b) b.Text = "No"), buttons.First())
+                                        no.PerformClick()
+                                    End Sub
+            answer.Start()
+            FormHelpers.CallPrivate(edit, "CloseWithoutSaving")
+            Dim closed = edit.IsDisposed
+            edit.Dispose()
+
+            Assert.False(closed)
+        End Sub
         ' Four rounds set on the screen are named as the event names them once saved: the quarterfinals come before
         ' the semifinals (the screen showed Semis as round 2 and Quarters as round 3).
         <Fact>
