@@ -124,9 +124,9 @@ Public Class frmAthletes
 
         If txtFilter.Text.Length > 0 Then
             ' A numeric search is a lower bound on bib number, not a match. "100" lists bibs 100
-            ' and up.
+            ' and up. It goes into the filter as the number it reads as, so "1,000" is 1000.
             If IsNumeric(txtFilter.Text) Then
-                Filter = Filter & "bib_no >= " & txtFilter.Text
+                Filter = Filter & "bib_no >= " & Str(CDbl(txtFilter.Text))
             Else
                 ' Doubling single quotes keeps a name like O'Neil from breaking the DataView
                 ' filter expression.

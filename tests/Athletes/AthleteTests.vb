@@ -238,6 +238,23 @@ Namespace Athletes
             frm.Close()
         End Sub
 
+        ' A bib typed in the search box with a thousands comma lists the bibs from that number up (the text went into
+        ' the grid's filter as typed, and its comma, already at "1,", threw and took the program down).
+        <Fact>
+        Sub BibSearchWithACommaListsTheBibsFromThatNumber()
+            Dim m = New MeetFile().Open()
+            MeetFile.AddAthlete(m, "Ann", "Berg", "F", 0, "999")
+            MeetFile.AddAthlete(m, "Bea", "Cole", "F", 0, "1000")
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "txtFilter"), LiveTextBox).Text = "1,000"
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            Dim shown = grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("full_name").Value)).ToArray()
+            frm.Close()
+
+            Assert.Equal({"Cole, Bea"}, shown)
+        End Sub
+
         ' Next on the athlete form opens the next athlete without the birthdate and chip of the one saved before her
         ' (they stayed on the form, and her Save took them).
         <Fact>
