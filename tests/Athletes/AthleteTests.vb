@@ -197,6 +197,27 @@ Namespace Athletes
             Assert.Equal("M", m.Athlete_Get(cara.Id).Gender)
         End Sub
 
+        ' A double-click on an athlete's name opens her form once (Windows raises CellContentDoubleClick and
+        ' CellDoubleClick for it, and each opened the form).
+        <Fact>
+        Sub DoubleClickOnAnAthletesNameOpensHerFormOnce()
+            Dim m = New MeetFile().Open()
+            MeetFile.AddAthlete(m, "Ann", "Berg", "F")
+            Dim main As New frmMain With {.Meet = m}
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = main}
+            FormHelpers.ShowAndSettle(frm)
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            grid.CurrentCell = grid.Rows(0).Cells("full_name")
+            Dim cell As New DataGridViewCellEventArgs(grid.Columns("full_name").Index, 0)
+            FormHelpers.CallPrivate(grid, "OnCellContentDoubleClick", cell)
+            FormHelpers.CallPrivate(grid, "OnCellDoubleClick", cell)
+            Dim opened = main.Controls.OfType(Of Panel)().Count(Function(p) "dialog".Equals(p.Tag))
+            frm.Close()
+            main.Dispose()
+
+            Assert.Equal(1, opened)
+        End Sub
+
         ' After the list is bound again (a filter), the Events Entered panel follows the athlete it highlights (under
         ' Mono it kept the athlete clicked before, and an event double-clicked went to the highlighted one).
         <Fact>
@@ -215,6 +236,23 @@ Namespace Athletes
             Dim entered = CType(FormHelpers.Find(CType(FormHelpers.Find(frm, "EventEntered"), Control), "DataGridView"), DataGridView)
             Assert.Equal(1, entered.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
             frm.Close()
+        End Sub
+
+        ' A bib typed in the search box with a thousands comma lists the bibs from that number up (the text went into
+        ' the grid's filter as typed, and its comma, already at "1,", threw and took the program down).
+        <Fact>
+        Sub BibSearchWithACommaListsTheBibsFromThatNumber()
+            Dim m = New MeetFile().Open()
+            MeetFile.AddAthlete(m, "Ann", "Berg", "F", 0, "999")
+            MeetFile.AddAthlete(m, "Bea", "Cole", "F", 0, "1000")
+            Dim frm As New frmAthletes With {.Meet = m, .Daddy = New frmMain}
+            FormHelpers.ShowAndSettle(frm)
+            CType(FormHelpers.Find(frm, "txtFilter"), LiveTextBox).Text = "1,000"
+            Dim grid = CType(FormHelpers.Find(frm, "Grid"), DataGridView)
+            Dim shown = grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("full_name").Value)).ToArray()
+            frm.Close()
+
+            Assert.Equal({"Cole, Bea"}, shown)
         End Sub
 
         ' Next on the athlete form opens the next athlete without the birthdate and chip of the one saved before her
