@@ -93,6 +93,21 @@ Public Module FormHelpers
         Return t
     End Function
 
+    ''' <summary>Clicks the button of the next modal box the program opens that has this text, or its first button when none has.</summary>
+    Public Function ClickNextDialogButton(ByVal text As String) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                               If dlg Is Nothing Then Return
+                               t.Dispose()
+                               Dim buttons = dlg.Controls.OfType(Of Button)()
+                               Dim button = If(buttons.FirstOrDefault(Function(b) b.Text = text), buttons.First())
+                               button.PerformClick()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
     Private Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function

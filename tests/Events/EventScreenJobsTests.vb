@@ -149,16 +149,7 @@ Namespace Events
             edit.OpenEvent(t.Meet.Event_Get(ev.Id, "id"))
             FormHelpers.ShowAndSettle(edit)
             ' The question is answered No, or with the only button it has.
-            Dim answer As New Timer With {.Interval = 100}
-            AddHandler answer.Tick, Sub()
-                                        Dim dlg = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                        If dlg Is Nothing Then Return
-                                        answer.Dispose()
-                                        Dim buttons = dlg.Controls.OfType(Of Button)()
-                                        Dim no = If(buttons.FirstOrDefault(Function(b) b.Text = "No"), buttons.First())
-                                        no.PerformClick()
-                                    End Sub
-            answer.Start()
+            FormHelpers.ClickNextDialogButton("No")
             FormHelpers.CallPrivate(edit, "CloseWithoutSaving")
             Dim closed = edit.IsDisposed
             edit.Dispose()
