@@ -376,7 +376,7 @@ Public Class frmLabelPrinter
                         ElseIf grade > 2000 Then 'If sanctioning year is entered
                             sanctioning_grade = grade
                             If season.Month >= 8 Then
-                                school_grade = 12 - (grade + 1 - season.Year)
+                                school_grade = 12 - (grade - season.Year - 1)
                             Else
                                 school_grade = 12 - (grade - season.Year)
                             End If

@@ -350,6 +350,22 @@ Namespace Reports
             f.Dispose()
         End Sub
 
+        ' Labels/Barcodes: %gr from a four-digit class year at an autumn meet is the school grade (the class of
+        ' 2027 at a December 2026 meet printed as grade 10, not 12).
+        <Fact>
+        Public Sub LabelGradeFromClassYearInAutumn()
+            Dim m = ReportsMeet.NewMeet()
+            m.StartDate = "2026-12-05"
+            Dim f As New frmLabelPrinter With {.Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            CType(Find(f, "txtContent"), TextBox).Text = "%gr"
+            Dim row = m.Athlete_GetAll("", 0, 0, False, 0, 0, 0, 0, 0, 0).Rows(0)
+            row("grade") = "2027"
+            Dim printed = CallPrivate(f, "GetField", row)
+            f.Dispose()
+            Assert.Equal("12", printed)
+        End Sub
+
         ' AP style: one paragraph per event, places and teams in the newspaper form, team scores last.
         <Fact>
         Public Sub ApStyleReadsAsParagraphs()
