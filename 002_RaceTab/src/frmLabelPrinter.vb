@@ -454,6 +454,12 @@ Public Class frmLabelPrinter
     '--- PRINT DOCUMENT
     '----------------------------------------------------------
 
+    Private Sub PrintDocument_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument.BeginPrint
+        ' Every job starts at the first row, also one printed from the preview window after the
+        ' preview has used up the rows.
+        PrintCount = 0
+    End Sub
+
     Private Sub PrintDocument_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument.QueryPageSettings
         e.PageSettings.Margins.Left = numMarginLeft.Value * 100
         e.PageSettings.Margins.Top = numMarginTop.Value * 100

@@ -350,6 +350,30 @@ Namespace Reports
             f.Dispose()
         End Sub
 
+        ' Labels/Barcodes: printing from the preview window (its Print button prints the document the preview
+        ' drew) puts the labels on the page (the job went on after the last row the preview drew and was blank).
+        <Fact>
+        Public Sub LabelsPrintedFromThePreviewAreNotBlank()
+            Dim m = ReportsMeet.NewMeet()
+            Dim f As New frmLabelPrinter With {.Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            CallPrivate(f, "GetData")
+            Dim doc = CType(CallPrivate(f, "get_PrintDocument"), PrintDocument)
+            doc.PrintController = New PreviewPrintController
+            Dim inked As Boolean
+            ' The preview's run, then the print button's run of the same document.
+            For run = 1 To 2
+                Using bmp As New Bitmap(850, 1100), g = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    CallPrivate(doc, "OnBeginPrint", New PrintEventArgs())
+                    CallPrivate(doc, "OnPrintPage", New PrintPageEventArgs(g, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), Nothing))
+                    inked = Enumerable.Range(0, 850).Any(Function(x) Enumerable.Range(0, 200).Any(Function(y) bmp.GetPixel(x, y).R < 128))
+                End Using
+            Next
+            f.Dispose()
+            Assert.True(inked)
+        End Sub
+
         ' Labels/Barcodes: %gr from a four-digit class year at an autumn meet is the school grade (the class of
         ' 2027 at a December 2026 meet printed as grade 10, not 12).
         <Fact>
