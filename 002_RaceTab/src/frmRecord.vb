@@ -167,12 +167,14 @@ Public Class frmRecord
         ' the same way), or the typed record is not among the changes.
         RecordsGrid.DataGridView.EndEdit()
         RecordsGrid.DataGridView.BindingContext(RecordsGrid.DataSource).EndCurrentEdit()
-        ' GetChanges returns only rows added or edited since the grid was bound, or Nothing when
-        ' there are none.
+        ' GetChanges returns only rows added, edited or deleted since the grid was bound, or
+        ' Nothing when there are none.
         Dim DT As DataTable = CType(RecordsGrid.DataSource, DataTable).GetChanges
 
         If DT IsNot Nothing Then
             For Each DR As DataRow In DT.Rows
+                ' A deleted row keeps only its original values, so its record is deleted by its id.
+                If DR.RowState = DataRowState.Deleted Then Meet.Record_Delete(DR("id", DataRowVersion.Original)) : Continue For
                 ' A row with nothing typed in it (the grid adds one under Mono when its new-row line
                 ' is gone to, as Enter on the last row does) is no record.
                 If DR.ItemArray.All(Function(v) Util.IfNull(v, "").ToString.Length = 0) Then Continue For

@@ -36,5 +36,23 @@ Namespace Events
 
             Assert.Equal({"Al Smith"}, t.Meet.Record_GetByRecordType(rt.ID).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("record_holder"))))
         End Sub
+
+        ' A record row deleted from the grid is deleted by Save and an edited one beside it stored (Save read the deleted row's fields and threw).
+        <Fact>
+        Sub RecordDeletedInTheGridIsDeletedOnSave()
+            Dim t As New TrackMeet
+            Dim rt = t.Meet.RecordType_Save(New RecordType With {.Name = "Meet Record", .Symbol = "MR"})
+            t.Meet.Record_Save(New RaceTab.Record With {.RecordTypeId = rt.ID, .EventCode = "100m", .RecordHolder = "Al Smith"})
+            t.Meet.Record_Save(New RaceTab.Record With {.RecordTypeId = rt.ID, .EventCode = "1600m", .RecordHolder = "Gia Hall"})
+            Dim f As New frmRecord With {.Meet = t.Meet, .RecordType = rt}
+            FormHelpers.ShowAndSettle(f)
+            Dim grid = CType(FormHelpers.Find(CType(FormHelpers.Find(f, "RecordsGrid"), Control), "DataGridView"), DataGridView)
+            grid.Rows.RemoveAt(0)
+            grid.Rows(0).Cells("record_holder").Value = "Gia Hall-Jones"
+            FormHelpers.CallPrivate(f, "Save")
+            f.Close()
+
+            Assert.Equal({"Gia Hall-Jones"}, t.Meet.Record_GetByRecordType(rt.ID).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("record_holder"))))
+        End Sub
     End Class
 End Namespace
