@@ -376,7 +376,7 @@ Public Class frmLabelPrinter
                         ElseIf grade > 2000 Then 'If sanctioning year is entered
                             sanctioning_grade = grade
                             If season.Month >= 8 Then
-                                school_grade = 12 - (grade + 1 - season.Year)
+                                school_grade = 12 - (grade - season.Year - 1)
                             Else
                                 school_grade = 12 - (grade - season.Year)
                             End If
@@ -453,6 +453,12 @@ Public Class frmLabelPrinter
     '----------------------------------------------------------
     '--- PRINT DOCUMENT
     '----------------------------------------------------------
+
+    Private Sub PrintDocument_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument.BeginPrint
+        ' Every job starts at the first row, also one printed from the preview window after the
+        ' preview has used up the rows.
+        PrintCount = 0
+    End Sub
 
     Private Sub PrintDocument_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument.QueryPageSettings
         e.PageSettings.Margins.Left = numMarginLeft.Value * 100
