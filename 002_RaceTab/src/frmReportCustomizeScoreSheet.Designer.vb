@@ -336,7 +336,7 @@ Partial Class frmReportCustomizeScoreSheet
         Me.chkLandscape.CaptionFont = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkLandscape.Checked = False
         Me.chkLandscape.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkLandscape.GroupName = "Gender"
+        Me.chkLandscape.GroupName = ""
         Me.chkLandscape.Location = New System.Drawing.Point(17, 120)
         Me.chkLandscape.Name = "chkLandscape"
         Me.chkLandscape.NumberThatCanBeChecked = 1
