@@ -771,7 +771,7 @@ Partial Class frmReportCustomizeScoreSheet
         Me.chkNewPagePerEvent.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkNewPagePerEvent.Checked = False
         Me.chkNewPagePerEvent.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkNewPagePerEvent.GroupName = "Options"
+        Me.chkNewPagePerEvent.GroupName = ""
         Me.chkNewPagePerEvent.Location = New System.Drawing.Point(27, 210)
         Me.chkNewPagePerEvent.Name = "chkNewPagePerEvent"
         Me.chkNewPagePerEvent.NumberThatCanBeChecked = 1
@@ -790,7 +790,7 @@ Partial Class frmReportCustomizeScoreSheet
         Me.chkNewPagePerHeat.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkNewPagePerHeat.Checked = False
         Me.chkNewPagePerHeat.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkNewPagePerHeat.GroupName = "Options"
+        Me.chkNewPagePerHeat.GroupName = ""
         Me.chkNewPagePerHeat.Location = New System.Drawing.Point(27, 283)
         Me.chkNewPagePerHeat.Name = "chkNewPagePerHeat"
         Me.chkNewPagePerHeat.NumberThatCanBeChecked = 1
@@ -809,7 +809,7 @@ Partial Class frmReportCustomizeScoreSheet
         Me.chkShowEventNumber.CaptionFont = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkShowEventNumber.Checked = False
         Me.chkShowEventNumber.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkShowEventNumber.GroupName = "Options"
+        Me.chkShowEventNumber.GroupName = ""
         Me.chkShowEventNumber.Location = New System.Drawing.Point(142, 208)
         Me.chkShowEventNumber.Name = "chkShowEventNumber"
         Me.chkShowEventNumber.NumberThatCanBeChecked = 1
@@ -828,7 +828,7 @@ Partial Class frmReportCustomizeScoreSheet
         Me.chkNoNames.CaptionFont = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkNoNames.Checked = False
         Me.chkNoNames.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkNoNames.GroupName = "Options"
+        Me.chkNoNames.GroupName = ""
         Me.chkNoNames.Location = New System.Drawing.Point(142, 245)
         Me.chkNoNames.Name = "chkNoNames"
         Me.chkNoNames.NumberThatCanBeChecked = 1

@@ -311,19 +311,22 @@ Namespace Reports
             Assert.Contains("Event #2 - Varsity Boys Long Jump", reopened.Print())
         End Sub
 
-        ' Landscape mode chosen on the score sheet screen stays chosen when a gender tile is ticked after it (the
-        ' Landscape tile stood in the gender tiles' group, and a gender unticked it).
+        ' Landscape mode and New Page Per Event chosen on the score sheet screen stay chosen when a gender tile and
+        ' Show Event # are ticked after them (the tiles stood in one-choice groups, and the later tile unticked them).
         <Fact>
-        Public Sub ScoreSheetScreenKeepsLandscapeWhenAGenderIsChosen()
+        Public Sub ScoreSheetScreenKeepsEachOptionChosen()
             Dim m = ReportsMeet.NewMeet()
             Dim r = PublishReport(m, "scoresheet")
             Dim f As New frmReportCustomizeScoreSheet With {.Report = r, .Meet = m, .Daddy = New frmMain}
             ShowAndSettle(f)
             CType(Find(f, "chkLandscape"), LiveTileCheckbox).Check(True)
             CType(Find(f, "chkFemale"), LiveTileCheckbox).Check(True)
+            CType(Find(f, "chkNewPagePerEvent"), LiveTileCheckbox).Check(True)
+            CType(Find(f, "chkShowEventNumber"), LiveTileCheckbox).Check(True)
             CallPrivate(f, "Save")
             f.Dispose()
             Assert.True(r.IsLandscape)
+            Assert.True(CType(r, ScoreSheet).OneEventPerPage)
         End Sub
 
         ' Field score sheets: a page for each event with entries, none for a field event without any.
