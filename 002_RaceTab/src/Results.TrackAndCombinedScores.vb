@@ -291,7 +291,7 @@ Partial Public Class Results
 						End If
 						If ret.Length = 0 Then Continue For
 
-						If Not (Util.IfNull(row("is_exhibition"), 0) = 1 AndAlso Util.IfNull(r("allow_exhibition"), 1) = 0) Then
+						If Not (Util.IfNull(row("is_exhibition"), 0) = 1 AndAlso Util.IfNullInteger(r("allow_exhibition"), 1) = 0) Then
 							' A team or group id of zero or null on the record means it applies to
 							' everyone.
 							If Util.IfNullInteger(r("team_id"), 0) > 0 Then If Not Util.IfNullInteger(row("team_id"), 0) = r("team_id") Then Continue For

@@ -34,6 +34,37 @@ Namespace Events
             Assert.DoesNotContain("SR", lines.First(Function(l) l.Contains("Will West")))
         End Sub
 
+        ' A record category closed to exhibition athletes does not flag an exhibition athlete's mark that beats it (an
+        ' allow_exhibition of 0 was read as the default 1, so exhibition athletes were credited with the record).
+        <Fact>
+        Sub ARecordClosedToExhibitionIsNotFlaggedOnAnExhibitionMark()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 100 Meter Dash")
+            Dim meetRecord = t.Meet.RecordType_Save(New RecordType With {.Name = "Meet Record", .Symbol = "MR", .AllowExhibition = False})
+            t.Meet.Record_Save(New RaceTab.Record With {.RecordTypeId = meetRecord.ID, .EventCode = "100m", .Gender = "M", .RecordHolder = "Cal Central", .Units = ev.UnitsFromText("11.30")})
+            For Each runner In {({"Xavier", "Exhibit", True, "11.20"}), ({"Ed", "Eagle", False, "11.25"})}
+                Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = runner(0), .LastName = runner(1), .Gender = "M", .TeamId = t.Team.Id})
+                t.Meet.Entry_Save(New Entry(ev.Id, 1, 1, a.Id) With {.FinishTime = ev.UnitsFromText(runner(3)), .IsExhibition = runner(2)}, ev)
+            Next
+            Dim main As New frmMain With {.Meet = t.Meet}
+            main.Settings.UpdateSchema()
+            FormHelpers.ShowAndSettle(main)
+            main.CurrentEvent = ev
+            main.CurrentRound = 1
+            main.CurrentHeat = 1
+            Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = main}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "ScoreHeat")
+            FormHelpers.CallPrivate(frm, "btnResults_Load", New Object() {Nothing})
+            Dim viewer = CType(FormHelpers.Find(main, "frmReportViewer"), frmReportViewer)
+            Dim lines = CType(FormHelpers.Find(viewer, "txtReport"), TextBox).Lines
+            frm.Close()
+            main.Dispose()
+
+            Assert.EndsWith("MR", lines.First(Function(l) l.Contains("Ed Eagle")).TrimEnd())
+            Assert.DoesNotContain("MR", lines.First(Function(l) l.Contains("Xavier Exhibit")))
+        End Sub
+
         ' The elite standards download stores each standard's cutoff as a record of the new category (it read a Mark column
         ' the request does not ask for, and threw on the first standard, leaving the category with no records).
         <Fact>
