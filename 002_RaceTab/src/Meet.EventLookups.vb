@@ -105,9 +105,9 @@ Partial Public Class Meet
             If row.Item("is_complete") IsNot DBNull.Value Then ev.IsCompleted = IIf(row.Item("is_complete") > 0, True, False)
             ev.IsRelay = IIf(row.Item("is_relay") > 0, True, False)
             ' A missing is_scored counts as scored. A missing time_precision becomes 2.
-            ev.IsScored = IIf(IfNull(row.Item("is_scored"), 1) > 0, True, False)
+            ev.IsScored = IIf(Util.IfNullInteger(row.Item("is_scored"), 1) > 0, True, False)
             ev.IsMetric = IIf(IfNull(row.Item("is_metric"), 0) > 0, True, False)
-            ev.TimePrecision = IfNull(row.Item("time_precision"), 2)
+            ev.TimePrecision = Util.IfNullInteger(row.Item("time_precision"), 2)
             ev.Note = IfNull(row.Item("note"), "")
             ' Gender is lowercased so the "m" and "f" checks below match. Any other value is
             ' treated as mixed.

@@ -59,6 +59,28 @@ Namespace Events
             Assert.Equal(2, edited.NumberOfRounds)
         End Sub
 
+        ' An event saved on the event screen as not scored and in whole seconds opens again so (the stored 0s were read
+        ' as missing, so it came back scored, with unlimited scorers, in hundredths).
+        <Fact>
+        Sub EventSavedNotScoredInWholeSecondsOpensSo()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 3200 Meter Run")
+            Dim edit As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            edit.OpenEvent(ev)
+            FormHelpers.ShowAndSettle(edit)
+            CType(FormHelpers.Find(edit, "tileNoScoring"), LiveTileCheckbox).Check(True, True, False)
+            CType(FormHelpers.Find(edit, "tileSeconds"), LiveTileCheckbox).Check(True, True, False)
+            FormHelpers.CallPrivate(edit, "Save")
+            edit.Close()
+
+            Dim again As New frmEvent With {.Meet = t.Meet, .Daddy = New frmMain}
+            again.OpenEvent(t.Meet.Event_Get(ev.Id, "id"))
+            FormHelpers.ShowAndSettle(again)
+            Dim shown = {CType(FormHelpers.Find(again, "tileNoScoring"), LiveTileCheckbox).Checked, CType(FormHelpers.Find(again, "tileSeconds"), LiveTileCheckbox).Checked}
+            again.Close()
+            Assert.Equal({True, True}, shown)
+        End Sub
+
         ' The seeding rules put the entries into heats and lanes, and the saved heats and lanes come back.
         <Fact>
         Sub SeedingFillsBalancedHeatsAndTheLanesAreKept()
