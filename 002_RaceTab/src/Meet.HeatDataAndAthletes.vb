@@ -226,7 +226,7 @@ Partial Public Class Meet
             d.BarHeights = Util.IfNull(dR("bar_heights"), "")
             d.IsComplete = Util.IfNull(dR("is_complete"), False)
             ' A missing is_fat value defaults to True; the other text fields default to empty.
-            d.IsFat = Util.IfNull(dR("is_fat"), True)
+            d.IsFat = Util.IfNullInteger(dR("is_fat"), 1) <> 0
             d.Note = Util.IfNull(dR("note"), "")
 
             d.StartTime = Util.StringToDateTime(dR("start_time"), Nothing)
