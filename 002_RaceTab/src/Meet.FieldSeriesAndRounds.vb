@@ -322,21 +322,21 @@ Partial Public Class Meet
                 Else
                     ' Field events default to 16 positions instead of track lanes.
                     tmpRound.NumberOfLanes = Util.IfNullInteger(Row("lane_count"), 16)
-                    tmpRound.LaneAssignment = Util.IfNull(Row("lane_assignment"), Seeding.Rules.LaneAssignmentMethod.WaterFallWorstBest)
+                    tmpRound.LaneAssignment = Util.IfNullInteger(Row("lane_assignment"), Seeding.Rules.LaneAssignmentMethod.WaterFallWorstBest)
                 End If
                 'end track or field
                 ' set the default heat assignment
                 If thisEvent.IsFinals(tmpRound.Number) Then
-                    tmpRound.HeatAssignment = Util.IfNull(Row("heat_assignment"), Seeding.Rules.HeatAssignmentMethod.BestTogether)
+                    tmpRound.HeatAssignment = Util.IfNullInteger(Row("heat_assignment"), Seeding.Rules.HeatAssignmentMethod.BestTogether)
                 Else
-                    tmpRound.HeatAssignment = Util.IfNull(Row("heat_assignment"), Seeding.Rules.HeatAssignmentMethod.BestSpreadOut)
+                    tmpRound.HeatAssignment = Util.IfNullInteger(Row("heat_assignment"), Seeding.Rules.HeatAssignmentMethod.BestSpreadOut)
                 End If 'end final or not
             Else
                 ' Existing rounds, and rows loaded without an event, fall back to 8 lanes, lane
                 ' preferences and a spread-out heat assignment.
                 tmpRound.NumberOfLanes = Util.IfNullInteger(Row("lane_count"), 8)
                 tmpRound.LaneAssignment = Util.IfNull(Row("lane_assignment"), Seeding.Rules.LaneAssignmentMethod.LanePreferences)
-                tmpRound.HeatAssignment = Util.IfNull(Row("heat_assignment"), Seeding.Rules.HeatAssignmentMethod.BestSpreadOut)
+                tmpRound.HeatAssignment = Util.IfNullInteger(Row("heat_assignment"), Seeding.Rules.HeatAssignmentMethod.BestSpreadOut)
             End If
             ' Every loaded round goes through the caps, so values already stored in the database
             ' are limited as well.

@@ -89,6 +89,23 @@ Namespace Events
             Assert.Equal({"1", "2", "3"}, heat.Select(Function(r) CStr(r("lane"))).OrderBy(Function(l) l))
         End Sub
 
+        ' A round saved with its heats assigned at random opens again so (the stored 0 was read as missing, and came back
+        ' as Best Spread Out).
+        <Fact>
+        Sub RandomHeatAssignmentIsKept()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            Dim frm = Open(t, ev)
+            FormHelpers.CallPrivate(frm, "set_HeatAssignment", Seeding.Rules.HeatAssignmentMethod.AtRandom)
+            FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+            frm.Close()
+
+            frm = Open(t, ev)
+            Dim shown = FormHelpers.CallPrivate(frm, "get_HeatAssignment")
+            frm.Close()
+            Assert.Equal(Seeding.Rules.HeatAssignmentMethod.AtRandom, shown)
+        End Sub
+
         ' Serpentine into 3 heats of 2 lanes, balanced. Worst to best (6 runners) visits heats 3,2,1,1,2,3: heat 3 stayed
         ' for two runners and the turn wrapped to heat 1. Best to worst (5 runners, heat 3 holds one) turns at the full
         ' heat 3: its second runner overfilled it.
