@@ -197,8 +197,8 @@ Partial Public Class Meet
                 Dim splitPoint As New SplitPoint
                 splitPoint.Id = Util.IfNull(Row("id"), 0)
                 splitPoint.EventID = Util.IfNull(Row("event_id"), 0)
-                splitPoint.Round = Util.IfNull(Row("round"), 1)
-                splitPoint.Heat = Util.IfNull(Row("heat"), 1)
+                splitPoint.Round = Util.IfNullInteger(Row("round"), 1)
+                splitPoint.Heat = Util.IfNullInteger(Row("heat"), 1)
                 splitPoint.Name = Util.IfNull(Row("name"), "")
                 splitPoint.ShortName = Util.IfNull(Row("short_name"), "")
                 splitPoint.Distance = Util.IfNull(Row("distance"), 0)

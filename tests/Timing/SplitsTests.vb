@@ -36,5 +36,19 @@ Namespace Timing
             Assert.Equal({200, 600}, points.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("distance"))).ToArray())
         End Sub
 
+        ' A split point for every heat (heat 0) opened and saved again on its screen still applies to heat 2 (the stored 0
+        ' was read as missing, so the point came back as heat 1 and was saved so).
+        <Fact>
+        Sub SplitPointForEveryHeatKeepsItsHeat()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            Dim point = t.Meet.SplitPoint_Save(New SplitPoint With {.Name = "800m", .EventID = ev.Id, .Distance = 800, .Heat = 0, .Behavior = SplitPoint.SplitBehavior.Split})
+            Dim frm As New frmSplitPoint(point.Id) With {.Meet = t.Meet, .Daddy = New frmMain With {.Meet = t.Meet}}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+
+            Assert.Equal(1, t.Meet.SplitPoint_GetAllByEvent(ev.Id, 1, 2).Rows.Count)
+        End Sub
+
     End Class
 End Namespace
