@@ -15,20 +15,7 @@ Namespace Events
                 Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = runner(0), .LastName = runner(1), .Gender = "M", .TeamId = runner(2)})
                 t.Meet.Entry_Save(New Entry(ev.Id, 1, 1, a.Id) With {.FinishTime = ev.UnitsFromText(runner(3))}, ev)
             Next
-            Dim main As New frmMain With {.Meet = t.Meet}
-            main.Settings.UpdateSchema()
-            FormHelpers.ShowAndSettle(main)
-            main.CurrentEvent = ev
-            main.CurrentRound = 1
-            main.CurrentHeat = 1
-            Dim frm As New frmEvents With {.Meet = t.Meet, .Daddy = main}
-            FormHelpers.ShowAndSettle(frm)
-            FormHelpers.CallPrivate(frm, "ScoreHeat")
-            FormHelpers.CallPrivate(frm, "btnResults_Load", New Object() {Nothing})
-            Dim viewer = CType(FormHelpers.Find(main, "frmReportViewer"), frmReportViewer)
-            Dim lines = CType(FormHelpers.Find(viewer, "txtReport"), TextBox).Lines
-            frm.Close()
-            main.Dispose()
+            Dim lines = ScoredHeatResultsLines(t, ev)
 
             Assert.EndsWith("SR", lines.First(Function(l) l.Contains("Ed Eagle")).TrimEnd())
             Assert.DoesNotContain("SR", lines.First(Function(l) l.Contains("Will West")))
@@ -46,6 +33,14 @@ Namespace Events
                 Dim a = t.Meet.Athlete_Save(New Athlete With {.FirstName = runner(0), .LastName = runner(1), .Gender = "M", .TeamId = t.Team.Id})
                 t.Meet.Entry_Save(New Entry(ev.Id, 1, 1, a.Id) With {.FinishTime = ev.UnitsFromText(runner(3)), .IsExhibition = runner(2)}, ev)
             Next
+            Dim lines = ScoredHeatResultsLines(t, ev)
+
+            Assert.EndsWith("MR", lines.First(Function(l) l.Contains("Ed Eagle")).TrimEnd())
+            Assert.DoesNotContain("MR", lines.First(Function(l) l.Contains("Xavier Exhibit")))
+        End Sub
+
+        ' The Events tab scores the event's first heat and opens its results; the results report's lines.
+        Private Function ScoredHeatResultsLines(ByVal t As TrackMeet, ByVal ev As MeetEvent) As String()
             Dim main As New frmMain With {.Meet = t.Meet}
             main.Settings.UpdateSchema()
             FormHelpers.ShowAndSettle(main)
@@ -60,10 +55,8 @@ Namespace Events
             Dim lines = CType(FormHelpers.Find(viewer, "txtReport"), TextBox).Lines
             frm.Close()
             main.Dispose()
-
-            Assert.EndsWith("MR", lines.First(Function(l) l.Contains("Ed Eagle")).TrimEnd())
-            Assert.DoesNotContain("MR", lines.First(Function(l) l.Contains("Xavier Exhibit")))
-        End Sub
+            Return lines
+        End Function
 
         ' The elite standards download stores each standard's cutoff as a record of the new category (it read a Mark column
         ' the request does not ask for, and threw on the first standard, leaving the category with no records).
