@@ -493,9 +493,9 @@ Public Class TfrrsJsonClient
         If CallMethod("get_entries", params) Then
 
             If Me.Item("meet").ToString.Length > 0 Then
+                ' A second GetEntries on the same instance starts from an empty MeetData.
+                MeetData.Clear()
                 For Each mtd As KeyValuePair(Of String, Object) In Me.Item("meet")
-                    ' MeetData is never cleared, so a second GetEntries on the same instance
-                    ' throws on the first repeated key.
                     MeetData.Add(mtd.Key, mtd.Value)
                 Next
 

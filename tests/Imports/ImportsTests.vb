@@ -400,6 +400,18 @@ Namespace ImportsAndExports
             Assert.Equal("Pioneers Park", m.Venue)
         End Sub
 
+        ' A meet's entries fetched a second time on the same login load again (the meet's data from the first
+        ' fetch was kept, and adding its first key again threw).
+        <Fact>
+        Sub CollegiateServiceEntriesLoadTwiceOnOneLogin()
+            StartServices()
+            Dim client As New TfrrsJsonClient
+            Assert.True(client.GetClientKey() AndAlso client.ValidateClientKey() AndAlso client.Login("coach1", "secret"))
+            Assert.True(client.GetEntries(9101))
+            Assert.True(client.GetEntries(9101))
+            Assert.Equal("Prairie Cross Country Classic", client.MeetData("name"))
+        End Sub
+
         ' The import screen's elite standards and leaders downloads, when the service can't be reached, say so and the
         ' screen stays open (each threw on the missing answer).
         <Fact>
