@@ -107,9 +107,9 @@ Public Class TfrrsJsonClient
             ' instead of waiting for an interim reply.
             ServicePointManager.Expect100Continue = False
 
-            ' ASCIIEncoding turns every character above 127 into '?', so accented names reach the
-            ' server changed. ContentLength comes from this same byte array, so it stays exact.
-            Dim encoding As ASCIIEncoding = New ASCIIEncoding() 'Use UTF8Encoding for XML requests
+            ' UTF-8 keeps accented names as they are. ContentLength comes from this same byte
+            ' array, so it stays exact.
+            Dim encoding As UTF8Encoding = New UTF8Encoding()
             Dim postByteArray() As Byte = encoding.GetBytes(json)
 
             Dim request As HttpWebRequest = DirectCast(HttpWebRequest.Create(sURL), HttpWebRequest)
