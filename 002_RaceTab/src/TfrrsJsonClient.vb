@@ -107,9 +107,9 @@ Public Class TfrrsJsonClient
             ' instead of waiting for an interim reply.
             ServicePointManager.Expect100Continue = False
 
-            ' ASCIIEncoding turns every character above 127 into '?', so accented names reach the
-            ' server changed. ContentLength comes from this same byte array, so it stays exact.
-            Dim encoding As ASCIIEncoding = New ASCIIEncoding() 'Use UTF8Encoding for XML requests
+            ' UTF-8 keeps accented names as they are. ContentLength comes from this same byte
+            ' array, so it stays exact.
+            Dim encoding As UTF8Encoding = New UTF8Encoding()
             Dim postByteArray() As Byte = encoding.GetBytes(json)
 
             Dim request As HttpWebRequest = DirectCast(HttpWebRequest.Create(sURL), HttpWebRequest)
@@ -493,9 +493,9 @@ Public Class TfrrsJsonClient
         If CallMethod("get_entries", params) Then
 
             If Me.Item("meet").ToString.Length > 0 Then
+                ' A second GetEntries on the same instance starts from an empty MeetData.
+                MeetData.Clear()
                 For Each mtd As KeyValuePair(Of String, Object) In Me.Item("meet")
-                    ' MeetData is never cleared, so a second GetEntries on the same instance
-                    ' throws on the first repeated key.
                     MeetData.Add(mtd.Key, mtd.Value)
                 Next
 

@@ -400,6 +400,18 @@ Namespace ImportsAndExports
             Assert.Equal("Pioneers Park", m.Venue)
         End Sub
 
+        ' A meet's entries fetched a second time on the same login load again (the meet's data from the first
+        ' fetch was kept, and adding its first key again threw).
+        <Fact>
+        Sub CollegiateServiceEntriesLoadTwiceOnOneLogin()
+            StartServices()
+            Dim client As New TfrrsJsonClient
+            Assert.True(client.GetClientKey() AndAlso client.ValidateClientKey() AndAlso client.Login("coach1", "secret"))
+            Assert.True(client.GetEntries(9101))
+            Assert.True(client.GetEntries(9101))
+            Assert.Equal("Prairie Cross Country Classic", client.MeetData("name"))
+        End Sub
+
         ' The import screen's elite standards and leaders downloads, when the service can't be reached, say so and the
         ' screen stays open (each threw on the missing answer).
         <Fact>
@@ -608,6 +620,32 @@ Namespace ImportsAndExports
             Assert.Equal(0, client.SubmitXcResults(m, False))
             m.AssociationName = "TFRRS"
             Assert.Equal(9101, client.SubmitXcResults(m, False))
+        End Sub
+
+        ' An accented name reaches the collegiate service as it was typed (every character above 127 was posted as '?').
+        <Fact>
+        Sub CollegiateResultsKeepAccentedNames()
+            Dim m = NewMeet("CC")
+            m.Division_Save(New Division("College", "Men", "Women") With {.Level = Division.LevelName.College})
+            Import(m, Parse("First Name,Last Name,Gender,Team,Event,Time/Mark,Place" & vbCrLf &
+                            "Zoë,Müller,F,Plains State,6000 Meter Run,21:10.4,1", ","), ImportTable.TypeOfImport.Results)
+            m.AssociationName = "TFRRS"
+            m.AssociationNo = "9101"
+            Dim l As New Net.HttpListener
+            l.Prefixes.Add("http://127.0.0.1:8720/")
+            l.Start()
+            Dim posted = Threading.Tasks.Task.Run(Function()
+                                                      Dim c = l.GetContext()
+                                                      Dim body = New IO.StreamReader(c.Request.InputStream, Text.Encoding.UTF8).ReadToEnd()
+                                                      Dim b = Text.Encoding.ASCII.GetBytes("{""meet_hnd"":9101}")
+                                                      c.Response.OutputStream.Write(b, 0, b.Length)
+                                                      c.Response.Close()
+                                                      Return body
+                                                  End Function)
+            Assert.Equal(9101, New TfrrsJsonClient With {.Url = "http://127.0.0.1:8720"}.SubmitXcResults(m, False))
+            l.Stop()
+            Dim result = New JavaScriptSerializer().Deserialize(Of Dictionary(Of String, Object))(posted.Result)("meet")("races")(0)("results")(0)
+            Assert.Equal("Zoë Müller", result("first_name") & " " & result("last_name"))
         End Sub
     End Class
 
