@@ -133,5 +133,28 @@ Namespace Events
 
             Assert.Equal(heats, String.Join("|", {1, 2, 3}.Select(Function(h) String.Join(" ", t.Meet.Entry_GetHeat(ev, 1, h, Meet.Entry_SortOrder.Name, False).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("lname")))))))
         End Sub
+
+        ' Two teams given the same fixed lane (as a meet file can hold), one runner each, seeded by fixed team lanes: the
+        ' second team's lane was added again to the heat's used lanes and threw, so Seed Round stopped. The faster keeps
+        ' it and the other is given the first free lane.
+        <Fact>
+        Sub TwoTeamsOnOneFixedLane()
+            Dim t As New TrackMeet
+            Dim ev = t.AddEvent("Varsity Boys 1600 Meter Run")
+            Dim other = t.Meet.Team_Save(New Team With {.Name = "Hawks", .Abbreviation = "HAW"})
+            t.Meet.Database.Execute("INSERT INTO team_to_lane (team_id, lane) VALUES (" & t.Team.Id & ", 3), (" & other.Id & ", 3)")
+            t.Enter(ev, "Runner1", 0, "4:31.00")
+            t.Meet.Entry_Save(New Entry(ev.Id, 1, 0, t.Meet.Athlete_Save(New Athlete With {.FirstName = "A", .LastName = "Runner2", .Gender = "M", .TeamId = other.Id}).Id), ev)
+            Dim frm = Open(t, ev)
+            FormHelpers.CallPrivate(frm, "set_LaneAssignment", Seeding.Rules.LaneAssignmentMethod.TeamLaneAssignments_FillAvailable)
+            FormHelpers.CallPrivate(frm, "btnSeed_ClickTile", New Object() {Nothing})
+            Using FormHelpers.AnswerNextDialog("")
+                FormHelpers.CallPrivate(frm, "btnSave_ClickTile", New Object() {Nothing})
+            End Using
+            frm.Close()
+
+            Dim heat = t.Meet.Entry_GetHeat(ev, 1, 1, Meet.Entry_SortOrder.Name, False).Rows.Cast(Of DataRow)
+            Assert.Equal({"Runner1 3", "Runner2 1"}, heat.Select(Function(r) r("lname") & " " & r("lane")))
+        End Sub
     End Class
 End Namespace

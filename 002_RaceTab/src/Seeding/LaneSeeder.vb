@@ -234,17 +234,16 @@ Friend Class LaneSeeder
                     Dim TeamLaneAssignments() As Lane = TeamLanes(TeamLaneHash)
                     Dim AssignedLane As Lane = Nothing
 
-                    ' Once a team's lanes are used up, its later entries fall through and are
-                    ' cleared to lane 0.
-                    If TeamLaneAssignments.Length > CountAssigned Then
+                    ' Once a team's lanes are used up, or its next lane is already taken by another
+                    ' team that lists the same lane, its later entries fall through and are cleared
+                    ' to lane 0.
+                    If TeamLaneAssignments.Length > CountAssigned AndAlso Not UsedTeamLanes.ContainsKey(TeamLaneAssignments(CountAssigned).LaneNumber & "_" & TeamLaneAssignments(CountAssigned).AlleyLabel) Then
                         'the Counter is larger than the number available for that team, get the next team lane
                         AssignedLane = TeamLaneAssignments(CountAssigned)
                         entry("lane") = AssignedLane.LaneNumber
                         entry("alley") = AssignedLane.AlleyLabel
                         entry("hip_number") = AssignedLane.Position
 
-                        ' If two teams list the same lane and alley in one heat, this Add throws
-                        ' on the duplicate key.
                         UsedTeamLanes.Add(AssignedLane.LaneNumber & "_" & AssignedLane.AlleyLabel, True)
 
                         'store it
