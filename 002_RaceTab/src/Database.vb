@@ -197,7 +197,7 @@ Public Class Database
         If colName.Length = 0 Then colName = Table.Columns(0).ColumnName
 
         For Each Row As DataRow In Table.Rows
-            Result.Add(Row(colName))
+            Result.Add(IfNull(Row(colName)))
         Next
         Return Result
     End Function
@@ -219,7 +219,7 @@ Public Class Database
     ''' uses the first column in the table.
     ''' </summary>
     Function GetColIntegers(ByVal Sql As String, Optional ByVal colName As String = "") As List(Of Integer)
-        Return Util.ListOfStringToListOfInteger(GetCol(Sql, colName))
+        Return Util.ListOfStringToListOfInteger(GetCol(Sql, colName).ConvertAll(Function(s) CStr(IfNull(s, 0))))
     End Function
 
     ''' <summary>

@@ -75,4 +75,15 @@ Public Class DatabaseTests
         Assert.IsType(Of Integer)(m.Leagues.GetAll().Rows(0)("id"))
     End Sub
 
+    ' A column read as a list keeps its rows when some are NULL: a NULL text is "" and a NULL number 0 (casting the
+    ' NULL to String threw).
+    <Fact>
+    Sub ColumnWithNullsIsReadAsAList()
+        Dim f As New DataFolder
+        Dim db As New Database(f.MeetFile("Nulls"))
+        db.Execute("INSERT INTO athletes (fname, lname, age) VALUES ('Ann', 'Lee', 15), ('Bob', NULL, NULL)")
+        Assert.Equal({"Lee", ""}, db.GetCol("SELECT lname FROM athletes ORDER BY id"))
+        Assert.Equal({15, 0}, db.GetColIntegers("SELECT age FROM athletes ORDER BY id"))
+    End Sub
+
 End Class
