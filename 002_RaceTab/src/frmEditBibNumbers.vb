@@ -110,11 +110,11 @@ Public Class frmEditBibNumbers
                 Beep()
                 If UpdateNote Then Me.NoBibFound(LineNumber)
             Else
-                ' The bib must have no digit or dot before it and be followed by a non-digit other than
-                ' a dot to match, so it is not found inside a longer number. For example, with text
-                ' "7\n17\n7\n" and TT "7", Split returns three pieces, so more than two pieces means the
-                ' bib appears at least twice.
-                Dim R As New System.Text.RegularExpressions.Regex("(?<![0-9.])" & System.Text.RegularExpressions.Regex.Escape(TT) & "[^0-9.]")
+                ' The bib must have no digit or dot before or after it to match (the end of the text, on
+                ' the last line, counts as after it), so it is not found inside a longer number. For
+                ' example, with text "7\n17\n7" and TT "7", Split returns three pieces, so more than two
+                ' pieces means the bib appears at least twice.
+                Dim R As New System.Text.RegularExpressions.Regex("(?<![0-9.])" & System.Text.RegularExpressions.Regex.Escape(TT) & "(?![0-9.])")
                 Dim arr() As String = R.Split(Me.RichTextBox1.Text)
                 If arr.Length > 2 Then
                     Beep()

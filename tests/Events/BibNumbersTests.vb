@@ -54,5 +54,20 @@ Namespace Events
 
             Assert.False(flagged.ContainsKey("2"))
         End Sub
+
+        ' A bib on the last line (no line break after it) is marked a duplicate when it stands on another line too: the
+        ' check wanted a character after the bib, so the last line's bib never matched.
+        <Fact>
+        Sub BibOnTheLastLineIsMarkedADuplicate()
+            Dim t As New TrackMeet
+            t.Meet.Athlete_Save(New Athlete With {.FirstName = "A", .LastName = "Seven", .Gender = "M", .TeamId = t.Team.Id, .BibNo = "7"})
+            Dim frm As New frmEditBibNumbers("7" & vbNewLine & "7") With {.Meet = t.Meet, .Daddy = New frmMain, .CurrentEvent = t.AddEvent("Varsity Boys 100 Meter Dash")}
+            FormHelpers.ShowAndSettle(frm)
+            FormHelpers.CallPrivate(frm, "VerifyBibNo", 1, True)
+            Dim flagged = CType(GetType(frmEditBibNumbers).GetField("LinesWithErrors", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Collections.Hashtable)
+            frm.Close()
+
+            Assert.True(flagged.ContainsKey("1"))
+        End Sub
     End Class
 End Namespace
