@@ -71,6 +71,15 @@ Public Class frmReportPerfListCustom
         chkSeparateByTeam.Checked = Report.SeparateByTeam
         chkCurrentRound.Checked = Report.CurrentRoundOnly
 
+        ' The format tile matching the report is ticked, so Save writes the same format back.
+        If Report.PrintFormat = TextDocument.TextDocument_Format.ApStyle Then
+            rdoApStyle.Checked = True
+        ElseIf Report.PrintFormat = TextDocument.TextDocument_Format.Csv Then
+            rdoFormatCSV.Checked = True
+        Else
+            rdoFormatColumns.Checked = True
+        End If
+
         txtFormatAthlete.Text = Report.Format_Athlete
         txtFormatTeam.Text = Report.Format_Team
         txtFormatRelay.Text = Report.Format_Relay

@@ -97,5 +97,18 @@ Namespace Reports
             f.Dispose()
             Assert.Equal(wave, r.Wave)
         End Sub
+
+        ' Performance list customizing screen: a CSV list saved untouched stays CSV (no format tile was ticked on
+        ' opening, and Save took that for Columns).
+        <Fact>
+        Public Sub PerformanceListKeepsItsFormat()
+            Dim m = ReportsMeet.NewMeet()
+            Dim r As New PerformanceList(m) With {.PrintFormat = TextDocument.TextDocument_Format.Csv}
+            Dim f As New frmReportPerfListCustom With {.Report = r, .Meet = m, .Daddy = New frmMain}
+            ShowAndSettle(f)
+            CallPrivate(f, "Save")
+            f.Dispose()
+            Assert.Equal(TextDocument.TextDocument_Format.Csv, r.PrintFormat)
+        End Sub
     End Class
 End Namespace
