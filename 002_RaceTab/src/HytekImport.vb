@@ -407,7 +407,7 @@ Public Class HytekImport
 
             ev.ImportSource = "Hytek"
             ev.ImportID = r.Item("event_id") 'Event Id
-            ev.Note = r.Item("note")
+            ev.Note = IfNull(r.Item("note"), "")
 
             Dim EventRounds As String = r.Item("rounds")
             If r.Item("rounds") > 0 Then
