@@ -1070,11 +1070,11 @@ Public Class HytekImport
             Dim i As Integer = 1
             For Each r As DataRow In dt.Rows
                 RaiseEvent UpdateProgress(i, "Importing " & ev.Name & " entry " & i & " of " & dt.Rows.Count & "...")
-                Dim e As New Entry(ev.Id, 1, 1, 0, "", r.Item("time") * 1000, r.Item("place"))
+                Dim e As New Entry(ev.Id, 1, 1, 0, "", IIf(r.Item("time") Is DBNull.Value, 0, r.Item("time")) * 1000, IfNull(r.Item("place"), 0))
                 e.AthleteID = Meet.Athlete_GetIDByImportID("Hytek", r.Item("athlete_id"))
                 e.ImportSource = "Hytek"
 
-                If r.Item("place") = 0 Then
+                If IfNull(r.Item("place"), 0) = 0 Then
                     e.Place = IfNull(r.Item("stat"), "")
                 End If
                 Meet.Entry_Save(e, Nothing)
