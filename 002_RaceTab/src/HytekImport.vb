@@ -311,6 +311,7 @@ Public Class HytekImport
 
         RaiseEvent StartProgress(dt.Rows.Count, "Importing events...")
         Meet.Database.BeginTransaction()
+        Try
         For Each r As DataRow In dt.Rows
             RaiseEvent UpdateProgress(i, "Imported " & i & " of " & dt.Rows.Count & " events...")
 
@@ -433,7 +434,9 @@ Public Class HytekImport
             Meet.Event_Save(ev) 'Save the Event
             i += 1
         Next
-        Meet.Database.CommitTransaction()
+        Finally
+            Meet.Database.CommitTransaction()
+        End Try
     End Sub
     Public Sub SetMeetProperties()
         Dim da As New OleDb.OleDbDataAdapter()
@@ -560,6 +563,7 @@ Public Class HytekImport
 
         RaiseEvent StartProgress(dt.Rows.Count, "Importing athletes...")
         Meet.Database.BeginTransaction()
+        Try
         For Each r As DataRow In dt.Rows
             RaiseEvent UpdateProgress(i, "Imported " & i & " of " & dt.Rows.Count & " athletes...")
 
@@ -589,7 +593,9 @@ Public Class HytekImport
             Meet.Athlete_Save(a)
             i += 1
         Next
-        Meet.Database.CommitTransaction()
+        Finally
+            Meet.Database.CommitTransaction()
+        End Try
     End Sub
 
     Public Sub ImportDivisions()
@@ -642,6 +648,7 @@ Public Class HytekImport
 
         RaiseEvent StartProgress(dt.Rows.Count, "Importing teams...")
         Meet.Database.BeginTransaction()
+        Try
         For Each r As DataRow In dt.Rows
             RaiseEvent UpdateProgress(i, "Imported " & i & " of " & dt.Rows.Count & " teams...")
 
@@ -663,7 +670,9 @@ Public Class HytekImport
             i += 1
 
         Next
-        Meet.Database.CommitTransaction()
+        Finally
+            Meet.Database.CommitTransaction()
+        End Try
     End Sub
 
     Public Function GetIndividualEntries(intEventNo As Integer) As DataTable
@@ -825,6 +834,7 @@ Public Class HytekImport
                 RaiseEvent StartProgress(dt.Rows.Count, "Importing " & ev.Name & " entries...")
                 Dim i As Integer = 1
                 Meet.Database.BeginTransaction()
+                Try
                 For Each r As DataRow In dt.Rows
                     RaiseEvent UpdateProgress(i, "Importing " & ev.Name & " entry " & i & " of " & dt.Rows.Count & "...")
                     Dim WasEntered As Boolean = False
@@ -943,7 +953,9 @@ Public Class HytekImport
                     End If
                     i += 1
                 Next
-                Meet.Database.CommitTransaction()
+                Finally
+                    Meet.Database.CommitTransaction()
+                End Try
             Else
                 '-----------------------------
                 '--------TRACK Individual-----
@@ -952,6 +964,7 @@ Public Class HytekImport
                 RaiseEvent StartProgress(dt.Rows.Count, "Importing " & ev.Name & " entries...")
                 Dim i As Integer = 1
                 Meet.Database.BeginTransaction()
+                Try
                 For Each r As DataRow In dt.Rows
                     RaiseEvent UpdateProgress(i, "Importing " & ev.Name & " entry " & i & " of " & dt.Rows.Count & "...")
                     Dim WasEntered As Boolean = False
@@ -1059,7 +1072,9 @@ Public Class HytekImport
                     End If
                     i += 1
                 Next
-                Meet.Database.CommitTransaction()
+                Finally
+                    Meet.Database.CommitTransaction()
+                End Try
             End If
         Else
             '-------------------------
