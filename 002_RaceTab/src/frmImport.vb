@@ -48,7 +48,13 @@ Public Class frmImport
     End Sub
 
     Private Sub ImportHytekMdb(ByVal FileName As String)
-        Dim import As New HytekImport(FileName, Meet, "")
+        Dim import As HytekImport
+        Try
+            import = New HytekImport(FileName, Meet, "")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return
+        End Try
         ' Progress events from the Hytek import are forwarded to the main form's progress display.
         AddHandler import.StartProgress, AddressOf ProgressStarted
         AddHandler import.UpdateProgress, AddressOf ProgressUpdated

@@ -47,7 +47,13 @@ Public Class frmImportFile
     End Sub
 
     Private Sub ImportHytekMdb(FileName As String)
-        Dim hytek As New HytekImport(FileName, Meet, "")
+        Dim hytek As HytekImport
+        Try
+            hytek = New HytekImport(FileName, Meet, "")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return
+        End Try
         ' Progress events from the importer are forwarded to the main form.
         AddHandler hytek.StartProgress, AddressOf ProgressStarted
         AddHandler hytek.UpdateProgress, AddressOf ProgressUpdated
