@@ -27,7 +27,7 @@ Public Class Tfrrs
     Public Teams As New List(Of String())
     Public Athletes As New List(Of String())
     ''' <summary>Submitted results by meet id, as they were posted.</summary>
-    Public Submitted As New Dictionary(Of String, Object)
+    Public Shared Submitted As New Dictionary(Of String, Object)
     Private ClientKeys As New Dictionary(Of String, String)
     Private Sessions As New Dictionary(Of String, String)
 

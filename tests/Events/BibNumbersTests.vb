@@ -40,34 +40,22 @@ Namespace Events
             Assert.StartsWith("101" & vbLf & "177", box.Text)
         End Sub
 
-        ' A bib is marked a duplicate only when it is on another line whole: 7 was marked red for the 17 and the 7.5
-        ' above it.
-        <Fact>
-        Sub BibInsideALongerNumberIsNoDuplicate()
+        ' A bib is marked a duplicate only when it is on another line whole, the last line (no line break after it)
+        ' included: 7 was marked red for the 17 and the 7.5 above it, and the check wanted a character after the bib, so
+        ' the last line's bib never matched.
+        <Theory>
+        <InlineData("17|7.5|7|", 2, False)>
+        <InlineData("7|7", 1, True)>
+        Sub BibIsADuplicateOnlyWhenWholeOnAnotherLine(lines As String, line As Integer, duplicate As Boolean)
             Dim t As New TrackMeet
             t.Meet.Athlete_Save(New Athlete With {.FirstName = "A", .LastName = "Seven", .Gender = "M", .TeamId = t.Team.Id, .BibNo = "7"})
-            Dim frm As New frmEditBibNumbers("17" & vbNewLine & "7.5" & vbNewLine & "7" & vbNewLine) With {.Meet = t.Meet, .Daddy = New frmMain, .CurrentEvent = t.AddEvent("Varsity Boys 100 Meter Dash")}
+            Dim frm As New frmEditBibNumbers(lines.Replace("|", vbNewLine)) With {.Meet = t.Meet, .Daddy = New frmMain, .CurrentEvent = t.AddEvent("Varsity Boys 100 Meter Dash")}
             FormHelpers.ShowAndSettle(frm)
-            FormHelpers.CallPrivate(frm, "VerifyBibNo", 2, True)
+            FormHelpers.CallPrivate(frm, "VerifyBibNo", line, True)
             Dim flagged = CType(GetType(frmEditBibNumbers).GetField("LinesWithErrors", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Collections.Hashtable)
             frm.Close()
 
-            Assert.False(flagged.ContainsKey("2"))
-        End Sub
-
-        ' A bib on the last line (no line break after it) is marked a duplicate when it stands on another line too: the
-        ' check wanted a character after the bib, so the last line's bib never matched.
-        <Fact>
-        Sub BibOnTheLastLineIsMarkedADuplicate()
-            Dim t As New TrackMeet
-            t.Meet.Athlete_Save(New Athlete With {.FirstName = "A", .LastName = "Seven", .Gender = "M", .TeamId = t.Team.Id, .BibNo = "7"})
-            Dim frm As New frmEditBibNumbers("7" & vbNewLine & "7") With {.Meet = t.Meet, .Daddy = New frmMain, .CurrentEvent = t.AddEvent("Varsity Boys 100 Meter Dash")}
-            FormHelpers.ShowAndSettle(frm)
-            FormHelpers.CallPrivate(frm, "VerifyBibNo", 1, True)
-            Dim flagged = CType(GetType(frmEditBibNumbers).GetField("LinesWithErrors", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Collections.Hashtable)
-            frm.Close()
-
-            Assert.True(flagged.ContainsKey("1"))
+            Assert.Equal(duplicate, flagged.ContainsKey(CStr(line)))
         End Sub
     End Class
 End Namespace

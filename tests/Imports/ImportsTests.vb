@@ -625,26 +625,17 @@ Namespace ImportsAndExports
         ' An accented name reaches the collegiate service as it was typed (every character above 127 was posted as '?').
         <Fact>
         Sub CollegiateResultsKeepAccentedNames()
+            StartServices()
             Dim m = NewMeet("CC")
             m.Division_Save(New Division("College", "Men", "Women") With {.Level = Division.LevelName.College})
             Import(m, Parse("First Name,Last Name,Gender,Team,Event,Time/Mark,Place" & vbCrLf &
                             "Zoë,Müller,F,Plains State,6000 Meter Run,21:10.4,1", ","), ImportTable.TypeOfImport.Results)
             m.AssociationName = "TFRRS"
             m.AssociationNo = "9101"
-            Dim l As New Net.HttpListener
-            l.Prefixes.Add("http://127.0.0.1:8720/")
-            l.Start()
-            Dim posted = Threading.Tasks.Task.Run(Function()
-                                                      Dim c = l.GetContext()
-                                                      Dim body = New IO.StreamReader(c.Request.InputStream, Text.Encoding.UTF8).ReadToEnd()
-                                                      Dim b = Text.Encoding.ASCII.GetBytes("{""meet_hnd"":9101}")
-                                                      c.Response.OutputStream.Write(b, 0, b.Length)
-                                                      c.Response.Close()
-                                                      Return body
-                                                  End Function)
-            Assert.Equal(9101, New TfrrsJsonClient With {.Url = "http://127.0.0.1:8720"}.SubmitXcResults(m, False))
-            l.Stop()
-            Dim result = New JavaScriptSerializer().Deserialize(Of Dictionary(Of String, Object))(posted.Result)("meet")("races")(0)("results")(0)
+            Dim client As New TfrrsJsonClient
+            Assert.True(client.GetClientKey() AndAlso client.ValidateClientKey() AndAlso client.Login("coach1", "secret"))
+            Assert.Equal(9101, client.SubmitXcResults(m, False))
+            Dim result = Services.Tfrrs.Submitted("9101")("races")(0)("results")(0)
             Assert.Equal("Zoë Müller", result("first_name") & " " & result("last_name"))
         End Sub
     End Class
